@@ -1,0 +1,413 @@
+Partial Public Class frmMultivariateSCA
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+        Dim resources As New System.Resources.ResourceManager(GetType(frmMultivariateSCA))
+        '
+        'chkStatColumnProfile
+        '
+        Me.chkStatColumnProfile.Appearance = CType(resources.GetObject("chkStatColumnProfile.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatColumnProfile.BackgroundImage = CType(resources.GetObject("chkStatColumnProfile.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatColumnProfile.CheckAlign = CType(resources.GetObject("chkStatColumnProfile.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatColumnProfile.Dock = CType(resources.GetObject("chkStatColumnProfile.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatColumnProfile.Enabled = CType(resources.GetObject("chkStatColumnProfile.Enabled"), Boolean)
+        Me.chkStatColumnProfile.FlatStyle = CType(resources.GetObject("chkStatColumnProfile.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatColumnProfile.Font = CType(resources.GetObject("chkStatColumnProfile.Font"), System.Drawing.Font)
+        Me.chkStatColumnProfile.Image = CType(resources.GetObject("chkStatColumnProfile.Image"), System.Drawing.Image)
+        Me.chkStatColumnProfile.ImageAlign = CType(resources.GetObject("chkStatColumnProfile.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatColumnProfile.ImageIndex = CType(resources.GetObject("chkStatColumnProfile.ImageIndex"), Integer)
+        Me.chkStatColumnProfile.ImeMode = CType(resources.GetObject("chkStatColumnProfile.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatColumnProfile.Location = CType(resources.GetObject("chkStatColumnProfile.Location"), System.Drawing.Point)
+        Me.chkStatColumnProfile.Name = "chkStatColumnProfile"
+        Me.chkStatColumnProfile.RightToLeft = CType(resources.GetObject("chkStatColumnProfile.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatColumnProfile.Size = CType(resources.GetObject("chkStatColumnProfile.Size"), System.Drawing.Size)
+        Me.chkStatColumnProfile.TabIndex = CType(resources.GetObject("chkStatColumnProfile.TabIndex"), Integer)
+        Me.chkStatColumnProfile.Text = resources.GetString("chkStatColumnProfile.Text")
+        Me.chkStatColumnProfile.TextAlign = CType(resources.GetObject("chkStatColumnProfile.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatColumnProfile, resources.GetString("chkStatColumnProfile.ToolTip"))
+        Me.chkStatColumnProfile.Visible = CType(resources.GetObject("chkStatColumnProfile.Visible"), Boolean)
+        '
+        'chkStatExpectedFreq
+        '
+        Me.chkStatExpectedFreq.AccessibleDescription = resources.GetString("chkStatExpectedFreq.AccessibleDescription")
+        Me.chkStatExpectedFreq.AccessibleName = resources.GetString("chkStatExpectedFreq.AccessibleName")
+        Me.chkStatExpectedFreq.Anchor = CType(resources.GetObject("chkStatExpectedFreq.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatExpectedFreq.Appearance = CType(resources.GetObject("chkStatExpectedFreq.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatExpectedFreq.BackgroundImage = CType(resources.GetObject("chkStatExpectedFreq.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatExpectedFreq.CheckAlign = CType(resources.GetObject("chkStatExpectedFreq.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatExpectedFreq.Dock = CType(resources.GetObject("chkStatExpectedFreq.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatExpectedFreq.Enabled = CType(resources.GetObject("chkStatExpectedFreq.Enabled"), Boolean)
+        Me.chkStatExpectedFreq.FlatStyle = CType(resources.GetObject("chkStatExpectedFreq.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatExpectedFreq.Font = CType(resources.GetObject("chkStatExpectedFreq.Font"), System.Drawing.Font)
+        Me.chkStatExpectedFreq.Image = CType(resources.GetObject("chkStatExpectedFreq.Image"), System.Drawing.Image)
+        Me.chkStatExpectedFreq.ImageAlign = CType(resources.GetObject("chkStatExpectedFreq.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatExpectedFreq.ImageIndex = CType(resources.GetObject("chkStatExpectedFreq.ImageIndex"), Integer)
+        Me.chkStatExpectedFreq.ImeMode = CType(resources.GetObject("chkStatExpectedFreq.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatExpectedFreq.Location = CType(resources.GetObject("chkStatExpectedFreq.Location"), System.Drawing.Point)
+        Me.chkStatExpectedFreq.Name = "chkStatExpectedFreq"
+        Me.chkStatExpectedFreq.RightToLeft = CType(resources.GetObject("chkStatExpectedFreq.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatExpectedFreq.Size = CType(resources.GetObject("chkStatExpectedFreq.Size"), System.Drawing.Size)
+        Me.chkStatExpectedFreq.TabIndex = CType(resources.GetObject("chkStatExpectedFreq.TabIndex"), Integer)
+        Me.chkStatExpectedFreq.Text = resources.GetString("chkStatExpectedFreq.Text")
+        Me.chkStatExpectedFreq.TextAlign = CType(resources.GetObject("chkStatExpectedFreq.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatExpectedFreq, resources.GetString("chkStatExpectedFreq.ToolTip"))
+        Me.chkStatExpectedFreq.Visible = CType(resources.GetObject("chkStatExpectedFreq.Visible"), Boolean)
+        '
+        'chkStatObsExpFreq
+        '
+        Me.chkStatObsExpFreq.AccessibleDescription = resources.GetString("chkStatObsExpFreq.AccessibleDescription")
+        Me.chkStatObsExpFreq.AccessibleName = resources.GetString("chkStatObsExpFreq.AccessibleName")
+        Me.chkStatObsExpFreq.Anchor = CType(resources.GetObject("chkStatObsExpFreq.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatObsExpFreq.Appearance = CType(resources.GetObject("chkStatObsExpFreq.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatObsExpFreq.BackgroundImage = CType(resources.GetObject("chkStatObsExpFreq.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatObsExpFreq.CheckAlign = CType(resources.GetObject("chkStatObsExpFreq.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatObsExpFreq.Dock = CType(resources.GetObject("chkStatObsExpFreq.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatObsExpFreq.Enabled = CType(resources.GetObject("chkStatObsExpFreq.Enabled"), Boolean)
+        Me.chkStatObsExpFreq.FlatStyle = CType(resources.GetObject("chkStatObsExpFreq.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatObsExpFreq.Font = CType(resources.GetObject("chkStatObsExpFreq.Font"), System.Drawing.Font)
+        Me.chkStatObsExpFreq.Image = CType(resources.GetObject("chkStatObsExpFreq.Image"), System.Drawing.Image)
+        Me.chkStatObsExpFreq.ImageAlign = CType(resources.GetObject("chkStatObsExpFreq.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatObsExpFreq.ImageIndex = CType(resources.GetObject("chkStatObsExpFreq.ImageIndex"), Integer)
+        Me.chkStatObsExpFreq.ImeMode = CType(resources.GetObject("chkStatObsExpFreq.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatObsExpFreq.Location = CType(resources.GetObject("chkStatObsExpFreq.Location"), System.Drawing.Point)
+        Me.chkStatObsExpFreq.Name = "chkStatObsExpFreq"
+        Me.chkStatObsExpFreq.RightToLeft = CType(resources.GetObject("chkStatObsExpFreq.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatObsExpFreq.Size = CType(resources.GetObject("chkStatObsExpFreq.Size"), System.Drawing.Size)
+        Me.chkStatObsExpFreq.TabIndex = CType(resources.GetObject("chkStatObsExpFreq.TabIndex"), Integer)
+        Me.chkStatObsExpFreq.Text = resources.GetString("chkStatObsExpFreq.Text")
+        Me.chkStatObsExpFreq.TextAlign = CType(resources.GetObject("chkStatObsExpFreq.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatObsExpFreq, resources.GetString("chkStatObsExpFreq.ToolTip"))
+        Me.chkStatObsExpFreq.Visible = CType(resources.GetObject("chkStatObsExpFreq.Visible"), Boolean)
+        '
+        'chkStatChi2Value
+        '
+        Me.chkStatChi2Value.AccessibleDescription = resources.GetString("chkStatChi2Value.AccessibleDescription")
+        Me.chkStatChi2Value.AccessibleName = resources.GetString("chkStatChi2Value.AccessibleName")
+        Me.chkStatChi2Value.Anchor = CType(resources.GetObject("chkStatChi2Value.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatChi2Value.Appearance = CType(resources.GetObject("chkStatChi2Value.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatChi2Value.BackgroundImage = CType(resources.GetObject("chkStatChi2Value.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatChi2Value.CheckAlign = CType(resources.GetObject("chkStatChi2Value.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatChi2Value.Dock = CType(resources.GetObject("chkStatChi2Value.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatChi2Value.Enabled = CType(resources.GetObject("chkStatChi2Value.Enabled"), Boolean)
+        Me.chkStatChi2Value.FlatStyle = CType(resources.GetObject("chkStatChi2Value.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatChi2Value.Font = CType(resources.GetObject("chkStatChi2Value.Font"), System.Drawing.Font)
+        Me.chkStatChi2Value.Image = CType(resources.GetObject("chkStatChi2Value.Image"), System.Drawing.Image)
+        Me.chkStatChi2Value.ImageAlign = CType(resources.GetObject("chkStatChi2Value.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatChi2Value.ImageIndex = CType(resources.GetObject("chkStatChi2Value.ImageIndex"), Integer)
+        Me.chkStatChi2Value.ImeMode = CType(resources.GetObject("chkStatChi2Value.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatChi2Value.Location = CType(resources.GetObject("chkStatChi2Value.Location"), System.Drawing.Point)
+        Me.chkStatChi2Value.Name = "chkStatChi2Value"
+        Me.chkStatChi2Value.RightToLeft = CType(resources.GetObject("chkStatChi2Value.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatChi2Value.Size = CType(resources.GetObject("chkStatChi2Value.Size"), System.Drawing.Size)
+        Me.chkStatChi2Value.TabIndex = CType(resources.GetObject("chkStatChi2Value.TabIndex"), Integer)
+        Me.chkStatChi2Value.Text = resources.GetString("chkStatChi2Value.Text")
+        Me.chkStatChi2Value.TextAlign = CType(resources.GetObject("chkStatChi2Value.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatChi2Value, resources.GetString("chkStatChi2Value.ToolTip"))
+        Me.chkStatChi2Value.Visible = CType(resources.GetObject("chkStatChi2Value.Visible"), Boolean)
+        '
+        'chkStatRelativeInertia
+        '
+        Me.chkStatRelativeInertia.AccessibleDescription = resources.GetString("chkStatRelativeInertia.AccessibleDescription")
+        Me.chkStatRelativeInertia.AccessibleName = resources.GetString("chkStatRelativeInertia.AccessibleName")
+        Me.chkStatRelativeInertia.Anchor = CType(resources.GetObject("chkStatRelativeInertia.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatRelativeInertia.Appearance = CType(resources.GetObject("chkStatRelativeInertia.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatRelativeInertia.BackgroundImage = CType(resources.GetObject("chkStatRelativeInertia.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatRelativeInertia.CheckAlign = CType(resources.GetObject("chkStatRelativeInertia.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatRelativeInertia.Dock = CType(resources.GetObject("chkStatRelativeInertia.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatRelativeInertia.Enabled = CType(resources.GetObject("chkStatRelativeInertia.Enabled"), Boolean)
+        Me.chkStatRelativeInertia.FlatStyle = CType(resources.GetObject("chkStatRelativeInertia.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatRelativeInertia.Font = CType(resources.GetObject("chkStatRelativeInertia.Font"), System.Drawing.Font)
+        Me.chkStatRelativeInertia.Image = CType(resources.GetObject("chkStatRelativeInertia.Image"), System.Drawing.Image)
+        Me.chkStatRelativeInertia.ImageAlign = CType(resources.GetObject("chkStatRelativeInertia.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatRelativeInertia.ImageIndex = CType(resources.GetObject("chkStatRelativeInertia.ImageIndex"), Integer)
+        Me.chkStatRelativeInertia.ImeMode = CType(resources.GetObject("chkStatRelativeInertia.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatRelativeInertia.Location = CType(resources.GetObject("chkStatRelativeInertia.Location"), System.Drawing.Point)
+        Me.chkStatRelativeInertia.Name = "chkStatRelativeInertia"
+        Me.chkStatRelativeInertia.RightToLeft = CType(resources.GetObject("chkStatRelativeInertia.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatRelativeInertia.Size = CType(resources.GetObject("chkStatRelativeInertia.Size"), System.Drawing.Size)
+        Me.chkStatRelativeInertia.TabIndex = CType(resources.GetObject("chkStatRelativeInertia.TabIndex"), Integer)
+        Me.chkStatRelativeInertia.Text = resources.GetString("chkStatRelativeInertia.Text")
+        Me.chkStatRelativeInertia.TextAlign = CType(resources.GetObject("chkStatRelativeInertia.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatRelativeInertia, resources.GetString("chkStatRelativeInertia.ToolTip"))
+        Me.chkStatRelativeInertia.Visible = CType(resources.GetObject("chkStatRelativeInertia.Visible"), Boolean)
+        '
+        'tbpOutput
+        '
+        Me.tbpOutput.AccessibleDescription = resources.GetString("tbpOutput.AccessibleDescription")
+        Me.tbpOutput.AccessibleName = resources.GetString("tbpOutput.AccessibleName")
+        Me.tbpOutput.Anchor = CType(resources.GetObject("tbpOutput.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpOutput.AutoScroll = CType(resources.GetObject("tbpOutput.AutoScroll"), Boolean)
+        Me.tbpOutput.AutoScrollMargin = CType(resources.GetObject("tbpOutput.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpOutput.AutoScrollMinSize = CType(resources.GetObject("tbpOutput.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpOutput.BackgroundImage = CType(resources.GetObject("tbpOutput.BackgroundImage"), System.Drawing.Image)
+        Me.tbpOutput.Controls.Add(Me.lblNBAxis)
+        Me.tbpOutput.Controls.Add(Me.cboNumberAxe)
+        Me.tbpOutput.Controls.Add(Me.grpPrint)
+        Me.tbpOutput.Controls.Add(Me.lblWindow)
+        Me.tbpOutput.Controls.Add(Me.cboWindow)
+        Me.tbpOutput.Dock = CType(resources.GetObject("tbpOutput.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpOutput.Enabled = CType(resources.GetObject("tbpOutput.Enabled"), Boolean)
+        Me.tbpOutput.Font = CType(resources.GetObject("tbpOutput.Font"), System.Drawing.Font)
+        Me.tbpOutput.ImageIndex = CType(resources.GetObject("tbpOutput.ImageIndex"), Integer)
+        Me.tbpOutput.ImeMode = CType(resources.GetObject("tbpOutput.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpOutput.Location = CType(resources.GetObject("tbpOutput.Location"), System.Drawing.Point)
+        Me.tbpOutput.Name = "tbpOutput"
+        Me.tbpOutput.RightToLeft = CType(resources.GetObject("tbpOutput.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpOutput.Size = CType(resources.GetObject("tbpOutput.Size"), System.Drawing.Size)
+        Me.tbpOutput.TabIndex = CType(resources.GetObject("tbpOutput.TabIndex"), Integer)
+        Me.tbpOutput.Text = resources.GetString("tbpOutput.Text")
+        Me.tltSTAT.SetToolTip(Me.tbpOutput, resources.GetString("tbpOutput.ToolTip"))
+        Me.tbpOutput.ToolTipText = resources.GetString("tbpOutput.ToolTipText")
+        Me.tbpOutput.Visible = CType(resources.GetObject("tbpOutput.Visible"), Boolean)
+        '
+        'lblNBAxis
+        '
+        Me.lblNBAxis.AccessibleDescription = resources.GetString("lblNBAxis.AccessibleDescription")
+        Me.lblNBAxis.AccessibleName = resources.GetString("lblNBAxis.AccessibleName")
+        Me.lblNBAxis.Anchor = CType(resources.GetObject("lblNBAxis.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblNBAxis.AutoSize = CType(resources.GetObject("lblNBAxis.AutoSize"), Boolean)
+        Me.lblNBAxis.Dock = CType(resources.GetObject("lblNBAxis.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblNBAxis.Enabled = CType(resources.GetObject("lblNBAxis.Enabled"), Boolean)
+        Me.lblNBAxis.Font = CType(resources.GetObject("lblNBAxis.Font"), System.Drawing.Font)
+        Me.lblNBAxis.Image = CType(resources.GetObject("lblNBAxis.Image"), System.Drawing.Image)
+        Me.lblNBAxis.ImageAlign = CType(resources.GetObject("lblNBAxis.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblNBAxis.ImageIndex = CType(resources.GetObject("lblNBAxis.ImageIndex"), Integer)
+        Me.lblNBAxis.ImeMode = CType(resources.GetObject("lblNBAxis.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblNBAxis.Location = CType(resources.GetObject("lblNBAxis.Location"), System.Drawing.Point)
+        Me.lblNBAxis.Name = "lblNBAxis"
+        Me.lblNBAxis.RightToLeft = CType(resources.GetObject("lblNBAxis.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblNBAxis.Size = CType(resources.GetObject("lblNBAxis.Size"), System.Drawing.Size)
+        Me.lblNBAxis.TabIndex = CType(resources.GetObject("lblNBAxis.TabIndex"), Integer)
+        Me.lblNBAxis.Text = resources.GetString("lblNBAxis.Text")
+        Me.lblNBAxis.TextAlign = CType(resources.GetObject("lblNBAxis.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.lblNBAxis, resources.GetString("lblNBAxis.ToolTip"))
+        Me.lblNBAxis.Visible = CType(resources.GetObject("lblNBAxis.Visible"), Boolean)
+        '
+        'cboNumberAxe
+        '
+        Me.cboNumberAxe.AccessibleDescription = resources.GetString("cboNumberAxe.AccessibleDescription")
+        Me.cboNumberAxe.AccessibleName = resources.GetString("cboNumberAxe.AccessibleName")
+        Me.cboNumberAxe.Anchor = CType(resources.GetObject("cboNumberAxe.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboNumberAxe.BackgroundImage = CType(resources.GetObject("cboNumberAxe.BackgroundImage"), System.Drawing.Image)
+        Me.cboNumberAxe.Dock = CType(resources.GetObject("cboNumberAxe.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboNumberAxe.Enabled = CType(resources.GetObject("cboNumberAxe.Enabled"), Boolean)
+        Me.cboNumberAxe.Font = CType(resources.GetObject("cboNumberAxe.Font"), System.Drawing.Font)
+        Me.cboNumberAxe.ImeMode = CType(resources.GetObject("cboNumberAxe.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboNumberAxe.IntegralHeight = CType(resources.GetObject("cboNumberAxe.IntegralHeight"), Boolean)
+        Me.cboNumberAxe.ItemHeight = CType(resources.GetObject("cboNumberAxe.ItemHeight"), Integer)
+        Me.cboNumberAxe.Items.AddRange(New Object() {resources.GetString("cboNumberAxe.Items"), resources.GetString("cboNumberAxe.Items1"), resources.GetString("cboNumberAxe.Items2"), resources.GetString("cboNumberAxe.Items3"), resources.GetString("cboNumberAxe.Items4"), resources.GetString("cboNumberAxe.Items5"), resources.GetString("cboNumberAxe.Items6"), resources.GetString("cboNumberAxe.Items7")})
+        Me.cboNumberAxe.Location = CType(resources.GetObject("cboNumberAxe.Location"), System.Drawing.Point)
+        Me.cboNumberAxe.MaxDropDownItems = CType(resources.GetObject("cboNumberAxe.MaxDropDownItems"), Integer)
+        Me.cboNumberAxe.MaxLength = CType(resources.GetObject("cboNumberAxe.MaxLength"), Integer)
+        Me.cboNumberAxe.Name = "cboNumberAxe"
+        Me.cboNumberAxe.RightToLeft = CType(resources.GetObject("cboNumberAxe.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboNumberAxe.Size = CType(resources.GetObject("cboNumberAxe.Size"), System.Drawing.Size)
+        Me.cboNumberAxe.TabIndex = CType(resources.GetObject("cboNumberAxe.TabIndex"), Integer)
+        Me.cboNumberAxe.Text = resources.GetString("cboNumberAxe.Text")
+        Me.tltSTAT.SetToolTip(Me.cboNumberAxe, resources.GetString("cboNumberAxe.ToolTip"))
+        Me.cboNumberAxe.Visible = CType(resources.GetObject("cboNumberAxe.Visible"), Boolean)
+        '
+        'grpPrint
+        '
+        Me.grpPrint.AccessibleDescription = resources.GetString("grpPrint.AccessibleDescription")
+        Me.grpPrint.AccessibleName = resources.GetString("grpPrint.AccessibleName")
+        Me.grpPrint.Anchor = CType(resources.GetObject("grpPrint.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpPrint.BackgroundImage = CType(resources.GetObject("grpPrint.BackgroundImage"), System.Drawing.Image)
+        Me.grpPrint.Controls.Add(Me.chkPrintJSupp)
+        Me.grpPrint.Controls.Add(Me.chkPrintJMain)
+        Me.grpPrint.Controls.Add(Me.chkPrintISupp)
+        Me.grpPrint.Controls.Add(Me.chkPrintIMain)
+        Me.grpPrint.Controls.Add(Me.chkPrintVector)
+        Me.grpPrint.Controls.Add(Me.chkStatTable)
+        Me.grpPrint.Dock = CType(resources.GetObject("grpPrint.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpPrint.Enabled = CType(resources.GetObject("grpPrint.Enabled"), Boolean)
+        Me.grpPrint.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpPrint.Font = CType(resources.GetObject("grpPrint.Font"), System.Drawing.Font)
+        Me.grpPrint.ImeMode = CType(resources.GetObject("grpPrint.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpPrint.Location = CType(resources.GetObject("grpPrint.Location"), System.Drawing.Point)
+        Me.grpPrint.Name = "grpPrint"
+        Me.grpPrint.RightToLeft = CType(resources.GetObject("grpPrint.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpPrint.Size = CType(resources.GetObject("grpPrint.Size"), System.Drawing.Size)
+        Me.grpPrint.TabIndex = CType(resources.GetObject("grpPrint.TabIndex"), Integer)
+        Me.grpPrint.TabStop = False
+        Me.grpPrint.Text = resources.GetString("grpPrint.Text")
+        Me.tltSTAT.SetToolTip(Me.grpPrint, resources.GetString("grpPrint.ToolTip"))
+        Me.grpPrint.Visible = CType(resources.GetObject("grpPrint.Visible"), Boolean)
+        '
+        'chkPrintJSupp
+        '
+        Me.chkPrintJSupp.AccessibleDescription = resources.GetString("chkPrintJSupp.AccessibleDescription")
+        Me.chkPrintJSupp.AccessibleName = resources.GetString("chkPrintJSupp.AccessibleName")
+        Me.chkPrintJSupp.Anchor = CType(resources.GetObject("chkPrintJSupp.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPrintJSupp.Appearance = CType(resources.GetObject("chkPrintJSupp.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPrintJSupp.BackgroundImage = CType(resources.GetObject("chkPrintJSupp.BackgroundImage"), System.Drawing.Image)
+        Me.chkPrintJSupp.CheckAlign = CType(resources.GetObject("chkPrintJSupp.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintJSupp.Checked = True
+        Me.chkPrintJSupp.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkPrintJSupp.Dock = CType(resources.GetObject("chkPrintJSupp.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPrintJSupp.Enabled = CType(resources.GetObject("chkPrintJSupp.Enabled"), Boolean)
+        Me.chkPrintJSupp.FlatStyle = CType(resources.GetObject("chkPrintJSupp.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPrintJSupp.Font = CType(resources.GetObject("chkPrintJSupp.Font"), System.Drawing.Font)
+        Me.chkPrintJSupp.Image = CType(resources.GetObject("chkPrintJSupp.Image"), System.Drawing.Image)
+        Me.chkPrintJSupp.ImageAlign = CType(resources.GetObject("chkPrintJSupp.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintJSupp.ImageIndex = CType(resources.GetObject("chkPrintJSupp.ImageIndex"), Integer)
+        Me.chkPrintJSupp.ImeMode = CType(resources.GetObject("chkPrintJSupp.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPrintJSupp.Location = CType(resources.GetObject("chkPrintJSupp.Location"), System.Drawing.Point)
+        Me.chkPrintJSupp.Name = "chkPrintJSupp"
+        Me.chkPrintJSupp.RightToLeft = CType(resources.GetObject("chkPrintJSupp.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPrintJSupp.Size = CType(resources.GetObject("chkPrintJSupp.Size"), System.Drawing.Size)
+        Me.chkPrintJSupp.TabIndex = CType(resources.GetObject("chkPrintJSupp.TabIndex"), Integer)
+        Me.chkPrintJSupp.Text = resources.GetString("chkPrintJSupp.Text")
+        Me.chkPrintJSupp.TextAlign = CType(resources.GetObject("chkPrintJSupp.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkPrintJSupp, resources.GetString("chkPrintJSupp.ToolTip"))
+        Me.chkPrintJSupp.Visible = CType(resources.GetObject("chkPrintJSupp.Visible"), Boolean)
+        '
+        'chkPrintJMain
+        '
+        Me.chkPrintJMain.AccessibleDescription = resources.GetString("chkPrintJMain.AccessibleDescription")
+        Me.chkPrintJMain.AccessibleName = resources.GetString("chkPrintJMain.AccessibleName")
+        Me.chkPrintJMain.Anchor = CType(resources.GetObject("chkPrintJMain.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPrintJMain.Appearance = CType(resources.GetObject("chkPrintJMain.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPrintJMain.BackgroundImage = CType(resources.GetObject("chkPrintJMain.BackgroundImage"), System.Drawing.Image)
+        Me.chkPrintJMain.CheckAlign = CType(resources.GetObject("chkPrintJMain.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintJMain.Checked = True
+        Me.chkPrintJMain.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkPrintJMain.Dock = CType(resources.GetObject("chkPrintJMain.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPrintJMain.Enabled = CType(resources.GetObject("chkPrintJMain.Enabled"), Boolean)
+        Me.chkPrintJMain.FlatStyle = CType(resources.GetObject("chkPrintJMain.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPrintJMain.Font = CType(resources.GetObject("chkPrintJMain.Font"), System.Drawing.Font)
+        Me.chkPrintJMain.Image = CType(resources.GetObject("chkPrintJMain.Image"), System.Drawing.Image)
+        Me.chkPrintJMain.ImageAlign = CType(resources.GetObject("chkPrintJMain.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintJMain.ImageIndex = CType(resources.GetObject("chkPrintJMain.ImageIndex"), Integer)
+        Me.chkPrintJMain.ImeMode = CType(resources.GetObject("chkPrintJMain.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPrintJMain.Location = CType(resources.GetObject("chkPrintJMain.Location"), System.Drawing.Point)
+        Me.chkPrintJMain.Name = "chkPrintJMain"
+        Me.chkPrintJMain.RightToLeft = CType(resources.GetObject("chkPrintJMain.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPrintJMain.Size = CType(resources.GetObject("chkPrintJMain.Size"), System.Drawing.Size)
+        Me.chkPrintJMain.TabIndex = CType(resources.GetObject("chkPrintJMain.TabIndex"), Integer)
+        Me.chkPrintJMain.Text = resources.GetString("chkPrintJMain.Text")
+        Me.chkPrintJMain.TextAlign = CType(resources.GetObject("chkPrintJMain.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkPrintJMain, resources.GetString("chkPrintJMain.ToolTip"))
+        Me.chkPrintJMain.Visible = CType(resources.GetObject("chkPrintJMain.Visible"), Boolean)
+        '
+        'chkPrintISupp
+        '
+        Me.chkPrintISupp.AccessibleDescription = resources.GetString("chkPrintISupp.AccessibleDescription")
+        Me.chkPrintISupp.AccessibleName = resources.GetString("chkPrintISupp.AccessibleName")
+        Me.chkPrintISupp.Anchor = CType(resources.GetObject("chkPrintISupp.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPrintISupp.Appearance = CType(resources.GetObject("chkPrintISupp.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPrintISupp.BackgroundImage = CType(resources.GetObject("chkPrintISupp.BackgroundImage"), System.Drawing.Image)
+        Me.chkPrintISupp.CheckAlign = CType(resources.GetObject("chkPrintISupp.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintISupp.Checked = True
+        Me.chkPrintISupp.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkPrintISupp.Dock = CType(resources.GetObject("chkPrintISupp.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPrintISupp.Enabled = CType(resources.GetObject("chkPrintISupp.Enabled"), Boolean)
+        Me.chkPrintISupp.FlatStyle = CType(resources.GetObject("chkPrintISupp.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPrintISupp.Font = CType(resources.GetObject("chkPrintISupp.Font"), System.Drawing.Font)
+        Me.chkPrintISupp.Image = CType(resources.GetObject("chkPrintISupp.Image"), System.Drawing.Image)
+        Me.chkPrintISupp.ImageAlign = CType(resources.GetObject("chkPrintISupp.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintISupp.ImageIndex = CType(resources.GetObject("chkPrintISupp.ImageIndex"), Integer)
+        Me.chkPrintISupp.ImeMode = CType(resources.GetObject("chkPrintISupp.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPrintISupp.Location = CType(resources.GetObject("chkPrintISupp.Location"), System.Drawing.Point)
+        Me.chkPrintISupp.Name = "chkPrintISupp"
+        Me.chkPrintISupp.RightToLeft = CType(resources.GetObject("chkPrintISupp.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPrintISupp.Size = CType(resources.GetObject("chkPrintISupp.Size"), System.Drawing.Size)
+        Me.chkPrintISupp.TabIndex = CType(resources.GetObject("chkPrintISupp.TabIndex"), Integer)
+        Me.chkPrintISupp.Text = resources.GetString("chkPrintISupp.Text")
+        Me.chkPrintISupp.TextAlign = CType(resources.GetObject("chkPrintISupp.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkPrintISupp, resources.GetString("chkPrintISupp.ToolTip"))
+        Me.chkPrintISupp.Visible = CType(resources.GetObject("chkPrintISupp.Visible"), Boolean)
+        '
+        'chkPrintIMain
+        '
+        Me.chkPrintIMain.AccessibleDescription = resources.GetString("chkPrintIMain.AccessibleDescription")
+        Me.chkPrintIMain.AccessibleName = resources.GetString("chkPrintIMain.AccessibleName")
+        Me.chkPrintIMain.Anchor = CType(resources.GetObject("chkPrintIMain.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPrintIMain.Appearance = CType(resources.GetObject("chkPrintIMain.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPrintIMain.BackgroundImage = CType(resources.GetObject("chkPrintIMain.BackgroundImage"), System.Drawing.Image)
+        Me.chkPrintIMain.CheckAlign = CType(resources.GetObject("chkPrintIMain.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintIMain.Dock = CType(resources.GetObject("chkPrintIMain.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPrintIMain.Enabled = CType(resources.GetObject("chkPrintIMain.Enabled"), Boolean)
+        Me.chkPrintIMain.FlatStyle = CType(resources.GetObject("chkPrintIMain.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPrintIMain.Font = CType(resources.GetObject("chkPrintIMain.Font"), System.Drawing.Font)
+        Me.chkPrintIMain.Image = CType(resources.GetObject("chkPrintIMain.Image"), System.Drawing.Image)
+        Me.chkPrintIMain.ImageAlign = CType(resources.GetObject("chkPrintIMain.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintIMain.ImageIndex = CType(resources.GetObject("chkPrintIMain.ImageIndex"), Integer)
+        Me.chkPrintIMain.ImeMode = CType(resources.GetObject("chkPrintIMain.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPrintIMain.Location = CType(resources.GetObject("chkPrintIMain.Location"), System.Drawing.Point)
+        Me.chkPrintIMain.Name = "chkPrintIMain"
+        Me.chkPrintIMain.RightToLeft = CType(resources.GetObject("chkPrintIMain.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPrintIMain.Size = CType(resources.GetObject("chkPrintIMain.Size"), System.Drawing.Size)
+        Me.chkPrintIMain.TabIndex = CType(resources.GetObject("chkPrintIMain.TabIndex"), Integer)
+        Me.chkPrintIMain.Text = resources.GetString("chkPrintIMain.Text")
+        Me.chkPrintIMain.TextAlign = CType(resources.GetObject("chkPrintIMain.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkPrintIMain, resources.GetString("chkPrintIMain.ToolTip"))
+        Me.chkPrintIMain.Visible = CType(resources.GetObject("chkPrintIMain.Visible"), Boolean)
+        '
+        'chkPrintVector
+        '
+        Me.chkPrintVector.AccessibleDescription = resources.GetString("chkPrintVector.AccessibleDescription")
+        Me.chkPrintVector.AccessibleName = resources.GetString("chkPrintVector.AccessibleName")
+        Me.chkPrintVector.Anchor = CType(resources.GetObject("chkPrintVector.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkPrintVector.Appearance = CType(resources.GetObject("chkPrintVector.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkPrintVector.BackgroundImage = CType(resources.GetObject("chkPrintVector.BackgroundImage"), System.Drawing.Image)
+        Me.chkPrintVector.CheckAlign = CType(resources.GetObject("chkPrintVector.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintVector.Dock = CType(resources.GetObject("chkPrintVector.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkPrintVector.Enabled = CType(resources.GetObject("chkPrintVector.Enabled"), Boolean)
+        Me.chkPrintVector.FlatStyle = CType(resources.GetObject("chkPrintVector.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkPrintVector.Font = CType(resources.GetObject("chkPrintVector.Font"), System.Drawing.Font)
+        Me.chkPrintVector.Image = CType(resources.GetObject("chkPrintVector.Image"), System.Drawing.Image)
+        Me.chkPrintVector.ImageAlign = CType(resources.GetObject("chkPrintVector.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkPrintVector.ImageIndex = CType(resources.GetObject("chkPrintVector.ImageIndex"), Integer)
+        Me.chkPrintVector.ImeMode = CType(resources.GetObject("chkPrintVector.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkPrintVector.Location = CType(resources.GetObject("chkPrintVector.Location"), System.Drawing.Point)
+        Me.chkPrintVector.Name = "chkPrintVector"
+        Me.chkPrintVector.RightToLeft = CType(resources.GetObject("chkPrintVector.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkPrintVector.Size = CType(resources.GetObject("chkPrintVector.Size"), System.Drawing.Size)
+        Me.chkPrintVector.TabIndex = CType(resources.GetObject("chkPrintVector.TabIndex"), Integer)
+        Me.chkPrintVector.Text = resources.GetString("chkPrintVector.Text")
+        Me.chkPrintVector.TextAlign = CType(resources.GetObject("chkPrintVector.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkPrintVector, resources.GetString("chkPrintVector.ToolTip"))
+        Me.chkPrintVector.Visible = CType(resources.GetObject("chkPrintVector.Visible"), Boolean)
+        '
+        'chkStatTable
+        '
+        Me.chkStatTable.AccessibleDescription = resources.GetString("chkStatTable.AccessibleDescription")
+        Me.chkStatTable.AccessibleName = resources.GetString("chkStatTable.AccessibleName")
+        Me.chkStatTable.Anchor = CType(resources.GetObject("chkStatTable.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatTable.Appearance = CType(resources.GetObject("chkStatTable.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatTable.BackgroundImage = CType(resources.GetObject("chkStatTable.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatTable.CheckAlign = CType(resources.GetObject("chkStatTable.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatTable.Dock = CType(resources.GetObject("chkStatTable.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatTable.Enabled = CType(resources.GetObject("chkStatTable.Enabled"), Boolean)
+        Me.chkStatTable.FlatStyle = CType(resources.GetObject("chkStatTable.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatTable.Font = CType(resources.GetObject("chkStatTable.Font"), System.Drawing.Font)
+        Me.chkStatTable.Image = CType(resources.GetObject("chkStatTable.Image"), System.Drawing.Image)
+        Me.chkStatTable.ImageAlign = CType(resources.GetObject("chkStatTable.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatTable.ImageIndex = CType(resources.GetObject("chkStatTable.ImageIndex"), Integer)
+        Me.chkStatTable.ImeMode = CType(resources.GetObject("chkStatTable.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatTable.Location = CType(resources.GetObject("chkStatTable.Location"), System.Drawing.Point)
+        Me.chkStatTable.Name = "chkStatTable"
+        Me.chkStatTable.RightToLeft = CType(resources.GetObject("chkStatTable.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatTable.Size = CType(resources.GetObject("chkStatTable.Size"), System.Drawing.Size)
+        Me.chkStatTable.TabIndex = CType(resources.GetObject("chkStatTable.TabIndex"), Integer)
+        Me.chkStatTable.Text = resources.GetString("chkStatTable.Text")
+        Me.chkStatTable.TextAlign = CType(resources.GetObject("chkStatTable.TextAlign"), System.Drawing.ContentAlignment)
+        Me.tltSTAT.SetToolTip(Me.chkStatTable, resources.GetString("chkStatTable.ToolTip"))
+        Me.chkStatTable.Visible = CType(resources.GetObject("chkStatTable.Visible"), Boolean)
+        '
+        'tbpPlot
+        '
+        Me.tbpPlot.AccessibleDescription = resources.GetString("tbpPlot.AccessibleDescription")
+        Me.tbpPlot.AccessibleName = resources.GetString("tbpPlot.AccessibleName")
+        Me.tbpPlot.Anchor = CType(resources.GetObject("tbpPlot.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpPlot.AutoScroll = CType(resources.GetObject("tbpPlot.AutoScroll"), Boolean)
+        Me.tbpPlot.AutoScrollMargin = CType(resources.GetObject("tbpPlot.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpPlot.AutoScrollMinSize = CType(resources.GetObject("tbpPlot.AutoScrollMinSize"), System.Drawing.Size)
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,125 @@
+Option Strict Off
+
+Partial Public Class frmBookProperty
+	Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart6()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmBookProperty))
+        Me.txtTabStripRatio.WordWrap = CType(resources.GetObject("txtTabStripRatio.WordWrap"), Boolean)
+        Me.lblSheetTabPercentage.AccessibleDescription = resources.GetString("lblSheetTabPercentage.AccessibleDescription")
+        Me.lblSheetTabPercentage.AccessibleName = resources.GetString("lblSheetTabPercentage.AccessibleName")
+        Me.lblSheetTabPercentage.Anchor = CType(resources.GetObject("lblSheetTabPercentage.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblSheetTabPercentage.AutoSize = CType(resources.GetObject("lblSheetTabPercentage.AutoSize"), Boolean)
+        Me.lblSheetTabPercentage.Dock = CType(resources.GetObject("lblSheetTabPercentage.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblSheetTabPercentage.Enabled = CType(resources.GetObject("lblSheetTabPercentage.Enabled"), Boolean)
+        Me.lblSheetTabPercentage.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblSheetTabPercentage.Font = CType(resources.GetObject("lblSheetTabPercentage.Font"), System.Drawing.Font)
+        Me.lblSheetTabPercentage.Image = CType(resources.GetObject("lblSheetTabPercentage.Image"), System.Drawing.Image)
+        Me.lblSheetTabPercentage.ImageAlign = CType(resources.GetObject("lblSheetTabPercentage.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblSheetTabPercentage.ImageIndex = CType(resources.GetObject("lblSheetTabPercentage.ImageIndex"), Integer)
+        Me.lblSheetTabPercentage.ImeMode = CType(resources.GetObject("lblSheetTabPercentage.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblSheetTabPercentage.Location = CType(resources.GetObject("lblSheetTabPercentage.Location"), System.Drawing.Point)
+        Me.lblSheetTabPercentage.Name = "lblSheetTabPercentage"
+        Me.lblSheetTabPercentage.RightToLeft = CType(resources.GetObject("lblSheetTabPercentage.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblSheetTabPercentage.Size = CType(resources.GetObject("lblSheetTabPercentage.Size"), System.Drawing.Size)
+        Me.lblSheetTabPercentage.TabIndex = CType(resources.GetObject("lblSheetTabPercentage.TabIndex"), Integer)
+        Me.lblSheetTabPercentage.Text = resources.GetString("lblSheetTabPercentage.Text")
+        Me.lblSheetTabPercentage.TextAlign = CType(resources.GetObject("lblSheetTabPercentage.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblSheetTabPercentage.Visible = CType(resources.GetObject("lblSheetTabPercentage.Visible"), Boolean)
+        Me.vspTabStripRatio.AccessibleDescription = resources.GetString("vspTabStripRatio.AccessibleDescription")
+        Me.vspTabStripRatio.AccessibleName = resources.GetString("vspTabStripRatio.AccessibleName")
+        Me.vspTabStripRatio.Anchor = CType(resources.GetObject("vspTabStripRatio.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.vspTabStripRatio.BackgroundImage = CType(resources.GetObject("vspTabStripRatio.BackgroundImage"), System.Drawing.Image)
+        Me.vspTabStripRatio.Dock = CType(resources.GetObject("vspTabStripRatio.Dock"), System.Windows.Forms.DockStyle)
+        Me.vspTabStripRatio.Enabled = CType(resources.GetObject("vspTabStripRatio.Enabled"), Boolean)
+        Me.vspTabStripRatio.Font = CType(resources.GetObject("vspTabStripRatio.Font"), System.Drawing.Font)
+        Me.vspTabStripRatio.ImeMode = CType(resources.GetObject("vspTabStripRatio.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.vspTabStripRatio.LargeChange = 1
+        Me.vspTabStripRatio.Location = CType(resources.GetObject("vspTabStripRatio.Location"), System.Drawing.Point)
+        Me.vspTabStripRatio.Name = "vspTabStripRatio"
+        Me.vspTabStripRatio.RightToLeft = CType(resources.GetObject("vspTabStripRatio.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.vspTabStripRatio.Size = CType(resources.GetObject("vspTabStripRatio.Size"), System.Drawing.Size)
+        Me.vspTabStripRatio.TabIndex = CType(resources.GetObject("vspTabStripRatio.TabIndex"), Integer)
+        Me.vspTabStripRatio.Value = 50
+        Me.vspTabStripRatio.Visible = CType(resources.GetObject("vspTabStripRatio.Visible"), Boolean)
+        Me.chkSheetTabEditable.AccessibleDescription = resources.GetString("chkSheetTabEditable.AccessibleDescription")
+        Me.chkSheetTabEditable.AccessibleName = resources.GetString("chkSheetTabEditable.AccessibleName")
+        Me.chkSheetTabEditable.Anchor = CType(resources.GetObject("chkSheetTabEditable.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkSheetTabEditable.Appearance = CType(resources.GetObject("chkSheetTabEditable.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkSheetTabEditable.BackgroundImage = CType(resources.GetObject("chkSheetTabEditable.BackgroundImage"), System.Drawing.Image)
+        Me.chkSheetTabEditable.CheckAlign = CType(resources.GetObject("chkSheetTabEditable.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkSheetTabEditable.Dock = CType(resources.GetObject("chkSheetTabEditable.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkSheetTabEditable.Enabled = CType(resources.GetObject("chkSheetTabEditable.Enabled"), Boolean)
+        Me.chkSheetTabEditable.FlatStyle = CType(resources.GetObject("chkSheetTabEditable.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkSheetTabEditable.Font = CType(resources.GetObject("chkSheetTabEditable.Font"), System.Drawing.Font)
+        Me.chkSheetTabEditable.Image = CType(resources.GetObject("chkSheetTabEditable.Image"), System.Drawing.Image)
+        Me.chkSheetTabEditable.ImageAlign = CType(resources.GetObject("chkSheetTabEditable.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkSheetTabEditable.ImageIndex = CType(resources.GetObject("chkSheetTabEditable.ImageIndex"), Integer)
+        Me.chkSheetTabEditable.ImeMode = CType(resources.GetObject("chkSheetTabEditable.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkSheetTabEditable.Location = CType(resources.GetObject("chkSheetTabEditable.Location"), System.Drawing.Point)
+        Me.chkSheetTabEditable.Name = "chkSheetTabEditable"
+        Me.chkSheetTabEditable.RightToLeft = CType(resources.GetObject("chkSheetTabEditable.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkSheetTabEditable.Size = CType(resources.GetObject("chkSheetTabEditable.Size"), System.Drawing.Size)
+        Me.chkSheetTabEditable.TabIndex = CType(resources.GetObject("chkSheetTabEditable.TabIndex"), Integer)
+        Me.chkSheetTabEditable.Text = resources.GetString("chkSheetTabEditable.Text")
+        Me.chkSheetTabEditable.TextAlign = CType(resources.GetObject("chkSheetTabEditable.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkSheetTabEditable.Visible = CType(resources.GetObject("chkSheetTabEditable.Visible"), Boolean)
+        Me.AcceptButton = Me.cmdOK
+        Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
+        Me.AccessibleName = resources.GetString("$this.AccessibleName")
+        Me.AutoScaleBaseSize = CType(resources.GetObject("$this.AutoScaleBaseSize"), System.Drawing.Size)
+        Me.AutoScroll = CType(resources.GetObject("$this.AutoScroll"), Boolean)
+        Me.AutoScrollMargin = CType(resources.GetObject("$this.AutoScrollMargin"), System.Drawing.Size)
+        Me.AutoScrollMinSize = CType(resources.GetObject("$this.AutoScrollMinSize"), System.Drawing.Size)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.CancelButton = Me.cmdCancel
+        Me.ClientSize = CType(resources.GetObject("$this.ClientSize"), System.Drawing.Size)
+        Me.Controls.Add(Me.tabOptions)
+        Me.Controls.Add(Me.cmdOK)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
+        Me.Font = CType(resources.GetObject("$this.Font"), System.Drawing.Font)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ImeMode = CType(resources.GetObject("$this.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
+        Me.MaximizeBox = False
+        Me.MaximumSize = CType(resources.GetObject("$this.MaximumSize"), System.Drawing.Size)
+        Me.MinimizeBox = False
+        Me.MinimumSize = CType(resources.GetObject("$this.MinimumSize"), System.Drawing.Size)
+        Me.Name = "frmBookProperty"
+        Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.ShowInTaskbar = False
+        Me.StartPosition = CType(resources.GetObject("$this.StartPosition"), System.Windows.Forms.FormStartPosition)
+        Me.Text = resources.GetString("$this.Text")
+        Me.tabOptions.ResumeLayout(False)
+        Me.tbpGeneral.ResumeLayout(False)
+        Me.grpSetting.ResumeLayout(False)
+        Me.tbpEdit.ResumeLayout(False)
+        Me.grpEnterAction.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.tbpSplitBox.ResumeLayout(False)
+        Me.grpColumnSplitBox.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.grpRowSplitBox.ResumeLayout(False)
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel4.ResumeLayout(False)
+        Me.tbpScrollBars.ResumeLayout(False)
+        Me.grpScrollBarDisplay.ResumeLayout(False)
+        Me.grpSetting2.ResumeLayout(False)
+        Me.grpScrollBoxTracking.ResumeLayout(False)
+        Me.grpScrollTipDisplay.ResumeLayout(False)
+        Me.tbpView.ResumeLayout(False)
+        Me.grpComment.ResumeLayout(False)
+        Me.grpSetting3.ResumeLayout(False)
+        Me.grpCellButtonDisplayAlways.ResumeLayout(False)
+        Me.tbpTabStrip.ResumeLayout(False)
+        Me.grpTabStripButtonPolicyAlways.ResumeLayout(False)
+        Me.ResumeLayout(False)
+    End Sub
+#End Region
+
+End Class

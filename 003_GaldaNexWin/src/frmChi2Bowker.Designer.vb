@@ -1,0 +1,1172 @@
+Partial Public Class frmChi2Bowker
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmChi2Bowker))
+        Dim UltraExplorerBarGroup1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup()
+        Dim UltraExplorerBarGroup2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.exbReportWindow = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl()
+        Me.grpTitle = New System.Windows.Forms.GroupBox()
+        Me.cboWindow = New System.Windows.Forms.ComboBox()
+        Me.txtTitle = New System.Windows.Forms.TextBox()
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblWindow = New System.Windows.Forms.Label()
+        Me.grpFormatTab = New System.Windows.Forms.GroupBox()
+        Me.cmdTabSet = New System.Windows.Forms.Button()
+        Me.cmdTabClear = New System.Windows.Forms.Button()
+        Me.cboTabStop = New System.Windows.Forms.ComboBox()
+        Me.exbReportRegional = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl()
+        Me.grpFormatNum = New System.Windows.Forms.GroupBox()
+        Me.cboLeadingDigit = New System.Windows.Forms.ComboBox()
+        Me.cboNegativeNumbers = New System.Windows.Forms.ComboBox()
+        Me.cboDigitsAfterDecimal = New System.Windows.Forms.ComboBox()
+        Me.lblLeadingDigit = New System.Windows.Forms.Label()
+        Me.lblDigitsAfterDecimal = New System.Windows.Forms.Label()
+        Me.cboGroupDigits = New System.Windows.Forms.ComboBox()
+        Me.lblNegativeNumbers = New System.Windows.Forms.Label()
+        Me.lblGroupDigits = New System.Windows.Forms.Label()
+        Me.lstVariable = New System.Windows.Forms.ListBox()
+        Me.tabOptions = New System.Windows.Forms.TabControl()
+        Me.tbpData = New System.Windows.Forms.TabPage()
+        Me.grpRowList = New System.Windows.Forms.GroupBox()
+        Me.lstRowCategoryList = New System.Windows.Forms.ListBox()
+        Me.cmdInsertRowCategory = New System.Windows.Forms.Button()
+        Me.grpColList = New System.Windows.Forms.GroupBox()
+        Me.lstColumnCategoryList = New System.Windows.Forms.ListBox()
+        Me.cmdInsertColumnCategory = New System.Windows.Forms.Button()
+        Me.tbpStatistic = New System.Windows.Forms.TabPage()
+        Me.grpStat = New System.Windows.Forms.GroupBox()
+        Me.chkCountObserved = New System.Windows.Forms.CheckBox()
+        Me.grpAsso = New System.Windows.Forms.GroupBox()
+        Me.chkStatCramer = New System.Windows.Forms.CheckBox()
+        Me.chkStatPhi = New System.Windows.Forms.CheckBox()
+        Me.chkStatContingency = New System.Windows.Forms.CheckBox()
+        Me.chkStatKappa = New System.Windows.Forms.CheckBox()
+        Me.grpLevel = New System.Windows.Forms.GroupBox()
+        Me.lblAlpha = New System.Windows.Forms.Label()
+        Me.txtLevel = New System.Windows.Forms.TextBox()
+        Me.tbpReport = New System.Windows.Forms.TabPage()
+        Me.exbReport = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar()
+        Me.cmdOK = New System.Windows.Forms.Button()
+        Me.cmdCancel = New System.Windows.Forms.Button()
+        Me.exbReportWindow.SuspendLayout()
+        Me.grpTitle.SuspendLayout()
+        Me.grpFormatTab.SuspendLayout()
+        Me.exbReportRegional.SuspendLayout()
+        Me.grpFormatNum.SuspendLayout()
+        Me.tabOptions.SuspendLayout()
+        Me.tbpData.SuspendLayout()
+        Me.grpRowList.SuspendLayout()
+        Me.grpColList.SuspendLayout()
+        Me.tbpStatistic.SuspendLayout()
+        Me.grpStat.SuspendLayout()
+        Me.grpAsso.SuspendLayout()
+        Me.grpLevel.SuspendLayout()
+        Me.tbpReport.SuspendLayout()
+        CType(Me.exbReport, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.exbReport.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'exbReportWindow
+        '
+        Me.exbReportWindow.AccessibleDescription = resources.GetString("exbReportWindow.AccessibleDescription")
+        Me.exbReportWindow.AccessibleName = resources.GetString("exbReportWindow.AccessibleName")
+        Me.exbReportWindow.Anchor = CType(resources.GetObject("exbReportWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReportWindow.AutoScroll = CType(resources.GetObject("exbReportWindow.AutoScroll"), Boolean)
+        Me.exbReportWindow.AutoScrollMargin = CType(resources.GetObject("exbReportWindow.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbReportWindow.AutoScrollMinSize = CType(resources.GetObject("exbReportWindow.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbReportWindow.BackgroundImage = CType(resources.GetObject("exbReportWindow.BackgroundImage"), System.Drawing.Image)
+        Me.exbReportWindow.Controls.Add(Me.grpTitle)
+        Me.exbReportWindow.Controls.Add(Me.grpFormatTab)
+        Me.exbReportWindow.Dock = CType(resources.GetObject("exbReportWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReportWindow.Enabled = CType(resources.GetObject("exbReportWindow.Enabled"), Boolean)
+        Me.exbReportWindow.Font = CType(resources.GetObject("exbReportWindow.Font"), System.Drawing.Font)
+        Me.exbReportWindow.ImeMode = CType(resources.GetObject("exbReportWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReportWindow.Location = CType(resources.GetObject("exbReportWindow.Location"), System.Drawing.Point)
+        Me.exbReportWindow.Name = "exbReportWindow"
+        Me.exbReportWindow.RightToLeft = CType(resources.GetObject("exbReportWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReportWindow.Size = CType(resources.GetObject("exbReportWindow.Size"), System.Drawing.Size)
+        Me.exbReportWindow.TabIndex = CType(resources.GetObject("exbReportWindow.TabIndex"), Integer)
+        Me.exbReportWindow.Text = resources.GetString("exbReportWindow.Text")
+        Me.exbReportWindow.Visible = CType(resources.GetObject("exbReportWindow.Visible"), Boolean)
+        '
+        'grpTitle
+        '
+        Me.grpTitle.AccessibleDescription = resources.GetString("grpTitle.AccessibleDescription")
+        Me.grpTitle.AccessibleName = resources.GetString("grpTitle.AccessibleName")
+        Me.grpTitle.Anchor = CType(resources.GetObject("grpTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpTitle.BackgroundImage = CType(resources.GetObject("grpTitle.BackgroundImage"), System.Drawing.Image)
+        Me.grpTitle.Controls.Add(Me.cboWindow)
+        Me.grpTitle.Controls.Add(Me.txtTitle)
+        Me.grpTitle.Controls.Add(Me.lblTitle)
+        Me.grpTitle.Controls.Add(Me.lblWindow)
+        Me.grpTitle.Dock = CType(resources.GetObject("grpTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpTitle.Enabled = CType(resources.GetObject("grpTitle.Enabled"), Boolean)
+        Me.grpTitle.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpTitle.Font = CType(resources.GetObject("grpTitle.Font"), System.Drawing.Font)
+        Me.grpTitle.ImeMode = CType(resources.GetObject("grpTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpTitle.Location = CType(resources.GetObject("grpTitle.Location"), System.Drawing.Point)
+        Me.grpTitle.Name = "grpTitle"
+        Me.grpTitle.RightToLeft = CType(resources.GetObject("grpTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpTitle.Size = CType(resources.GetObject("grpTitle.Size"), System.Drawing.Size)
+        Me.grpTitle.TabIndex = CType(resources.GetObject("grpTitle.TabIndex"), Integer)
+        Me.grpTitle.TabStop = False
+        Me.grpTitle.Text = resources.GetString("grpTitle.Text")
+        Me.grpTitle.Visible = CType(resources.GetObject("grpTitle.Visible"), Boolean)
+        '
+        'cboWindow
+        '
+        Me.cboWindow.AccessibleDescription = resources.GetString("cboWindow.AccessibleDescription")
+        Me.cboWindow.AccessibleName = resources.GetString("cboWindow.AccessibleName")
+        Me.cboWindow.Anchor = CType(resources.GetObject("cboWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboWindow.BackgroundImage = CType(resources.GetObject("cboWindow.BackgroundImage"), System.Drawing.Image)
+        Me.cboWindow.Dock = CType(resources.GetObject("cboWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboWindow.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboWindow.Enabled = CType(resources.GetObject("cboWindow.Enabled"), Boolean)
+        Me.cboWindow.Font = CType(resources.GetObject("cboWindow.Font"), System.Drawing.Font)
+        Me.cboWindow.ImeMode = CType(resources.GetObject("cboWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboWindow.IntegralHeight = CType(resources.GetObject("cboWindow.IntegralHeight"), Boolean)
+        Me.cboWindow.ItemHeight = CType(resources.GetObject("cboWindow.ItemHeight"), Integer)
+        Me.cboWindow.Location = CType(resources.GetObject("cboWindow.Location"), System.Drawing.Point)
+        Me.cboWindow.MaxDropDownItems = CType(resources.GetObject("cboWindow.MaxDropDownItems"), Integer)
+        Me.cboWindow.MaxLength = CType(resources.GetObject("cboWindow.MaxLength"), Integer)
+        Me.cboWindow.Name = "cboWindow"
+        Me.cboWindow.RightToLeft = CType(resources.GetObject("cboWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboWindow.Size = CType(resources.GetObject("cboWindow.Size"), System.Drawing.Size)
+        Me.cboWindow.TabIndex = CType(resources.GetObject("cboWindow.TabIndex"), Integer)
+        Me.cboWindow.Text = resources.GetString("cboWindow.Text")
+        Me.cboWindow.Visible = CType(resources.GetObject("cboWindow.Visible"), Boolean)
+        '
+        'txtTitle
+        '
+        Me.txtTitle.AccessibleDescription = resources.GetString("txtTitle.AccessibleDescription")
+        Me.txtTitle.AccessibleName = resources.GetString("txtTitle.AccessibleName")
+        Me.txtTitle.Anchor = CType(resources.GetObject("txtTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.txtTitle.AutoSize = CType(resources.GetObject("txtTitle.AutoSize"), Boolean)
+        Me.txtTitle.BackgroundImage = CType(resources.GetObject("txtTitle.BackgroundImage"), System.Drawing.Image)
+        Me.txtTitle.Dock = CType(resources.GetObject("txtTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.txtTitle.Enabled = CType(resources.GetObject("txtTitle.Enabled"), Boolean)
+        Me.txtTitle.Font = CType(resources.GetObject("txtTitle.Font"), System.Drawing.Font)
+        Me.txtTitle.ImeMode = CType(resources.GetObject("txtTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.txtTitle.Location = CType(resources.GetObject("txtTitle.Location"), System.Drawing.Point)
+        Me.txtTitle.MaxLength = CType(resources.GetObject("txtTitle.MaxLength"), Integer)
+        Me.txtTitle.Multiline = CType(resources.GetObject("txtTitle.Multiline"), Boolean)
+        Me.txtTitle.Name = "txtTitle"
+        Me.txtTitle.PasswordChar = CType(resources.GetObject("txtTitle.PasswordChar"), Char)
+        Me.txtTitle.RightToLeft = CType(resources.GetObject("txtTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.txtTitle.ScrollBars = CType(resources.GetObject("txtTitle.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.txtTitle.Size = CType(resources.GetObject("txtTitle.Size"), System.Drawing.Size)
+        Me.txtTitle.TabIndex = CType(resources.GetObject("txtTitle.TabIndex"), Integer)
+        Me.txtTitle.Text = resources.GetString("txtTitle.Text")
+        Me.txtTitle.TextAlign = CType(resources.GetObject("txtTitle.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.txtTitle.Visible = CType(resources.GetObject("txtTitle.Visible"), Boolean)
+        Me.txtTitle.WordWrap = CType(resources.GetObject("txtTitle.WordWrap"), Boolean)
+        '
+        'lblTitle
+        '
+        Me.lblTitle.AccessibleDescription = resources.GetString("lblTitle.AccessibleDescription")
+        Me.lblTitle.AccessibleName = resources.GetString("lblTitle.AccessibleName")
+        Me.lblTitle.Anchor = CType(resources.GetObject("lblTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblTitle.AutoSize = CType(resources.GetObject("lblTitle.AutoSize"), Boolean)
+        Me.lblTitle.Dock = CType(resources.GetObject("lblTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblTitle.Enabled = CType(resources.GetObject("lblTitle.Enabled"), Boolean)
+        Me.lblTitle.Font = CType(resources.GetObject("lblTitle.Font"), System.Drawing.Font)
+        Me.lblTitle.Image = CType(resources.GetObject("lblTitle.Image"), System.Drawing.Image)
+        Me.lblTitle.ImageAlign = CType(resources.GetObject("lblTitle.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblTitle.ImageIndex = CType(resources.GetObject("lblTitle.ImageIndex"), Integer)
+        Me.lblTitle.ImeMode = CType(resources.GetObject("lblTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblTitle.Location = CType(resources.GetObject("lblTitle.Location"), System.Drawing.Point)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.RightToLeft = CType(resources.GetObject("lblTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblTitle.Size = CType(resources.GetObject("lblTitle.Size"), System.Drawing.Size)
+        Me.lblTitle.TabIndex = CType(resources.GetObject("lblTitle.TabIndex"), Integer)
+        Me.lblTitle.Text = resources.GetString("lblTitle.Text")
+        Me.lblTitle.TextAlign = CType(resources.GetObject("lblTitle.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblTitle.Visible = CType(resources.GetObject("lblTitle.Visible"), Boolean)
+        '
+        'lblWindow
+        '
+        Me.lblWindow.AccessibleDescription = resources.GetString("lblWindow.AccessibleDescription")
+        Me.lblWindow.AccessibleName = resources.GetString("lblWindow.AccessibleName")
+        Me.lblWindow.Anchor = CType(resources.GetObject("lblWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblWindow.AutoSize = CType(resources.GetObject("lblWindow.AutoSize"), Boolean)
+        Me.lblWindow.Dock = CType(resources.GetObject("lblWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblWindow.Enabled = CType(resources.GetObject("lblWindow.Enabled"), Boolean)
+        Me.lblWindow.Font = CType(resources.GetObject("lblWindow.Font"), System.Drawing.Font)
+        Me.lblWindow.Image = CType(resources.GetObject("lblWindow.Image"), System.Drawing.Image)
+        Me.lblWindow.ImageAlign = CType(resources.GetObject("lblWindow.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblWindow.ImageIndex = CType(resources.GetObject("lblWindow.ImageIndex"), Integer)
+        Me.lblWindow.ImeMode = CType(resources.GetObject("lblWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblWindow.Location = CType(resources.GetObject("lblWindow.Location"), System.Drawing.Point)
+        Me.lblWindow.Name = "lblWindow"
+        Me.lblWindow.RightToLeft = CType(resources.GetObject("lblWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblWindow.Size = CType(resources.GetObject("lblWindow.Size"), System.Drawing.Size)
+        Me.lblWindow.TabIndex = CType(resources.GetObject("lblWindow.TabIndex"), Integer)
+        Me.lblWindow.Text = resources.GetString("lblWindow.Text")
+        Me.lblWindow.TextAlign = CType(resources.GetObject("lblWindow.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblWindow.Visible = CType(resources.GetObject("lblWindow.Visible"), Boolean)
+        '
+        'grpFormatTab
+        '
+        Me.grpFormatTab.AccessibleDescription = resources.GetString("grpFormatTab.AccessibleDescription")
+        Me.grpFormatTab.AccessibleName = resources.GetString("grpFormatTab.AccessibleName")
+        Me.grpFormatTab.Anchor = CType(resources.GetObject("grpFormatTab.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpFormatTab.BackgroundImage = CType(resources.GetObject("grpFormatTab.BackgroundImage"), System.Drawing.Image)
+        Me.grpFormatTab.Controls.Add(Me.cmdTabSet)
+        Me.grpFormatTab.Controls.Add(Me.cmdTabClear)
+        Me.grpFormatTab.Controls.Add(Me.cboTabStop)
+        Me.grpFormatTab.Dock = CType(resources.GetObject("grpFormatTab.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpFormatTab.Enabled = CType(resources.GetObject("grpFormatTab.Enabled"), Boolean)
+        Me.grpFormatTab.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpFormatTab.Font = CType(resources.GetObject("grpFormatTab.Font"), System.Drawing.Font)
+        Me.grpFormatTab.ImeMode = CType(resources.GetObject("grpFormatTab.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpFormatTab.Location = CType(resources.GetObject("grpFormatTab.Location"), System.Drawing.Point)
+        Me.grpFormatTab.Name = "grpFormatTab"
+        Me.grpFormatTab.RightToLeft = CType(resources.GetObject("grpFormatTab.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpFormatTab.Size = CType(resources.GetObject("grpFormatTab.Size"), System.Drawing.Size)
+        Me.grpFormatTab.TabIndex = CType(resources.GetObject("grpFormatTab.TabIndex"), Integer)
+        Me.grpFormatTab.TabStop = False
+        Me.grpFormatTab.Text = resources.GetString("grpFormatTab.Text")
+        Me.grpFormatTab.Visible = CType(resources.GetObject("grpFormatTab.Visible"), Boolean)
+        '
+        'cmdTabSet
+        '
+        Me.cmdTabSet.AccessibleDescription = resources.GetString("cmdTabSet.AccessibleDescription")
+        Me.cmdTabSet.AccessibleName = resources.GetString("cmdTabSet.AccessibleName")
+        Me.cmdTabSet.Anchor = CType(resources.GetObject("cmdTabSet.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdTabSet.BackgroundImage = CType(resources.GetObject("cmdTabSet.BackgroundImage"), System.Drawing.Image)
+        Me.cmdTabSet.Dock = CType(resources.GetObject("cmdTabSet.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdTabSet.Enabled = CType(resources.GetObject("cmdTabSet.Enabled"), Boolean)
+        Me.cmdTabSet.FlatStyle = CType(resources.GetObject("cmdTabSet.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdTabSet.Font = CType(resources.GetObject("cmdTabSet.Font"), System.Drawing.Font)
+        Me.cmdTabSet.Image = CType(resources.GetObject("cmdTabSet.Image"), System.Drawing.Image)
+        Me.cmdTabSet.ImageAlign = CType(resources.GetObject("cmdTabSet.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabSet.ImageIndex = CType(resources.GetObject("cmdTabSet.ImageIndex"), Integer)
+        Me.cmdTabSet.ImeMode = CType(resources.GetObject("cmdTabSet.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdTabSet.Location = CType(resources.GetObject("cmdTabSet.Location"), System.Drawing.Point)
+        Me.cmdTabSet.Name = "cmdTabSet"
+        Me.cmdTabSet.RightToLeft = CType(resources.GetObject("cmdTabSet.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdTabSet.Size = CType(resources.GetObject("cmdTabSet.Size"), System.Drawing.Size)
+        Me.cmdTabSet.TabIndex = CType(resources.GetObject("cmdTabSet.TabIndex"), Integer)
+        Me.cmdTabSet.Text = resources.GetString("cmdTabSet.Text")
+        Me.cmdTabSet.TextAlign = CType(resources.GetObject("cmdTabSet.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabSet.Visible = CType(resources.GetObject("cmdTabSet.Visible"), Boolean)
+        '
+        'cmdTabClear
+        '
+        Me.cmdTabClear.AccessibleDescription = resources.GetString("cmdTabClear.AccessibleDescription")
+        Me.cmdTabClear.AccessibleName = resources.GetString("cmdTabClear.AccessibleName")
+        Me.cmdTabClear.Anchor = CType(resources.GetObject("cmdTabClear.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdTabClear.BackgroundImage = CType(resources.GetObject("cmdTabClear.BackgroundImage"), System.Drawing.Image)
+        Me.cmdTabClear.Dock = CType(resources.GetObject("cmdTabClear.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdTabClear.Enabled = CType(resources.GetObject("cmdTabClear.Enabled"), Boolean)
+        Me.cmdTabClear.FlatStyle = CType(resources.GetObject("cmdTabClear.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdTabClear.Font = CType(resources.GetObject("cmdTabClear.Font"), System.Drawing.Font)
+        Me.cmdTabClear.Image = CType(resources.GetObject("cmdTabClear.Image"), System.Drawing.Image)
+        Me.cmdTabClear.ImageAlign = CType(resources.GetObject("cmdTabClear.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabClear.ImageIndex = CType(resources.GetObject("cmdTabClear.ImageIndex"), Integer)
+        Me.cmdTabClear.ImeMode = CType(resources.GetObject("cmdTabClear.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdTabClear.Location = CType(resources.GetObject("cmdTabClear.Location"), System.Drawing.Point)
+        Me.cmdTabClear.Name = "cmdTabClear"
+        Me.cmdTabClear.RightToLeft = CType(resources.GetObject("cmdTabClear.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdTabClear.Size = CType(resources.GetObject("cmdTabClear.Size"), System.Drawing.Size)
+        Me.cmdTabClear.TabIndex = CType(resources.GetObject("cmdTabClear.TabIndex"), Integer)
+        Me.cmdTabClear.Text = resources.GetString("cmdTabClear.Text")
+        Me.cmdTabClear.TextAlign = CType(resources.GetObject("cmdTabClear.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabClear.Visible = CType(resources.GetObject("cmdTabClear.Visible"), Boolean)
+        '
+        'cboTabStop
+        '
+        Me.cboTabStop.AccessibleDescription = resources.GetString("cboTabStop.AccessibleDescription")
+        Me.cboTabStop.AccessibleName = resources.GetString("cboTabStop.AccessibleName")
+        Me.cboTabStop.Anchor = CType(resources.GetObject("cboTabStop.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboTabStop.BackgroundImage = CType(resources.GetObject("cboTabStop.BackgroundImage"), System.Drawing.Image)
+        Me.cboTabStop.Dock = CType(resources.GetObject("cboTabStop.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboTabStop.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
+        Me.cboTabStop.Enabled = CType(resources.GetObject("cboTabStop.Enabled"), Boolean)
+        Me.cboTabStop.Font = CType(resources.GetObject("cboTabStop.Font"), System.Drawing.Font)
+        Me.cboTabStop.ImeMode = CType(resources.GetObject("cboTabStop.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboTabStop.IntegralHeight = CType(resources.GetObject("cboTabStop.IntegralHeight"), Boolean)
+        Me.cboTabStop.ItemHeight = CType(resources.GetObject("cboTabStop.ItemHeight"), Integer)
+        Me.cboTabStop.Location = CType(resources.GetObject("cboTabStop.Location"), System.Drawing.Point)
+        Me.cboTabStop.MaxDropDownItems = CType(resources.GetObject("cboTabStop.MaxDropDownItems"), Integer)
+        Me.cboTabStop.MaxLength = CType(resources.GetObject("cboTabStop.MaxLength"), Integer)
+        Me.cboTabStop.Name = "cboTabStop"
+        Me.cboTabStop.RightToLeft = CType(resources.GetObject("cboTabStop.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboTabStop.Size = CType(resources.GetObject("cboTabStop.Size"), System.Drawing.Size)
+        Me.cboTabStop.TabIndex = CType(resources.GetObject("cboTabStop.TabIndex"), Integer)
+        Me.cboTabStop.Text = resources.GetString("cboTabStop.Text")
+        Me.cboTabStop.Visible = CType(resources.GetObject("cboTabStop.Visible"), Boolean)
+        '
+        'exbReportRegional
+        '
+        Me.exbReportRegional.AccessibleDescription = resources.GetString("exbReportRegional.AccessibleDescription")
+        Me.exbReportRegional.AccessibleName = resources.GetString("exbReportRegional.AccessibleName")
+        Me.exbReportRegional.Anchor = CType(resources.GetObject("exbReportRegional.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReportRegional.AutoScroll = CType(resources.GetObject("exbReportRegional.AutoScroll"), Boolean)
+        Me.exbReportRegional.AutoScrollMargin = CType(resources.GetObject("exbReportRegional.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbReportRegional.AutoScrollMinSize = CType(resources.GetObject("exbReportRegional.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbReportRegional.BackgroundImage = CType(resources.GetObject("exbReportRegional.BackgroundImage"), System.Drawing.Image)
+        Me.exbReportRegional.Controls.Add(Me.grpFormatNum)
+        Me.exbReportRegional.Dock = CType(resources.GetObject("exbReportRegional.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReportRegional.Enabled = CType(resources.GetObject("exbReportRegional.Enabled"), Boolean)
+        Me.exbReportRegional.Font = CType(resources.GetObject("exbReportRegional.Font"), System.Drawing.Font)
+        Me.exbReportRegional.ImeMode = CType(resources.GetObject("exbReportRegional.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReportRegional.Location = CType(resources.GetObject("exbReportRegional.Location"), System.Drawing.Point)
+        Me.exbReportRegional.Name = "exbReportRegional"
+        Me.exbReportRegional.RightToLeft = CType(resources.GetObject("exbReportRegional.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReportRegional.Size = CType(resources.GetObject("exbReportRegional.Size"), System.Drawing.Size)
+        Me.exbReportRegional.TabIndex = CType(resources.GetObject("exbReportRegional.TabIndex"), Integer)
+        Me.exbReportRegional.Text = resources.GetString("exbReportRegional.Text")
+        Me.exbReportRegional.Visible = CType(resources.GetObject("exbReportRegional.Visible"), Boolean)
+        '
+        'grpFormatNum
+        '
+        Me.grpFormatNum.AccessibleDescription = resources.GetString("grpFormatNum.AccessibleDescription")
+        Me.grpFormatNum.AccessibleName = resources.GetString("grpFormatNum.AccessibleName")
+        Me.grpFormatNum.Anchor = CType(resources.GetObject("grpFormatNum.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpFormatNum.BackgroundImage = CType(resources.GetObject("grpFormatNum.BackgroundImage"), System.Drawing.Image)
+        Me.grpFormatNum.Controls.Add(Me.cboLeadingDigit)
+        Me.grpFormatNum.Controls.Add(Me.cboNegativeNumbers)
+        Me.grpFormatNum.Controls.Add(Me.cboDigitsAfterDecimal)
+        Me.grpFormatNum.Controls.Add(Me.lblLeadingDigit)
+        Me.grpFormatNum.Controls.Add(Me.lblDigitsAfterDecimal)
+        Me.grpFormatNum.Controls.Add(Me.cboGroupDigits)
+        Me.grpFormatNum.Controls.Add(Me.lblNegativeNumbers)
+        Me.grpFormatNum.Controls.Add(Me.lblGroupDigits)
+        Me.grpFormatNum.Dock = CType(resources.GetObject("grpFormatNum.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpFormatNum.Enabled = CType(resources.GetObject("grpFormatNum.Enabled"), Boolean)
+        Me.grpFormatNum.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpFormatNum.Font = CType(resources.GetObject("grpFormatNum.Font"), System.Drawing.Font)
+        Me.grpFormatNum.ImeMode = CType(resources.GetObject("grpFormatNum.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpFormatNum.Location = CType(resources.GetObject("grpFormatNum.Location"), System.Drawing.Point)
+        Me.grpFormatNum.Name = "grpFormatNum"
+        Me.grpFormatNum.RightToLeft = CType(resources.GetObject("grpFormatNum.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpFormatNum.Size = CType(resources.GetObject("grpFormatNum.Size"), System.Drawing.Size)
+        Me.grpFormatNum.TabIndex = CType(resources.GetObject("grpFormatNum.TabIndex"), Integer)
+        Me.grpFormatNum.TabStop = False
+        Me.grpFormatNum.Text = resources.GetString("grpFormatNum.Text")
+        Me.grpFormatNum.Visible = CType(resources.GetObject("grpFormatNum.Visible"), Boolean)
+        '
+        'cboLeadingDigit
+        '
+        Me.cboLeadingDigit.AccessibleDescription = resources.GetString("cboLeadingDigit.AccessibleDescription")
+        Me.cboLeadingDigit.AccessibleName = resources.GetString("cboLeadingDigit.AccessibleName")
+        Me.cboLeadingDigit.Anchor = CType(resources.GetObject("cboLeadingDigit.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboLeadingDigit.BackgroundImage = CType(resources.GetObject("cboLeadingDigit.BackgroundImage"), System.Drawing.Image)
+        Me.cboLeadingDigit.Dock = CType(resources.GetObject("cboLeadingDigit.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboLeadingDigit.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboLeadingDigit.Enabled = CType(resources.GetObject("cboLeadingDigit.Enabled"), Boolean)
+        Me.cboLeadingDigit.Font = CType(resources.GetObject("cboLeadingDigit.Font"), System.Drawing.Font)
+        Me.cboLeadingDigit.ImeMode = CType(resources.GetObject("cboLeadingDigit.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboLeadingDigit.IntegralHeight = CType(resources.GetObject("cboLeadingDigit.IntegralHeight"), Boolean)
+        Me.cboLeadingDigit.ItemHeight = CType(resources.GetObject("cboLeadingDigit.ItemHeight"), Integer)
+        Me.cboLeadingDigit.Location = CType(resources.GetObject("cboLeadingDigit.Location"), System.Drawing.Point)
+        Me.cboLeadingDigit.MaxDropDownItems = CType(resources.GetObject("cboLeadingDigit.MaxDropDownItems"), Integer)
+        Me.cboLeadingDigit.MaxLength = CType(resources.GetObject("cboLeadingDigit.MaxLength"), Integer)
+        Me.cboLeadingDigit.Name = "cboLeadingDigit"
+        Me.cboLeadingDigit.RightToLeft = CType(resources.GetObject("cboLeadingDigit.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboLeadingDigit.Size = CType(resources.GetObject("cboLeadingDigit.Size"), System.Drawing.Size)
+        Me.cboLeadingDigit.TabIndex = CType(resources.GetObject("cboLeadingDigit.TabIndex"), Integer)
+        Me.cboLeadingDigit.Text = resources.GetString("cboLeadingDigit.Text")
+        Me.cboLeadingDigit.Visible = CType(resources.GetObject("cboLeadingDigit.Visible"), Boolean)
+        '
+        'cboNegativeNumbers
+        '
+        Me.cboNegativeNumbers.AccessibleDescription = resources.GetString("cboNegativeNumbers.AccessibleDescription")
+        Me.cboNegativeNumbers.AccessibleName = resources.GetString("cboNegativeNumbers.AccessibleName")
+        Me.cboNegativeNumbers.Anchor = CType(resources.GetObject("cboNegativeNumbers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboNegativeNumbers.BackgroundImage = CType(resources.GetObject("cboNegativeNumbers.BackgroundImage"), System.Drawing.Image)
+        Me.cboNegativeNumbers.Dock = CType(resources.GetObject("cboNegativeNumbers.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboNegativeNumbers.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboNegativeNumbers.Enabled = CType(resources.GetObject("cboNegativeNumbers.Enabled"), Boolean)
+        Me.cboNegativeNumbers.Font = CType(resources.GetObject("cboNegativeNumbers.Font"), System.Drawing.Font)
+        Me.cboNegativeNumbers.ImeMode = CType(resources.GetObject("cboNegativeNumbers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboNegativeNumbers.IntegralHeight = CType(resources.GetObject("cboNegativeNumbers.IntegralHeight"), Boolean)
+        Me.cboNegativeNumbers.ItemHeight = CType(resources.GetObject("cboNegativeNumbers.ItemHeight"), Integer)
+        Me.cboNegativeNumbers.Location = CType(resources.GetObject("cboNegativeNumbers.Location"), System.Drawing.Point)
+        Me.cboNegativeNumbers.MaxDropDownItems = CType(resources.GetObject("cboNegativeNumbers.MaxDropDownItems"), Integer)
+        Me.cboNegativeNumbers.MaxLength = CType(resources.GetObject("cboNegativeNumbers.MaxLength"), Integer)
+        Me.cboNegativeNumbers.Name = "cboNegativeNumbers"
+        Me.cboNegativeNumbers.RightToLeft = CType(resources.GetObject("cboNegativeNumbers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboNegativeNumbers.Size = CType(resources.GetObject("cboNegativeNumbers.Size"), System.Drawing.Size)
+        Me.cboNegativeNumbers.TabIndex = CType(resources.GetObject("cboNegativeNumbers.TabIndex"), Integer)
+        Me.cboNegativeNumbers.Text = resources.GetString("cboNegativeNumbers.Text")
+        Me.cboNegativeNumbers.Visible = CType(resources.GetObject("cboNegativeNumbers.Visible"), Boolean)
+        '
+        'cboDigitsAfterDecimal
+        '
+        Me.cboDigitsAfterDecimal.AccessibleDescription = resources.GetString("cboDigitsAfterDecimal.AccessibleDescription")
+        Me.cboDigitsAfterDecimal.AccessibleName = resources.GetString("cboDigitsAfterDecimal.AccessibleName")
+        Me.cboDigitsAfterDecimal.Anchor = CType(resources.GetObject("cboDigitsAfterDecimal.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboDigitsAfterDecimal.BackgroundImage = CType(resources.GetObject("cboDigitsAfterDecimal.BackgroundImage"), System.Drawing.Image)
+        Me.cboDigitsAfterDecimal.Dock = CType(resources.GetObject("cboDigitsAfterDecimal.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboDigitsAfterDecimal.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboDigitsAfterDecimal.Enabled = CType(resources.GetObject("cboDigitsAfterDecimal.Enabled"), Boolean)
+        Me.cboDigitsAfterDecimal.Font = CType(resources.GetObject("cboDigitsAfterDecimal.Font"), System.Drawing.Font)
+        Me.cboDigitsAfterDecimal.ImeMode = CType(resources.GetObject("cboDigitsAfterDecimal.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboDigitsAfterDecimal.IntegralHeight = CType(resources.GetObject("cboDigitsAfterDecimal.IntegralHeight"), Boolean)
+        Me.cboDigitsAfterDecimal.ItemHeight = CType(resources.GetObject("cboDigitsAfterDecimal.ItemHeight"), Integer)
+        Me.cboDigitsAfterDecimal.Location = CType(resources.GetObject("cboDigitsAfterDecimal.Location"), System.Drawing.Point)
+        Me.cboDigitsAfterDecimal.MaxDropDownItems = CType(resources.GetObject("cboDigitsAfterDecimal.MaxDropDownItems"), Integer)
+        Me.cboDigitsAfterDecimal.MaxLength = CType(resources.GetObject("cboDigitsAfterDecimal.MaxLength"), Integer)
+        Me.cboDigitsAfterDecimal.Name = "cboDigitsAfterDecimal"
+        Me.cboDigitsAfterDecimal.RightToLeft = CType(resources.GetObject("cboDigitsAfterDecimal.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboDigitsAfterDecimal.Size = CType(resources.GetObject("cboDigitsAfterDecimal.Size"), System.Drawing.Size)
+        Me.cboDigitsAfterDecimal.TabIndex = CType(resources.GetObject("cboDigitsAfterDecimal.TabIndex"), Integer)
+        Me.cboDigitsAfterDecimal.Text = resources.GetString("cboDigitsAfterDecimal.Text")
+        Me.cboDigitsAfterDecimal.Visible = CType(resources.GetObject("cboDigitsAfterDecimal.Visible"), Boolean)
+        '
+        'lblLeadingDigit
+        '
+        Me.lblLeadingDigit.AccessibleDescription = resources.GetString("lblLeadingDigit.AccessibleDescription")
+        Me.lblLeadingDigit.AccessibleName = resources.GetString("lblLeadingDigit.AccessibleName")
+        Me.lblLeadingDigit.Anchor = CType(resources.GetObject("lblLeadingDigit.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblLeadingDigit.AutoSize = CType(resources.GetObject("lblLeadingDigit.AutoSize"), Boolean)
+        Me.lblLeadingDigit.Dock = CType(resources.GetObject("lblLeadingDigit.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblLeadingDigit.Enabled = CType(resources.GetObject("lblLeadingDigit.Enabled"), Boolean)
+        Me.lblLeadingDigit.Font = CType(resources.GetObject("lblLeadingDigit.Font"), System.Drawing.Font)
+        Me.lblLeadingDigit.Image = CType(resources.GetObject("lblLeadingDigit.Image"), System.Drawing.Image)
+        Me.lblLeadingDigit.ImageAlign = CType(resources.GetObject("lblLeadingDigit.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblLeadingDigit.ImageIndex = CType(resources.GetObject("lblLeadingDigit.ImageIndex"), Integer)
+        Me.lblLeadingDigit.ImeMode = CType(resources.GetObject("lblLeadingDigit.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblLeadingDigit.Location = CType(resources.GetObject("lblLeadingDigit.Location"), System.Drawing.Point)
+        Me.lblLeadingDigit.Name = "lblLeadingDigit"
+        Me.lblLeadingDigit.RightToLeft = CType(resources.GetObject("lblLeadingDigit.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblLeadingDigit.Size = CType(resources.GetObject("lblLeadingDigit.Size"), System.Drawing.Size)
+        Me.lblLeadingDigit.TabIndex = CType(resources.GetObject("lblLeadingDigit.TabIndex"), Integer)
+        Me.lblLeadingDigit.Text = resources.GetString("lblLeadingDigit.Text")
+        Me.lblLeadingDigit.TextAlign = CType(resources.GetObject("lblLeadingDigit.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblLeadingDigit.Visible = CType(resources.GetObject("lblLeadingDigit.Visible"), Boolean)
+        '
+        'lblDigitsAfterDecimal
+        '
+        Me.lblDigitsAfterDecimal.AccessibleDescription = resources.GetString("lblDigitsAfterDecimal.AccessibleDescription")
+        Me.lblDigitsAfterDecimal.AccessibleName = resources.GetString("lblDigitsAfterDecimal.AccessibleName")
+        Me.lblDigitsAfterDecimal.Anchor = CType(resources.GetObject("lblDigitsAfterDecimal.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblDigitsAfterDecimal.AutoSize = CType(resources.GetObject("lblDigitsAfterDecimal.AutoSize"), Boolean)
+        Me.lblDigitsAfterDecimal.Dock = CType(resources.GetObject("lblDigitsAfterDecimal.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblDigitsAfterDecimal.Enabled = CType(resources.GetObject("lblDigitsAfterDecimal.Enabled"), Boolean)
+        Me.lblDigitsAfterDecimal.Font = CType(resources.GetObject("lblDigitsAfterDecimal.Font"), System.Drawing.Font)
+        Me.lblDigitsAfterDecimal.Image = CType(resources.GetObject("lblDigitsAfterDecimal.Image"), System.Drawing.Image)
+        Me.lblDigitsAfterDecimal.ImageAlign = CType(resources.GetObject("lblDigitsAfterDecimal.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblDigitsAfterDecimal.ImageIndex = CType(resources.GetObject("lblDigitsAfterDecimal.ImageIndex"), Integer)
+        Me.lblDigitsAfterDecimal.ImeMode = CType(resources.GetObject("lblDigitsAfterDecimal.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblDigitsAfterDecimal.Location = CType(resources.GetObject("lblDigitsAfterDecimal.Location"), System.Drawing.Point)
+        Me.lblDigitsAfterDecimal.Name = "lblDigitsAfterDecimal"
+        Me.lblDigitsAfterDecimal.RightToLeft = CType(resources.GetObject("lblDigitsAfterDecimal.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblDigitsAfterDecimal.Size = CType(resources.GetObject("lblDigitsAfterDecimal.Size"), System.Drawing.Size)
+        Me.lblDigitsAfterDecimal.TabIndex = CType(resources.GetObject("lblDigitsAfterDecimal.TabIndex"), Integer)
+        Me.lblDigitsAfterDecimal.Text = resources.GetString("lblDigitsAfterDecimal.Text")
+        Me.lblDigitsAfterDecimal.TextAlign = CType(resources.GetObject("lblDigitsAfterDecimal.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblDigitsAfterDecimal.Visible = CType(resources.GetObject("lblDigitsAfterDecimal.Visible"), Boolean)
+        '
+        'cboGroupDigits
+        '
+        Me.cboGroupDigits.AccessibleDescription = resources.GetString("cboGroupDigits.AccessibleDescription")
+        Me.cboGroupDigits.AccessibleName = resources.GetString("cboGroupDigits.AccessibleName")
+        Me.cboGroupDigits.Anchor = CType(resources.GetObject("cboGroupDigits.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboGroupDigits.BackgroundImage = CType(resources.GetObject("cboGroupDigits.BackgroundImage"), System.Drawing.Image)
+        Me.cboGroupDigits.Dock = CType(resources.GetObject("cboGroupDigits.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboGroupDigits.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboGroupDigits.Enabled = CType(resources.GetObject("cboGroupDigits.Enabled"), Boolean)
+        Me.cboGroupDigits.Font = CType(resources.GetObject("cboGroupDigits.Font"), System.Drawing.Font)
+        Me.cboGroupDigits.ImeMode = CType(resources.GetObject("cboGroupDigits.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboGroupDigits.IntegralHeight = CType(resources.GetObject("cboGroupDigits.IntegralHeight"), Boolean)
+        Me.cboGroupDigits.ItemHeight = CType(resources.GetObject("cboGroupDigits.ItemHeight"), Integer)
+        Me.cboGroupDigits.Location = CType(resources.GetObject("cboGroupDigits.Location"), System.Drawing.Point)
+        Me.cboGroupDigits.MaxDropDownItems = CType(resources.GetObject("cboGroupDigits.MaxDropDownItems"), Integer)
+        Me.cboGroupDigits.MaxLength = CType(resources.GetObject("cboGroupDigits.MaxLength"), Integer)
+        Me.cboGroupDigits.Name = "cboGroupDigits"
+        Me.cboGroupDigits.RightToLeft = CType(resources.GetObject("cboGroupDigits.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboGroupDigits.Size = CType(resources.GetObject("cboGroupDigits.Size"), System.Drawing.Size)
+        Me.cboGroupDigits.TabIndex = CType(resources.GetObject("cboGroupDigits.TabIndex"), Integer)
+        Me.cboGroupDigits.Text = resources.GetString("cboGroupDigits.Text")
+        Me.cboGroupDigits.Visible = CType(resources.GetObject("cboGroupDigits.Visible"), Boolean)
+        '
+        'lblNegativeNumbers
+        '
+        Me.lblNegativeNumbers.AccessibleDescription = resources.GetString("lblNegativeNumbers.AccessibleDescription")
+        Me.lblNegativeNumbers.AccessibleName = resources.GetString("lblNegativeNumbers.AccessibleName")
+        Me.lblNegativeNumbers.Anchor = CType(resources.GetObject("lblNegativeNumbers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblNegativeNumbers.AutoSize = CType(resources.GetObject("lblNegativeNumbers.AutoSize"), Boolean)
+        Me.lblNegativeNumbers.Dock = CType(resources.GetObject("lblNegativeNumbers.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblNegativeNumbers.Enabled = CType(resources.GetObject("lblNegativeNumbers.Enabled"), Boolean)
+        Me.lblNegativeNumbers.Font = CType(resources.GetObject("lblNegativeNumbers.Font"), System.Drawing.Font)
+        Me.lblNegativeNumbers.Image = CType(resources.GetObject("lblNegativeNumbers.Image"), System.Drawing.Image)
+        Me.lblNegativeNumbers.ImageAlign = CType(resources.GetObject("lblNegativeNumbers.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblNegativeNumbers.ImageIndex = CType(resources.GetObject("lblNegativeNumbers.ImageIndex"), Integer)
+        Me.lblNegativeNumbers.ImeMode = CType(resources.GetObject("lblNegativeNumbers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblNegativeNumbers.Location = CType(resources.GetObject("lblNegativeNumbers.Location"), System.Drawing.Point)
+        Me.lblNegativeNumbers.Name = "lblNegativeNumbers"
+        Me.lblNegativeNumbers.RightToLeft = CType(resources.GetObject("lblNegativeNumbers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblNegativeNumbers.Size = CType(resources.GetObject("lblNegativeNumbers.Size"), System.Drawing.Size)
+        Me.lblNegativeNumbers.TabIndex = CType(resources.GetObject("lblNegativeNumbers.TabIndex"), Integer)
+        Me.lblNegativeNumbers.Text = resources.GetString("lblNegativeNumbers.Text")
+        Me.lblNegativeNumbers.TextAlign = CType(resources.GetObject("lblNegativeNumbers.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblNegativeNumbers.Visible = CType(resources.GetObject("lblNegativeNumbers.Visible"), Boolean)
+        '
+        'lblGroupDigits
+        '
+        Me.lblGroupDigits.AccessibleDescription = resources.GetString("lblGroupDigits.AccessibleDescription")
+        Me.lblGroupDigits.AccessibleName = resources.GetString("lblGroupDigits.AccessibleName")
+        Me.lblGroupDigits.Anchor = CType(resources.GetObject("lblGroupDigits.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblGroupDigits.AutoSize = CType(resources.GetObject("lblGroupDigits.AutoSize"), Boolean)
+        Me.lblGroupDigits.Dock = CType(resources.GetObject("lblGroupDigits.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblGroupDigits.Enabled = CType(resources.GetObject("lblGroupDigits.Enabled"), Boolean)
+        Me.lblGroupDigits.Font = CType(resources.GetObject("lblGroupDigits.Font"), System.Drawing.Font)
+        Me.lblGroupDigits.Image = CType(resources.GetObject("lblGroupDigits.Image"), System.Drawing.Image)
+        Me.lblGroupDigits.ImageAlign = CType(resources.GetObject("lblGroupDigits.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblGroupDigits.ImageIndex = CType(resources.GetObject("lblGroupDigits.ImageIndex"), Integer)
+        Me.lblGroupDigits.ImeMode = CType(resources.GetObject("lblGroupDigits.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblGroupDigits.Location = CType(resources.GetObject("lblGroupDigits.Location"), System.Drawing.Point)
+        Me.lblGroupDigits.Name = "lblGroupDigits"
+        Me.lblGroupDigits.RightToLeft = CType(resources.GetObject("lblGroupDigits.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblGroupDigits.Size = CType(resources.GetObject("lblGroupDigits.Size"), System.Drawing.Size)
+        Me.lblGroupDigits.TabIndex = CType(resources.GetObject("lblGroupDigits.TabIndex"), Integer)
+        Me.lblGroupDigits.Text = resources.GetString("lblGroupDigits.Text")
+        Me.lblGroupDigits.TextAlign = CType(resources.GetObject("lblGroupDigits.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblGroupDigits.Visible = CType(resources.GetObject("lblGroupDigits.Visible"), Boolean)
+        '
+        'lstVariable
+        '
+        Me.lstVariable.AccessibleDescription = resources.GetString("lstVariable.AccessibleDescription")
+        Me.lstVariable.AccessibleName = resources.GetString("lstVariable.AccessibleName")
+        Me.lstVariable.AllowDrop = True
+        Me.lstVariable.Anchor = CType(resources.GetObject("lstVariable.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstVariable.BackgroundImage = CType(resources.GetObject("lstVariable.BackgroundImage"), System.Drawing.Image)
+        Me.lstVariable.ColumnWidth = CType(resources.GetObject("lstVariable.ColumnWidth"), Integer)
+        Me.lstVariable.Dock = CType(resources.GetObject("lstVariable.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstVariable.Enabled = CType(resources.GetObject("lstVariable.Enabled"), Boolean)
+        Me.lstVariable.Font = CType(resources.GetObject("lstVariable.Font"), System.Drawing.Font)
+        Me.lstVariable.HorizontalExtent = CType(resources.GetObject("lstVariable.HorizontalExtent"), Integer)
+        Me.lstVariable.HorizontalScrollbar = CType(resources.GetObject("lstVariable.HorizontalScrollbar"), Boolean)
+        Me.lstVariable.ImeMode = CType(resources.GetObject("lstVariable.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstVariable.IntegralHeight = CType(resources.GetObject("lstVariable.IntegralHeight"), Boolean)
+        Me.lstVariable.ItemHeight = CType(resources.GetObject("lstVariable.ItemHeight"), Integer)
+        Me.lstVariable.Location = CType(resources.GetObject("lstVariable.Location"), System.Drawing.Point)
+        Me.lstVariable.Name = "lstVariable"
+        Me.lstVariable.RightToLeft = CType(resources.GetObject("lstVariable.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstVariable.ScrollAlwaysVisible = CType(resources.GetObject("lstVariable.ScrollAlwaysVisible"), Boolean)
+        Me.lstVariable.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
+        Me.lstVariable.Size = CType(resources.GetObject("lstVariable.Size"), System.Drawing.Size)
+        Me.lstVariable.TabIndex = CType(resources.GetObject("lstVariable.TabIndex"), Integer)
+        Me.lstVariable.Visible = CType(resources.GetObject("lstVariable.Visible"), Boolean)
+        '
+        'tabOptions
+        '
+        Me.tabOptions.AccessibleDescription = resources.GetString("tabOptions.AccessibleDescription")
+        Me.tabOptions.AccessibleName = resources.GetString("tabOptions.AccessibleName")
+        Me.tabOptions.Alignment = CType(resources.GetObject("tabOptions.Alignment"), System.Windows.Forms.TabAlignment)
+        Me.tabOptions.Anchor = CType(resources.GetObject("tabOptions.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tabOptions.Appearance = CType(resources.GetObject("tabOptions.Appearance"), System.Windows.Forms.TabAppearance)
+        Me.tabOptions.BackgroundImage = CType(resources.GetObject("tabOptions.BackgroundImage"), System.Drawing.Image)
+        Me.tabOptions.Controls.Add(Me.tbpData)
+        Me.tabOptions.Controls.Add(Me.tbpStatistic)
+        Me.tabOptions.Controls.Add(Me.tbpReport)
+        Me.tabOptions.Dock = CType(resources.GetObject("tabOptions.Dock"), System.Windows.Forms.DockStyle)
+        Me.tabOptions.Enabled = CType(resources.GetObject("tabOptions.Enabled"), Boolean)
+        Me.tabOptions.Font = CType(resources.GetObject("tabOptions.Font"), System.Drawing.Font)
+        Me.tabOptions.ImeMode = CType(resources.GetObject("tabOptions.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tabOptions.ItemSize = CType(resources.GetObject("tabOptions.ItemSize"), System.Drawing.Size)
+        Me.tabOptions.Location = CType(resources.GetObject("tabOptions.Location"), System.Drawing.Point)
+        Me.tabOptions.Name = "tabOptions"
+        Me.tabOptions.Padding = CType(resources.GetObject("tabOptions.Padding"), System.Drawing.Point)
+        Me.tabOptions.RightToLeft = CType(resources.GetObject("tabOptions.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tabOptions.SelectedIndex = 0
+        Me.tabOptions.ShowToolTips = CType(resources.GetObject("tabOptions.ShowToolTips"), Boolean)
+        Me.tabOptions.Size = CType(resources.GetObject("tabOptions.Size"), System.Drawing.Size)
+        Me.tabOptions.TabIndex = CType(resources.GetObject("tabOptions.TabIndex"), Integer)
+        Me.tabOptions.Text = resources.GetString("tabOptions.Text")
+        Me.tabOptions.Visible = CType(resources.GetObject("tabOptions.Visible"), Boolean)
+        '
+        'tbpData
+        '
+        Me.tbpData.AccessibleDescription = resources.GetString("tbpData.AccessibleDescription")
+        Me.tbpData.AccessibleName = resources.GetString("tbpData.AccessibleName")
+        Me.tbpData.Anchor = CType(resources.GetObject("tbpData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpData.AutoScroll = CType(resources.GetObject("tbpData.AutoScroll"), Boolean)
+        Me.tbpData.AutoScrollMargin = CType(resources.GetObject("tbpData.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpData.AutoScrollMinSize = CType(resources.GetObject("tbpData.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpData.BackgroundImage = CType(resources.GetObject("tbpData.BackgroundImage"), System.Drawing.Image)
+        Me.tbpData.Controls.Add(Me.grpRowList)
+        Me.tbpData.Controls.Add(Me.grpColList)
+        Me.tbpData.Dock = CType(resources.GetObject("tbpData.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpData.Enabled = CType(resources.GetObject("tbpData.Enabled"), Boolean)
+        Me.tbpData.Font = CType(resources.GetObject("tbpData.Font"), System.Drawing.Font)
+        Me.tbpData.ImageIndex = CType(resources.GetObject("tbpData.ImageIndex"), Integer)
+        Me.tbpData.ImeMode = CType(resources.GetObject("tbpData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpData.Location = CType(resources.GetObject("tbpData.Location"), System.Drawing.Point)
+        Me.tbpData.Name = "tbpData"
+        Me.tbpData.RightToLeft = CType(resources.GetObject("tbpData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpData.Size = CType(resources.GetObject("tbpData.Size"), System.Drawing.Size)
+        Me.tbpData.TabIndex = CType(resources.GetObject("tbpData.TabIndex"), Integer)
+        Me.tbpData.Text = resources.GetString("tbpData.Text")
+        Me.tbpData.ToolTipText = resources.GetString("tbpData.ToolTipText")
+        Me.tbpData.Visible = CType(resources.GetObject("tbpData.Visible"), Boolean)
+        '
+        'grpRowList
+        '
+        Me.grpRowList.AccessibleDescription = resources.GetString("grpRowList.AccessibleDescription")
+        Me.grpRowList.AccessibleName = resources.GetString("grpRowList.AccessibleName")
+        Me.grpRowList.Anchor = CType(resources.GetObject("grpRowList.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpRowList.BackgroundImage = CType(resources.GetObject("grpRowList.BackgroundImage"), System.Drawing.Image)
+        Me.grpRowList.Controls.Add(Me.lstRowCategoryList)
+        Me.grpRowList.Controls.Add(Me.cmdInsertRowCategory)
+        Me.grpRowList.Dock = CType(resources.GetObject("grpRowList.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpRowList.Enabled = CType(resources.GetObject("grpRowList.Enabled"), Boolean)
+        Me.grpRowList.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpRowList.Font = CType(resources.GetObject("grpRowList.Font"), System.Drawing.Font)
+        Me.grpRowList.ImeMode = CType(resources.GetObject("grpRowList.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpRowList.Location = CType(resources.GetObject("grpRowList.Location"), System.Drawing.Point)
+        Me.grpRowList.Name = "grpRowList"
+        Me.grpRowList.RightToLeft = CType(resources.GetObject("grpRowList.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpRowList.Size = CType(resources.GetObject("grpRowList.Size"), System.Drawing.Size)
+        Me.grpRowList.TabIndex = CType(resources.GetObject("grpRowList.TabIndex"), Integer)
+        Me.grpRowList.TabStop = False
+        Me.grpRowList.Text = resources.GetString("grpRowList.Text")
+        Me.grpRowList.Visible = CType(resources.GetObject("grpRowList.Visible"), Boolean)
+        '
+        'lstRowCategoryList
+        '
+        Me.lstRowCategoryList.AccessibleDescription = resources.GetString("lstRowCategoryList.AccessibleDescription")
+        Me.lstRowCategoryList.AccessibleName = resources.GetString("lstRowCategoryList.AccessibleName")
+        Me.lstRowCategoryList.AllowDrop = True
+        Me.lstRowCategoryList.Anchor = CType(resources.GetObject("lstRowCategoryList.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstRowCategoryList.BackgroundImage = CType(resources.GetObject("lstRowCategoryList.BackgroundImage"), System.Drawing.Image)
+        Me.lstRowCategoryList.ColumnWidth = CType(resources.GetObject("lstRowCategoryList.ColumnWidth"), Integer)
+        Me.lstRowCategoryList.Dock = CType(resources.GetObject("lstRowCategoryList.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstRowCategoryList.Enabled = CType(resources.GetObject("lstRowCategoryList.Enabled"), Boolean)
+        Me.lstRowCategoryList.Font = CType(resources.GetObject("lstRowCategoryList.Font"), System.Drawing.Font)
+        Me.lstRowCategoryList.HorizontalExtent = CType(resources.GetObject("lstRowCategoryList.HorizontalExtent"), Integer)
+        Me.lstRowCategoryList.HorizontalScrollbar = CType(resources.GetObject("lstRowCategoryList.HorizontalScrollbar"), Boolean)
+        Me.lstRowCategoryList.ImeMode = CType(resources.GetObject("lstRowCategoryList.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstRowCategoryList.IntegralHeight = CType(resources.GetObject("lstRowCategoryList.IntegralHeight"), Boolean)
+        Me.lstRowCategoryList.ItemHeight = CType(resources.GetObject("lstRowCategoryList.ItemHeight"), Integer)
+        Me.lstRowCategoryList.Location = CType(resources.GetObject("lstRowCategoryList.Location"), System.Drawing.Point)
+        Me.lstRowCategoryList.Name = "lstRowCategoryList"
+        Me.lstRowCategoryList.RightToLeft = CType(resources.GetObject("lstRowCategoryList.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstRowCategoryList.ScrollAlwaysVisible = CType(resources.GetObject("lstRowCategoryList.ScrollAlwaysVisible"), Boolean)
+        Me.lstRowCategoryList.Size = CType(resources.GetObject("lstRowCategoryList.Size"), System.Drawing.Size)
+        Me.lstRowCategoryList.TabIndex = CType(resources.GetObject("lstRowCategoryList.TabIndex"), Integer)
+        Me.lstRowCategoryList.Visible = CType(resources.GetObject("lstRowCategoryList.Visible"), Boolean)
+        '
+        'cmdInsertRowCategory
+        '
+        Me.cmdInsertRowCategory.AccessibleDescription = resources.GetString("cmdInsertRowCategory.AccessibleDescription")
+        Me.cmdInsertRowCategory.AccessibleName = resources.GetString("cmdInsertRowCategory.AccessibleName")
+        Me.cmdInsertRowCategory.Anchor = CType(resources.GetObject("cmdInsertRowCategory.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertRowCategory.BackgroundImage = CType(resources.GetObject("cmdInsertRowCategory.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertRowCategory.Dock = CType(resources.GetObject("cmdInsertRowCategory.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertRowCategory.Enabled = CType(resources.GetObject("cmdInsertRowCategory.Enabled"), Boolean)
+        Me.cmdInsertRowCategory.FlatStyle = CType(resources.GetObject("cmdInsertRowCategory.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertRowCategory.Font = CType(resources.GetObject("cmdInsertRowCategory.Font"), System.Drawing.Font)
+        Me.cmdInsertRowCategory.Image = CType(resources.GetObject("cmdInsertRowCategory.Image"), System.Drawing.Image)
+        Me.cmdInsertRowCategory.ImageAlign = CType(resources.GetObject("cmdInsertRowCategory.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertRowCategory.ImageIndex = CType(resources.GetObject("cmdInsertRowCategory.ImageIndex"), Integer)
+        Me.cmdInsertRowCategory.ImeMode = CType(resources.GetObject("cmdInsertRowCategory.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertRowCategory.Location = CType(resources.GetObject("cmdInsertRowCategory.Location"), System.Drawing.Point)
+        Me.cmdInsertRowCategory.Name = "cmdInsertRowCategory"
+        Me.cmdInsertRowCategory.RightToLeft = CType(resources.GetObject("cmdInsertRowCategory.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertRowCategory.Size = CType(resources.GetObject("cmdInsertRowCategory.Size"), System.Drawing.Size)
+        Me.cmdInsertRowCategory.TabIndex = CType(resources.GetObject("cmdInsertRowCategory.TabIndex"), Integer)
+        Me.cmdInsertRowCategory.Text = resources.GetString("cmdInsertRowCategory.Text")
+        Me.cmdInsertRowCategory.TextAlign = CType(resources.GetObject("cmdInsertRowCategory.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertRowCategory.Visible = CType(resources.GetObject("cmdInsertRowCategory.Visible"), Boolean)
+        '
+        'grpColList
+        '
+        Me.grpColList.AccessibleDescription = resources.GetString("grpColList.AccessibleDescription")
+        Me.grpColList.AccessibleName = resources.GetString("grpColList.AccessibleName")
+        Me.grpColList.Anchor = CType(resources.GetObject("grpColList.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpColList.BackgroundImage = CType(resources.GetObject("grpColList.BackgroundImage"), System.Drawing.Image)
+        Me.grpColList.Controls.Add(Me.lstColumnCategoryList)
+        Me.grpColList.Controls.Add(Me.cmdInsertColumnCategory)
+        Me.grpColList.Dock = CType(resources.GetObject("grpColList.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpColList.Enabled = CType(resources.GetObject("grpColList.Enabled"), Boolean)
+        Me.grpColList.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpColList.Font = CType(resources.GetObject("grpColList.Font"), System.Drawing.Font)
+        Me.grpColList.ImeMode = CType(resources.GetObject("grpColList.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpColList.Location = CType(resources.GetObject("grpColList.Location"), System.Drawing.Point)
+        Me.grpColList.Name = "grpColList"
+        Me.grpColList.RightToLeft = CType(resources.GetObject("grpColList.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpColList.Size = CType(resources.GetObject("grpColList.Size"), System.Drawing.Size)
+        Me.grpColList.TabIndex = CType(resources.GetObject("grpColList.TabIndex"), Integer)
+        Me.grpColList.TabStop = False
+        Me.grpColList.Text = resources.GetString("grpColList.Text")
+        Me.grpColList.Visible = CType(resources.GetObject("grpColList.Visible"), Boolean)
+        '
+        'lstColumnCategoryList
+        '
+        Me.lstColumnCategoryList.AccessibleDescription = resources.GetString("lstColumnCategoryList.AccessibleDescription")
+        Me.lstColumnCategoryList.AccessibleName = resources.GetString("lstColumnCategoryList.AccessibleName")
+        Me.lstColumnCategoryList.AllowDrop = True
+        Me.lstColumnCategoryList.Anchor = CType(resources.GetObject("lstColumnCategoryList.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstColumnCategoryList.BackgroundImage = CType(resources.GetObject("lstColumnCategoryList.BackgroundImage"), System.Drawing.Image)
+        Me.lstColumnCategoryList.ColumnWidth = CType(resources.GetObject("lstColumnCategoryList.ColumnWidth"), Integer)
+        Me.lstColumnCategoryList.Dock = CType(resources.GetObject("lstColumnCategoryList.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstColumnCategoryList.Enabled = CType(resources.GetObject("lstColumnCategoryList.Enabled"), Boolean)
+        Me.lstColumnCategoryList.Font = CType(resources.GetObject("lstColumnCategoryList.Font"), System.Drawing.Font)
+        Me.lstColumnCategoryList.HorizontalExtent = CType(resources.GetObject("lstColumnCategoryList.HorizontalExtent"), Integer)
+        Me.lstColumnCategoryList.HorizontalScrollbar = CType(resources.GetObject("lstColumnCategoryList.HorizontalScrollbar"), Boolean)
+        Me.lstColumnCategoryList.ImeMode = CType(resources.GetObject("lstColumnCategoryList.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstColumnCategoryList.IntegralHeight = CType(resources.GetObject("lstColumnCategoryList.IntegralHeight"), Boolean)
+        Me.lstColumnCategoryList.ItemHeight = CType(resources.GetObject("lstColumnCategoryList.ItemHeight"), Integer)
+        Me.lstColumnCategoryList.Location = CType(resources.GetObject("lstColumnCategoryList.Location"), System.Drawing.Point)
+        Me.lstColumnCategoryList.Name = "lstColumnCategoryList"
+        Me.lstColumnCategoryList.RightToLeft = CType(resources.GetObject("lstColumnCategoryList.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstColumnCategoryList.ScrollAlwaysVisible = CType(resources.GetObject("lstColumnCategoryList.ScrollAlwaysVisible"), Boolean)
+        Me.lstColumnCategoryList.Size = CType(resources.GetObject("lstColumnCategoryList.Size"), System.Drawing.Size)
+        Me.lstColumnCategoryList.TabIndex = CType(resources.GetObject("lstColumnCategoryList.TabIndex"), Integer)
+        Me.lstColumnCategoryList.Visible = CType(resources.GetObject("lstColumnCategoryList.Visible"), Boolean)
+        '
+        'cmdInsertColumnCategory
+        '
+        Me.cmdInsertColumnCategory.AccessibleDescription = resources.GetString("cmdInsertColumnCategory.AccessibleDescription")
+        Me.cmdInsertColumnCategory.AccessibleName = resources.GetString("cmdInsertColumnCategory.AccessibleName")
+        Me.cmdInsertColumnCategory.Anchor = CType(resources.GetObject("cmdInsertColumnCategory.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertColumnCategory.BackgroundImage = CType(resources.GetObject("cmdInsertColumnCategory.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertColumnCategory.Dock = CType(resources.GetObject("cmdInsertColumnCategory.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertColumnCategory.Enabled = CType(resources.GetObject("cmdInsertColumnCategory.Enabled"), Boolean)
+        Me.cmdInsertColumnCategory.FlatStyle = CType(resources.GetObject("cmdInsertColumnCategory.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertColumnCategory.Font = CType(resources.GetObject("cmdInsertColumnCategory.Font"), System.Drawing.Font)
+        Me.cmdInsertColumnCategory.Image = CType(resources.GetObject("cmdInsertColumnCategory.Image"), System.Drawing.Image)
+        Me.cmdInsertColumnCategory.ImageAlign = CType(resources.GetObject("cmdInsertColumnCategory.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertColumnCategory.ImageIndex = CType(resources.GetObject("cmdInsertColumnCategory.ImageIndex"), Integer)
+        Me.cmdInsertColumnCategory.ImeMode = CType(resources.GetObject("cmdInsertColumnCategory.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertColumnCategory.Location = CType(resources.GetObject("cmdInsertColumnCategory.Location"), System.Drawing.Point)
+        Me.cmdInsertColumnCategory.Name = "cmdInsertColumnCategory"
+        Me.cmdInsertColumnCategory.RightToLeft = CType(resources.GetObject("cmdInsertColumnCategory.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertColumnCategory.Size = CType(resources.GetObject("cmdInsertColumnCategory.Size"), System.Drawing.Size)
+        Me.cmdInsertColumnCategory.TabIndex = CType(resources.GetObject("cmdInsertColumnCategory.TabIndex"), Integer)
+        Me.cmdInsertColumnCategory.Text = resources.GetString("cmdInsertColumnCategory.Text")
+        Me.cmdInsertColumnCategory.TextAlign = CType(resources.GetObject("cmdInsertColumnCategory.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertColumnCategory.Visible = CType(resources.GetObject("cmdInsertColumnCategory.Visible"), Boolean)
+        '
+        'tbpStatistic
+        '
+        Me.tbpStatistic.AccessibleDescription = resources.GetString("tbpStatistic.AccessibleDescription")
+        Me.tbpStatistic.AccessibleName = resources.GetString("tbpStatistic.AccessibleName")
+        Me.tbpStatistic.Anchor = CType(resources.GetObject("tbpStatistic.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpStatistic.AutoScroll = CType(resources.GetObject("tbpStatistic.AutoScroll"), Boolean)
+        Me.tbpStatistic.AutoScrollMargin = CType(resources.GetObject("tbpStatistic.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpStatistic.AutoScrollMinSize = CType(resources.GetObject("tbpStatistic.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpStatistic.BackgroundImage = CType(resources.GetObject("tbpStatistic.BackgroundImage"), System.Drawing.Image)
+        Me.tbpStatistic.Controls.Add(Me.grpStat)
+        Me.tbpStatistic.Controls.Add(Me.grpAsso)
+        Me.tbpStatistic.Controls.Add(Me.grpLevel)
+        Me.tbpStatistic.Dock = CType(resources.GetObject("tbpStatistic.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpStatistic.Enabled = CType(resources.GetObject("tbpStatistic.Enabled"), Boolean)
+        Me.tbpStatistic.Font = CType(resources.GetObject("tbpStatistic.Font"), System.Drawing.Font)
+        Me.tbpStatistic.ImageIndex = CType(resources.GetObject("tbpStatistic.ImageIndex"), Integer)
+        Me.tbpStatistic.ImeMode = CType(resources.GetObject("tbpStatistic.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpStatistic.Location = CType(resources.GetObject("tbpStatistic.Location"), System.Drawing.Point)
+        Me.tbpStatistic.Name = "tbpStatistic"
+        Me.tbpStatistic.RightToLeft = CType(resources.GetObject("tbpStatistic.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpStatistic.Size = CType(resources.GetObject("tbpStatistic.Size"), System.Drawing.Size)
+        Me.tbpStatistic.TabIndex = CType(resources.GetObject("tbpStatistic.TabIndex"), Integer)
+        Me.tbpStatistic.Text = resources.GetString("tbpStatistic.Text")
+        Me.tbpStatistic.ToolTipText = resources.GetString("tbpStatistic.ToolTipText")
+        Me.tbpStatistic.Visible = CType(resources.GetObject("tbpStatistic.Visible"), Boolean)
+        '
+        'grpStat
+        '
+        Me.grpStat.AccessibleDescription = resources.GetString("grpStat.AccessibleDescription")
+        Me.grpStat.AccessibleName = resources.GetString("grpStat.AccessibleName")
+        Me.grpStat.Anchor = CType(resources.GetObject("grpStat.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpStat.BackgroundImage = CType(resources.GetObject("grpStat.BackgroundImage"), System.Drawing.Image)
+        Me.grpStat.Controls.Add(Me.chkCountObserved)
+        Me.grpStat.Dock = CType(resources.GetObject("grpStat.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpStat.Enabled = CType(resources.GetObject("grpStat.Enabled"), Boolean)
+        Me.grpStat.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpStat.Font = CType(resources.GetObject("grpStat.Font"), System.Drawing.Font)
+        Me.grpStat.ImeMode = CType(resources.GetObject("grpStat.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpStat.Location = CType(resources.GetObject("grpStat.Location"), System.Drawing.Point)
+        Me.grpStat.Name = "grpStat"
+        Me.grpStat.RightToLeft = CType(resources.GetObject("grpStat.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpStat.Size = CType(resources.GetObject("grpStat.Size"), System.Drawing.Size)
+        Me.grpStat.TabIndex = CType(resources.GetObject("grpStat.TabIndex"), Integer)
+        Me.grpStat.TabStop = False
+        Me.grpStat.Text = resources.GetString("grpStat.Text")
+        Me.grpStat.Visible = CType(resources.GetObject("grpStat.Visible"), Boolean)
+        '
+        'chkCountObserved
+        '
+        Me.chkCountObserved.AccessibleDescription = resources.GetString("chkCountObserved.AccessibleDescription")
+        Me.chkCountObserved.AccessibleName = resources.GetString("chkCountObserved.AccessibleName")
+        Me.chkCountObserved.Anchor = CType(resources.GetObject("chkCountObserved.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkCountObserved.Appearance = CType(resources.GetObject("chkCountObserved.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkCountObserved.BackgroundImage = CType(resources.GetObject("chkCountObserved.BackgroundImage"), System.Drawing.Image)
+        Me.chkCountObserved.CheckAlign = CType(resources.GetObject("chkCountObserved.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkCountObserved.Dock = CType(resources.GetObject("chkCountObserved.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkCountObserved.Enabled = CType(resources.GetObject("chkCountObserved.Enabled"), Boolean)
+        Me.chkCountObserved.FlatStyle = CType(resources.GetObject("chkCountObserved.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkCountObserved.Font = CType(resources.GetObject("chkCountObserved.Font"), System.Drawing.Font)
+        Me.chkCountObserved.Image = CType(resources.GetObject("chkCountObserved.Image"), System.Drawing.Image)
+        Me.chkCountObserved.ImageAlign = CType(resources.GetObject("chkCountObserved.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkCountObserved.ImageIndex = CType(resources.GetObject("chkCountObserved.ImageIndex"), Integer)
+        Me.chkCountObserved.ImeMode = CType(resources.GetObject("chkCountObserved.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkCountObserved.Location = CType(resources.GetObject("chkCountObserved.Location"), System.Drawing.Point)
+        Me.chkCountObserved.Name = "chkCountObserved"
+        Me.chkCountObserved.RightToLeft = CType(resources.GetObject("chkCountObserved.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkCountObserved.Size = CType(resources.GetObject("chkCountObserved.Size"), System.Drawing.Size)
+        Me.chkCountObserved.TabIndex = CType(resources.GetObject("chkCountObserved.TabIndex"), Integer)
+        Me.chkCountObserved.Text = resources.GetString("chkCountObserved.Text")
+        Me.chkCountObserved.TextAlign = CType(resources.GetObject("chkCountObserved.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkCountObserved.Visible = CType(resources.GetObject("chkCountObserved.Visible"), Boolean)
+        '
+        'grpAsso
+        '
+        Me.grpAsso.AccessibleDescription = resources.GetString("grpAsso.AccessibleDescription")
+        Me.grpAsso.AccessibleName = resources.GetString("grpAsso.AccessibleName")
+        Me.grpAsso.Anchor = CType(resources.GetObject("grpAsso.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpAsso.BackgroundImage = CType(resources.GetObject("grpAsso.BackgroundImage"), System.Drawing.Image)
+        Me.grpAsso.Controls.Add(Me.chkStatCramer)
+        Me.grpAsso.Controls.Add(Me.chkStatPhi)
+        Me.grpAsso.Controls.Add(Me.chkStatContingency)
+        Me.grpAsso.Controls.Add(Me.chkStatKappa)
+        Me.grpAsso.Dock = CType(resources.GetObject("grpAsso.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpAsso.Enabled = CType(resources.GetObject("grpAsso.Enabled"), Boolean)
+        Me.grpAsso.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpAsso.Font = CType(resources.GetObject("grpAsso.Font"), System.Drawing.Font)
+        Me.grpAsso.ImeMode = CType(resources.GetObject("grpAsso.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpAsso.Location = CType(resources.GetObject("grpAsso.Location"), System.Drawing.Point)
+        Me.grpAsso.Name = "grpAsso"
+        Me.grpAsso.RightToLeft = CType(resources.GetObject("grpAsso.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpAsso.Size = CType(resources.GetObject("grpAsso.Size"), System.Drawing.Size)
+        Me.grpAsso.TabIndex = CType(resources.GetObject("grpAsso.TabIndex"), Integer)
+        Me.grpAsso.TabStop = False
+        Me.grpAsso.Text = resources.GetString("grpAsso.Text")
+        Me.grpAsso.Visible = CType(resources.GetObject("grpAsso.Visible"), Boolean)
+        '
+        'chkStatCramer
+        '
+        Me.chkStatCramer.AccessibleDescription = resources.GetString("chkStatCramer.AccessibleDescription")
+        Me.chkStatCramer.AccessibleName = resources.GetString("chkStatCramer.AccessibleName")
+        Me.chkStatCramer.Anchor = CType(resources.GetObject("chkStatCramer.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatCramer.Appearance = CType(resources.GetObject("chkStatCramer.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatCramer.BackgroundImage = CType(resources.GetObject("chkStatCramer.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatCramer.CheckAlign = CType(resources.GetObject("chkStatCramer.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatCramer.Dock = CType(resources.GetObject("chkStatCramer.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatCramer.Enabled = CType(resources.GetObject("chkStatCramer.Enabled"), Boolean)
+        Me.chkStatCramer.FlatStyle = CType(resources.GetObject("chkStatCramer.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatCramer.Font = CType(resources.GetObject("chkStatCramer.Font"), System.Drawing.Font)
+        Me.chkStatCramer.Image = CType(resources.GetObject("chkStatCramer.Image"), System.Drawing.Image)
+        Me.chkStatCramer.ImageAlign = CType(resources.GetObject("chkStatCramer.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatCramer.ImageIndex = CType(resources.GetObject("chkStatCramer.ImageIndex"), Integer)
+        Me.chkStatCramer.ImeMode = CType(resources.GetObject("chkStatCramer.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatCramer.Location = CType(resources.GetObject("chkStatCramer.Location"), System.Drawing.Point)
+        Me.chkStatCramer.Name = "chkStatCramer"
+        Me.chkStatCramer.RightToLeft = CType(resources.GetObject("chkStatCramer.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatCramer.Size = CType(resources.GetObject("chkStatCramer.Size"), System.Drawing.Size)
+        Me.chkStatCramer.TabIndex = CType(resources.GetObject("chkStatCramer.TabIndex"), Integer)
+        Me.chkStatCramer.Text = resources.GetString("chkStatCramer.Text")
+        Me.chkStatCramer.TextAlign = CType(resources.GetObject("chkStatCramer.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatCramer.Visible = CType(resources.GetObject("chkStatCramer.Visible"), Boolean)
+        '
+        'chkStatPhi
+        '
+        Me.chkStatPhi.AccessibleDescription = resources.GetString("chkStatPhi.AccessibleDescription")
+        Me.chkStatPhi.AccessibleName = resources.GetString("chkStatPhi.AccessibleName")
+        Me.chkStatPhi.Anchor = CType(resources.GetObject("chkStatPhi.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatPhi.Appearance = CType(resources.GetObject("chkStatPhi.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatPhi.BackgroundImage = CType(resources.GetObject("chkStatPhi.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatPhi.CheckAlign = CType(resources.GetObject("chkStatPhi.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatPhi.Dock = CType(resources.GetObject("chkStatPhi.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatPhi.Enabled = CType(resources.GetObject("chkStatPhi.Enabled"), Boolean)
+        Me.chkStatPhi.FlatStyle = CType(resources.GetObject("chkStatPhi.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatPhi.Font = CType(resources.GetObject("chkStatPhi.Font"), System.Drawing.Font)
+        Me.chkStatPhi.Image = CType(resources.GetObject("chkStatPhi.Image"), System.Drawing.Image)
+        Me.chkStatPhi.ImageAlign = CType(resources.GetObject("chkStatPhi.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatPhi.ImageIndex = CType(resources.GetObject("chkStatPhi.ImageIndex"), Integer)
+        Me.chkStatPhi.ImeMode = CType(resources.GetObject("chkStatPhi.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatPhi.Location = CType(resources.GetObject("chkStatPhi.Location"), System.Drawing.Point)
+        Me.chkStatPhi.Name = "chkStatPhi"
+        Me.chkStatPhi.RightToLeft = CType(resources.GetObject("chkStatPhi.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatPhi.Size = CType(resources.GetObject("chkStatPhi.Size"), System.Drawing.Size)
+        Me.chkStatPhi.TabIndex = CType(resources.GetObject("chkStatPhi.TabIndex"), Integer)
+        Me.chkStatPhi.Text = resources.GetString("chkStatPhi.Text")
+        Me.chkStatPhi.TextAlign = CType(resources.GetObject("chkStatPhi.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatPhi.Visible = CType(resources.GetObject("chkStatPhi.Visible"), Boolean)
+        '
+        'chkStatContingency
+        '
+        Me.chkStatContingency.AccessibleDescription = resources.GetString("chkStatContingency.AccessibleDescription")
+        Me.chkStatContingency.AccessibleName = resources.GetString("chkStatContingency.AccessibleName")
+        Me.chkStatContingency.Anchor = CType(resources.GetObject("chkStatContingency.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatContingency.Appearance = CType(resources.GetObject("chkStatContingency.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatContingency.BackgroundImage = CType(resources.GetObject("chkStatContingency.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatContingency.CheckAlign = CType(resources.GetObject("chkStatContingency.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatContingency.Dock = CType(resources.GetObject("chkStatContingency.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatContingency.Enabled = CType(resources.GetObject("chkStatContingency.Enabled"), Boolean)
+        Me.chkStatContingency.FlatStyle = CType(resources.GetObject("chkStatContingency.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatContingency.Font = CType(resources.GetObject("chkStatContingency.Font"), System.Drawing.Font)
+        Me.chkStatContingency.Image = CType(resources.GetObject("chkStatContingency.Image"), System.Drawing.Image)
+        Me.chkStatContingency.ImageAlign = CType(resources.GetObject("chkStatContingency.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatContingency.ImageIndex = CType(resources.GetObject("chkStatContingency.ImageIndex"), Integer)
+        Me.chkStatContingency.ImeMode = CType(resources.GetObject("chkStatContingency.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatContingency.Location = CType(resources.GetObject("chkStatContingency.Location"), System.Drawing.Point)
+        Me.chkStatContingency.Name = "chkStatContingency"
+        Me.chkStatContingency.RightToLeft = CType(resources.GetObject("chkStatContingency.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatContingency.Size = CType(resources.GetObject("chkStatContingency.Size"), System.Drawing.Size)
+        Me.chkStatContingency.TabIndex = CType(resources.GetObject("chkStatContingency.TabIndex"), Integer)
+        Me.chkStatContingency.Text = resources.GetString("chkStatContingency.Text")
+        Me.chkStatContingency.TextAlign = CType(resources.GetObject("chkStatContingency.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatContingency.Visible = CType(resources.GetObject("chkStatContingency.Visible"), Boolean)
+        '
+        'chkStatKappa
+        '
+        Me.chkStatKappa.AccessibleDescription = resources.GetString("chkStatKappa.AccessibleDescription")
+        Me.chkStatKappa.AccessibleName = resources.GetString("chkStatKappa.AccessibleName")
+        Me.chkStatKappa.Anchor = CType(resources.GetObject("chkStatKappa.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkStatKappa.Appearance = CType(resources.GetObject("chkStatKappa.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkStatKappa.BackgroundImage = CType(resources.GetObject("chkStatKappa.BackgroundImage"), System.Drawing.Image)
+        Me.chkStatKappa.CheckAlign = CType(resources.GetObject("chkStatKappa.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatKappa.Dock = CType(resources.GetObject("chkStatKappa.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkStatKappa.Enabled = CType(resources.GetObject("chkStatKappa.Enabled"), Boolean)
+        Me.chkStatKappa.FlatStyle = CType(resources.GetObject("chkStatKappa.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkStatKappa.Font = CType(resources.GetObject("chkStatKappa.Font"), System.Drawing.Font)
+        Me.chkStatKappa.Image = CType(resources.GetObject("chkStatKappa.Image"), System.Drawing.Image)
+        Me.chkStatKappa.ImageAlign = CType(resources.GetObject("chkStatKappa.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatKappa.ImageIndex = CType(resources.GetObject("chkStatKappa.ImageIndex"), Integer)
+        Me.chkStatKappa.ImeMode = CType(resources.GetObject("chkStatKappa.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkStatKappa.Location = CType(resources.GetObject("chkStatKappa.Location"), System.Drawing.Point)
+        Me.chkStatKappa.Name = "chkStatKappa"
+        Me.chkStatKappa.RightToLeft = CType(resources.GetObject("chkStatKappa.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkStatKappa.Size = CType(resources.GetObject("chkStatKappa.Size"), System.Drawing.Size)
+        Me.chkStatKappa.TabIndex = CType(resources.GetObject("chkStatKappa.TabIndex"), Integer)
+        Me.chkStatKappa.Text = resources.GetString("chkStatKappa.Text")
+        Me.chkStatKappa.TextAlign = CType(resources.GetObject("chkStatKappa.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkStatKappa.Visible = CType(resources.GetObject("chkStatKappa.Visible"), Boolean)
+        '
+        'grpLevel
+        '
+        Me.grpLevel.AccessibleDescription = resources.GetString("grpLevel.AccessibleDescription")
+        Me.grpLevel.AccessibleName = resources.GetString("grpLevel.AccessibleName")
+        Me.grpLevel.Anchor = CType(resources.GetObject("grpLevel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpLevel.BackgroundImage = CType(resources.GetObject("grpLevel.BackgroundImage"), System.Drawing.Image)
+        Me.grpLevel.Controls.Add(Me.lblAlpha)
+        Me.grpLevel.Controls.Add(Me.txtLevel)
+        Me.grpLevel.Dock = CType(resources.GetObject("grpLevel.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpLevel.Enabled = CType(resources.GetObject("grpLevel.Enabled"), Boolean)
+        Me.grpLevel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpLevel.Font = CType(resources.GetObject("grpLevel.Font"), System.Drawing.Font)
+        Me.grpLevel.ImeMode = CType(resources.GetObject("grpLevel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpLevel.Location = CType(resources.GetObject("grpLevel.Location"), System.Drawing.Point)
+        Me.grpLevel.Name = "grpLevel"
+        Me.grpLevel.RightToLeft = CType(resources.GetObject("grpLevel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpLevel.Size = CType(resources.GetObject("grpLevel.Size"), System.Drawing.Size)
+        Me.grpLevel.TabIndex = CType(resources.GetObject("grpLevel.TabIndex"), Integer)
+        Me.grpLevel.TabStop = False
+        Me.grpLevel.Text = resources.GetString("grpLevel.Text")
+        Me.grpLevel.Visible = CType(resources.GetObject("grpLevel.Visible"), Boolean)
+        '
+        'lblAlpha
+        '
+        Me.lblAlpha.AccessibleDescription = resources.GetString("lblAlpha.AccessibleDescription")
+        Me.lblAlpha.AccessibleName = resources.GetString("lblAlpha.AccessibleName")
+        Me.lblAlpha.Anchor = CType(resources.GetObject("lblAlpha.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblAlpha.AutoSize = CType(resources.GetObject("lblAlpha.AutoSize"), Boolean)
+        Me.lblAlpha.Dock = CType(resources.GetObject("lblAlpha.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblAlpha.Enabled = CType(resources.GetObject("lblAlpha.Enabled"), Boolean)
+        Me.lblAlpha.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblAlpha.Font = CType(resources.GetObject("lblAlpha.Font"), System.Drawing.Font)
+        Me.lblAlpha.Image = CType(resources.GetObject("lblAlpha.Image"), System.Drawing.Image)
+        Me.lblAlpha.ImageAlign = CType(resources.GetObject("lblAlpha.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblAlpha.ImageIndex = CType(resources.GetObject("lblAlpha.ImageIndex"), Integer)
+        Me.lblAlpha.ImeMode = CType(resources.GetObject("lblAlpha.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblAlpha.Location = CType(resources.GetObject("lblAlpha.Location"), System.Drawing.Point)
+        Me.lblAlpha.Name = "lblAlpha"
+        Me.lblAlpha.RightToLeft = CType(resources.GetObject("lblAlpha.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblAlpha.Size = CType(resources.GetObject("lblAlpha.Size"), System.Drawing.Size)
+        Me.lblAlpha.TabIndex = CType(resources.GetObject("lblAlpha.TabIndex"), Integer)
+        Me.lblAlpha.Text = resources.GetString("lblAlpha.Text")
+        Me.lblAlpha.TextAlign = CType(resources.GetObject("lblAlpha.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblAlpha.Visible = CType(resources.GetObject("lblAlpha.Visible"), Boolean)
+        '
+        'txtLevel
+        '
+        Me.txtLevel.AccessibleDescription = resources.GetString("txtLevel.AccessibleDescription")
+        Me.txtLevel.AccessibleName = resources.GetString("txtLevel.AccessibleName")
+        Me.txtLevel.Anchor = CType(resources.GetObject("txtLevel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.txtLevel.AutoSize = CType(resources.GetObject("txtLevel.AutoSize"), Boolean)
+        Me.txtLevel.BackgroundImage = CType(resources.GetObject("txtLevel.BackgroundImage"), System.Drawing.Image)
+        Me.txtLevel.Dock = CType(resources.GetObject("txtLevel.Dock"), System.Windows.Forms.DockStyle)
+        Me.txtLevel.Enabled = CType(resources.GetObject("txtLevel.Enabled"), Boolean)
+        Me.txtLevel.Font = CType(resources.GetObject("txtLevel.Font"), System.Drawing.Font)
+        Me.txtLevel.ImeMode = CType(resources.GetObject("txtLevel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.txtLevel.Location = CType(resources.GetObject("txtLevel.Location"), System.Drawing.Point)
+        Me.txtLevel.MaxLength = CType(resources.GetObject("txtLevel.MaxLength"), Integer)
+        Me.txtLevel.Multiline = CType(resources.GetObject("txtLevel.Multiline"), Boolean)
+        Me.txtLevel.Name = "txtLevel"
+        Me.txtLevel.PasswordChar = CType(resources.GetObject("txtLevel.PasswordChar"), Char)
+        Me.txtLevel.RightToLeft = CType(resources.GetObject("txtLevel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.txtLevel.ScrollBars = CType(resources.GetObject("txtLevel.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.txtLevel.Size = CType(resources.GetObject("txtLevel.Size"), System.Drawing.Size)
+        Me.txtLevel.TabIndex = CType(resources.GetObject("txtLevel.TabIndex"), Integer)
+        Me.txtLevel.Text = resources.GetString("txtLevel.Text")
+        Me.txtLevel.TextAlign = CType(resources.GetObject("txtLevel.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.txtLevel.Visible = CType(resources.GetObject("txtLevel.Visible"), Boolean)
+        Me.txtLevel.WordWrap = CType(resources.GetObject("txtLevel.WordWrap"), Boolean)
+        '
+        'tbpReport
+        '
+        Me.tbpReport.AccessibleDescription = resources.GetString("tbpReport.AccessibleDescription")
+        Me.tbpReport.AccessibleName = resources.GetString("tbpReport.AccessibleName")
+        Me.tbpReport.Anchor = CType(resources.GetObject("tbpReport.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpReport.AutoScroll = CType(resources.GetObject("tbpReport.AutoScroll"), Boolean)
+        Me.tbpReport.AutoScrollMargin = CType(resources.GetObject("tbpReport.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpReport.AutoScrollMinSize = CType(resources.GetObject("tbpReport.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpReport.BackgroundImage = CType(resources.GetObject("tbpReport.BackgroundImage"), System.Drawing.Image)
+        Me.tbpReport.Controls.Add(Me.exbReport)
+        Me.tbpReport.Dock = CType(resources.GetObject("tbpReport.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpReport.Enabled = CType(resources.GetObject("tbpReport.Enabled"), Boolean)
+        Me.tbpReport.Font = CType(resources.GetObject("tbpReport.Font"), System.Drawing.Font)
+        Me.tbpReport.ImageIndex = CType(resources.GetObject("tbpReport.ImageIndex"), Integer)
+        Me.tbpReport.ImeMode = CType(resources.GetObject("tbpReport.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpReport.Location = CType(resources.GetObject("tbpReport.Location"), System.Drawing.Point)
+        Me.tbpReport.Name = "tbpReport"
+        Me.tbpReport.RightToLeft = CType(resources.GetObject("tbpReport.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpReport.Size = CType(resources.GetObject("tbpReport.Size"), System.Drawing.Size)
+        Me.tbpReport.TabIndex = CType(resources.GetObject("tbpReport.TabIndex"), Integer)
+        Me.tbpReport.Text = resources.GetString("tbpReport.Text")
+        Me.tbpReport.ToolTipText = resources.GetString("tbpReport.ToolTipText")
+        Me.tbpReport.Visible = CType(resources.GetObject("tbpReport.Visible"), Boolean)
+        '
+        'exbReport
+        '
+        Me.exbReport.AccessibleDescription = resources.GetString("exbReport.AccessibleDescription")
+        Me.exbReport.AccessibleName = resources.GetString("exbReport.AccessibleName")
+        Me.exbReport.Anchor = CType(resources.GetObject("exbReport.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReport.Controls.Add(Me.exbReportWindow)
+        Me.exbReport.Controls.Add(Me.exbReportRegional)
+        Me.exbReport.Dock = CType(resources.GetObject("exbReport.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReport.Enabled = CType(resources.GetObject("exbReport.Enabled"), Boolean)
+        Me.exbReport.Font = CType(resources.GetObject("exbReport.Font"), System.Drawing.Font)
+        UltraExplorerBarGroup1.Container = Me.exbReportWindow
+        UltraExplorerBarGroup1.Key = "grpWindow"
+        UltraExplorerBarGroup1.Text = resources.GetString("UltraExplorerBarGroup1.Text")
+        UltraExplorerBarGroup1.ToolTipText = resources.GetString("UltraExplorerBarGroup1.ToolTipText")
+        UltraExplorerBarGroup2.Container = Me.exbReportRegional
+        UltraExplorerBarGroup2.Key = "grpRegionalOption"
+        UltraExplorerBarGroup2.Text = resources.GetString("UltraExplorerBarGroup2.Text")
+        UltraExplorerBarGroup2.ToolTipText = resources.GetString("UltraExplorerBarGroup2.ToolTipText")
+        Me.exbReport.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup1, UltraExplorerBarGroup2})
+        Appearance1.BackColor = System.Drawing.SystemColors.Control
+        Me.exbReport.GroupSettings.AppearancesSmall.Appearance = Appearance1
+        Me.exbReport.GroupSettings.Style = CType(6, Infragistics.Win.UltraWinExplorerBar.GroupStyle)
+        Me.exbReport.ImeMode = CType(resources.GetObject("exbReport.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReport.Location = CType(resources.GetObject("exbReport.Location"), System.Drawing.Point)
+        Me.exbReport.Name = "exbReport"
+        Me.exbReport.RightToLeft = CType(resources.GetObject("exbReport.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReport.ShowDefaultContextMenu = False
+        Me.exbReport.Size = CType(resources.GetObject("exbReport.Size"), System.Drawing.Size)
+        Me.exbReport.Style = Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarStyle.ExplorerBar
+        Me.exbReport.TabIndex = CType(resources.GetObject("exbReport.TabIndex"), Integer)
+        Me.exbReport.Visible = CType(resources.GetObject("exbReport.Visible"), Boolean)
+        '
+        'cmdOK
+        '
+        Me.cmdOK.AccessibleDescription = resources.GetString("cmdOK.AccessibleDescription")
+        Me.cmdOK.AccessibleName = resources.GetString("cmdOK.AccessibleName")
+        Me.cmdOK.Anchor = CType(resources.GetObject("cmdOK.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdOK.BackgroundImage = CType(resources.GetObject("cmdOK.BackgroundImage"), System.Drawing.Image)
+        Me.cmdOK.Dock = CType(resources.GetObject("cmdOK.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdOK.Enabled = CType(resources.GetObject("cmdOK.Enabled"), Boolean)
+        Me.cmdOK.FlatStyle = CType(resources.GetObject("cmdOK.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdOK.Font = CType(resources.GetObject("cmdOK.Font"), System.Drawing.Font)
+        Me.cmdOK.Image = CType(resources.GetObject("cmdOK.Image"), System.Drawing.Image)
+        Me.cmdOK.ImageAlign = CType(resources.GetObject("cmdOK.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdOK.ImageIndex = CType(resources.GetObject("cmdOK.ImageIndex"), Integer)
+        Me.cmdOK.ImeMode = CType(resources.GetObject("cmdOK.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdOK.Location = CType(resources.GetObject("cmdOK.Location"), System.Drawing.Point)
+        Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.RightToLeft = CType(resources.GetObject("cmdOK.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdOK.Size = CType(resources.GetObject("cmdOK.Size"), System.Drawing.Size)
+        Me.cmdOK.TabIndex = CType(resources.GetObject("cmdOK.TabIndex"), Integer)
+        Me.cmdOK.Text = resources.GetString("cmdOK.Text")
+        Me.cmdOK.TextAlign = CType(resources.GetObject("cmdOK.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdOK.Visible = CType(resources.GetObject("cmdOK.Visible"), Boolean)
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.AccessibleDescription = resources.GetString("cmdCancel.AccessibleDescription")
+        Me.cmdCancel.AccessibleName = resources.GetString("cmdCancel.AccessibleName")
+        Me.cmdCancel.Anchor = CType(resources.GetObject("cmdCancel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdCancel.BackgroundImage = CType(resources.GetObject("cmdCancel.BackgroundImage"), System.Drawing.Image)
+        Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdCancel.Dock = CType(resources.GetObject("cmdCancel.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdCancel.Enabled = CType(resources.GetObject("cmdCancel.Enabled"), Boolean)
+        Me.cmdCancel.FlatStyle = CType(resources.GetObject("cmdCancel.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdCancel.Font = CType(resources.GetObject("cmdCancel.Font"), System.Drawing.Font)
+        Me.cmdCancel.Image = CType(resources.GetObject("cmdCancel.Image"), System.Drawing.Image)
+        Me.cmdCancel.ImageAlign = CType(resources.GetObject("cmdCancel.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCancel.ImageIndex = CType(resources.GetObject("cmdCancel.ImageIndex"), Integer)
+        Me.cmdCancel.ImeMode = CType(resources.GetObject("cmdCancel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdCancel.Location = CType(resources.GetObject("cmdCancel.Location"), System.Drawing.Point)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.RightToLeft = CType(resources.GetObject("cmdCancel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdCancel.Size = CType(resources.GetObject("cmdCancel.Size"), System.Drawing.Size)
+        Me.cmdCancel.TabIndex = CType(resources.GetObject("cmdCancel.TabIndex"), Integer)
+        Me.cmdCancel.Text = resources.GetString("cmdCancel.Text")
+        Me.cmdCancel.TextAlign = CType(resources.GetObject("cmdCancel.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCancel.Visible = CType(resources.GetObject("cmdCancel.Visible"), Boolean)
+        '
+        'frmChi2Bowker
+        '
+        Me.AcceptButton = Me.cmdOK
+        Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
+        Me.AccessibleName = resources.GetString("$this.AccessibleName")
+        Me.AutoScaleBaseSize = CType(resources.GetObject("$this.AutoScaleBaseSize"), System.Drawing.Size)
+        Me.AutoScroll = CType(resources.GetObject("$this.AutoScroll"), Boolean)
+        Me.AutoScrollMargin = CType(resources.GetObject("$this.AutoScrollMargin"), System.Drawing.Size)
+        Me.AutoScrollMinSize = CType(resources.GetObject("$this.AutoScrollMinSize"), System.Drawing.Size)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.CancelButton = Me.cmdCancel
+        Me.ClientSize = CType(resources.GetObject("$this.ClientSize"), System.Drawing.Size)
+        Me.Controls.Add(Me.tabOptions)
+        Me.Controls.Add(Me.cmdOK)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.lstVariable)
+        Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
+        Me.Font = CType(resources.GetObject("$this.Font"), System.Drawing.Font)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ImeMode = CType(resources.GetObject("$this.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
+        Me.MaximizeBox = False
+        Me.MaximumSize = CType(resources.GetObject("$this.MaximumSize"), System.Drawing.Size)
+        Me.MinimizeBox = False
+        Me.MinimumSize = CType(resources.GetObject("$this.MinimumSize"), System.Drawing.Size)
+        Me.Name = "frmChi2Bowker"
+        Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.ShowInTaskbar = False
+        Me.StartPosition = CType(resources.GetObject("$this.StartPosition"), System.Windows.Forms.FormStartPosition)
+        Me.Text = resources.GetString("$this.Text")
+        Me.exbReportWindow.ResumeLayout(False)
+        Me.grpTitle.ResumeLayout(False)
+        Me.grpFormatTab.ResumeLayout(False)
+        Me.exbReportRegional.ResumeLayout(False)
+        Me.grpFormatNum.ResumeLayout(False)
+        Me.tabOptions.ResumeLayout(False)
+        Me.tbpData.ResumeLayout(False)
+        Me.grpRowList.ResumeLayout(False)
+        Me.grpColList.ResumeLayout(False)
+        Me.tbpStatistic.ResumeLayout(False)
+        Me.grpStat.ResumeLayout(False)
+        Me.grpAsso.ResumeLayout(False)
+        Me.grpLevel.ResumeLayout(False)
+        Me.tbpReport.ResumeLayout(False)
+        CType(Me.exbReport, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.exbReport.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+#End Region
+
+End Class

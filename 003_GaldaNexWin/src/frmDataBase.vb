@@ -1,0 +1,107 @@
+Imports System.Resources
+Imports ADODB
+Imports GaldaNex.STAT.DialogResult
+Imports GaldaNex.STAT
+
+Public Class frmDataBase
+
+    Dim localres As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmDataBase))
+
+    Dim m_HelpTopic As String = "index.html"
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        AddHandler cmdOK.Click, AddressOf cmdOK_Click
+        AddHandler lstTables.SelectedIndexChanged, AddressOf lstTables_SelectedIndexChanged
+        AddHandler cmdConnect.Click, AddressOf cmdConnect_Click
+    End Sub
+
+    Private m_ConnectionString As String
+    Private m_CommandText As String
+    Private m_Exit As Boolean
+
+    Private Sub frmDataBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+
+    Private Function UpdateTableList() As Boolean
+        Dim l_DBConnection As New Connection
+        Try
+            Dim l_Recordset As Recordset
+            Cursor.Current = Cursors.WaitCursor
+            lstTables.Items.Clear()
+            l_DBConnection.Open(m_ConnectionString)
+            l_Recordset = l_DBConnection.OpenSchema(SchemaEnum.adSchemaTables)
+            With l_Recordset
+                While Not .EOF
+                    ' Views and other schema types are left out; system tables are listed only
+                    ' while the check box is set.
+                    If (.Fields("TABLE_TYPE").Value.ToString = "TABLE") OrElse (chkIncludeSystemTable.Checked And .Fields("TABLE_TYPE").Value.ToString = "SYSTEM TABLE") Then
+                        lstTables.Items.Add(.Fields("TABLE_NAME").Value.ToString)
+                    End If
+                    .MoveNext()
+                End While
+                .Close()
+            End With
+            ' Selecting the first table raises lstTables.SelectedIndexChanged. With no tables
+            ' listed this throws, and the error goes to VST.SetMessage.
+            lstTables.SelectedIndex = 0
+        Catch E As Exception
+            VST.SetMessage(E)
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+    End Function
+
+    Private Sub lstColumn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstColumn.SelectedIndexChanged
+        ' While m_Exit is set, selection changes leave the SQL text alone.
+        If m_Exit Then Exit Sub
+
+        Dim l_ColumnCount As Integer = lstColumn.SelectedItems.Count
+        Dim l_Index As Integer
+        ' With every column selected, the text becomes m_CommandText rather than a generated
+        ' column list.
+        If l_ColumnCount = lstColumn.Items.Count Then
+            txtSQL.Text = m_CommandText
+        Else
+            If l_ColumnCount = 0 Then
+                txtSQL.Text = ""
+            Else
+                ' Identifiers are double-quoted. Example: columns A and B of table T1 give SELECT
+                ' "A" , "B"  FROM "T1". A table must be selected.
+                txtSQL.Text = "SELECT " & " " & """" & lstColumn.SelectedItems(0).ToString & """" & " "
+                For l_Index = 1 To (lstColumn.SelectedItems.Count - 1)
+                    txtSQL.Text = txtSQL.Text & ", " & """" & lstColumn.SelectedItems(l_Index).ToString & """" & " "
+                Next
+                txtSQL.Text = txtSQL.Text & " FROM " & """" & lstTables.SelectedItem.ToString & """"
+            End If
+        End If
+    End Sub
+
+    Private Sub txtSQL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSQL.TextChanged
+        m_CommandText = txtSQL.Text.Trim
+    End Sub
+
+    Private Sub chkIncludeSystemTable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkIncludeSystemTable.CheckedChanged
+        ' Without a connection string there is no source to list.
+        If m_ConnectionString = "" Then Exit Sub
+        UpdateTableList()
+    End Sub
+
+
+    Private Sub frm_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
+        ' Marking the event handled stops the default help handling.
+        hlpevent.Handled = True
+        STAT.ShowHelpTopic(Me, m_HelpTopic)
+    End Sub
+End Class

@@ -1,0 +1,43 @@
+Partial Class frmMultivariateSCA
+	Inherits System.Windows.Forms.Form
+    Friend WithEvents ddbPlotSym As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents ddbPlotAsymColumn As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents lstRow As System.Windows.Forms.ListBox
+    Friend WithEvents lstColumn As System.Windows.Forms.ListBox
+    Friend WithEvents lstColumnSupp As System.Windows.Forms.ListBox
+    Friend WithEvents lstRowSupp As System.Windows.Forms.ListBox
+    Friend WithEvents lstVariableMain As System.Windows.Forms.ListBox
+    Friend WithEvents lstVariableSupp As System.Windows.Forms.ListBox
+    Friend WithEvents lstRowType As System.Windows.Forms.ListBox
+    Friend WithEvents chkStatTable As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatColumnProfile As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatExpectedFreq As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatObsExpFreq As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatChi2Value As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStatRelativeInertia As System.Windows.Forms.CheckBox
+    Friend WithEvents grpPlot As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNBAxis As System.Windows.Forms.Label
+    Friend WithEvents chkStatRowProfile As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlSuppData As System.Windows.Forms.Panel
+    Friend WithEvents cmdRow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdColumn As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRowSupp As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdColumnSupp As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdVariableMain As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdRowType As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdVariableSupp As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ddbSuppData As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents tbpOutput As System.Windows.Forms.TabPage
+    Friend WithEvents chkPrintJSupp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintJMain As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintISupp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintIMain As System.Windows.Forms.CheckBox
+    Friend WithEvents ddbPointLabel As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents ddbSaveStandardizedCoord As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents ddbSavePrincipalCoord As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents grpRow As System.Windows.Forms.GroupBox
+    Friend WithEvents grpColumn As System.Windows.Forms.GroupBox
+    Friend WithEvents grpRowType As System.Windows.Forms.GroupBox
+    Friend WithEvents grpVariable As System.Windows.Forms.GroupBox
+    Friend WithEvents grpVariableSupp As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,1511 @@
+Partial Public Class frmNonParamRhoK
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmNonParamRhoK))
+        Dim UltraExplorerBarGroup1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim UltraExplorerBarGroup2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim UltraExplorerBarAppearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraExplorerBarGroup3 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim UltraExplorerBarGroup4 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim UltraExplorerBarAppearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.exbDataColumn = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.cmdInsertVariable1 = New System.Windows.Forms.Button
+        Me.lstVariable1 = New System.Windows.Forms.ListBox
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.cmdInsertVariable2 = New System.Windows.Forms.Button
+        Me.lstVariable2 = New System.Windows.Forms.ListBox
+        Me.exbDataFactor = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+        Me.grpFactor = New System.Windows.Forms.GroupBox
+        Me.lstFactor = New System.Windows.Forms.ListBox
+        Me.cmdInsertFactor = New System.Windows.Forms.Button
+        Me.cboSample1 = New System.Windows.Forms.ComboBox
+        Me.cboSample2 = New System.Windows.Forms.ComboBox
+        Me.grpData = New System.Windows.Forms.GroupBox
+        Me.lstData = New System.Windows.Forms.ListBox
+        Me.cmdInsertData = New System.Windows.Forms.Button
+        Me.exbReportWindow = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+        Me.grpTitle = New System.Windows.Forms.GroupBox
+        Me.cboWindow = New System.Windows.Forms.ComboBox
+        Me.txtTitle = New System.Windows.Forms.TextBox
+        Me.lblTitle = New System.Windows.Forms.Label
+        Me.lblWindow = New System.Windows.Forms.Label
+        Me.grpFormatTab = New System.Windows.Forms.GroupBox
+        Me.cmdTabSet = New System.Windows.Forms.Button
+        Me.cmdTabClear = New System.Windows.Forms.Button
+        Me.cboTabStop = New System.Windows.Forms.ComboBox
+        Me.exbReportRegional = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+        Me.grpFormatNum = New System.Windows.Forms.GroupBox
+        Me.cboLeadingDigit = New System.Windows.Forms.ComboBox
+        Me.cboNegativeNumbers = New System.Windows.Forms.ComboBox
+        Me.cboDigitsAfterDecimal = New System.Windows.Forms.ComboBox
+        Me.lblLeadingDigit = New System.Windows.Forms.Label
+        Me.lblDigitsAfterDecimal = New System.Windows.Forms.Label
+        Me.cboGroupDigits = New System.Windows.Forms.ComboBox
+        Me.lblNegativeNumbers = New System.Windows.Forms.Label
+        Me.lblGroupDigits = New System.Windows.Forms.Label
+        Me.cmdOK = New System.Windows.Forms.Button
+        Me.cmdCancel = New System.Windows.Forms.Button
+        Me.tabOptions = New System.Windows.Forms.TabControl
+        Me.tbpData = New System.Windows.Forms.TabPage
+        Me.exbData = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+        Me.tbpHypothesis = New System.Windows.Forms.TabPage
+        Me.grpLevel = New System.Windows.Forms.GroupBox
+        Me.txtLevel = New System.Windows.Forms.TextBox
+        Me.lblLevel = New System.Windows.Forms.Label
+        Me.grpHypothesis = New System.Windows.Forms.GroupBox
+        Me.rdbHypTwoSided = New System.Windows.Forms.RadioButton
+        Me.rdbHypRightSided = New System.Windows.Forms.RadioButton
+        Me.rdbHypLeftSided = New System.Windows.Forms.RadioButton
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.chkTies = New System.Windows.Forms.CheckBox
+        Me.tbpStatistics = New System.Windows.Forms.TabPage
+        Me.grpStatistic = New System.Windows.Forms.GroupBox
+        Me.lstStatistic = New System.Windows.Forms.CheckedListBox
+        Me.tbpReport = New System.Windows.Forms.TabPage
+        Me.exbReport = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+        Me.lstVariable = New System.Windows.Forms.ListBox
+        Me.exbDataColumn.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.exbDataFactor.SuspendLayout()
+        Me.grpFactor.SuspendLayout()
+        Me.grpData.SuspendLayout()
+        Me.exbReportWindow.SuspendLayout()
+        Me.grpTitle.SuspendLayout()
+        Me.grpFormatTab.SuspendLayout()
+        Me.exbReportRegional.SuspendLayout()
+        Me.grpFormatNum.SuspendLayout()
+        Me.tabOptions.SuspendLayout()
+        Me.tbpData.SuspendLayout()
+        CType(Me.exbData, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.exbData.SuspendLayout()
+        Me.tbpHypothesis.SuspendLayout()
+        Me.grpLevel.SuspendLayout()
+        Me.grpHypothesis.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.tbpStatistics.SuspendLayout()
+        Me.grpStatistic.SuspendLayout()
+        Me.tbpReport.SuspendLayout()
+        CType(Me.exbReport, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.exbReport.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'exbDataColumn
+        '
+        Me.exbDataColumn.AccessibleDescription = resources.GetString("exbDataColumn.AccessibleDescription")
+        Me.exbDataColumn.AccessibleName = resources.GetString("exbDataColumn.AccessibleName")
+        Me.exbDataColumn.Anchor = CType(resources.GetObject("exbDataColumn.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbDataColumn.AutoScroll = CType(resources.GetObject("exbDataColumn.AutoScroll"), Boolean)
+        Me.exbDataColumn.AutoScrollMargin = CType(resources.GetObject("exbDataColumn.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbDataColumn.AutoScrollMinSize = CType(resources.GetObject("exbDataColumn.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbDataColumn.BackgroundImage = CType(resources.GetObject("exbDataColumn.BackgroundImage"), System.Drawing.Image)
+        Me.exbDataColumn.Controls.Add(Me.GroupBox2)
+        Me.exbDataColumn.Controls.Add(Me.GroupBox3)
+        Me.exbDataColumn.Dock = CType(resources.GetObject("exbDataColumn.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbDataColumn.Enabled = CType(resources.GetObject("exbDataColumn.Enabled"), Boolean)
+        Me.exbDataColumn.Font = CType(resources.GetObject("exbDataColumn.Font"), System.Drawing.Font)
+        Me.exbDataColumn.ImeMode = CType(resources.GetObject("exbDataColumn.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbDataColumn.Location = CType(resources.GetObject("exbDataColumn.Location"), System.Drawing.Point)
+        Me.exbDataColumn.Name = "exbDataColumn"
+        Me.exbDataColumn.RightToLeft = CType(resources.GetObject("exbDataColumn.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbDataColumn.Size = CType(resources.GetObject("exbDataColumn.Size"), System.Drawing.Size)
+        Me.exbDataColumn.TabIndex = CType(resources.GetObject("exbDataColumn.TabIndex"), Integer)
+        Me.exbDataColumn.Text = resources.GetString("exbDataColumn.Text")
+        Me.exbDataColumn.Visible = CType(resources.GetObject("exbDataColumn.Visible"), Boolean)
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.AccessibleDescription = resources.GetString("GroupBox2.AccessibleDescription")
+        Me.GroupBox2.AccessibleName = resources.GetString("GroupBox2.AccessibleName")
+        Me.GroupBox2.Anchor = CType(resources.GetObject("GroupBox2.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox2.BackgroundImage = CType(resources.GetObject("GroupBox2.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox2.Controls.Add(Me.cmdInsertVariable1)
+        Me.GroupBox2.Controls.Add(Me.lstVariable1)
+        Me.GroupBox2.Dock = CType(resources.GetObject("GroupBox2.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox2.Enabled = CType(resources.GetObject("GroupBox2.Enabled"), Boolean)
+        Me.GroupBox2.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GroupBox2.Font = CType(resources.GetObject("GroupBox2.Font"), System.Drawing.Font)
+        Me.GroupBox2.ImeMode = CType(resources.GetObject("GroupBox2.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox2.Location = CType(resources.GetObject("GroupBox2.Location"), System.Drawing.Point)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.RightToLeft = CType(resources.GetObject("GroupBox2.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox2.Size = CType(resources.GetObject("GroupBox2.Size"), System.Drawing.Size)
+        Me.GroupBox2.TabIndex = CType(resources.GetObject("GroupBox2.TabIndex"), Integer)
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = resources.GetString("GroupBox2.Text")
+        Me.GroupBox2.Visible = CType(resources.GetObject("GroupBox2.Visible"), Boolean)
+        '
+        'cmdInsertVariable1
+        '
+        Me.cmdInsertVariable1.AccessibleDescription = resources.GetString("cmdInsertVariable1.AccessibleDescription")
+        Me.cmdInsertVariable1.AccessibleName = resources.GetString("cmdInsertVariable1.AccessibleName")
+        Me.cmdInsertVariable1.Anchor = CType(resources.GetObject("cmdInsertVariable1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertVariable1.BackgroundImage = CType(resources.GetObject("cmdInsertVariable1.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertVariable1.Dock = CType(resources.GetObject("cmdInsertVariable1.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertVariable1.Enabled = CType(resources.GetObject("cmdInsertVariable1.Enabled"), Boolean)
+        Me.cmdInsertVariable1.FlatStyle = CType(resources.GetObject("cmdInsertVariable1.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertVariable1.Font = CType(resources.GetObject("cmdInsertVariable1.Font"), System.Drawing.Font)
+        Me.cmdInsertVariable1.Image = CType(resources.GetObject("cmdInsertVariable1.Image"), System.Drawing.Image)
+        Me.cmdInsertVariable1.ImageAlign = CType(resources.GetObject("cmdInsertVariable1.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertVariable1.ImageIndex = CType(resources.GetObject("cmdInsertVariable1.ImageIndex"), Integer)
+        Me.cmdInsertVariable1.ImeMode = CType(resources.GetObject("cmdInsertVariable1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertVariable1.Location = CType(resources.GetObject("cmdInsertVariable1.Location"), System.Drawing.Point)
+        Me.cmdInsertVariable1.Name = "cmdInsertVariable1"
+        Me.cmdInsertVariable1.RightToLeft = CType(resources.GetObject("cmdInsertVariable1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertVariable1.Size = CType(resources.GetObject("cmdInsertVariable1.Size"), System.Drawing.Size)
+        Me.cmdInsertVariable1.TabIndex = CType(resources.GetObject("cmdInsertVariable1.TabIndex"), Integer)
+        Me.cmdInsertVariable1.Text = resources.GetString("cmdInsertVariable1.Text")
+        Me.cmdInsertVariable1.TextAlign = CType(resources.GetObject("cmdInsertVariable1.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertVariable1.Visible = CType(resources.GetObject("cmdInsertVariable1.Visible"), Boolean)
+        '
+        'lstVariable1
+        '
+        Me.lstVariable1.AccessibleDescription = resources.GetString("lstVariable1.AccessibleDescription")
+        Me.lstVariable1.AccessibleName = resources.GetString("lstVariable1.AccessibleName")
+        Me.lstVariable1.AllowDrop = True
+        Me.lstVariable1.Anchor = CType(resources.GetObject("lstVariable1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstVariable1.BackgroundImage = CType(resources.GetObject("lstVariable1.BackgroundImage"), System.Drawing.Image)
+        Me.lstVariable1.ColumnWidth = CType(resources.GetObject("lstVariable1.ColumnWidth"), Integer)
+        Me.lstVariable1.Dock = CType(resources.GetObject("lstVariable1.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstVariable1.Enabled = CType(resources.GetObject("lstVariable1.Enabled"), Boolean)
+        Me.lstVariable1.Font = CType(resources.GetObject("lstVariable1.Font"), System.Drawing.Font)
+        Me.lstVariable1.HorizontalExtent = CType(resources.GetObject("lstVariable1.HorizontalExtent"), Integer)
+        Me.lstVariable1.HorizontalScrollbar = CType(resources.GetObject("lstVariable1.HorizontalScrollbar"), Boolean)
+        Me.lstVariable1.ImeMode = CType(resources.GetObject("lstVariable1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstVariable1.IntegralHeight = CType(resources.GetObject("lstVariable1.IntegralHeight"), Boolean)
+        Me.lstVariable1.ItemHeight = CType(resources.GetObject("lstVariable1.ItemHeight"), Integer)
+        Me.lstVariable1.Location = CType(resources.GetObject("lstVariable1.Location"), System.Drawing.Point)
+        Me.lstVariable1.Name = "lstVariable1"
+        Me.lstVariable1.RightToLeft = CType(resources.GetObject("lstVariable1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstVariable1.ScrollAlwaysVisible = CType(resources.GetObject("lstVariable1.ScrollAlwaysVisible"), Boolean)
+        Me.lstVariable1.Size = CType(resources.GetObject("lstVariable1.Size"), System.Drawing.Size)
+        Me.lstVariable1.TabIndex = CType(resources.GetObject("lstVariable1.TabIndex"), Integer)
+        Me.lstVariable1.Visible = CType(resources.GetObject("lstVariable1.Visible"), Boolean)
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.AccessibleDescription = resources.GetString("GroupBox3.AccessibleDescription")
+        Me.GroupBox3.AccessibleName = resources.GetString("GroupBox3.AccessibleName")
+        Me.GroupBox3.Anchor = CType(resources.GetObject("GroupBox3.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox3.BackgroundImage = CType(resources.GetObject("GroupBox3.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox3.Controls.Add(Me.cmdInsertVariable2)
+        Me.GroupBox3.Controls.Add(Me.lstVariable2)
+        Me.GroupBox3.Dock = CType(resources.GetObject("GroupBox3.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox3.Enabled = CType(resources.GetObject("GroupBox3.Enabled"), Boolean)
+        Me.GroupBox3.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GroupBox3.Font = CType(resources.GetObject("GroupBox3.Font"), System.Drawing.Font)
+        Me.GroupBox3.ImeMode = CType(resources.GetObject("GroupBox3.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox3.Location = CType(resources.GetObject("GroupBox3.Location"), System.Drawing.Point)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.RightToLeft = CType(resources.GetObject("GroupBox3.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox3.Size = CType(resources.GetObject("GroupBox3.Size"), System.Drawing.Size)
+        Me.GroupBox3.TabIndex = CType(resources.GetObject("GroupBox3.TabIndex"), Integer)
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = resources.GetString("GroupBox3.Text")
+        Me.GroupBox3.Visible = CType(resources.GetObject("GroupBox3.Visible"), Boolean)
+        '
+        'cmdInsertVariable2
+        '
+        Me.cmdInsertVariable2.AccessibleDescription = resources.GetString("cmdInsertVariable2.AccessibleDescription")
+        Me.cmdInsertVariable2.AccessibleName = resources.GetString("cmdInsertVariable2.AccessibleName")
+        Me.cmdInsertVariable2.Anchor = CType(resources.GetObject("cmdInsertVariable2.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertVariable2.BackgroundImage = CType(resources.GetObject("cmdInsertVariable2.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertVariable2.Dock = CType(resources.GetObject("cmdInsertVariable2.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertVariable2.Enabled = CType(resources.GetObject("cmdInsertVariable2.Enabled"), Boolean)
+        Me.cmdInsertVariable2.FlatStyle = CType(resources.GetObject("cmdInsertVariable2.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertVariable2.Font = CType(resources.GetObject("cmdInsertVariable2.Font"), System.Drawing.Font)
+        Me.cmdInsertVariable2.Image = CType(resources.GetObject("cmdInsertVariable2.Image"), System.Drawing.Image)
+        Me.cmdInsertVariable2.ImageAlign = CType(resources.GetObject("cmdInsertVariable2.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertVariable2.ImageIndex = CType(resources.GetObject("cmdInsertVariable2.ImageIndex"), Integer)
+        Me.cmdInsertVariable2.ImeMode = CType(resources.GetObject("cmdInsertVariable2.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertVariable2.Location = CType(resources.GetObject("cmdInsertVariable2.Location"), System.Drawing.Point)
+        Me.cmdInsertVariable2.Name = "cmdInsertVariable2"
+        Me.cmdInsertVariable2.RightToLeft = CType(resources.GetObject("cmdInsertVariable2.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertVariable2.Size = CType(resources.GetObject("cmdInsertVariable2.Size"), System.Drawing.Size)
+        Me.cmdInsertVariable2.TabIndex = CType(resources.GetObject("cmdInsertVariable2.TabIndex"), Integer)
+        Me.cmdInsertVariable2.Text = resources.GetString("cmdInsertVariable2.Text")
+        Me.cmdInsertVariable2.TextAlign = CType(resources.GetObject("cmdInsertVariable2.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertVariable2.Visible = CType(resources.GetObject("cmdInsertVariable2.Visible"), Boolean)
+        '
+        'lstVariable2
+        '
+        Me.lstVariable2.AccessibleDescription = resources.GetString("lstVariable2.AccessibleDescription")
+        Me.lstVariable2.AccessibleName = resources.GetString("lstVariable2.AccessibleName")
+        Me.lstVariable2.AllowDrop = True
+        Me.lstVariable2.Anchor = CType(resources.GetObject("lstVariable2.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstVariable2.BackgroundImage = CType(resources.GetObject("lstVariable2.BackgroundImage"), System.Drawing.Image)
+        Me.lstVariable2.ColumnWidth = CType(resources.GetObject("lstVariable2.ColumnWidth"), Integer)
+        Me.lstVariable2.Dock = CType(resources.GetObject("lstVariable2.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstVariable2.Enabled = CType(resources.GetObject("lstVariable2.Enabled"), Boolean)
+        Me.lstVariable2.Font = CType(resources.GetObject("lstVariable2.Font"), System.Drawing.Font)
+        Me.lstVariable2.HorizontalExtent = CType(resources.GetObject("lstVariable2.HorizontalExtent"), Integer)
+        Me.lstVariable2.HorizontalScrollbar = CType(resources.GetObject("lstVariable2.HorizontalScrollbar"), Boolean)
+        Me.lstVariable2.ImeMode = CType(resources.GetObject("lstVariable2.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstVariable2.IntegralHeight = CType(resources.GetObject("lstVariable2.IntegralHeight"), Boolean)
+        Me.lstVariable2.ItemHeight = CType(resources.GetObject("lstVariable2.ItemHeight"), Integer)
+        Me.lstVariable2.Location = CType(resources.GetObject("lstVariable2.Location"), System.Drawing.Point)
+        Me.lstVariable2.Name = "lstVariable2"
+        Me.lstVariable2.RightToLeft = CType(resources.GetObject("lstVariable2.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstVariable2.ScrollAlwaysVisible = CType(resources.GetObject("lstVariable2.ScrollAlwaysVisible"), Boolean)
+        Me.lstVariable2.Size = CType(resources.GetObject("lstVariable2.Size"), System.Drawing.Size)
+        Me.lstVariable2.TabIndex = CType(resources.GetObject("lstVariable2.TabIndex"), Integer)
+        Me.lstVariable2.Visible = CType(resources.GetObject("lstVariable2.Visible"), Boolean)
+        '
+        'exbDataFactor
+        '
+        Me.exbDataFactor.AccessibleDescription = resources.GetString("exbDataFactor.AccessibleDescription")
+        Me.exbDataFactor.AccessibleName = resources.GetString("exbDataFactor.AccessibleName")
+        Me.exbDataFactor.Anchor = CType(resources.GetObject("exbDataFactor.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbDataFactor.AutoScroll = CType(resources.GetObject("exbDataFactor.AutoScroll"), Boolean)
+        Me.exbDataFactor.AutoScrollMargin = CType(resources.GetObject("exbDataFactor.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbDataFactor.AutoScrollMinSize = CType(resources.GetObject("exbDataFactor.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbDataFactor.BackgroundImage = CType(resources.GetObject("exbDataFactor.BackgroundImage"), System.Drawing.Image)
+        Me.exbDataFactor.Controls.Add(Me.grpFactor)
+        Me.exbDataFactor.Controls.Add(Me.grpData)
+        Me.exbDataFactor.Dock = CType(resources.GetObject("exbDataFactor.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbDataFactor.Enabled = CType(resources.GetObject("exbDataFactor.Enabled"), Boolean)
+        Me.exbDataFactor.Font = CType(resources.GetObject("exbDataFactor.Font"), System.Drawing.Font)
+        Me.exbDataFactor.ImeMode = CType(resources.GetObject("exbDataFactor.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbDataFactor.Location = CType(resources.GetObject("exbDataFactor.Location"), System.Drawing.Point)
+        Me.exbDataFactor.Name = "exbDataFactor"
+        Me.exbDataFactor.RightToLeft = CType(resources.GetObject("exbDataFactor.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbDataFactor.Size = CType(resources.GetObject("exbDataFactor.Size"), System.Drawing.Size)
+        Me.exbDataFactor.TabIndex = CType(resources.GetObject("exbDataFactor.TabIndex"), Integer)
+        Me.exbDataFactor.Text = resources.GetString("exbDataFactor.Text")
+        Me.exbDataFactor.Visible = CType(resources.GetObject("exbDataFactor.Visible"), Boolean)
+        '
+        'grpFactor
+        '
+        Me.grpFactor.AccessibleDescription = resources.GetString("grpFactor.AccessibleDescription")
+        Me.grpFactor.AccessibleName = resources.GetString("grpFactor.AccessibleName")
+        Me.grpFactor.Anchor = CType(resources.GetObject("grpFactor.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpFactor.BackgroundImage = CType(resources.GetObject("grpFactor.BackgroundImage"), System.Drawing.Image)
+        Me.grpFactor.Controls.Add(Me.lstFactor)
+        Me.grpFactor.Controls.Add(Me.cmdInsertFactor)
+        Me.grpFactor.Controls.Add(Me.cboSample1)
+        Me.grpFactor.Controls.Add(Me.cboSample2)
+        Me.grpFactor.Dock = CType(resources.GetObject("grpFactor.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpFactor.Enabled = CType(resources.GetObject("grpFactor.Enabled"), Boolean)
+        Me.grpFactor.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpFactor.Font = CType(resources.GetObject("grpFactor.Font"), System.Drawing.Font)
+        Me.grpFactor.ImeMode = CType(resources.GetObject("grpFactor.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpFactor.Location = CType(resources.GetObject("grpFactor.Location"), System.Drawing.Point)
+        Me.grpFactor.Name = "grpFactor"
+        Me.grpFactor.RightToLeft = CType(resources.GetObject("grpFactor.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpFactor.Size = CType(resources.GetObject("grpFactor.Size"), System.Drawing.Size)
+        Me.grpFactor.TabIndex = CType(resources.GetObject("grpFactor.TabIndex"), Integer)
+        Me.grpFactor.TabStop = False
+        Me.grpFactor.Text = resources.GetString("grpFactor.Text")
+        Me.grpFactor.Visible = CType(resources.GetObject("grpFactor.Visible"), Boolean)
+        '
+        'lstFactor
+        '
+        Me.lstFactor.AccessibleDescription = resources.GetString("lstFactor.AccessibleDescription")
+        Me.lstFactor.AccessibleName = resources.GetString("lstFactor.AccessibleName")
+        Me.lstFactor.AllowDrop = True
+        Me.lstFactor.Anchor = CType(resources.GetObject("lstFactor.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstFactor.BackgroundImage = CType(resources.GetObject("lstFactor.BackgroundImage"), System.Drawing.Image)
+        Me.lstFactor.ColumnWidth = CType(resources.GetObject("lstFactor.ColumnWidth"), Integer)
+        Me.lstFactor.Dock = CType(resources.GetObject("lstFactor.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstFactor.Enabled = CType(resources.GetObject("lstFactor.Enabled"), Boolean)
+        Me.lstFactor.Font = CType(resources.GetObject("lstFactor.Font"), System.Drawing.Font)
+        Me.lstFactor.HorizontalExtent = CType(resources.GetObject("lstFactor.HorizontalExtent"), Integer)
+        Me.lstFactor.HorizontalScrollbar = CType(resources.GetObject("lstFactor.HorizontalScrollbar"), Boolean)
+        Me.lstFactor.ImeMode = CType(resources.GetObject("lstFactor.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstFactor.IntegralHeight = CType(resources.GetObject("lstFactor.IntegralHeight"), Boolean)
+        Me.lstFactor.ItemHeight = CType(resources.GetObject("lstFactor.ItemHeight"), Integer)
+        Me.lstFactor.Location = CType(resources.GetObject("lstFactor.Location"), System.Drawing.Point)
+        Me.lstFactor.Name = "lstFactor"
+        Me.lstFactor.RightToLeft = CType(resources.GetObject("lstFactor.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstFactor.ScrollAlwaysVisible = CType(resources.GetObject("lstFactor.ScrollAlwaysVisible"), Boolean)
+        Me.lstFactor.Size = CType(resources.GetObject("lstFactor.Size"), System.Drawing.Size)
+        Me.lstFactor.TabIndex = CType(resources.GetObject("lstFactor.TabIndex"), Integer)
+        Me.lstFactor.Visible = CType(resources.GetObject("lstFactor.Visible"), Boolean)
+        '
+        'cmdInsertFactor
+        '
+        Me.cmdInsertFactor.AccessibleDescription = resources.GetString("cmdInsertFactor.AccessibleDescription")
+        Me.cmdInsertFactor.AccessibleName = resources.GetString("cmdInsertFactor.AccessibleName")
+        Me.cmdInsertFactor.Anchor = CType(resources.GetObject("cmdInsertFactor.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertFactor.BackgroundImage = CType(resources.GetObject("cmdInsertFactor.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertFactor.Dock = CType(resources.GetObject("cmdInsertFactor.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertFactor.Enabled = CType(resources.GetObject("cmdInsertFactor.Enabled"), Boolean)
+        Me.cmdInsertFactor.FlatStyle = CType(resources.GetObject("cmdInsertFactor.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertFactor.Font = CType(resources.GetObject("cmdInsertFactor.Font"), System.Drawing.Font)
+        Me.cmdInsertFactor.Image = CType(resources.GetObject("cmdInsertFactor.Image"), System.Drawing.Image)
+        Me.cmdInsertFactor.ImageAlign = CType(resources.GetObject("cmdInsertFactor.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertFactor.ImageIndex = CType(resources.GetObject("cmdInsertFactor.ImageIndex"), Integer)
+        Me.cmdInsertFactor.ImeMode = CType(resources.GetObject("cmdInsertFactor.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertFactor.Location = CType(resources.GetObject("cmdInsertFactor.Location"), System.Drawing.Point)
+        Me.cmdInsertFactor.Name = "cmdInsertFactor"
+        Me.cmdInsertFactor.RightToLeft = CType(resources.GetObject("cmdInsertFactor.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertFactor.Size = CType(resources.GetObject("cmdInsertFactor.Size"), System.Drawing.Size)
+        Me.cmdInsertFactor.TabIndex = CType(resources.GetObject("cmdInsertFactor.TabIndex"), Integer)
+        Me.cmdInsertFactor.Text = resources.GetString("cmdInsertFactor.Text")
+        Me.cmdInsertFactor.TextAlign = CType(resources.GetObject("cmdInsertFactor.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertFactor.Visible = CType(resources.GetObject("cmdInsertFactor.Visible"), Boolean)
+        '
+        'cboSample1
+        '
+        Me.cboSample1.AccessibleDescription = resources.GetString("cboSample1.AccessibleDescription")
+        Me.cboSample1.AccessibleName = resources.GetString("cboSample1.AccessibleName")
+        Me.cboSample1.Anchor = CType(resources.GetObject("cboSample1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboSample1.BackgroundImage = CType(resources.GetObject("cboSample1.BackgroundImage"), System.Drawing.Image)
+        Me.cboSample1.Dock = CType(resources.GetObject("cboSample1.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboSample1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSample1.Enabled = CType(resources.GetObject("cboSample1.Enabled"), Boolean)
+        Me.cboSample1.Font = CType(resources.GetObject("cboSample1.Font"), System.Drawing.Font)
+        Me.cboSample1.ImeMode = CType(resources.GetObject("cboSample1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboSample1.IntegralHeight = CType(resources.GetObject("cboSample1.IntegralHeight"), Boolean)
+        Me.cboSample1.ItemHeight = CType(resources.GetObject("cboSample1.ItemHeight"), Integer)
+        Me.cboSample1.Location = CType(resources.GetObject("cboSample1.Location"), System.Drawing.Point)
+        Me.cboSample1.MaxDropDownItems = CType(resources.GetObject("cboSample1.MaxDropDownItems"), Integer)
+        Me.cboSample1.MaxLength = CType(resources.GetObject("cboSample1.MaxLength"), Integer)
+        Me.cboSample1.Name = "cboSample1"
+        Me.cboSample1.RightToLeft = CType(resources.GetObject("cboSample1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboSample1.Size = CType(resources.GetObject("cboSample1.Size"), System.Drawing.Size)
+        Me.cboSample1.TabIndex = CType(resources.GetObject("cboSample1.TabIndex"), Integer)
+        Me.cboSample1.Text = resources.GetString("cboSample1.Text")
+        Me.cboSample1.Visible = CType(resources.GetObject("cboSample1.Visible"), Boolean)
+        '
+        'cboSample2
+        '
+        Me.cboSample2.AccessibleDescription = resources.GetString("cboSample2.AccessibleDescription")
+        Me.cboSample2.AccessibleName = resources.GetString("cboSample2.AccessibleName")
+        Me.cboSample2.Anchor = CType(resources.GetObject("cboSample2.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboSample2.BackgroundImage = CType(resources.GetObject("cboSample2.BackgroundImage"), System.Drawing.Image)
+        Me.cboSample2.Dock = CType(resources.GetObject("cboSample2.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboSample2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSample2.Enabled = CType(resources.GetObject("cboSample2.Enabled"), Boolean)
+        Me.cboSample2.Font = CType(resources.GetObject("cboSample2.Font"), System.Drawing.Font)
+        Me.cboSample2.ImeMode = CType(resources.GetObject("cboSample2.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboSample2.IntegralHeight = CType(resources.GetObject("cboSample2.IntegralHeight"), Boolean)
+        Me.cboSample2.ItemHeight = CType(resources.GetObject("cboSample2.ItemHeight"), Integer)
+        Me.cboSample2.Location = CType(resources.GetObject("cboSample2.Location"), System.Drawing.Point)
+        Me.cboSample2.MaxDropDownItems = CType(resources.GetObject("cboSample2.MaxDropDownItems"), Integer)
+        Me.cboSample2.MaxLength = CType(resources.GetObject("cboSample2.MaxLength"), Integer)
+        Me.cboSample2.Name = "cboSample2"
+        Me.cboSample2.RightToLeft = CType(resources.GetObject("cboSample2.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboSample2.Size = CType(resources.GetObject("cboSample2.Size"), System.Drawing.Size)
+        Me.cboSample2.TabIndex = CType(resources.GetObject("cboSample2.TabIndex"), Integer)
+        Me.cboSample2.Text = resources.GetString("cboSample2.Text")
+        Me.cboSample2.Visible = CType(resources.GetObject("cboSample2.Visible"), Boolean)
+        '
+        'grpData
+        '
+        Me.grpData.AccessibleDescription = resources.GetString("grpData.AccessibleDescription")
+        Me.grpData.AccessibleName = resources.GetString("grpData.AccessibleName")
+        Me.grpData.Anchor = CType(resources.GetObject("grpData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpData.BackgroundImage = CType(resources.GetObject("grpData.BackgroundImage"), System.Drawing.Image)
+        Me.grpData.Controls.Add(Me.lstData)
+        Me.grpData.Controls.Add(Me.cmdInsertData)
+        Me.grpData.Dock = CType(resources.GetObject("grpData.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpData.Enabled = CType(resources.GetObject("grpData.Enabled"), Boolean)
+        Me.grpData.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpData.Font = CType(resources.GetObject("grpData.Font"), System.Drawing.Font)
+        Me.grpData.ImeMode = CType(resources.GetObject("grpData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpData.Location = CType(resources.GetObject("grpData.Location"), System.Drawing.Point)
+        Me.grpData.Name = "grpData"
+        Me.grpData.RightToLeft = CType(resources.GetObject("grpData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpData.Size = CType(resources.GetObject("grpData.Size"), System.Drawing.Size)
+        Me.grpData.TabIndex = CType(resources.GetObject("grpData.TabIndex"), Integer)
+        Me.grpData.TabStop = False
+        Me.grpData.Text = resources.GetString("grpData.Text")
+        Me.grpData.Visible = CType(resources.GetObject("grpData.Visible"), Boolean)
+        '
+        'lstData
+        '
+        Me.lstData.AccessibleDescription = resources.GetString("lstData.AccessibleDescription")
+        Me.lstData.AccessibleName = resources.GetString("lstData.AccessibleName")
+        Me.lstData.AllowDrop = True
+        Me.lstData.Anchor = CType(resources.GetObject("lstData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstData.BackgroundImage = CType(resources.GetObject("lstData.BackgroundImage"), System.Drawing.Image)
+        Me.lstData.ColumnWidth = CType(resources.GetObject("lstData.ColumnWidth"), Integer)
+        Me.lstData.Dock = CType(resources.GetObject("lstData.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstData.Enabled = CType(resources.GetObject("lstData.Enabled"), Boolean)
+        Me.lstData.Font = CType(resources.GetObject("lstData.Font"), System.Drawing.Font)
+        Me.lstData.HorizontalExtent = CType(resources.GetObject("lstData.HorizontalExtent"), Integer)
+        Me.lstData.HorizontalScrollbar = CType(resources.GetObject("lstData.HorizontalScrollbar"), Boolean)
+        Me.lstData.ImeMode = CType(resources.GetObject("lstData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstData.IntegralHeight = CType(resources.GetObject("lstData.IntegralHeight"), Boolean)
+        Me.lstData.ItemHeight = CType(resources.GetObject("lstData.ItemHeight"), Integer)
+        Me.lstData.Location = CType(resources.GetObject("lstData.Location"), System.Drawing.Point)
+        Me.lstData.Name = "lstData"
+        Me.lstData.RightToLeft = CType(resources.GetObject("lstData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstData.ScrollAlwaysVisible = CType(resources.GetObject("lstData.ScrollAlwaysVisible"), Boolean)
+        Me.lstData.Size = CType(resources.GetObject("lstData.Size"), System.Drawing.Size)
+        Me.lstData.TabIndex = CType(resources.GetObject("lstData.TabIndex"), Integer)
+        Me.lstData.Visible = CType(resources.GetObject("lstData.Visible"), Boolean)
+        '
+        'cmdInsertData
+        '
+        Me.cmdInsertData.AccessibleDescription = resources.GetString("cmdInsertData.AccessibleDescription")
+        Me.cmdInsertData.AccessibleName = resources.GetString("cmdInsertData.AccessibleName")
+        Me.cmdInsertData.Anchor = CType(resources.GetObject("cmdInsertData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdInsertData.BackgroundImage = CType(resources.GetObject("cmdInsertData.BackgroundImage"), System.Drawing.Image)
+        Me.cmdInsertData.Dock = CType(resources.GetObject("cmdInsertData.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdInsertData.Enabled = CType(resources.GetObject("cmdInsertData.Enabled"), Boolean)
+        Me.cmdInsertData.FlatStyle = CType(resources.GetObject("cmdInsertData.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdInsertData.Font = CType(resources.GetObject("cmdInsertData.Font"), System.Drawing.Font)
+        Me.cmdInsertData.Image = CType(resources.GetObject("cmdInsertData.Image"), System.Drawing.Image)
+        Me.cmdInsertData.ImageAlign = CType(resources.GetObject("cmdInsertData.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertData.ImageIndex = CType(resources.GetObject("cmdInsertData.ImageIndex"), Integer)
+        Me.cmdInsertData.ImeMode = CType(resources.GetObject("cmdInsertData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdInsertData.Location = CType(resources.GetObject("cmdInsertData.Location"), System.Drawing.Point)
+        Me.cmdInsertData.Name = "cmdInsertData"
+        Me.cmdInsertData.RightToLeft = CType(resources.GetObject("cmdInsertData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdInsertData.Size = CType(resources.GetObject("cmdInsertData.Size"), System.Drawing.Size)
+        Me.cmdInsertData.TabIndex = CType(resources.GetObject("cmdInsertData.TabIndex"), Integer)
+        Me.cmdInsertData.Text = resources.GetString("cmdInsertData.Text")
+        Me.cmdInsertData.TextAlign = CType(resources.GetObject("cmdInsertData.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdInsertData.Visible = CType(resources.GetObject("cmdInsertData.Visible"), Boolean)
+        '
+        'exbReportWindow
+        '
+        Me.exbReportWindow.AccessibleDescription = resources.GetString("exbReportWindow.AccessibleDescription")
+        Me.exbReportWindow.AccessibleName = resources.GetString("exbReportWindow.AccessibleName")
+        Me.exbReportWindow.Anchor = CType(resources.GetObject("exbReportWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReportWindow.AutoScroll = CType(resources.GetObject("exbReportWindow.AutoScroll"), Boolean)
+        Me.exbReportWindow.AutoScrollMargin = CType(resources.GetObject("exbReportWindow.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbReportWindow.AutoScrollMinSize = CType(resources.GetObject("exbReportWindow.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbReportWindow.BackgroundImage = CType(resources.GetObject("exbReportWindow.BackgroundImage"), System.Drawing.Image)
+        Me.exbReportWindow.Controls.Add(Me.grpTitle)
+        Me.exbReportWindow.Controls.Add(Me.grpFormatTab)
+        Me.exbReportWindow.Dock = CType(resources.GetObject("exbReportWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReportWindow.Enabled = CType(resources.GetObject("exbReportWindow.Enabled"), Boolean)
+        Me.exbReportWindow.Font = CType(resources.GetObject("exbReportWindow.Font"), System.Drawing.Font)
+        Me.exbReportWindow.ImeMode = CType(resources.GetObject("exbReportWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReportWindow.Location = CType(resources.GetObject("exbReportWindow.Location"), System.Drawing.Point)
+        Me.exbReportWindow.Name = "exbReportWindow"
+        Me.exbReportWindow.RightToLeft = CType(resources.GetObject("exbReportWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReportWindow.Size = CType(resources.GetObject("exbReportWindow.Size"), System.Drawing.Size)
+        Me.exbReportWindow.TabIndex = CType(resources.GetObject("exbReportWindow.TabIndex"), Integer)
+        Me.exbReportWindow.Text = resources.GetString("exbReportWindow.Text")
+        Me.exbReportWindow.Visible = CType(resources.GetObject("exbReportWindow.Visible"), Boolean)
+        '
+        'grpTitle
+        '
+        Me.grpTitle.AccessibleDescription = resources.GetString("grpTitle.AccessibleDescription")
+        Me.grpTitle.AccessibleName = resources.GetString("grpTitle.AccessibleName")
+        Me.grpTitle.Anchor = CType(resources.GetObject("grpTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpTitle.BackgroundImage = CType(resources.GetObject("grpTitle.BackgroundImage"), System.Drawing.Image)
+        Me.grpTitle.Controls.Add(Me.cboWindow)
+        Me.grpTitle.Controls.Add(Me.txtTitle)
+        Me.grpTitle.Controls.Add(Me.lblTitle)
+        Me.grpTitle.Controls.Add(Me.lblWindow)
+        Me.grpTitle.Dock = CType(resources.GetObject("grpTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpTitle.Enabled = CType(resources.GetObject("grpTitle.Enabled"), Boolean)
+        Me.grpTitle.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpTitle.Font = CType(resources.GetObject("grpTitle.Font"), System.Drawing.Font)
+        Me.grpTitle.ImeMode = CType(resources.GetObject("grpTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpTitle.Location = CType(resources.GetObject("grpTitle.Location"), System.Drawing.Point)
+        Me.grpTitle.Name = "grpTitle"
+        Me.grpTitle.RightToLeft = CType(resources.GetObject("grpTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpTitle.Size = CType(resources.GetObject("grpTitle.Size"), System.Drawing.Size)
+        Me.grpTitle.TabIndex = CType(resources.GetObject("grpTitle.TabIndex"), Integer)
+        Me.grpTitle.TabStop = False
+        Me.grpTitle.Text = resources.GetString("grpTitle.Text")
+        Me.grpTitle.Visible = CType(resources.GetObject("grpTitle.Visible"), Boolean)
+        '
+        'cboWindow
+        '
+        Me.cboWindow.AccessibleDescription = resources.GetString("cboWindow.AccessibleDescription")
+        Me.cboWindow.AccessibleName = resources.GetString("cboWindow.AccessibleName")
+        Me.cboWindow.Anchor = CType(resources.GetObject("cboWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboWindow.BackgroundImage = CType(resources.GetObject("cboWindow.BackgroundImage"), System.Drawing.Image)
+        Me.cboWindow.Dock = CType(resources.GetObject("cboWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboWindow.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboWindow.Enabled = CType(resources.GetObject("cboWindow.Enabled"), Boolean)
+        Me.cboWindow.Font = CType(resources.GetObject("cboWindow.Font"), System.Drawing.Font)
+        Me.cboWindow.ImeMode = CType(resources.GetObject("cboWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboWindow.IntegralHeight = CType(resources.GetObject("cboWindow.IntegralHeight"), Boolean)
+        Me.cboWindow.ItemHeight = CType(resources.GetObject("cboWindow.ItemHeight"), Integer)
+        Me.cboWindow.Location = CType(resources.GetObject("cboWindow.Location"), System.Drawing.Point)
+        Me.cboWindow.MaxDropDownItems = CType(resources.GetObject("cboWindow.MaxDropDownItems"), Integer)
+        Me.cboWindow.MaxLength = CType(resources.GetObject("cboWindow.MaxLength"), Integer)
+        Me.cboWindow.Name = "cboWindow"
+        Me.cboWindow.RightToLeft = CType(resources.GetObject("cboWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboWindow.Size = CType(resources.GetObject("cboWindow.Size"), System.Drawing.Size)
+        Me.cboWindow.TabIndex = CType(resources.GetObject("cboWindow.TabIndex"), Integer)
+        Me.cboWindow.Text = resources.GetString("cboWindow.Text")
+        Me.cboWindow.Visible = CType(resources.GetObject("cboWindow.Visible"), Boolean)
+        '
+        'txtTitle
+        '
+        Me.txtTitle.AccessibleDescription = resources.GetString("txtTitle.AccessibleDescription")
+        Me.txtTitle.AccessibleName = resources.GetString("txtTitle.AccessibleName")
+        Me.txtTitle.Anchor = CType(resources.GetObject("txtTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.txtTitle.AutoSize = CType(resources.GetObject("txtTitle.AutoSize"), Boolean)
+        Me.txtTitle.BackgroundImage = CType(resources.GetObject("txtTitle.BackgroundImage"), System.Drawing.Image)
+        Me.txtTitle.Dock = CType(resources.GetObject("txtTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.txtTitle.Enabled = CType(resources.GetObject("txtTitle.Enabled"), Boolean)
+        Me.txtTitle.Font = CType(resources.GetObject("txtTitle.Font"), System.Drawing.Font)
+        Me.txtTitle.ImeMode = CType(resources.GetObject("txtTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.txtTitle.Location = CType(resources.GetObject("txtTitle.Location"), System.Drawing.Point)
+        Me.txtTitle.MaxLength = CType(resources.GetObject("txtTitle.MaxLength"), Integer)
+        Me.txtTitle.Multiline = CType(resources.GetObject("txtTitle.Multiline"), Boolean)
+        Me.txtTitle.Name = "txtTitle"
+        Me.txtTitle.PasswordChar = CType(resources.GetObject("txtTitle.PasswordChar"), Char)
+        Me.txtTitle.RightToLeft = CType(resources.GetObject("txtTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.txtTitle.ScrollBars = CType(resources.GetObject("txtTitle.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.txtTitle.Size = CType(resources.GetObject("txtTitle.Size"), System.Drawing.Size)
+        Me.txtTitle.TabIndex = CType(resources.GetObject("txtTitle.TabIndex"), Integer)
+        Me.txtTitle.Text = resources.GetString("txtTitle.Text")
+        Me.txtTitle.TextAlign = CType(resources.GetObject("txtTitle.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.txtTitle.Visible = CType(resources.GetObject("txtTitle.Visible"), Boolean)
+        Me.txtTitle.WordWrap = CType(resources.GetObject("txtTitle.WordWrap"), Boolean)
+        '
+        'lblTitle
+        '
+        Me.lblTitle.AccessibleDescription = resources.GetString("lblTitle.AccessibleDescription")
+        Me.lblTitle.AccessibleName = resources.GetString("lblTitle.AccessibleName")
+        Me.lblTitle.Anchor = CType(resources.GetObject("lblTitle.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblTitle.AutoSize = CType(resources.GetObject("lblTitle.AutoSize"), Boolean)
+        Me.lblTitle.Dock = CType(resources.GetObject("lblTitle.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblTitle.Enabled = CType(resources.GetObject("lblTitle.Enabled"), Boolean)
+        Me.lblTitle.Font = CType(resources.GetObject("lblTitle.Font"), System.Drawing.Font)
+        Me.lblTitle.Image = CType(resources.GetObject("lblTitle.Image"), System.Drawing.Image)
+        Me.lblTitle.ImageAlign = CType(resources.GetObject("lblTitle.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblTitle.ImageIndex = CType(resources.GetObject("lblTitle.ImageIndex"), Integer)
+        Me.lblTitle.ImeMode = CType(resources.GetObject("lblTitle.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblTitle.Location = CType(resources.GetObject("lblTitle.Location"), System.Drawing.Point)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.RightToLeft = CType(resources.GetObject("lblTitle.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblTitle.Size = CType(resources.GetObject("lblTitle.Size"), System.Drawing.Size)
+        Me.lblTitle.TabIndex = CType(resources.GetObject("lblTitle.TabIndex"), Integer)
+        Me.lblTitle.Text = resources.GetString("lblTitle.Text")
+        Me.lblTitle.TextAlign = CType(resources.GetObject("lblTitle.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblTitle.Visible = CType(resources.GetObject("lblTitle.Visible"), Boolean)
+        '
+        'lblWindow
+        '
+        Me.lblWindow.AccessibleDescription = resources.GetString("lblWindow.AccessibleDescription")
+        Me.lblWindow.AccessibleName = resources.GetString("lblWindow.AccessibleName")
+        Me.lblWindow.Anchor = CType(resources.GetObject("lblWindow.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblWindow.AutoSize = CType(resources.GetObject("lblWindow.AutoSize"), Boolean)
+        Me.lblWindow.Dock = CType(resources.GetObject("lblWindow.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblWindow.Enabled = CType(resources.GetObject("lblWindow.Enabled"), Boolean)
+        Me.lblWindow.Font = CType(resources.GetObject("lblWindow.Font"), System.Drawing.Font)
+        Me.lblWindow.Image = CType(resources.GetObject("lblWindow.Image"), System.Drawing.Image)
+        Me.lblWindow.ImageAlign = CType(resources.GetObject("lblWindow.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblWindow.ImageIndex = CType(resources.GetObject("lblWindow.ImageIndex"), Integer)
+        Me.lblWindow.ImeMode = CType(resources.GetObject("lblWindow.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblWindow.Location = CType(resources.GetObject("lblWindow.Location"), System.Drawing.Point)
+        Me.lblWindow.Name = "lblWindow"
+        Me.lblWindow.RightToLeft = CType(resources.GetObject("lblWindow.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblWindow.Size = CType(resources.GetObject("lblWindow.Size"), System.Drawing.Size)
+        Me.lblWindow.TabIndex = CType(resources.GetObject("lblWindow.TabIndex"), Integer)
+        Me.lblWindow.Text = resources.GetString("lblWindow.Text")
+        Me.lblWindow.TextAlign = CType(resources.GetObject("lblWindow.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblWindow.Visible = CType(resources.GetObject("lblWindow.Visible"), Boolean)
+        '
+        'grpFormatTab
+        '
+        Me.grpFormatTab.AccessibleDescription = resources.GetString("grpFormatTab.AccessibleDescription")
+        Me.grpFormatTab.AccessibleName = resources.GetString("grpFormatTab.AccessibleName")
+        Me.grpFormatTab.Anchor = CType(resources.GetObject("grpFormatTab.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpFormatTab.BackgroundImage = CType(resources.GetObject("grpFormatTab.BackgroundImage"), System.Drawing.Image)
+        Me.grpFormatTab.Controls.Add(Me.cmdTabSet)
+        Me.grpFormatTab.Controls.Add(Me.cmdTabClear)
+        Me.grpFormatTab.Controls.Add(Me.cboTabStop)
+        Me.grpFormatTab.Dock = CType(resources.GetObject("grpFormatTab.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpFormatTab.Enabled = CType(resources.GetObject("grpFormatTab.Enabled"), Boolean)
+        Me.grpFormatTab.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpFormatTab.Font = CType(resources.GetObject("grpFormatTab.Font"), System.Drawing.Font)
+        Me.grpFormatTab.ImeMode = CType(resources.GetObject("grpFormatTab.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpFormatTab.Location = CType(resources.GetObject("grpFormatTab.Location"), System.Drawing.Point)
+        Me.grpFormatTab.Name = "grpFormatTab"
+        Me.grpFormatTab.RightToLeft = CType(resources.GetObject("grpFormatTab.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpFormatTab.Size = CType(resources.GetObject("grpFormatTab.Size"), System.Drawing.Size)
+        Me.grpFormatTab.TabIndex = CType(resources.GetObject("grpFormatTab.TabIndex"), Integer)
+        Me.grpFormatTab.TabStop = False
+        Me.grpFormatTab.Text = resources.GetString("grpFormatTab.Text")
+        Me.grpFormatTab.Visible = CType(resources.GetObject("grpFormatTab.Visible"), Boolean)
+        '
+        'cmdTabSet
+        '
+        Me.cmdTabSet.AccessibleDescription = resources.GetString("cmdTabSet.AccessibleDescription")
+        Me.cmdTabSet.AccessibleName = resources.GetString("cmdTabSet.AccessibleName")
+        Me.cmdTabSet.Anchor = CType(resources.GetObject("cmdTabSet.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdTabSet.BackgroundImage = CType(resources.GetObject("cmdTabSet.BackgroundImage"), System.Drawing.Image)
+        Me.cmdTabSet.Dock = CType(resources.GetObject("cmdTabSet.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdTabSet.Enabled = CType(resources.GetObject("cmdTabSet.Enabled"), Boolean)
+        Me.cmdTabSet.FlatStyle = CType(resources.GetObject("cmdTabSet.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdTabSet.Font = CType(resources.GetObject("cmdTabSet.Font"), System.Drawing.Font)
+        Me.cmdTabSet.Image = CType(resources.GetObject("cmdTabSet.Image"), System.Drawing.Image)
+        Me.cmdTabSet.ImageAlign = CType(resources.GetObject("cmdTabSet.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabSet.ImageIndex = CType(resources.GetObject("cmdTabSet.ImageIndex"), Integer)
+        Me.cmdTabSet.ImeMode = CType(resources.GetObject("cmdTabSet.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdTabSet.Location = CType(resources.GetObject("cmdTabSet.Location"), System.Drawing.Point)
+        Me.cmdTabSet.Name = "cmdTabSet"
+        Me.cmdTabSet.RightToLeft = CType(resources.GetObject("cmdTabSet.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdTabSet.Size = CType(resources.GetObject("cmdTabSet.Size"), System.Drawing.Size)
+        Me.cmdTabSet.TabIndex = CType(resources.GetObject("cmdTabSet.TabIndex"), Integer)
+        Me.cmdTabSet.Text = resources.GetString("cmdTabSet.Text")
+        Me.cmdTabSet.TextAlign = CType(resources.GetObject("cmdTabSet.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabSet.Visible = CType(resources.GetObject("cmdTabSet.Visible"), Boolean)
+        '
+        'cmdTabClear
+        '
+        Me.cmdTabClear.AccessibleDescription = resources.GetString("cmdTabClear.AccessibleDescription")
+        Me.cmdTabClear.AccessibleName = resources.GetString("cmdTabClear.AccessibleName")
+        Me.cmdTabClear.Anchor = CType(resources.GetObject("cmdTabClear.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdTabClear.BackgroundImage = CType(resources.GetObject("cmdTabClear.BackgroundImage"), System.Drawing.Image)
+        Me.cmdTabClear.Dock = CType(resources.GetObject("cmdTabClear.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdTabClear.Enabled = CType(resources.GetObject("cmdTabClear.Enabled"), Boolean)
+        Me.cmdTabClear.FlatStyle = CType(resources.GetObject("cmdTabClear.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdTabClear.Font = CType(resources.GetObject("cmdTabClear.Font"), System.Drawing.Font)
+        Me.cmdTabClear.Image = CType(resources.GetObject("cmdTabClear.Image"), System.Drawing.Image)
+        Me.cmdTabClear.ImageAlign = CType(resources.GetObject("cmdTabClear.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabClear.ImageIndex = CType(resources.GetObject("cmdTabClear.ImageIndex"), Integer)
+        Me.cmdTabClear.ImeMode = CType(resources.GetObject("cmdTabClear.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdTabClear.Location = CType(resources.GetObject("cmdTabClear.Location"), System.Drawing.Point)
+        Me.cmdTabClear.Name = "cmdTabClear"
+        Me.cmdTabClear.RightToLeft = CType(resources.GetObject("cmdTabClear.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdTabClear.Size = CType(resources.GetObject("cmdTabClear.Size"), System.Drawing.Size)
+        Me.cmdTabClear.TabIndex = CType(resources.GetObject("cmdTabClear.TabIndex"), Integer)
+        Me.cmdTabClear.Text = resources.GetString("cmdTabClear.Text")
+        Me.cmdTabClear.TextAlign = CType(resources.GetObject("cmdTabClear.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdTabClear.Visible = CType(resources.GetObject("cmdTabClear.Visible"), Boolean)
+        '
+        'cboTabStop
+        '
+        Me.cboTabStop.AccessibleDescription = resources.GetString("cboTabStop.AccessibleDescription")
+        Me.cboTabStop.AccessibleName = resources.GetString("cboTabStop.AccessibleName")
+        Me.cboTabStop.Anchor = CType(resources.GetObject("cboTabStop.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboTabStop.BackgroundImage = CType(resources.GetObject("cboTabStop.BackgroundImage"), System.Drawing.Image)
+        Me.cboTabStop.Dock = CType(resources.GetObject("cboTabStop.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboTabStop.DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple
+        Me.cboTabStop.Enabled = CType(resources.GetObject("cboTabStop.Enabled"), Boolean)
+        Me.cboTabStop.Font = CType(resources.GetObject("cboTabStop.Font"), System.Drawing.Font)
+        Me.cboTabStop.ImeMode = CType(resources.GetObject("cboTabStop.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboTabStop.IntegralHeight = CType(resources.GetObject("cboTabStop.IntegralHeight"), Boolean)
+        Me.cboTabStop.ItemHeight = CType(resources.GetObject("cboTabStop.ItemHeight"), Integer)
+        Me.cboTabStop.Location = CType(resources.GetObject("cboTabStop.Location"), System.Drawing.Point)
+        Me.cboTabStop.MaxDropDownItems = CType(resources.GetObject("cboTabStop.MaxDropDownItems"), Integer)
+        Me.cboTabStop.MaxLength = CType(resources.GetObject("cboTabStop.MaxLength"), Integer)
+        Me.cboTabStop.Name = "cboTabStop"
+        Me.cboTabStop.RightToLeft = CType(resources.GetObject("cboTabStop.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboTabStop.Size = CType(resources.GetObject("cboTabStop.Size"), System.Drawing.Size)
+        Me.cboTabStop.TabIndex = CType(resources.GetObject("cboTabStop.TabIndex"), Integer)
+        Me.cboTabStop.Text = resources.GetString("cboTabStop.Text")
+        Me.cboTabStop.Visible = CType(resources.GetObject("cboTabStop.Visible"), Boolean)
+        '
+        'exbReportRegional
+        '
+        Me.exbReportRegional.AccessibleDescription = resources.GetString("exbReportRegional.AccessibleDescription")
+        Me.exbReportRegional.AccessibleName = resources.GetString("exbReportRegional.AccessibleName")
+        Me.exbReportRegional.Anchor = CType(resources.GetObject("exbReportRegional.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReportRegional.AutoScroll = CType(resources.GetObject("exbReportRegional.AutoScroll"), Boolean)
+        Me.exbReportRegional.AutoScrollMargin = CType(resources.GetObject("exbReportRegional.AutoScrollMargin"), System.Drawing.Size)
+        Me.exbReportRegional.AutoScrollMinSize = CType(resources.GetObject("exbReportRegional.AutoScrollMinSize"), System.Drawing.Size)
+        Me.exbReportRegional.BackgroundImage = CType(resources.GetObject("exbReportRegional.BackgroundImage"), System.Drawing.Image)
+        Me.exbReportRegional.Controls.Add(Me.grpFormatNum)
+        Me.exbReportRegional.Dock = CType(resources.GetObject("exbReportRegional.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReportRegional.Enabled = CType(resources.GetObject("exbReportRegional.Enabled"), Boolean)
+        Me.exbReportRegional.Font = CType(resources.GetObject("exbReportRegional.Font"), System.Drawing.Font)
+        Me.exbReportRegional.ImeMode = CType(resources.GetObject("exbReportRegional.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReportRegional.Location = CType(resources.GetObject("exbReportRegional.Location"), System.Drawing.Point)
+        Me.exbReportRegional.Name = "exbReportRegional"
+        Me.exbReportRegional.RightToLeft = CType(resources.GetObject("exbReportRegional.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReportRegional.Size = CType(resources.GetObject("exbReportRegional.Size"), System.Drawing.Size)
+        Me.exbReportRegional.TabIndex = CType(resources.GetObject("exbReportRegional.TabIndex"), Integer)
+        Me.exbReportRegional.Text = resources.GetString("exbReportRegional.Text")
+        Me.exbReportRegional.Visible = CType(resources.GetObject("exbReportRegional.Visible"), Boolean)
+        '
+        'grpFormatNum
+        '
+        Me.grpFormatNum.AccessibleDescription = resources.GetString("grpFormatNum.AccessibleDescription")
+        Me.grpFormatNum.AccessibleName = resources.GetString("grpFormatNum.AccessibleName")
+        Me.grpFormatNum.Anchor = CType(resources.GetObject("grpFormatNum.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpFormatNum.BackgroundImage = CType(resources.GetObject("grpFormatNum.BackgroundImage"), System.Drawing.Image)
+        Me.grpFormatNum.Controls.Add(Me.cboLeadingDigit)
+        Me.grpFormatNum.Controls.Add(Me.cboNegativeNumbers)
+        Me.grpFormatNum.Controls.Add(Me.cboDigitsAfterDecimal)
+        Me.grpFormatNum.Controls.Add(Me.lblLeadingDigit)
+        Me.grpFormatNum.Controls.Add(Me.lblDigitsAfterDecimal)
+        Me.grpFormatNum.Controls.Add(Me.cboGroupDigits)
+        Me.grpFormatNum.Controls.Add(Me.lblNegativeNumbers)
+        Me.grpFormatNum.Controls.Add(Me.lblGroupDigits)
+        Me.grpFormatNum.Dock = CType(resources.GetObject("grpFormatNum.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpFormatNum.Enabled = CType(resources.GetObject("grpFormatNum.Enabled"), Boolean)
+        Me.grpFormatNum.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpFormatNum.Font = CType(resources.GetObject("grpFormatNum.Font"), System.Drawing.Font)
+        Me.grpFormatNum.ImeMode = CType(resources.GetObject("grpFormatNum.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpFormatNum.Location = CType(resources.GetObject("grpFormatNum.Location"), System.Drawing.Point)
+        Me.grpFormatNum.Name = "grpFormatNum"
+        Me.grpFormatNum.RightToLeft = CType(resources.GetObject("grpFormatNum.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpFormatNum.Size = CType(resources.GetObject("grpFormatNum.Size"), System.Drawing.Size)
+        Me.grpFormatNum.TabIndex = CType(resources.GetObject("grpFormatNum.TabIndex"), Integer)
+        Me.grpFormatNum.TabStop = False
+        Me.grpFormatNum.Text = resources.GetString("grpFormatNum.Text")
+        Me.grpFormatNum.Visible = CType(resources.GetObject("grpFormatNum.Visible"), Boolean)
+        '
+        'cboLeadingDigit
+        '
+        Me.cboLeadingDigit.AccessibleDescription = resources.GetString("cboLeadingDigit.AccessibleDescription")
+        Me.cboLeadingDigit.AccessibleName = resources.GetString("cboLeadingDigit.AccessibleName")
+        Me.cboLeadingDigit.Anchor = CType(resources.GetObject("cboLeadingDigit.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboLeadingDigit.BackgroundImage = CType(resources.GetObject("cboLeadingDigit.BackgroundImage"), System.Drawing.Image)
+        Me.cboLeadingDigit.Dock = CType(resources.GetObject("cboLeadingDigit.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboLeadingDigit.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboLeadingDigit.Enabled = CType(resources.GetObject("cboLeadingDigit.Enabled"), Boolean)
+        Me.cboLeadingDigit.Font = CType(resources.GetObject("cboLeadingDigit.Font"), System.Drawing.Font)
+        Me.cboLeadingDigit.ImeMode = CType(resources.GetObject("cboLeadingDigit.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboLeadingDigit.IntegralHeight = CType(resources.GetObject("cboLeadingDigit.IntegralHeight"), Boolean)
+        Me.cboLeadingDigit.ItemHeight = CType(resources.GetObject("cboLeadingDigit.ItemHeight"), Integer)
+        Me.cboLeadingDigit.Location = CType(resources.GetObject("cboLeadingDigit.Location"), System.Drawing.Point)
+        Me.cboLeadingDigit.MaxDropDownItems = CType(resources.GetObject("cboLeadingDigit.MaxDropDownItems"), Integer)
+        Me.cboLeadingDigit.MaxLength = CType(resources.GetObject("cboLeadingDigit.MaxLength"), Integer)
+        Me.cboLeadingDigit.Name = "cboLeadingDigit"
+        Me.cboLeadingDigit.RightToLeft = CType(resources.GetObject("cboLeadingDigit.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboLeadingDigit.Size = CType(resources.GetObject("cboLeadingDigit.Size"), System.Drawing.Size)
+        Me.cboLeadingDigit.TabIndex = CType(resources.GetObject("cboLeadingDigit.TabIndex"), Integer)
+        Me.cboLeadingDigit.Text = resources.GetString("cboLeadingDigit.Text")
+        Me.cboLeadingDigit.Visible = CType(resources.GetObject("cboLeadingDigit.Visible"), Boolean)
+        '
+        'cboNegativeNumbers
+        '
+        Me.cboNegativeNumbers.AccessibleDescription = resources.GetString("cboNegativeNumbers.AccessibleDescription")
+        Me.cboNegativeNumbers.AccessibleName = resources.GetString("cboNegativeNumbers.AccessibleName")
+        Me.cboNegativeNumbers.Anchor = CType(resources.GetObject("cboNegativeNumbers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboNegativeNumbers.BackgroundImage = CType(resources.GetObject("cboNegativeNumbers.BackgroundImage"), System.Drawing.Image)
+        Me.cboNegativeNumbers.Dock = CType(resources.GetObject("cboNegativeNumbers.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboNegativeNumbers.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboNegativeNumbers.Enabled = CType(resources.GetObject("cboNegativeNumbers.Enabled"), Boolean)
+        Me.cboNegativeNumbers.Font = CType(resources.GetObject("cboNegativeNumbers.Font"), System.Drawing.Font)
+        Me.cboNegativeNumbers.ImeMode = CType(resources.GetObject("cboNegativeNumbers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboNegativeNumbers.IntegralHeight = CType(resources.GetObject("cboNegativeNumbers.IntegralHeight"), Boolean)
+        Me.cboNegativeNumbers.ItemHeight = CType(resources.GetObject("cboNegativeNumbers.ItemHeight"), Integer)
+        Me.cboNegativeNumbers.Location = CType(resources.GetObject("cboNegativeNumbers.Location"), System.Drawing.Point)
+        Me.cboNegativeNumbers.MaxDropDownItems = CType(resources.GetObject("cboNegativeNumbers.MaxDropDownItems"), Integer)
+        Me.cboNegativeNumbers.MaxLength = CType(resources.GetObject("cboNegativeNumbers.MaxLength"), Integer)
+        Me.cboNegativeNumbers.Name = "cboNegativeNumbers"
+        Me.cboNegativeNumbers.RightToLeft = CType(resources.GetObject("cboNegativeNumbers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboNegativeNumbers.Size = CType(resources.GetObject("cboNegativeNumbers.Size"), System.Drawing.Size)
+        Me.cboNegativeNumbers.TabIndex = CType(resources.GetObject("cboNegativeNumbers.TabIndex"), Integer)
+        Me.cboNegativeNumbers.Text = resources.GetString("cboNegativeNumbers.Text")
+        Me.cboNegativeNumbers.Visible = CType(resources.GetObject("cboNegativeNumbers.Visible"), Boolean)
+        '
+        'cboDigitsAfterDecimal
+        '
+        Me.cboDigitsAfterDecimal.AccessibleDescription = resources.GetString("cboDigitsAfterDecimal.AccessibleDescription")
+        Me.cboDigitsAfterDecimal.AccessibleName = resources.GetString("cboDigitsAfterDecimal.AccessibleName")
+        Me.cboDigitsAfterDecimal.Anchor = CType(resources.GetObject("cboDigitsAfterDecimal.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboDigitsAfterDecimal.BackgroundImage = CType(resources.GetObject("cboDigitsAfterDecimal.BackgroundImage"), System.Drawing.Image)
+        Me.cboDigitsAfterDecimal.Dock = CType(resources.GetObject("cboDigitsAfterDecimal.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboDigitsAfterDecimal.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboDigitsAfterDecimal.Enabled = CType(resources.GetObject("cboDigitsAfterDecimal.Enabled"), Boolean)
+        Me.cboDigitsAfterDecimal.Font = CType(resources.GetObject("cboDigitsAfterDecimal.Font"), System.Drawing.Font)
+        Me.cboDigitsAfterDecimal.ImeMode = CType(resources.GetObject("cboDigitsAfterDecimal.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboDigitsAfterDecimal.IntegralHeight = CType(resources.GetObject("cboDigitsAfterDecimal.IntegralHeight"), Boolean)
+        Me.cboDigitsAfterDecimal.ItemHeight = CType(resources.GetObject("cboDigitsAfterDecimal.ItemHeight"), Integer)
+        Me.cboDigitsAfterDecimal.Location = CType(resources.GetObject("cboDigitsAfterDecimal.Location"), System.Drawing.Point)
+        Me.cboDigitsAfterDecimal.MaxDropDownItems = CType(resources.GetObject("cboDigitsAfterDecimal.MaxDropDownItems"), Integer)
+        Me.cboDigitsAfterDecimal.MaxLength = CType(resources.GetObject("cboDigitsAfterDecimal.MaxLength"), Integer)
+        Me.cboDigitsAfterDecimal.Name = "cboDigitsAfterDecimal"
+        Me.cboDigitsAfterDecimal.RightToLeft = CType(resources.GetObject("cboDigitsAfterDecimal.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboDigitsAfterDecimal.Size = CType(resources.GetObject("cboDigitsAfterDecimal.Size"), System.Drawing.Size)
+        Me.cboDigitsAfterDecimal.TabIndex = CType(resources.GetObject("cboDigitsAfterDecimal.TabIndex"), Integer)
+        Me.cboDigitsAfterDecimal.Text = resources.GetString("cboDigitsAfterDecimal.Text")
+        Me.cboDigitsAfterDecimal.Visible = CType(resources.GetObject("cboDigitsAfterDecimal.Visible"), Boolean)
+        '
+        'lblLeadingDigit
+        '
+        Me.lblLeadingDigit.AccessibleDescription = resources.GetString("lblLeadingDigit.AccessibleDescription")
+        Me.lblLeadingDigit.AccessibleName = resources.GetString("lblLeadingDigit.AccessibleName")
+        Me.lblLeadingDigit.Anchor = CType(resources.GetObject("lblLeadingDigit.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblLeadingDigit.AutoSize = CType(resources.GetObject("lblLeadingDigit.AutoSize"), Boolean)
+        Me.lblLeadingDigit.Dock = CType(resources.GetObject("lblLeadingDigit.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblLeadingDigit.Enabled = CType(resources.GetObject("lblLeadingDigit.Enabled"), Boolean)
+        Me.lblLeadingDigit.Font = CType(resources.GetObject("lblLeadingDigit.Font"), System.Drawing.Font)
+        Me.lblLeadingDigit.Image = CType(resources.GetObject("lblLeadingDigit.Image"), System.Drawing.Image)
+        Me.lblLeadingDigit.ImageAlign = CType(resources.GetObject("lblLeadingDigit.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblLeadingDigit.ImageIndex = CType(resources.GetObject("lblLeadingDigit.ImageIndex"), Integer)
+        Me.lblLeadingDigit.ImeMode = CType(resources.GetObject("lblLeadingDigit.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblLeadingDigit.Location = CType(resources.GetObject("lblLeadingDigit.Location"), System.Drawing.Point)
+        Me.lblLeadingDigit.Name = "lblLeadingDigit"
+        Me.lblLeadingDigit.RightToLeft = CType(resources.GetObject("lblLeadingDigit.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblLeadingDigit.Size = CType(resources.GetObject("lblLeadingDigit.Size"), System.Drawing.Size)
+        Me.lblLeadingDigit.TabIndex = CType(resources.GetObject("lblLeadingDigit.TabIndex"), Integer)
+        Me.lblLeadingDigit.Text = resources.GetString("lblLeadingDigit.Text")
+        Me.lblLeadingDigit.TextAlign = CType(resources.GetObject("lblLeadingDigit.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblLeadingDigit.Visible = CType(resources.GetObject("lblLeadingDigit.Visible"), Boolean)
+        '
+        'lblDigitsAfterDecimal
+        '
+        Me.lblDigitsAfterDecimal.AccessibleDescription = resources.GetString("lblDigitsAfterDecimal.AccessibleDescription")
+        Me.lblDigitsAfterDecimal.AccessibleName = resources.GetString("lblDigitsAfterDecimal.AccessibleName")
+        Me.lblDigitsAfterDecimal.Anchor = CType(resources.GetObject("lblDigitsAfterDecimal.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblDigitsAfterDecimal.AutoSize = CType(resources.GetObject("lblDigitsAfterDecimal.AutoSize"), Boolean)
+        Me.lblDigitsAfterDecimal.Dock = CType(resources.GetObject("lblDigitsAfterDecimal.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblDigitsAfterDecimal.Enabled = CType(resources.GetObject("lblDigitsAfterDecimal.Enabled"), Boolean)
+        Me.lblDigitsAfterDecimal.Font = CType(resources.GetObject("lblDigitsAfterDecimal.Font"), System.Drawing.Font)
+        Me.lblDigitsAfterDecimal.Image = CType(resources.GetObject("lblDigitsAfterDecimal.Image"), System.Drawing.Image)
+        Me.lblDigitsAfterDecimal.ImageAlign = CType(resources.GetObject("lblDigitsAfterDecimal.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblDigitsAfterDecimal.ImageIndex = CType(resources.GetObject("lblDigitsAfterDecimal.ImageIndex"), Integer)
+        Me.lblDigitsAfterDecimal.ImeMode = CType(resources.GetObject("lblDigitsAfterDecimal.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblDigitsAfterDecimal.Location = CType(resources.GetObject("lblDigitsAfterDecimal.Location"), System.Drawing.Point)
+        Me.lblDigitsAfterDecimal.Name = "lblDigitsAfterDecimal"
+        Me.lblDigitsAfterDecimal.RightToLeft = CType(resources.GetObject("lblDigitsAfterDecimal.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblDigitsAfterDecimal.Size = CType(resources.GetObject("lblDigitsAfterDecimal.Size"), System.Drawing.Size)
+        Me.lblDigitsAfterDecimal.TabIndex = CType(resources.GetObject("lblDigitsAfterDecimal.TabIndex"), Integer)
+        Me.lblDigitsAfterDecimal.Text = resources.GetString("lblDigitsAfterDecimal.Text")
+        Me.lblDigitsAfterDecimal.TextAlign = CType(resources.GetObject("lblDigitsAfterDecimal.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblDigitsAfterDecimal.Visible = CType(resources.GetObject("lblDigitsAfterDecimal.Visible"), Boolean)
+        '
+        'cboGroupDigits
+        '
+        Me.cboGroupDigits.AccessibleDescription = resources.GetString("cboGroupDigits.AccessibleDescription")
+        Me.cboGroupDigits.AccessibleName = resources.GetString("cboGroupDigits.AccessibleName")
+        Me.cboGroupDigits.Anchor = CType(resources.GetObject("cboGroupDigits.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cboGroupDigits.BackgroundImage = CType(resources.GetObject("cboGroupDigits.BackgroundImage"), System.Drawing.Image)
+        Me.cboGroupDigits.Dock = CType(resources.GetObject("cboGroupDigits.Dock"), System.Windows.Forms.DockStyle)
+        Me.cboGroupDigits.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboGroupDigits.Enabled = CType(resources.GetObject("cboGroupDigits.Enabled"), Boolean)
+        Me.cboGroupDigits.Font = CType(resources.GetObject("cboGroupDigits.Font"), System.Drawing.Font)
+        Me.cboGroupDigits.ImeMode = CType(resources.GetObject("cboGroupDigits.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cboGroupDigits.IntegralHeight = CType(resources.GetObject("cboGroupDigits.IntegralHeight"), Boolean)
+        Me.cboGroupDigits.ItemHeight = CType(resources.GetObject("cboGroupDigits.ItemHeight"), Integer)
+        Me.cboGroupDigits.Location = CType(resources.GetObject("cboGroupDigits.Location"), System.Drawing.Point)
+        Me.cboGroupDigits.MaxDropDownItems = CType(resources.GetObject("cboGroupDigits.MaxDropDownItems"), Integer)
+        Me.cboGroupDigits.MaxLength = CType(resources.GetObject("cboGroupDigits.MaxLength"), Integer)
+        Me.cboGroupDigits.Name = "cboGroupDigits"
+        Me.cboGroupDigits.RightToLeft = CType(resources.GetObject("cboGroupDigits.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cboGroupDigits.Size = CType(resources.GetObject("cboGroupDigits.Size"), System.Drawing.Size)
+        Me.cboGroupDigits.TabIndex = CType(resources.GetObject("cboGroupDigits.TabIndex"), Integer)
+        Me.cboGroupDigits.Text = resources.GetString("cboGroupDigits.Text")
+        Me.cboGroupDigits.Visible = CType(resources.GetObject("cboGroupDigits.Visible"), Boolean)
+        '
+        'lblNegativeNumbers
+        '
+        Me.lblNegativeNumbers.AccessibleDescription = resources.GetString("lblNegativeNumbers.AccessibleDescription")
+        Me.lblNegativeNumbers.AccessibleName = resources.GetString("lblNegativeNumbers.AccessibleName")
+        Me.lblNegativeNumbers.Anchor = CType(resources.GetObject("lblNegativeNumbers.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblNegativeNumbers.AutoSize = CType(resources.GetObject("lblNegativeNumbers.AutoSize"), Boolean)
+        Me.lblNegativeNumbers.Dock = CType(resources.GetObject("lblNegativeNumbers.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblNegativeNumbers.Enabled = CType(resources.GetObject("lblNegativeNumbers.Enabled"), Boolean)
+        Me.lblNegativeNumbers.Font = CType(resources.GetObject("lblNegativeNumbers.Font"), System.Drawing.Font)
+        Me.lblNegativeNumbers.Image = CType(resources.GetObject("lblNegativeNumbers.Image"), System.Drawing.Image)
+        Me.lblNegativeNumbers.ImageAlign = CType(resources.GetObject("lblNegativeNumbers.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblNegativeNumbers.ImageIndex = CType(resources.GetObject("lblNegativeNumbers.ImageIndex"), Integer)
+        Me.lblNegativeNumbers.ImeMode = CType(resources.GetObject("lblNegativeNumbers.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblNegativeNumbers.Location = CType(resources.GetObject("lblNegativeNumbers.Location"), System.Drawing.Point)
+        Me.lblNegativeNumbers.Name = "lblNegativeNumbers"
+        Me.lblNegativeNumbers.RightToLeft = CType(resources.GetObject("lblNegativeNumbers.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblNegativeNumbers.Size = CType(resources.GetObject("lblNegativeNumbers.Size"), System.Drawing.Size)
+        Me.lblNegativeNumbers.TabIndex = CType(resources.GetObject("lblNegativeNumbers.TabIndex"), Integer)
+        Me.lblNegativeNumbers.Text = resources.GetString("lblNegativeNumbers.Text")
+        Me.lblNegativeNumbers.TextAlign = CType(resources.GetObject("lblNegativeNumbers.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblNegativeNumbers.Visible = CType(resources.GetObject("lblNegativeNumbers.Visible"), Boolean)
+        '
+        'lblGroupDigits
+        '
+        Me.lblGroupDigits.AccessibleDescription = resources.GetString("lblGroupDigits.AccessibleDescription")
+        Me.lblGroupDigits.AccessibleName = resources.GetString("lblGroupDigits.AccessibleName")
+        Me.lblGroupDigits.Anchor = CType(resources.GetObject("lblGroupDigits.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblGroupDigits.AutoSize = CType(resources.GetObject("lblGroupDigits.AutoSize"), Boolean)
+        Me.lblGroupDigits.Dock = CType(resources.GetObject("lblGroupDigits.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblGroupDigits.Enabled = CType(resources.GetObject("lblGroupDigits.Enabled"), Boolean)
+        Me.lblGroupDigits.Font = CType(resources.GetObject("lblGroupDigits.Font"), System.Drawing.Font)
+        Me.lblGroupDigits.Image = CType(resources.GetObject("lblGroupDigits.Image"), System.Drawing.Image)
+        Me.lblGroupDigits.ImageAlign = CType(resources.GetObject("lblGroupDigits.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblGroupDigits.ImageIndex = CType(resources.GetObject("lblGroupDigits.ImageIndex"), Integer)
+        Me.lblGroupDigits.ImeMode = CType(resources.GetObject("lblGroupDigits.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblGroupDigits.Location = CType(resources.GetObject("lblGroupDigits.Location"), System.Drawing.Point)
+        Me.lblGroupDigits.Name = "lblGroupDigits"
+        Me.lblGroupDigits.RightToLeft = CType(resources.GetObject("lblGroupDigits.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblGroupDigits.Size = CType(resources.GetObject("lblGroupDigits.Size"), System.Drawing.Size)
+        Me.lblGroupDigits.TabIndex = CType(resources.GetObject("lblGroupDigits.TabIndex"), Integer)
+        Me.lblGroupDigits.Text = resources.GetString("lblGroupDigits.Text")
+        Me.lblGroupDigits.TextAlign = CType(resources.GetObject("lblGroupDigits.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblGroupDigits.Visible = CType(resources.GetObject("lblGroupDigits.Visible"), Boolean)
+        '
+        'cmdOK
+        '
+        Me.cmdOK.AccessibleDescription = resources.GetString("cmdOK.AccessibleDescription")
+        Me.cmdOK.AccessibleName = resources.GetString("cmdOK.AccessibleName")
+        Me.cmdOK.Anchor = CType(resources.GetObject("cmdOK.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdOK.BackgroundImage = CType(resources.GetObject("cmdOK.BackgroundImage"), System.Drawing.Image)
+        Me.cmdOK.Dock = CType(resources.GetObject("cmdOK.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdOK.Enabled = CType(resources.GetObject("cmdOK.Enabled"), Boolean)
+        Me.cmdOK.FlatStyle = CType(resources.GetObject("cmdOK.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdOK.Font = CType(resources.GetObject("cmdOK.Font"), System.Drawing.Font)
+        Me.cmdOK.Image = CType(resources.GetObject("cmdOK.Image"), System.Drawing.Image)
+        Me.cmdOK.ImageAlign = CType(resources.GetObject("cmdOK.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdOK.ImageIndex = CType(resources.GetObject("cmdOK.ImageIndex"), Integer)
+        Me.cmdOK.ImeMode = CType(resources.GetObject("cmdOK.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdOK.Location = CType(resources.GetObject("cmdOK.Location"), System.Drawing.Point)
+        Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.RightToLeft = CType(resources.GetObject("cmdOK.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdOK.Size = CType(resources.GetObject("cmdOK.Size"), System.Drawing.Size)
+        Me.cmdOK.TabIndex = CType(resources.GetObject("cmdOK.TabIndex"), Integer)
+        Me.cmdOK.Text = resources.GetString("cmdOK.Text")
+        Me.cmdOK.TextAlign = CType(resources.GetObject("cmdOK.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdOK.Visible = CType(resources.GetObject("cmdOK.Visible"), Boolean)
+        '
+        'cmdCancel
+        '
+        Me.cmdCancel.AccessibleDescription = resources.GetString("cmdCancel.AccessibleDescription")
+        Me.cmdCancel.AccessibleName = resources.GetString("cmdCancel.AccessibleName")
+        Me.cmdCancel.Anchor = CType(resources.GetObject("cmdCancel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.cmdCancel.BackgroundImage = CType(resources.GetObject("cmdCancel.BackgroundImage"), System.Drawing.Image)
+        Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdCancel.Dock = CType(resources.GetObject("cmdCancel.Dock"), System.Windows.Forms.DockStyle)
+        Me.cmdCancel.Enabled = CType(resources.GetObject("cmdCancel.Enabled"), Boolean)
+        Me.cmdCancel.FlatStyle = CType(resources.GetObject("cmdCancel.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.cmdCancel.Font = CType(resources.GetObject("cmdCancel.Font"), System.Drawing.Font)
+        Me.cmdCancel.Image = CType(resources.GetObject("cmdCancel.Image"), System.Drawing.Image)
+        Me.cmdCancel.ImageAlign = CType(resources.GetObject("cmdCancel.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCancel.ImageIndex = CType(resources.GetObject("cmdCancel.ImageIndex"), Integer)
+        Me.cmdCancel.ImeMode = CType(resources.GetObject("cmdCancel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.cmdCancel.Location = CType(resources.GetObject("cmdCancel.Location"), System.Drawing.Point)
+        Me.cmdCancel.Name = "cmdCancel"
+        Me.cmdCancel.RightToLeft = CType(resources.GetObject("cmdCancel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.cmdCancel.Size = CType(resources.GetObject("cmdCancel.Size"), System.Drawing.Size)
+        Me.cmdCancel.TabIndex = CType(resources.GetObject("cmdCancel.TabIndex"), Integer)
+        Me.cmdCancel.Text = resources.GetString("cmdCancel.Text")
+        Me.cmdCancel.TextAlign = CType(resources.GetObject("cmdCancel.TextAlign"), System.Drawing.ContentAlignment)
+        Me.cmdCancel.Visible = CType(resources.GetObject("cmdCancel.Visible"), Boolean)
+        '
+        'tabOptions
+        '
+        Me.tabOptions.AccessibleDescription = resources.GetString("tabOptions.AccessibleDescription")
+        Me.tabOptions.AccessibleName = resources.GetString("tabOptions.AccessibleName")
+        Me.tabOptions.Alignment = CType(resources.GetObject("tabOptions.Alignment"), System.Windows.Forms.TabAlignment)
+        Me.tabOptions.Anchor = CType(resources.GetObject("tabOptions.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tabOptions.Appearance = CType(resources.GetObject("tabOptions.Appearance"), System.Windows.Forms.TabAppearance)
+        Me.tabOptions.BackgroundImage = CType(resources.GetObject("tabOptions.BackgroundImage"), System.Drawing.Image)
+        Me.tabOptions.Controls.Add(Me.tbpData)
+        Me.tabOptions.Controls.Add(Me.tbpHypothesis)
+        Me.tabOptions.Controls.Add(Me.tbpStatistics)
+        Me.tabOptions.Controls.Add(Me.tbpReport)
+        Me.tabOptions.Dock = CType(resources.GetObject("tabOptions.Dock"), System.Windows.Forms.DockStyle)
+        Me.tabOptions.Enabled = CType(resources.GetObject("tabOptions.Enabled"), Boolean)
+        Me.tabOptions.Font = CType(resources.GetObject("tabOptions.Font"), System.Drawing.Font)
+        Me.tabOptions.ImeMode = CType(resources.GetObject("tabOptions.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tabOptions.ItemSize = CType(resources.GetObject("tabOptions.ItemSize"), System.Drawing.Size)
+        Me.tabOptions.Location = CType(resources.GetObject("tabOptions.Location"), System.Drawing.Point)
+        Me.tabOptions.Name = "tabOptions"
+        Me.tabOptions.Padding = CType(resources.GetObject("tabOptions.Padding"), System.Drawing.Point)
+        Me.tabOptions.RightToLeft = CType(resources.GetObject("tabOptions.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tabOptions.SelectedIndex = 0
+        Me.tabOptions.ShowToolTips = CType(resources.GetObject("tabOptions.ShowToolTips"), Boolean)
+        Me.tabOptions.Size = CType(resources.GetObject("tabOptions.Size"), System.Drawing.Size)
+        Me.tabOptions.TabIndex = CType(resources.GetObject("tabOptions.TabIndex"), Integer)
+        Me.tabOptions.Text = resources.GetString("tabOptions.Text")
+        Me.tabOptions.Visible = CType(resources.GetObject("tabOptions.Visible"), Boolean)
+        '
+        'tbpData
+        '
+        Me.tbpData.AccessibleDescription = resources.GetString("tbpData.AccessibleDescription")
+        Me.tbpData.AccessibleName = resources.GetString("tbpData.AccessibleName")
+        Me.tbpData.Anchor = CType(resources.GetObject("tbpData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpData.AutoScroll = CType(resources.GetObject("tbpData.AutoScroll"), Boolean)
+        Me.tbpData.AutoScrollMargin = CType(resources.GetObject("tbpData.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpData.AutoScrollMinSize = CType(resources.GetObject("tbpData.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpData.BackgroundImage = CType(resources.GetObject("tbpData.BackgroundImage"), System.Drawing.Image)
+        Me.tbpData.Controls.Add(Me.exbData)
+        Me.tbpData.Dock = CType(resources.GetObject("tbpData.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpData.Enabled = CType(resources.GetObject("tbpData.Enabled"), Boolean)
+        Me.tbpData.Font = CType(resources.GetObject("tbpData.Font"), System.Drawing.Font)
+        Me.tbpData.ImageIndex = CType(resources.GetObject("tbpData.ImageIndex"), Integer)
+        Me.tbpData.ImeMode = CType(resources.GetObject("tbpData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpData.Location = CType(resources.GetObject("tbpData.Location"), System.Drawing.Point)
+        Me.tbpData.Name = "tbpData"
+        Me.tbpData.RightToLeft = CType(resources.GetObject("tbpData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpData.Size = CType(resources.GetObject("tbpData.Size"), System.Drawing.Size)
+        Me.tbpData.TabIndex = CType(resources.GetObject("tbpData.TabIndex"), Integer)
+        Me.tbpData.Text = resources.GetString("tbpData.Text")
+        Me.tbpData.ToolTipText = resources.GetString("tbpData.ToolTipText")
+        Me.tbpData.Visible = CType(resources.GetObject("tbpData.Visible"), Boolean)
+        '
+        'exbData
+        '
+        Me.exbData.AccessibleDescription = resources.GetString("exbData.AccessibleDescription")
+        Me.exbData.AccessibleName = resources.GetString("exbData.AccessibleName")
+        Me.exbData.AllowDrop = True
+        Me.exbData.Anchor = CType(resources.GetObject("exbData.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbData.Controls.Add(Me.exbDataColumn)
+        Me.exbData.Controls.Add(Me.exbDataFactor)
+        Me.exbData.Dock = CType(resources.GetObject("exbData.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbData.Enabled = CType(resources.GetObject("exbData.Enabled"), Boolean)
+        Me.exbData.Font = CType(resources.GetObject("exbData.Font"), System.Drawing.Font)
+        UltraExplorerBarGroup1.Container = Me.exbDataColumn
+        UltraExplorerBarGroup1.Key = "egpColumn"
+        UltraExplorerBarGroup1.Text = resources.GetString("UltraExplorerBarGroup1.Text")
+        UltraExplorerBarGroup1.ToolTipText = resources.GetString("UltraExplorerBarGroup1.ToolTipText")
+        UltraExplorerBarGroup2.Container = Me.exbDataFactor
+        UltraExplorerBarGroup2.Key = "egpFactor"
+        UltraExplorerBarGroup2.Text = resources.GetString("UltraExplorerBarGroup2.Text")
+        UltraExplorerBarGroup2.ToolTipText = resources.GetString("UltraExplorerBarGroup2.ToolTipText")
+        Me.exbData.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup1, UltraExplorerBarGroup2})
+        UltraExplorerBarAppearance13.BackColor = System.Drawing.SystemColors.Control
+        Me.exbData.GroupSettings.AppearancesSmall.Appearance = UltraExplorerBarAppearance13
+        Me.exbData.GroupSettings.Style = Infragistics.Win.UltraWinExplorerBar.GroupStyle.ControlContainer
+        Me.exbData.ImeMode = CType(resources.GetObject("exbData.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbData.Location = CType(resources.GetObject("exbData.Location"), System.Drawing.Point)
+        Me.exbData.Name = "exbData"
+        Me.exbData.RightToLeft = CType(resources.GetObject("exbData.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbData.ShowDefaultContextMenu = False
+        Me.exbData.Size = CType(resources.GetObject("exbData.Size"), System.Drawing.Size)
+        Me.exbData.Style = Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarStyle.ExplorerBar
+        Me.exbData.TabIndex = CType(resources.GetObject("exbData.TabIndex"), Integer)
+        Me.exbData.Visible = CType(resources.GetObject("exbData.Visible"), Boolean)
+        '
+        'tbpHypothesis
+        '
+        Me.tbpHypothesis.AccessibleDescription = resources.GetString("tbpHypothesis.AccessibleDescription")
+        Me.tbpHypothesis.AccessibleName = resources.GetString("tbpHypothesis.AccessibleName")
+        Me.tbpHypothesis.Anchor = CType(resources.GetObject("tbpHypothesis.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpHypothesis.AutoScroll = CType(resources.GetObject("tbpHypothesis.AutoScroll"), Boolean)
+        Me.tbpHypothesis.AutoScrollMargin = CType(resources.GetObject("tbpHypothesis.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpHypothesis.AutoScrollMinSize = CType(resources.GetObject("tbpHypothesis.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpHypothesis.BackgroundImage = CType(resources.GetObject("tbpHypothesis.BackgroundImage"), System.Drawing.Image)
+        Me.tbpHypothesis.Controls.Add(Me.grpLevel)
+        Me.tbpHypothesis.Controls.Add(Me.grpHypothesis)
+        Me.tbpHypothesis.Controls.Add(Me.GroupBox1)
+        Me.tbpHypothesis.Dock = CType(resources.GetObject("tbpHypothesis.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpHypothesis.Enabled = CType(resources.GetObject("tbpHypothesis.Enabled"), Boolean)
+        Me.tbpHypothesis.Font = CType(resources.GetObject("tbpHypothesis.Font"), System.Drawing.Font)
+        Me.tbpHypothesis.ImageIndex = CType(resources.GetObject("tbpHypothesis.ImageIndex"), Integer)
+        Me.tbpHypothesis.ImeMode = CType(resources.GetObject("tbpHypothesis.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpHypothesis.Location = CType(resources.GetObject("tbpHypothesis.Location"), System.Drawing.Point)
+        Me.tbpHypothesis.Name = "tbpHypothesis"
+        Me.tbpHypothesis.RightToLeft = CType(resources.GetObject("tbpHypothesis.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpHypothesis.Size = CType(resources.GetObject("tbpHypothesis.Size"), System.Drawing.Size)
+        Me.tbpHypothesis.TabIndex = CType(resources.GetObject("tbpHypothesis.TabIndex"), Integer)
+        Me.tbpHypothesis.Text = resources.GetString("tbpHypothesis.Text")
+        Me.tbpHypothesis.ToolTipText = resources.GetString("tbpHypothesis.ToolTipText")
+        Me.tbpHypothesis.Visible = CType(resources.GetObject("tbpHypothesis.Visible"), Boolean)
+        '
+        'grpLevel
+        '
+        Me.grpLevel.AccessibleDescription = resources.GetString("grpLevel.AccessibleDescription")
+        Me.grpLevel.AccessibleName = resources.GetString("grpLevel.AccessibleName")
+        Me.grpLevel.Anchor = CType(resources.GetObject("grpLevel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpLevel.BackgroundImage = CType(resources.GetObject("grpLevel.BackgroundImage"), System.Drawing.Image)
+        Me.grpLevel.Controls.Add(Me.txtLevel)
+        Me.grpLevel.Controls.Add(Me.lblLevel)
+        Me.grpLevel.Dock = CType(resources.GetObject("grpLevel.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpLevel.Enabled = CType(resources.GetObject("grpLevel.Enabled"), Boolean)
+        Me.grpLevel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpLevel.Font = CType(resources.GetObject("grpLevel.Font"), System.Drawing.Font)
+        Me.grpLevel.ImeMode = CType(resources.GetObject("grpLevel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpLevel.Location = CType(resources.GetObject("grpLevel.Location"), System.Drawing.Point)
+        Me.grpLevel.Name = "grpLevel"
+        Me.grpLevel.RightToLeft = CType(resources.GetObject("grpLevel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpLevel.Size = CType(resources.GetObject("grpLevel.Size"), System.Drawing.Size)
+        Me.grpLevel.TabIndex = CType(resources.GetObject("grpLevel.TabIndex"), Integer)
+        Me.grpLevel.TabStop = False
+        Me.grpLevel.Text = resources.GetString("grpLevel.Text")
+        Me.grpLevel.Visible = CType(resources.GetObject("grpLevel.Visible"), Boolean)
+        '
+        'txtLevel
+        '
+        Me.txtLevel.AccessibleDescription = resources.GetString("txtLevel.AccessibleDescription")
+        Me.txtLevel.AccessibleName = resources.GetString("txtLevel.AccessibleName")
+        Me.txtLevel.Anchor = CType(resources.GetObject("txtLevel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.txtLevel.AutoSize = CType(resources.GetObject("txtLevel.AutoSize"), Boolean)
+        Me.txtLevel.BackgroundImage = CType(resources.GetObject("txtLevel.BackgroundImage"), System.Drawing.Image)
+        Me.txtLevel.Dock = CType(resources.GetObject("txtLevel.Dock"), System.Windows.Forms.DockStyle)
+        Me.txtLevel.Enabled = CType(resources.GetObject("txtLevel.Enabled"), Boolean)
+        Me.txtLevel.Font = CType(resources.GetObject("txtLevel.Font"), System.Drawing.Font)
+        Me.txtLevel.ImeMode = CType(resources.GetObject("txtLevel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.txtLevel.Location = CType(resources.GetObject("txtLevel.Location"), System.Drawing.Point)
+        Me.txtLevel.MaxLength = CType(resources.GetObject("txtLevel.MaxLength"), Integer)
+        Me.txtLevel.Multiline = CType(resources.GetObject("txtLevel.Multiline"), Boolean)
+        Me.txtLevel.Name = "txtLevel"
+        Me.txtLevel.PasswordChar = CType(resources.GetObject("txtLevel.PasswordChar"), Char)
+        Me.txtLevel.RightToLeft = CType(resources.GetObject("txtLevel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.txtLevel.ScrollBars = CType(resources.GetObject("txtLevel.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.txtLevel.Size = CType(resources.GetObject("txtLevel.Size"), System.Drawing.Size)
+        Me.txtLevel.TabIndex = CType(resources.GetObject("txtLevel.TabIndex"), Integer)
+        Me.txtLevel.Text = resources.GetString("txtLevel.Text")
+        Me.txtLevel.TextAlign = CType(resources.GetObject("txtLevel.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.txtLevel.Visible = CType(resources.GetObject("txtLevel.Visible"), Boolean)
+        Me.txtLevel.WordWrap = CType(resources.GetObject("txtLevel.WordWrap"), Boolean)
+        '
+        'lblLevel
+        '
+        Me.lblLevel.AccessibleDescription = resources.GetString("lblLevel.AccessibleDescription")
+        Me.lblLevel.AccessibleName = resources.GetString("lblLevel.AccessibleName")
+        Me.lblLevel.Anchor = CType(resources.GetObject("lblLevel.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lblLevel.AutoSize = CType(resources.GetObject("lblLevel.AutoSize"), Boolean)
+        Me.lblLevel.Dock = CType(resources.GetObject("lblLevel.Dock"), System.Windows.Forms.DockStyle)
+        Me.lblLevel.Enabled = CType(resources.GetObject("lblLevel.Enabled"), Boolean)
+        Me.lblLevel.Font = CType(resources.GetObject("lblLevel.Font"), System.Drawing.Font)
+        Me.lblLevel.Image = CType(resources.GetObject("lblLevel.Image"), System.Drawing.Image)
+        Me.lblLevel.ImageAlign = CType(resources.GetObject("lblLevel.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.lblLevel.ImageIndex = CType(resources.GetObject("lblLevel.ImageIndex"), Integer)
+        Me.lblLevel.ImeMode = CType(resources.GetObject("lblLevel.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lblLevel.Location = CType(resources.GetObject("lblLevel.Location"), System.Drawing.Point)
+        Me.lblLevel.Name = "lblLevel"
+        Me.lblLevel.RightToLeft = CType(resources.GetObject("lblLevel.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lblLevel.Size = CType(resources.GetObject("lblLevel.Size"), System.Drawing.Size)
+        Me.lblLevel.TabIndex = CType(resources.GetObject("lblLevel.TabIndex"), Integer)
+        Me.lblLevel.Text = resources.GetString("lblLevel.Text")
+        Me.lblLevel.TextAlign = CType(resources.GetObject("lblLevel.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblLevel.Visible = CType(resources.GetObject("lblLevel.Visible"), Boolean)
+        '
+        'grpHypothesis
+        '
+        Me.grpHypothesis.AccessibleDescription = resources.GetString("grpHypothesis.AccessibleDescription")
+        Me.grpHypothesis.AccessibleName = resources.GetString("grpHypothesis.AccessibleName")
+        Me.grpHypothesis.Anchor = CType(resources.GetObject("grpHypothesis.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpHypothesis.BackgroundImage = CType(resources.GetObject("grpHypothesis.BackgroundImage"), System.Drawing.Image)
+        Me.grpHypothesis.Controls.Add(Me.rdbHypTwoSided)
+        Me.grpHypothesis.Controls.Add(Me.rdbHypRightSided)
+        Me.grpHypothesis.Controls.Add(Me.rdbHypLeftSided)
+        Me.grpHypothesis.Dock = CType(resources.GetObject("grpHypothesis.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpHypothesis.Enabled = CType(resources.GetObject("grpHypothesis.Enabled"), Boolean)
+        Me.grpHypothesis.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpHypothesis.Font = CType(resources.GetObject("grpHypothesis.Font"), System.Drawing.Font)
+        Me.grpHypothesis.ImeMode = CType(resources.GetObject("grpHypothesis.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpHypothesis.Location = CType(resources.GetObject("grpHypothesis.Location"), System.Drawing.Point)
+        Me.grpHypothesis.Name = "grpHypothesis"
+        Me.grpHypothesis.RightToLeft = CType(resources.GetObject("grpHypothesis.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpHypothesis.Size = CType(resources.GetObject("grpHypothesis.Size"), System.Drawing.Size)
+        Me.grpHypothesis.TabIndex = CType(resources.GetObject("grpHypothesis.TabIndex"), Integer)
+        Me.grpHypothesis.TabStop = False
+        Me.grpHypothesis.Text = resources.GetString("grpHypothesis.Text")
+        Me.grpHypothesis.Visible = CType(resources.GetObject("grpHypothesis.Visible"), Boolean)
+        '
+        'rdbHypTwoSided
+        '
+        Me.rdbHypTwoSided.AccessibleDescription = resources.GetString("rdbHypTwoSided.AccessibleDescription")
+        Me.rdbHypTwoSided.AccessibleName = resources.GetString("rdbHypTwoSided.AccessibleName")
+        Me.rdbHypTwoSided.Anchor = CType(resources.GetObject("rdbHypTwoSided.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.rdbHypTwoSided.Appearance = CType(resources.GetObject("rdbHypTwoSided.Appearance"), System.Windows.Forms.Appearance)
+        Me.rdbHypTwoSided.BackgroundImage = CType(resources.GetObject("rdbHypTwoSided.BackgroundImage"), System.Drawing.Image)
+        Me.rdbHypTwoSided.CheckAlign = CType(resources.GetObject("rdbHypTwoSided.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypTwoSided.Checked = True
+        Me.rdbHypTwoSided.Dock = CType(resources.GetObject("rdbHypTwoSided.Dock"), System.Windows.Forms.DockStyle)
+        Me.rdbHypTwoSided.Enabled = CType(resources.GetObject("rdbHypTwoSided.Enabled"), Boolean)
+        Me.rdbHypTwoSided.FlatStyle = CType(resources.GetObject("rdbHypTwoSided.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.rdbHypTwoSided.Font = CType(resources.GetObject("rdbHypTwoSided.Font"), System.Drawing.Font)
+        Me.rdbHypTwoSided.Image = CType(resources.GetObject("rdbHypTwoSided.Image"), System.Drawing.Image)
+        Me.rdbHypTwoSided.ImageAlign = CType(resources.GetObject("rdbHypTwoSided.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypTwoSided.ImageIndex = CType(resources.GetObject("rdbHypTwoSided.ImageIndex"), Integer)
+        Me.rdbHypTwoSided.ImeMode = CType(resources.GetObject("rdbHypTwoSided.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.rdbHypTwoSided.Location = CType(resources.GetObject("rdbHypTwoSided.Location"), System.Drawing.Point)
+        Me.rdbHypTwoSided.Name = "rdbHypTwoSided"
+        Me.rdbHypTwoSided.RightToLeft = CType(resources.GetObject("rdbHypTwoSided.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.rdbHypTwoSided.Size = CType(resources.GetObject("rdbHypTwoSided.Size"), System.Drawing.Size)
+        Me.rdbHypTwoSided.TabIndex = CType(resources.GetObject("rdbHypTwoSided.TabIndex"), Integer)
+        Me.rdbHypTwoSided.TabStop = True
+        Me.rdbHypTwoSided.Text = resources.GetString("rdbHypTwoSided.Text")
+        Me.rdbHypTwoSided.TextAlign = CType(resources.GetObject("rdbHypTwoSided.TextAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypTwoSided.Visible = CType(resources.GetObject("rdbHypTwoSided.Visible"), Boolean)
+        '
+        'rdbHypRightSided
+        '
+        Me.rdbHypRightSided.AccessibleDescription = resources.GetString("rdbHypRightSided.AccessibleDescription")
+        Me.rdbHypRightSided.AccessibleName = resources.GetString("rdbHypRightSided.AccessibleName")
+        Me.rdbHypRightSided.Anchor = CType(resources.GetObject("rdbHypRightSided.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.rdbHypRightSided.Appearance = CType(resources.GetObject("rdbHypRightSided.Appearance"), System.Windows.Forms.Appearance)
+        Me.rdbHypRightSided.BackgroundImage = CType(resources.GetObject("rdbHypRightSided.BackgroundImage"), System.Drawing.Image)
+        Me.rdbHypRightSided.CheckAlign = CType(resources.GetObject("rdbHypRightSided.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypRightSided.Dock = CType(resources.GetObject("rdbHypRightSided.Dock"), System.Windows.Forms.DockStyle)
+        Me.rdbHypRightSided.Enabled = CType(resources.GetObject("rdbHypRightSided.Enabled"), Boolean)
+        Me.rdbHypRightSided.FlatStyle = CType(resources.GetObject("rdbHypRightSided.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.rdbHypRightSided.Font = CType(resources.GetObject("rdbHypRightSided.Font"), System.Drawing.Font)
+        Me.rdbHypRightSided.Image = CType(resources.GetObject("rdbHypRightSided.Image"), System.Drawing.Image)
+        Me.rdbHypRightSided.ImageAlign = CType(resources.GetObject("rdbHypRightSided.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypRightSided.ImageIndex = CType(resources.GetObject("rdbHypRightSided.ImageIndex"), Integer)
+        Me.rdbHypRightSided.ImeMode = CType(resources.GetObject("rdbHypRightSided.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.rdbHypRightSided.Location = CType(resources.GetObject("rdbHypRightSided.Location"), System.Drawing.Point)
+        Me.rdbHypRightSided.Name = "rdbHypRightSided"
+        Me.rdbHypRightSided.RightToLeft = CType(resources.GetObject("rdbHypRightSided.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.rdbHypRightSided.Size = CType(resources.GetObject("rdbHypRightSided.Size"), System.Drawing.Size)
+        Me.rdbHypRightSided.TabIndex = CType(resources.GetObject("rdbHypRightSided.TabIndex"), Integer)
+        Me.rdbHypRightSided.Text = resources.GetString("rdbHypRightSided.Text")
+        Me.rdbHypRightSided.TextAlign = CType(resources.GetObject("rdbHypRightSided.TextAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypRightSided.Visible = CType(resources.GetObject("rdbHypRightSided.Visible"), Boolean)
+        '
+        'rdbHypLeftSided
+        '
+        Me.rdbHypLeftSided.AccessibleDescription = resources.GetString("rdbHypLeftSided.AccessibleDescription")
+        Me.rdbHypLeftSided.AccessibleName = resources.GetString("rdbHypLeftSided.AccessibleName")
+        Me.rdbHypLeftSided.Anchor = CType(resources.GetObject("rdbHypLeftSided.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.rdbHypLeftSided.Appearance = CType(resources.GetObject("rdbHypLeftSided.Appearance"), System.Windows.Forms.Appearance)
+        Me.rdbHypLeftSided.BackgroundImage = CType(resources.GetObject("rdbHypLeftSided.BackgroundImage"), System.Drawing.Image)
+        Me.rdbHypLeftSided.CheckAlign = CType(resources.GetObject("rdbHypLeftSided.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypLeftSided.Dock = CType(resources.GetObject("rdbHypLeftSided.Dock"), System.Windows.Forms.DockStyle)
+        Me.rdbHypLeftSided.Enabled = CType(resources.GetObject("rdbHypLeftSided.Enabled"), Boolean)
+        Me.rdbHypLeftSided.FlatStyle = CType(resources.GetObject("rdbHypLeftSided.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.rdbHypLeftSided.Font = CType(resources.GetObject("rdbHypLeftSided.Font"), System.Drawing.Font)
+        Me.rdbHypLeftSided.Image = CType(resources.GetObject("rdbHypLeftSided.Image"), System.Drawing.Image)
+        Me.rdbHypLeftSided.ImageAlign = CType(resources.GetObject("rdbHypLeftSided.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypLeftSided.ImageIndex = CType(resources.GetObject("rdbHypLeftSided.ImageIndex"), Integer)
+        Me.rdbHypLeftSided.ImeMode = CType(resources.GetObject("rdbHypLeftSided.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.rdbHypLeftSided.Location = CType(resources.GetObject("rdbHypLeftSided.Location"), System.Drawing.Point)
+        Me.rdbHypLeftSided.Name = "rdbHypLeftSided"
+        Me.rdbHypLeftSided.RightToLeft = CType(resources.GetObject("rdbHypLeftSided.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.rdbHypLeftSided.Size = CType(resources.GetObject("rdbHypLeftSided.Size"), System.Drawing.Size)
+        Me.rdbHypLeftSided.TabIndex = CType(resources.GetObject("rdbHypLeftSided.TabIndex"), Integer)
+        Me.rdbHypLeftSided.Text = resources.GetString("rdbHypLeftSided.Text")
+        Me.rdbHypLeftSided.TextAlign = CType(resources.GetObject("rdbHypLeftSided.TextAlign"), System.Drawing.ContentAlignment)
+        Me.rdbHypLeftSided.Visible = CType(resources.GetObject("rdbHypLeftSided.Visible"), Boolean)
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.AccessibleDescription = resources.GetString("GroupBox1.AccessibleDescription")
+        Me.GroupBox1.AccessibleName = resources.GetString("GroupBox1.AccessibleName")
+        Me.GroupBox1.Anchor = CType(resources.GetObject("GroupBox1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.BackgroundImage = CType(resources.GetObject("GroupBox1.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox1.Controls.Add(Me.chkTies)
+        Me.GroupBox1.Dock = CType(resources.GetObject("GroupBox1.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox1.Enabled = CType(resources.GetObject("GroupBox1.Enabled"), Boolean)
+        Me.GroupBox1.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GroupBox1.Font = CType(resources.GetObject("GroupBox1.Font"), System.Drawing.Font)
+        Me.GroupBox1.ImeMode = CType(resources.GetObject("GroupBox1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox1.Location = CType(resources.GetObject("GroupBox1.Location"), System.Drawing.Point)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.RightToLeft = CType(resources.GetObject("GroupBox1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox1.Size = CType(resources.GetObject("GroupBox1.Size"), System.Drawing.Size)
+        Me.GroupBox1.TabIndex = CType(resources.GetObject("GroupBox1.TabIndex"), Integer)
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = resources.GetString("GroupBox1.Text")
+        Me.GroupBox1.Visible = CType(resources.GetObject("GroupBox1.Visible"), Boolean)
+        '
+        'chkTies
+        '
+        Me.chkTies.AccessibleDescription = resources.GetString("chkTies.AccessibleDescription")
+        Me.chkTies.AccessibleName = resources.GetString("chkTies.AccessibleName")
+        Me.chkTies.Anchor = CType(resources.GetObject("chkTies.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.chkTies.Appearance = CType(resources.GetObject("chkTies.Appearance"), System.Windows.Forms.Appearance)
+        Me.chkTies.BackgroundImage = CType(resources.GetObject("chkTies.BackgroundImage"), System.Drawing.Image)
+        Me.chkTies.CheckAlign = CType(resources.GetObject("chkTies.CheckAlign"), System.Drawing.ContentAlignment)
+        Me.chkTies.Checked = True
+        Me.chkTies.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkTies.Dock = CType(resources.GetObject("chkTies.Dock"), System.Windows.Forms.DockStyle)
+        Me.chkTies.Enabled = CType(resources.GetObject("chkTies.Enabled"), Boolean)
+        Me.chkTies.FlatStyle = CType(resources.GetObject("chkTies.FlatStyle"), System.Windows.Forms.FlatStyle)
+        Me.chkTies.Font = CType(resources.GetObject("chkTies.Font"), System.Drawing.Font)
+        Me.chkTies.Image = CType(resources.GetObject("chkTies.Image"), System.Drawing.Image)
+        Me.chkTies.ImageAlign = CType(resources.GetObject("chkTies.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.chkTies.ImageIndex = CType(resources.GetObject("chkTies.ImageIndex"), Integer)
+        Me.chkTies.ImeMode = CType(resources.GetObject("chkTies.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.chkTies.Location = CType(resources.GetObject("chkTies.Location"), System.Drawing.Point)
+        Me.chkTies.Name = "chkTies"
+        Me.chkTies.RightToLeft = CType(resources.GetObject("chkTies.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.chkTies.Size = CType(resources.GetObject("chkTies.Size"), System.Drawing.Size)
+        Me.chkTies.TabIndex = CType(resources.GetObject("chkTies.TabIndex"), Integer)
+        Me.chkTies.Text = resources.GetString("chkTies.Text")
+        Me.chkTies.TextAlign = CType(resources.GetObject("chkTies.TextAlign"), System.Drawing.ContentAlignment)
+        Me.chkTies.Visible = CType(resources.GetObject("chkTies.Visible"), Boolean)
+        '
+        'tbpStatistics
+        '
+        Me.tbpStatistics.AccessibleDescription = resources.GetString("tbpStatistics.AccessibleDescription")
+        Me.tbpStatistics.AccessibleName = resources.GetString("tbpStatistics.AccessibleName")
+        Me.tbpStatistics.Anchor = CType(resources.GetObject("tbpStatistics.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpStatistics.AutoScroll = CType(resources.GetObject("tbpStatistics.AutoScroll"), Boolean)
+        Me.tbpStatistics.AutoScrollMargin = CType(resources.GetObject("tbpStatistics.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpStatistics.AutoScrollMinSize = CType(resources.GetObject("tbpStatistics.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpStatistics.BackgroundImage = CType(resources.GetObject("tbpStatistics.BackgroundImage"), System.Drawing.Image)
+        Me.tbpStatistics.Controls.Add(Me.grpStatistic)
+        Me.tbpStatistics.Dock = CType(resources.GetObject("tbpStatistics.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpStatistics.Enabled = CType(resources.GetObject("tbpStatistics.Enabled"), Boolean)
+        Me.tbpStatistics.Font = CType(resources.GetObject("tbpStatistics.Font"), System.Drawing.Font)
+        Me.tbpStatistics.ImageIndex = CType(resources.GetObject("tbpStatistics.ImageIndex"), Integer)
+        Me.tbpStatistics.ImeMode = CType(resources.GetObject("tbpStatistics.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpStatistics.Location = CType(resources.GetObject("tbpStatistics.Location"), System.Drawing.Point)
+        Me.tbpStatistics.Name = "tbpStatistics"
+        Me.tbpStatistics.RightToLeft = CType(resources.GetObject("tbpStatistics.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpStatistics.Size = CType(resources.GetObject("tbpStatistics.Size"), System.Drawing.Size)
+        Me.tbpStatistics.TabIndex = CType(resources.GetObject("tbpStatistics.TabIndex"), Integer)
+        Me.tbpStatistics.Text = resources.GetString("tbpStatistics.Text")
+        Me.tbpStatistics.ToolTipText = resources.GetString("tbpStatistics.ToolTipText")
+        Me.tbpStatistics.Visible = CType(resources.GetObject("tbpStatistics.Visible"), Boolean)
+        '
+        'grpStatistic
+        '
+        Me.grpStatistic.AccessibleDescription = resources.GetString("grpStatistic.AccessibleDescription")
+        Me.grpStatistic.AccessibleName = resources.GetString("grpStatistic.AccessibleName")
+        Me.grpStatistic.Anchor = CType(resources.GetObject("grpStatistic.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.grpStatistic.BackgroundImage = CType(resources.GetObject("grpStatistic.BackgroundImage"), System.Drawing.Image)
+        Me.grpStatistic.Controls.Add(Me.lstStatistic)
+        Me.grpStatistic.Dock = CType(resources.GetObject("grpStatistic.Dock"), System.Windows.Forms.DockStyle)
+        Me.grpStatistic.Enabled = CType(resources.GetObject("grpStatistic.Enabled"), Boolean)
+        Me.grpStatistic.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.grpStatistic.Font = CType(resources.GetObject("grpStatistic.Font"), System.Drawing.Font)
+        Me.grpStatistic.ImeMode = CType(resources.GetObject("grpStatistic.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.grpStatistic.Location = CType(resources.GetObject("grpStatistic.Location"), System.Drawing.Point)
+        Me.grpStatistic.Name = "grpStatistic"
+        Me.grpStatistic.RightToLeft = CType(resources.GetObject("grpStatistic.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.grpStatistic.Size = CType(resources.GetObject("grpStatistic.Size"), System.Drawing.Size)
+        Me.grpStatistic.TabIndex = CType(resources.GetObject("grpStatistic.TabIndex"), Integer)
+        Me.grpStatistic.TabStop = False
+        Me.grpStatistic.Text = resources.GetString("grpStatistic.Text")
+        Me.grpStatistic.Visible = CType(resources.GetObject("grpStatistic.Visible"), Boolean)
+        '
+        'lstStatistic
+        '
+        Me.lstStatistic.AccessibleDescription = resources.GetString("lstStatistic.AccessibleDescription")
+        Me.lstStatistic.AccessibleName = resources.GetString("lstStatistic.AccessibleName")
+        Me.lstStatistic.Anchor = CType(resources.GetObject("lstStatistic.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstStatistic.BackgroundImage = CType(resources.GetObject("lstStatistic.BackgroundImage"), System.Drawing.Image)
+        Me.lstStatistic.ColumnWidth = CType(resources.GetObject("lstStatistic.ColumnWidth"), Integer)
+        Me.lstStatistic.Dock = CType(resources.GetObject("lstStatistic.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstStatistic.Enabled = CType(resources.GetObject("lstStatistic.Enabled"), Boolean)
+        Me.lstStatistic.Font = CType(resources.GetObject("lstStatistic.Font"), System.Drawing.Font)
+        Me.lstStatistic.HorizontalExtent = CType(resources.GetObject("lstStatistic.HorizontalExtent"), Integer)
+        Me.lstStatistic.HorizontalScrollbar = CType(resources.GetObject("lstStatistic.HorizontalScrollbar"), Boolean)
+        Me.lstStatistic.ImeMode = CType(resources.GetObject("lstStatistic.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstStatistic.IntegralHeight = CType(resources.GetObject("lstStatistic.IntegralHeight"), Boolean)
+        Me.lstStatistic.Location = CType(resources.GetObject("lstStatistic.Location"), System.Drawing.Point)
+        Me.lstStatistic.Name = "lstStatistic"
+        Me.lstStatistic.RightToLeft = CType(resources.GetObject("lstStatistic.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstStatistic.ScrollAlwaysVisible = CType(resources.GetObject("lstStatistic.ScrollAlwaysVisible"), Boolean)
+        Me.lstStatistic.Size = CType(resources.GetObject("lstStatistic.Size"), System.Drawing.Size)
+        Me.lstStatistic.TabIndex = CType(resources.GetObject("lstStatistic.TabIndex"), Integer)
+        Me.lstStatistic.Visible = CType(resources.GetObject("lstStatistic.Visible"), Boolean)
+        '
+        'tbpReport
+        '
+        Me.tbpReport.AccessibleDescription = resources.GetString("tbpReport.AccessibleDescription")
+        Me.tbpReport.AccessibleName = resources.GetString("tbpReport.AccessibleName")
+        Me.tbpReport.Anchor = CType(resources.GetObject("tbpReport.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.tbpReport.AutoScroll = CType(resources.GetObject("tbpReport.AutoScroll"), Boolean)
+        Me.tbpReport.AutoScrollMargin = CType(resources.GetObject("tbpReport.AutoScrollMargin"), System.Drawing.Size)
+        Me.tbpReport.AutoScrollMinSize = CType(resources.GetObject("tbpReport.AutoScrollMinSize"), System.Drawing.Size)
+        Me.tbpReport.BackgroundImage = CType(resources.GetObject("tbpReport.BackgroundImage"), System.Drawing.Image)
+        Me.tbpReport.Controls.Add(Me.exbReport)
+        Me.tbpReport.Dock = CType(resources.GetObject("tbpReport.Dock"), System.Windows.Forms.DockStyle)
+        Me.tbpReport.Enabled = CType(resources.GetObject("tbpReport.Enabled"), Boolean)
+        Me.tbpReport.Font = CType(resources.GetObject("tbpReport.Font"), System.Drawing.Font)
+        Me.tbpReport.ImageIndex = CType(resources.GetObject("tbpReport.ImageIndex"), Integer)
+        Me.tbpReport.ImeMode = CType(resources.GetObject("tbpReport.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.tbpReport.Location = CType(resources.GetObject("tbpReport.Location"), System.Drawing.Point)
+        Me.tbpReport.Name = "tbpReport"
+        Me.tbpReport.RightToLeft = CType(resources.GetObject("tbpReport.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.tbpReport.Size = CType(resources.GetObject("tbpReport.Size"), System.Drawing.Size)
+        Me.tbpReport.TabIndex = CType(resources.GetObject("tbpReport.TabIndex"), Integer)
+        Me.tbpReport.Text = resources.GetString("tbpReport.Text")
+        Me.tbpReport.ToolTipText = resources.GetString("tbpReport.ToolTipText")
+        Me.tbpReport.Visible = CType(resources.GetObject("tbpReport.Visible"), Boolean)
+        '
+        'exbReport
+        '
+        Me.exbReport.AccessibleDescription = resources.GetString("exbReport.AccessibleDescription")
+        Me.exbReport.AccessibleName = resources.GetString("exbReport.AccessibleName")
+        Me.exbReport.Anchor = CType(resources.GetObject("exbReport.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.exbReport.Controls.Add(Me.exbReportWindow)
+        Me.exbReport.Controls.Add(Me.exbReportRegional)
+        Me.exbReport.Dock = CType(resources.GetObject("exbReport.Dock"), System.Windows.Forms.DockStyle)
+        Me.exbReport.Enabled = CType(resources.GetObject("exbReport.Enabled"), Boolean)
+        Me.exbReport.Font = CType(resources.GetObject("exbReport.Font"), System.Drawing.Font)
+        UltraExplorerBarGroup3.Container = Me.exbReportWindow
+        UltraExplorerBarGroup3.Key = "grpWindow"
+        UltraExplorerBarGroup3.Text = resources.GetString("UltraExplorerBarGroup3.Text")
+        UltraExplorerBarGroup3.ToolTipText = resources.GetString("UltraExplorerBarGroup3.ToolTipText")
+        UltraExplorerBarGroup4.Container = Me.exbReportRegional
+        UltraExplorerBarGroup4.Key = "grpRegionalOption"
+        UltraExplorerBarGroup4.Text = resources.GetString("UltraExplorerBarGroup4.Text")
+        UltraExplorerBarGroup4.ToolTipText = resources.GetString("UltraExplorerBarGroup4.ToolTipText")
+        Me.exbReport.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup3, UltraExplorerBarGroup4})
+        UltraExplorerBarAppearance14.BackColor = System.Drawing.SystemColors.Control
+        Me.exbReport.GroupSettings.AppearancesSmall.Appearance = UltraExplorerBarAppearance14
+        Me.exbReport.GroupSettings.Style = Infragistics.Win.UltraWinExplorerBar.GroupStyle.ControlContainer
+        Me.exbReport.ImeMode = CType(resources.GetObject("exbReport.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.exbReport.Location = CType(resources.GetObject("exbReport.Location"), System.Drawing.Point)
+        Me.exbReport.Name = "exbReport"
+        Me.exbReport.RightToLeft = CType(resources.GetObject("exbReport.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.exbReport.ShowDefaultContextMenu = False
+        Me.exbReport.Size = CType(resources.GetObject("exbReport.Size"), System.Drawing.Size)
+        Me.exbReport.Style = Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarStyle.ExplorerBar
+        Me.exbReport.TabIndex = CType(resources.GetObject("exbReport.TabIndex"), Integer)
+        Me.exbReport.Visible = CType(resources.GetObject("exbReport.Visible"), Boolean)
+        '
+        'lstVariable
+        '
+        Me.lstVariable.AccessibleDescription = resources.GetString("lstVariable.AccessibleDescription")
+        Me.lstVariable.AccessibleName = resources.GetString("lstVariable.AccessibleName")
+        Me.lstVariable.AllowDrop = True
+        Me.lstVariable.Anchor = CType(resources.GetObject("lstVariable.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.lstVariable.BackgroundImage = CType(resources.GetObject("lstVariable.BackgroundImage"), System.Drawing.Image)
+        Me.lstVariable.ColumnWidth = CType(resources.GetObject("lstVariable.ColumnWidth"), Integer)
+        Me.lstVariable.Dock = CType(resources.GetObject("lstVariable.Dock"), System.Windows.Forms.DockStyle)
+        Me.lstVariable.Enabled = CType(resources.GetObject("lstVariable.Enabled"), Boolean)
+        Me.lstVariable.Font = CType(resources.GetObject("lstVariable.Font"), System.Drawing.Font)
+        Me.lstVariable.HorizontalExtent = CType(resources.GetObject("lstVariable.HorizontalExtent"), Integer)
+        Me.lstVariable.HorizontalScrollbar = CType(resources.GetObject("lstVariable.HorizontalScrollbar"), Boolean)
+        Me.lstVariable.ImeMode = CType(resources.GetObject("lstVariable.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.lstVariable.IntegralHeight = CType(resources.GetObject("lstVariable.IntegralHeight"), Boolean)
+        Me.lstVariable.ItemHeight = CType(resources.GetObject("lstVariable.ItemHeight"), Integer)
+        Me.lstVariable.Location = CType(resources.GetObject("lstVariable.Location"), System.Drawing.Point)
+        Me.lstVariable.Name = "lstVariable"
+        Me.lstVariable.RightToLeft = CType(resources.GetObject("lstVariable.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.lstVariable.ScrollAlwaysVisible = CType(resources.GetObject("lstVariable.ScrollAlwaysVisible"), Boolean)
+        Me.lstVariable.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
+        Me.lstVariable.Size = CType(resources.GetObject("lstVariable.Size"), System.Drawing.Size)
+        Me.lstVariable.TabIndex = CType(resources.GetObject("lstVariable.TabIndex"), Integer)
+        Me.lstVariable.Visible = CType(resources.GetObject("lstVariable.Visible"), Boolean)
+        '
+        'frmNonParamRhoK
+        '
+        Me.AcceptButton = Me.cmdOK
+        Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
+        Me.AccessibleName = resources.GetString("$this.AccessibleName")
+        Me.AutoScaleBaseSize = CType(resources.GetObject("$this.AutoScaleBaseSize"), System.Drawing.Size)
+        Me.AutoScroll = CType(resources.GetObject("$this.AutoScroll"), Boolean)
+        Me.AutoScrollMargin = CType(resources.GetObject("$this.AutoScrollMargin"), System.Drawing.Size)
+        Me.AutoScrollMinSize = CType(resources.GetObject("$this.AutoScrollMinSize"), System.Drawing.Size)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.CancelButton = Me.cmdCancel
+        Me.ClientSize = CType(resources.GetObject("$this.ClientSize"), System.Drawing.Size)
+        Me.Controls.Add(Me.lstVariable)
+        Me.Controls.Add(Me.cmdCancel)
+        Me.Controls.Add(Me.tabOptions)
+        Me.Controls.Add(Me.cmdOK)
+        Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
+        Me.Font = CType(resources.GetObject("$this.Font"), System.Drawing.Font)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.HelpButton = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ImeMode = CType(resources.GetObject("$this.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
+        Me.MaximizeBox = False
+        Me.MaximumSize = CType(resources.GetObject("$this.MaximumSize"), System.Drawing.Size)
+        Me.MinimizeBox = False
+        Me.MinimumSize = CType(resources.GetObject("$this.MinimumSize"), System.Drawing.Size)
+        Me.Name = "frmNonParamRhoK"
+        Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.ShowInTaskbar = False
+        Me.StartPosition = CType(resources.GetObject("$this.StartPosition"), System.Windows.Forms.FormStartPosition)
+        Me.Text = resources.GetString("$this.Text")
+        Me.exbDataColumn.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.exbDataFactor.ResumeLayout(False)
+        Me.grpFactor.ResumeLayout(False)
+        Me.grpData.ResumeLayout(False)
+        Me.exbReportWindow.ResumeLayout(False)
+        Me.grpTitle.ResumeLayout(False)
+        Me.grpFormatTab.ResumeLayout(False)
+        Me.exbReportRegional.ResumeLayout(False)
+        Me.grpFormatNum.ResumeLayout(False)
+        Me.tabOptions.ResumeLayout(False)
+        Me.tbpData.ResumeLayout(False)
+        CType(Me.exbData, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.exbData.ResumeLayout(False)
+        Me.tbpHypothesis.ResumeLayout(False)
+        Me.grpLevel.ResumeLayout(False)
+        Me.grpHypothesis.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.tbpStatistics.ResumeLayout(False)
+        Me.grpStatistic.ResumeLayout(False)
+        Me.tbpReport.ResumeLayout(False)
+        CType(Me.exbReport, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.exbReport.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmNonParamRhoS
+	Inherits System.Windows.Forms.Form
+	
+End Class

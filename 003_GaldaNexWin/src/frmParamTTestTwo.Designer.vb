@@ -1,0 +1,39 @@
+Partial Public Class frmParamTTestTwo
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents cboTabStop As System.Windows.Forms.ComboBox
+	Friend WithEvents grpFormatNum As System.Windows.Forms.GroupBox
+	Friend WithEvents cboLeadingDigit As System.Windows.Forms.ComboBox
+	Friend WithEvents cboNegativeNumbers As System.Windows.Forms.ComboBox
+	Friend WithEvents cboDigitsAfterDecimal As System.Windows.Forms.ComboBox
+	Friend WithEvents lblLeadingDigit As System.Windows.Forms.Label
+	Friend WithEvents lblDigitsAfterDecimal As System.Windows.Forms.Label
+	Friend WithEvents cboGroupDigits As System.Windows.Forms.ComboBox
+	Friend WithEvents lblNegativeNumbers As System.Windows.Forms.Label
+	Friend WithEvents lblGroupDigits As System.Windows.Forms.Label
+	Friend WithEvents tbpPlot As System.Windows.Forms.TabPage
+	Friend WithEvents chkErrorBar As System.Windows.Forms.CheckBox
+	Friend WithEvents grpPlotOptions As System.Windows.Forms.GroupBox
+	Friend WithEvents cboOrientation As System.Windows.Forms.ComboBox
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents lstVariable As System.Windows.Forms.ListBox
+	Friend WithEvents tbpData As System.Windows.Forms.TabPage
+	Friend WithEvents grpFactor As System.Windows.Forms.GroupBox
+	Friend WithEvents lstFactor As System.Windows.Forms.ListBox
+	Friend WithEvents cmdInsertFactor As System.Windows.Forms.Button
+	Friend WithEvents exbData As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+	Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+	Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+	Friend WithEvents cmdInsertVariable1 As System.Windows.Forms.Button
+	Friend WithEvents cmdInsertVariable2 As System.Windows.Forms.Button
+	Friend WithEvents lstVariable1 As System.Windows.Forms.ListBox
+	Friend WithEvents lstVariable2 As System.Windows.Forms.ListBox
+	Friend WithEvents grpData As System.Windows.Forms.GroupBox
+	Friend WithEvents lstData As System.Windows.Forms.ListBox
+	Friend WithEvents cmdInsertData As System.Windows.Forms.Button
+	Friend WithEvents tbpStatistics As System.Windows.Forms.TabPage
+	Friend WithEvents exbDataColumn As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+	Friend WithEvents exbDataFactor As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+	Friend WithEvents exbReportWindow As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+	Friend WithEvents exbReportRegional As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+End Class

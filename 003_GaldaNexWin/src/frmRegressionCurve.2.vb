@@ -1,0 +1,10 @@
+Option Strict Off
+Option Explicit On
+
+Imports VB = Microsoft.VisualBasic
+Imports Infragistics.Win
+
+Partial Public Class frmRegressionCurve
+	Inherits System.Windows.Forms.Form
+	
+End Class
