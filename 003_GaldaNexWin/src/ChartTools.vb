@@ -305,7 +305,7 @@ Public Module ChartTools
                 .Style.Font = New Font("Arial", 12)
                 ' StrCmp treats Nothing as equal to "", so a title that is Nothing or empty hides
                 ' the header even when ShowChartTitle is set.
-                .Visible = Box.ShowChartTitle AndAlso StrCmp(.Text, "") <> 0
+                .Visible = Box.ShowChartTitle AndAlso StrComp(.Text, "") <> 0
             End With
             If Box.ShowValueLabels Then
                 ' PointLabels needs at least PointCount entries. The default array holds only one.
@@ -334,7 +334,7 @@ Public Module ChartTools
                     .Header.Text = VST.mainres.GetString("chart.title.mean.stddev")
             End Select
             .Header.Text = Interval.ChartTitle
-            .Header.Visible = Interval.ShowChartTitle AndAlso StrCmp(.Header.Text, "") <> 0
+            .Header.Visible = Interval.ShowChartTitle AndAlso StrComp(.Header.Text, "") <> 0
             .Header.Style.Font = New Font("Arial", 12)
             With .ChartArea.Style
                 .BackColor = Color.LightYellow
@@ -390,7 +390,7 @@ Public Module ChartTools
                 .Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.NoBorder
                 .Style.Font = New Font("Arial", 12)
                 .Text = PlotScatter.ChartTitle
-                .Visible = PlotScatter.ShowChartTitle AndAlso StrCmp(.Text, "") <> 0
+                .Visible = PlotScatter.ShowChartTitle AndAlso StrComp(.Text, "") <> 0
             End With
             .Footer.Visible = False
             With .ChartArea
@@ -450,9 +450,9 @@ Public Module ChartTools
                 .Style.Border.BorderStyle = C1.Win.C1Chart.BorderStyleEnum.NoBorder
                 ' The resource title is the fallback, and a non-empty ChartTitle replaces it.
                 .Text = VST.mainres.GetString("chart.bar")
-                If StrCmp(ChartPlot.ChartTitle, "") <> 0 Then .Text = ChartPlot.ChartTitle
+                If StrComp(ChartPlot.ChartTitle, "") <> 0 Then .Text = ChartPlot.ChartTitle
                 .Style.Font = New Font("Arial", 12)
-                .Visible = ChartPlot.ShowChartTitle AndAlso StrCmp(.Text, "") <> 0
+                .Visible = ChartPlot.ShowChartTitle AndAlso StrComp(.Text, "") <> 0
             End With
             For i = 0 To ChartPlot.PointCount - 1
                 ValueLabel = .ChartArea.AxisX.ValueLabels.AddNewLabel

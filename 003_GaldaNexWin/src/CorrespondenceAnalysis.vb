@@ -11,8 +11,8 @@ Public Class CorrespondenceAnalysis
     Private m_OutputFile As String
     Private m_Param As StatInfo
     Private m_Factor As SheetView
-    Private m_ColumnHeader As ColumnHeader
-    Private m_RowHeader As RowHeader
+    Private m_ColumnHeader As FarPoint.Win.Spread.ColumnHeader
+    Private m_RowHeader As FarPoint.Win.Spread.RowHeader
 
     Public RoutineException As Exception
     ''' <summary>

@@ -35,7 +35,7 @@ Partial Public Class frmNonParamKW
 
         STAT.Windows9XCheckedListBox(Me)
 
-        Dim col As Column 'indicates column
+        Dim col As FarPoint.Win.Spread.Column 'indicates column
         Dim digit As String 'indicates each Digit after decimal
         ' The active MDI child must be a frmBook. This line runs before the Try, so a failed
         ' cast is not caught by the handler below.

@@ -176,6 +176,13 @@ Public Module STAT
         All = 3
     End Enum
 
+    ''' <summary>
+    ''' PlaySound flags: play the file in the background, with no default sound.
+    ''' </summary>
+    Public Enum SoundMode
+        PlayFileThread = VST.SND_ASYNC Or VST.SND_NODEFAULT
+    End Enum
+
     Public Enum ActionFind
         vstFind = 0
         vstNext = 1
@@ -1017,7 +1024,7 @@ Public Module STAT
     ''' adding a cell type. Percent is followed by one space and General by three, so prefix widths
     ''' differ.
     ''' </summary>
-    Public Function GetColumnText(ByVal Column As Column) As String
+    Public Function GetColumnText(ByVal Column As FarPoint.Win.Spread.Column) As String
         With Column
             If .CellType Is Nothing Then
                 Return "   " & .Label
@@ -1046,7 +1053,7 @@ Public Module STAT
     ''' <summary>
     ''' Same text, and also returns the matching ColumnType through the ByRef argument.
     ''' </summary>
-    Public Function GetColumnText(ByVal Column As Column, ByRef ColumnType As ColumnType) As String
+    Public Function GetColumnText(ByVal Column As FarPoint.Win.Spread.Column, ByRef ColumnType As ColumnType) As String
         With Column
             If .CellType Is Nothing Then
                 ColumnType = STAT.ColumnType.None
@@ -1187,7 +1194,7 @@ Public Module STAT
     ''' </summary>
     Public Function ColumnMoveCopy(ByVal fromVariable As Variable, ByVal toVariable As Variable, ByVal Effect As DragDropEffects, Optional ByVal Overwrite As Boolean = True) As Boolean
         Dim toColumnIndex As Integer = toVariable.ColumnIndex
-        Dim fromColumn As Column = fromVariable.Column
+        Dim fromColumn As FarPoint.Win.Spread.Column = fromVariable.Column
         Dim fromSheet As SheetView = fromVariable.Parent.owner
         Dim toSheet As SheetView = toVariable.Parent.owner
 
@@ -1227,7 +1234,7 @@ Public Module STAT
             Else
                 ' Across sheets the column properties are copied one by one onto the existing
                 ' target column; the cell values follow below through the clip text.
-                Dim Column As Column = .Columns(toColumnIndex)
+                Dim Column As FarPoint.Win.Spread.Column = .Columns(toColumnIndex)
                 Column.Width = fromColumn.Width
                 Column.CellType = fromColumn.CellType
                 Column.Label = fromColumn.Label
@@ -1289,7 +1296,7 @@ Public Module STAT
     ''' The clip text holds one CR LF pair per row, so a column with no values is exactly 2
     ''' characters per row: with RowCount 3 that is 6.
     ''' </summary>
-    Public Function ColumnIsEmpty(ByVal Column As Column, ByVal Sheet As SheetView) As Boolean
+    Public Function ColumnIsEmpty(ByVal Column As FarPoint.Win.Spread.Column, ByVal Sheet As SheetView) As Boolean
         With Sheet
             Return .GetClipValue(-1, Column.Index, -1, 1).Length = 2 * .RowCount
         End With
@@ -1314,8 +1321,8 @@ Public Module STAT
     ''' With Half only columns to the left are searched: the loop stops at the column itself, and
     ''' column 0 has nothing to its left. Without Half any other column with the same label counts.
     ''' </summary>
-    Public Function ColumnNameExist(ByVal Column As Column, Optional ByVal Half As Boolean = False) As Boolean
-        Dim Item As Column
+    Public Function ColumnNameExist(ByVal Column As FarPoint.Win.Spread.Column, Optional ByVal Half As Boolean = False) As Boolean
+        Dim Item As FarPoint.Win.Spread.Column
         With Column
             If Half Then
                 If Column.Index = 0 Then Return False
@@ -1342,7 +1349,7 @@ Public Module STAT
     ''' itself.
     ''' </summary>
     Public Function ColumnNameExist(ByVal Sheet As Sheet, ByVal Index As Integer, ByVal Label As String) As Boolean
-        Dim Item As Column
+        Dim Item As FarPoint.Win.Spread.Column
         For Each Item In Sheet.owner.Columns
             If Item.Label = Label AndAlso Item.Index <> Index Then Return True
         Next
@@ -1445,14 +1452,14 @@ Public Module STAT
     ''' Assigns the label, appends a free "~n" suffix when another column already uses it, and
     ''' returns the label actually set.
     ''' </summary>
-    Public Function ColumnSetLabel(ByVal ColumnLabel As String, ByVal Column As Column, ByVal SheetView As SheetView) As String
+    Public Function ColumnSetLabel(ByVal ColumnLabel As String, ByVal Column As FarPoint.Win.Spread.Column, ByVal SheetView As SheetView) As String
         Column.Label = ColumnLabel
         If ColumnNameExist(Column) Then Column.Label = Column.Label + ColumnGetFreeSuffixe(SheetView)
         Return Column.Label
     End Function
 
     Public Function ColumnSetLabel(ByVal ColumnLabel As String, ByVal ColumnIndex As Integer, ByVal SheetView As SheetView) As String
-        Dim Column As Column = SheetView.Columns(ColumnIndex)
+        Dim Column As FarPoint.Win.Spread.Column = SheetView.Columns(ColumnIndex)
         Column.Label = ColumnLabel
         If ColumnNameExist(Column) Then Column.Label = Column.Label + ColumnGetFreeSuffixe(SheetView)
         Return Column.Label
@@ -2181,7 +2188,7 @@ Public Module STAT
                 ' No name in original formula,
                 ' replace name with first cell reference [A1, A2, ...]
 
-                Dim Column As Column
+                Dim Column As FarPoint.Win.Spread.Column
                 For Each Column In .Columns
 
                     If Column.Index > .NonEmptyColumnCount Then Exit For
@@ -2546,7 +2553,7 @@ Public Module STAT
     ''' <summary>
     ''' Returns Nothing when no list row shows that column.
     ''' </summary>
-    Public Function GetListViewItemFrom(ByVal Column As Column) As ListViewItem
+    Public Function GetListViewItemFrom(ByVal Column As FarPoint.Win.Spread.Column) As ListViewItem
         Dim Item As ListViewItem
         For Each Item In fMainForm.lvwSession.Items
             If TypeOf Item.Tag Is Variable AndAlso CType(Item.Tag, Variable).Column Is Column Then
@@ -2627,7 +2634,7 @@ Public Module STAT
                 Dim Sheet As SheetView = CType(Node.Tag, Sheet).owner
                 Dim Size As Integer = Sheet.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
                 Dim Variable As Variable
-                Dim Column As Column
+                Dim Column As FarPoint.Win.Spread.Column
 
                 For Each Column In Sheet.Columns
                     ' Columns after the last one holding data are not listed.

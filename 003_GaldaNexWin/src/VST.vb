@@ -242,6 +242,20 @@ Public Module VST
     Public Const SND_NOSTOP As Short = &H10
     Public Const SND_MEMORY As Short = &H4
 
+    ''' <summary>
+    ''' The same PlaySound flags under the names some dialogs use.
+    ''' </summary>
+    Public Class WaveXS
+        Public Enum fdwSound
+            ASYNC = SND_ASYNC
+            NODEFAULT = SND_NODEFAULT
+        End Enum
+    End Class
+
+    Public Enum SND_TYPE
+        SND_WAVE = SND_ASYNC Or SND_NODEFAULT
+    End Enum
+
     ' WINMM.DLL
     Public Declare Function PlaySound Lib "WINMM.DLL" Alias "PlaySoundA" (ByVal lpszSoundName As String, ByRef hmod As Integer, ByVal uFlags As Integer) As Integer
 #End Region

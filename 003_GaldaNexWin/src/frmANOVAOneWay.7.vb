@@ -529,11 +529,11 @@ Partial Public Class frmANOVAOneWay
                                         SSB = CDbl(mPt.tInverse(Level, iObj(i) - 1, Tails)) * Math.Sqrt(muest2(i)) / Math.Sqrt(iObj(i))
                                         ChartValues(0)(i) = muest1(i) - SSB
                                         ChartValues(2)(i) = muest1(i) + SSB
-                                    Case ChartTools.AutoError.Standard_Error
+                                    Case ChartTools.AutoError.stderr
                                         SSB = Math.Sqrt(muest2(i) / iObj(i)) * Multiplier
                                         ChartValues(0)(i) = muest1(i) - SSB
                                         ChartValues(2)(i) = muest1(i) + SSB
-                                    Case ChartTools.AutoError.Standard_Deviation
+                                    Case ChartTools.AutoError.stdev
                                         SSB = Math.Sqrt(muest2(i)) * Multiplier
                                         ChartValues(0)(i) = muest1(i) - SSB
                                         ChartValues(2)(i) = muest1(i) + SSB

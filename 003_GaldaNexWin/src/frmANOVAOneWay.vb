@@ -131,7 +131,7 @@ Partial Public Class frmANOVAOneWay
     ''' </summary>
     Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
     Private m_Source As ListBox
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.DoubleColumn
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_HelpTopic As String = "ANOVAOneWay.html"
     ''' <summary>
     ''' The "#posthoc" fragment opens the same page as the main topic at an anchor, so the anchor

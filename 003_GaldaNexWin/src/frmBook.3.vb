@@ -446,7 +446,7 @@ Partial Public Class frmBook
 
     End Function
 
-    Private Sub mVoice_Sentence(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal CharacterPosition As Integer, ByVal Length As Integer)
+    Private Sub mVoice_Sentence(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal CharacterPosition As Integer, ByVal Length As Integer) Handles mVoice.Sentence
         Dim M_StatusPanel As Infragistics.Win.UltraWinStatusBar.UltraStatusPanel
 
         Try
@@ -459,7 +459,7 @@ Partial Public Class frmBook
     End Sub
 
 
-    Private Sub mVoice_EndStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object)
+    Private Sub mVoice_EndStream(ByVal StreamNumber As Integer, ByVal StreamPosition As Object) Handles mVoice.EndStream
         ' Only the last stream resets and hides the progress display.
         If StreamNumber = VoiceCount Then InitializeVoice(False)
     End Sub

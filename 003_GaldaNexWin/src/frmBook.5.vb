@@ -535,9 +535,11 @@ Partial Public Class frmBook
     End Function
 
     Private Function ColumnStat(ByVal Stat As RangeStat) As Boolean
+        Return RangeStatMessage(Stat, True)
     End Function
 
     Private Function RowStat(ByVal Stat As RangeStat) As Boolean
+        Return RangeStatMessage(Stat, False)
     End Function
 
     ''' <summary>

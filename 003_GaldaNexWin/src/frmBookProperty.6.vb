@@ -66,7 +66,7 @@ Partial Public Class frmBookProperty
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
-    Private Sub vspTabStripRatio_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
+    Private Sub vspTabStripRatio_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles vspTabStripRatio.Scroll
         With vspTabStripRatio
             ' The vertical bar is read inverted, so moving the thumb up raises the ratio. If
             ' Maximum is 100 and Value is 30, the text shows "70%", because FormatPercent
@@ -74,7 +74,7 @@ Partial Public Class frmBookProperty
             txtTabStripRatio.Text = FormatPercent((.Maximum - .Value) / 100, 0)
         End With
     End Sub
-    Private Sub txtTabStripRatio_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTabStripRatio_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTabStripRatio.Leave
         With txtTabStripRatio
             Dim lVal As Double = STAT.CVal(.Text.Trim)
             ' Anything below 0 or above 100 falls back to 50. CInt then rounds to the nearest even

@@ -21,7 +21,7 @@ Partial Public Class frmChartWizard
 
         Dim IRow As Integer
 
-        Dim col As Column
+        Dim col As FarPoint.Win.Spread.Column
         
         Dim S As Sheet = New Sheet(CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, _
                                    CType(VST.fMainForm.ActiveMdiChild, frmBook))

@@ -74,7 +74,7 @@ Partial Public Class frmChi2Pearson
     ''' <summary>
     ''' Starts as Numeric and keeps that value until something assigns another column type.
     ''' </summary>
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Numeric
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 
     ''' <summary>
     ''' Separate help pages: one for picking variables, one for the test itself.

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports GaldaNex.STAT
 Imports FarPoint.Win.Spread
-Imports XDataCoding
+Imports GaldaNex.Win.XDataCoding
 Partial Public Class frmCode
 	Inherits System.Windows.Forms.Form
 

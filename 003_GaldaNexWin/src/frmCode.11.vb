@@ -1,3 +1,4 @@
+Imports GaldaNex.Win.XDataCoding
 Imports FarPoint.Win
 
 Imports System.Data.OleDb

@@ -37,7 +37,7 @@ Partial Public Class frmContingencyBowker
                 Exit Sub
             Else
                 For Each dtStruct As XSheet In .Items
-                    For Each col As Column In dtStruct.SheetView.Columns
+                    For Each col As FarPoint.Win.Spread.Column In dtStruct.SheetView.Columns
                         ' Every column of every selected sheet must be numeric, not only the
                         ' columns in the used range.
                         If Not New Variable(col, Nothing).IsNumeric Then

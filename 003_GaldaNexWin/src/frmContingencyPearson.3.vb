@@ -384,4 +384,7 @@ Partial Public Class frmContingencyPearson
         hlpevent.Handled = True
         STAT.ShowHelpTopic(Me, m_HelpTopicSelectVariable)
     End Sub
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
 End Class

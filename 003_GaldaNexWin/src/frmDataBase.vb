@@ -88,6 +88,82 @@ Public Class frmDataBase
         End If
     End Sub
 
+    ''' <summary>
+    ''' The data source box holds an ODBC connection string; a bare name is taken as a DSN.
+    ''' </summary>
+    Private Sub cmdConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        m_ConnectionString = txtDataSource.Text.Trim
+        If m_ConnectionString <> "" AndAlso m_ConnectionString.IndexOf("="c) < 0 Then m_ConnectionString = "DSN=" & m_ConnectionString
+        UpdateTableList()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the selected table's columns, all selected, and writes the query for the whole table.
+    ''' m_Exit keeps lstColumn_SelectedIndexChanged from rewriting the SQL meanwhile.
+    ''' </summary>
+    Private Sub lstTables_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If lstTables.SelectedIndex < 0 Then Exit Sub
+        Dim l_DBConnection As New Connection
+        Try
+            m_Exit = True
+            lstColumn.Items.Clear()
+            txtSQL.Text = "SELECT * FROM " & """" & lstTables.SelectedItem.ToString & """"
+            l_DBConnection.Open(m_ConnectionString)
+            With l_DBConnection.Execute(m_CommandText)
+                For l_Index As Integer = 0 To .Fields.Count - 1
+                    lstColumn.SetSelected(lstColumn.Items.Add(.Fields(l_Index).Name), True)
+                Next
+                .Close()
+            End With
+        Catch ex As Exception
+            VST.SetMessage(ex)
+        Finally
+            l_DBConnection.Close()
+            m_Exit = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs the query and copies its rows into the first sheet of a new data book, the field
+    ''' names as column labels.
+    ''' </summary>
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If m_ConnectionString = "" OrElse m_CommandText = "" Then Exit Sub
+        Dim l_DBConnection As New Connection
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            l_DBConnection.Open(m_ConnectionString)
+            Dim l_Recordset As Recordset = l_DBConnection.Execute(m_CommandText)
+            Dim l_Book As frmBook = VST.fMainForm.NewDataBook(True, 1)
+            Dim l_Row As Integer
+            With l_Book.vspBook.ActiveSheet
+                If .ColumnCount < l_Recordset.Fields.Count Then .ColumnCount = l_Recordset.Fields.Count
+                For l_Index As Integer = 0 To l_Recordset.Fields.Count - 1
+                    .Columns(l_Index).Label = l_Recordset.Fields(l_Index).Name
+                Next
+                While Not l_Recordset.EOF
+                    If l_Row >= .RowCount Then .RowCount = l_Row + 1
+                    For l_Index As Integer = 0 To l_Recordset.Fields.Count - 1
+                        If Not IsDBNull(l_Recordset.Fields(l_Index).Value) Then .Cells(l_Row, l_Index).Value = l_Recordset.Fields(l_Index).Value
+                    Next
+                    l_Row += 1
+                    l_Recordset.MoveNext()
+                End While
+            End With
+            l_Recordset.Close()
+            l_Book.msDSN = m_ConnectionString
+            If lstTables.SelectedIndex >= 0 Then l_Book.msTable = lstTables.SelectedItem.ToString
+            l_Book.SetChange(True)
+            DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.Close()
+        Catch ex As Exception
+            VST.SetMessage(ex)
+        Finally
+            l_DBConnection.Close()
+            Cursor.Current = Cursors.Default
+        End Try
+    End Sub
+
     Private Sub txtSQL_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSQL.TextChanged
         m_CommandText = txtSQL.Text.Trim
     End Sub

@@ -6,7 +6,7 @@ Public Class frmDataType
     Private m_HelpTopic As String = "DataBookCellType.html"
     Public CurrentBook As frmBook
     Public CurrentSheetView As SheetView
-    Public CurrentColumn As Column
+    Public CurrentColumn As FarPoint.Win.Spread.Column
 #Region " Data Type Setting "
     Private Sub frmDataType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cboDataBook.DisplayMember = "Text"
@@ -110,7 +110,7 @@ Public Class frmDataType
         CurrentSheetView = CType(cboSheet.SelectedItem, XData).Data
         ' Taken before the list is built so the sheet's active column can be preselected.
         CurrentColumn = CurrentSheetView.ActiveColumn
-        Dim Column As Column, Selected As Integer
+        Dim Column As FarPoint.Win.Spread.Column, Selected As Integer
         Dim Sht As New Sheet(CurrentSheetView, CurrentBook)
         cboColumn.Items.Clear()
         ' Cleared because no column may end up selected.

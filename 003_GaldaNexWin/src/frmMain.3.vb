@@ -194,7 +194,7 @@ Partial Public Class frmMain
             VST.SetMessage(ex)
         End Try
     End Function
-    Private Function GetTypeCompareFrom(ByVal ColumnHeader As ColumnHeader) As TypeCompare
+    Private Function GetTypeCompareFrom(ByVal ColumnHeader As System.Windows.Forms.ColumnHeader) As TypeCompare
         ' Columns are matched by reference. Index sorts as numbers, Created and Modified sort as
         ' dates, and every other column sorts as text.
         If ColumnHeader Is clhIndex Then Return TypeCompare.IntegerSort

@@ -52,7 +52,7 @@ Partial Public Class frmMain
                 c = CType(e.Tool, TextBoxTool).Text.Trim
                 ' Text without a leading "=" is not a formula; Enter is still marked handled below
                 ' and nothing is written.
-                If Left(c, 1) = "=" Then
+                If Microsoft.VisualBasic.Left(c, 1) = "=" Then
                     Dim toValidate As String = Mid(c, 2)
 
                     ' The formula is parsed in a throwaway sheet, so a syntax error raises

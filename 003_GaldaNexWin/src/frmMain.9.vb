@@ -186,7 +186,7 @@ Partial Public Class frmMain
     Private Sub lvwSession_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwSession.ColumnClick
 
         ' Get the header of the clicked column.
-        Dim headerType As ColumnHeader
+        Dim headerType As System.Windows.Forms.ColumnHeader
         headerType = Me.lvwSession.Columns(e.Column)
 
         ' Use the ListViewItemComparer object, specifying column and type of sorting.

@@ -23,7 +23,7 @@ Partial Public Class frmMultivariateMCA
 
 	Private Sub frmMultivariateMCA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lstListSelect As ArrayList
-        Dim column As Column
+        Dim column As FarPoint.Win.Spread.Column
         ' The active MDI child must be a frmBook; this line sits outside the Try, so any other
         ' child makes the cast throw out of Load.
         Dim oSheet As New Sheet(CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, CType(fMainForm.ActiveMdiChild, frmBook))

@@ -63,7 +63,7 @@ Partial Public Class frmMultivariatePCA
             ddbSuppData.PopupItem = pccStat
 
             With DirectCast(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
-                For Each mColumn As Column In .Columns
+                For Each mColumn As FarPoint.Win.Spread.Column In .Columns
                     ' Only the first NonEmptyColumnCount columns are listed; the loop stops at the
                     ' first column whose index reaches that count.
                     If mColumn.Index >= .NonEmptyColumnCount Then Exit For

@@ -26,7 +26,7 @@ Partial Public Class frmMultivariateSCA
         ' This runs before the Try, so a failure here is not reported through SetMessage. The
         ' active MDI child must be a frmBook with an active sheet.
         Dim mySheet As New Sheet(CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, CType(fMainForm.ActiveMdiChild, frmBook))
-        Dim colVariable As Column
+        Dim colVariable As FarPoint.Win.Spread.Column
         Dim aryVariable As New ArrayList
         Try
             ' Add returns the new index, so indexing the list with it gives back the selector just

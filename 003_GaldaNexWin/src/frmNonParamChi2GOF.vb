@@ -106,7 +106,7 @@ Partial Public Class frmNonParamChi2GOF
 	Private m_CancelDecimalKey As Boolean
 	Private m_InsertData As Boolean = True
 	Private m_Source As ListBox
-	Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Numeric
+	Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 	''' <summary>
 	''' Created at declaration, so the list is empty, never Nothing, before any entry is added.
 	''' </summary>

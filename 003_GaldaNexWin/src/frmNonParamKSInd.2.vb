@@ -54,7 +54,7 @@ Partial Public Class frmNonParamKSInd
                 .SelectedIndex = 2
             End With
             Dim MActiveSheet As FarPoint.Win.Spread.SheetView = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
-            For Each Dcol As Column In MActiveSheet.Columns
+            For Each Dcol As FarPoint.Win.Spread.Column In MActiveSheet.Columns
                 ' Columns are taken in index order, and the loop stops at the first one at or
                 ' beyond NonEmptyColumnCount, so trailing empty columns are never offered as
                 ' variables.

@@ -61,21 +61,21 @@ Partial Public Class frmNonParamKSOne
         End If
         ' Validate distribution parameter
 
-        If (m_Distribution.Item(0) Is "" And m_Distribution.ParamCount > 0) Then
+        If (m_Distribution.ParamValue(0) Is "" And m_Distribution.ParamCount > 0) Then
             tabOptions.SelectedTab = tbpHypothesis
             MsgBox(localres.GetString("variable.distribution.parameter"), MsgBoxStyle.Critical)
             txtParam0.Focus()
             ActivateTimer(txtParam0, Nothing)
             Return
         End If
-        If (m_Distribution.Item(1) Is "" And m_Distribution.ParamCount > 1) Then
+        If (m_Distribution.ParamValue(1) Is "" And m_Distribution.ParamCount > 1) Then
             tabOptions.SelectedTab = tbpHypothesis
             MsgBox(localres.GetString("variable.distribution.parameter"), MsgBoxStyle.Critical)
             txtParam1.Focus()
             ActivateTimer(txtParam1, Nothing)
             Return
         End If
-        If (m_Distribution.Item(2) Is "" And m_Distribution.ParamCount > 2) Then
+        If (m_Distribution.ParamValue(2) Is "" And m_Distribution.ParamCount > 2) Then
             tabOptions.SelectedTab = tbpHypothesis
             MsgBox(localres.GetString("variable.distribution.parameter"), MsgBoxStyle.Critical)
             txtParam2.Focus()
@@ -393,7 +393,7 @@ Partial Public Class frmNonParamKSOne
                             ' 0.25 = 0.05.
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.betainverse(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.betainverse(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -417,7 +417,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.Gumbel
                             For iStart = 1 To iRowLast
                                 d = dData(iStart - 1)
-                                p = oMath.gumbelcdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.gumbelcdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -438,7 +438,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.ChiSquare
                             For iStart = 1 To iRowLast
                                 d = dData(iStart - 1)
-                                p = oMath.chisquarecdf(d, m_Distribution.Item(0))
+                                p = oMath.chisquarecdf(d, m_Distribution.ParamValue(0))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -457,7 +457,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.Exponential
                             For iStart = 1 To iRowLast
                                 d = dData(iStart - 1)
-                                p = oMath.exponentialcdf(d, m_Distribution.Item(0))
+                                p = oMath.exponentialcdf(d, m_Distribution.ParamValue(0))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -476,7 +476,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.Gamma
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.gammacdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.gammacdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -495,7 +495,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.Normal
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.normalcdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.normalcdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -514,7 +514,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.F
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.fcdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.fcdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -534,7 +534,7 @@ Partial Public Class frmNonParamKSOne
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
                                 ' Only the first parameter is passed to the t CDF.
-                                p = oMath.tCDF(d, m_Distribution.Item(0), 2)
+                                p = oMath.tCDF(d, m_Distribution.ParamValue(0), 2)
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -553,7 +553,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.LogNormal
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.lognormalcdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.lognormalcdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
 
                                 If d > dDMin Then
@@ -573,7 +573,7 @@ Partial Public Class frmNonParamKSOne
                         Case DistributionFunction.Weibull
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.weibullcdf(d, m_Distribution.Item(0), m_Distribution.Item(1))
+                                p = oMath.weibullcdf(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d
@@ -609,13 +609,13 @@ Partial Public Class frmNonParamKSOne
                     ' above.
                     If m_Distribution.ParamCount > 0 Then
 
-                        sFit = sFit & m_Distribution.ParamText(0) & " = " & m_Distribution.Item(0).ToString & vbTab
+                        sFit = sFit & m_Distribution.ParamText(0) & " = " & m_Distribution.ParamValue(0).ToString & vbTab
                     End If
                     If m_Distribution.ParamCount > 1 Then
-                        sFit = sFit & "; " & m_Distribution.ParamText(1) & " = " & m_Distribution.Item(1).ToString & vbTab
+                        sFit = sFit & "; " & m_Distribution.ParamText(1) & " = " & m_Distribution.ParamValue(1).ToString & vbTab
                     End If
                     If m_Distribution.ParamCount > 2 Then
-                        sFit = sFit & "; " & m_Distribution.ParamText(2) & " = " & m_Distribution.Item(2).ToString & vbTab
+                        sFit = sFit & "; " & m_Distribution.ParamText(2) & " = " & m_Distribution.ParamValue(2).ToString & vbTab
                     End If
                     sFit = sFit & vbCrLf
 

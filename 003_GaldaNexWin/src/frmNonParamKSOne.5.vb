@@ -22,9 +22,9 @@ Partial Public Class frmNonParamKSOne
         ' The text is rewritten with the parsed value before it is stored.
         t.Text = STAT.CVal(t.Text).ToString
         With m_Distribution
-            If sender Is txtParam0 Then .Param(0) = txtParam0.Text
-            If sender Is txtParam1 Then .Param(1) = txtParam1.Text
-            If sender Is txtParam2 Then .Param(2) = txtParam2.Text
+            If sender Is txtParam0 Then .ParamValue(0) = txtParam0.Text
+            If sender Is txtParam1 Then .ParamValue(1) = txtParam1.Text
+            If sender Is txtParam2 Then .ParamValue(2) = txtParam2.Text
         End With
     End Sub
 
@@ -147,9 +147,9 @@ Partial Public Class frmNonParamKSOne
                 lblParam0.Text = .ParamText(0)
                 lblParam1.Text = .ParamText(1)
                 lblParam2.Text = .ParamText(2)
-                txtParam0.Text = .Param(0).ToString
-                txtParam1.Text = .Param(1).ToString
-                txtParam2.Text = .Param(2).ToString
+                txtParam0.Text = .ParamValue(0).ToString
+                txtParam1.Text = .ParamValue(1).ToString
+                txtParam2.Text = .ParamValue(2).ToString
             End With
         End If
     End Function

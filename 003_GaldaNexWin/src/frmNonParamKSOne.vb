@@ -99,7 +99,7 @@ Partial Public Class frmNonParamKSOne
     Private m_CancelDecimalKey As Boolean
     Private m_InsertData As Boolean = True
     Private m_Source As ListBox
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.DiscreteDefinedContinuous
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_Distribution As Distribution
 
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"

@@ -82,7 +82,7 @@ Partial Public Class frmNonParamKW
 	''' </summary>
 	Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
 	Private m_Source As ListBox
-	Private m_NumericType As STAT.ColumnType = STAT.ColumnType.AllNumeric
+	Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 	Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
 	Dim m_HelpTopic As String = "noparamkw.html"
 	Public Report As frmReport

@@ -85,7 +85,7 @@ Partial Public Class frmNonParamMW
                 .SelectedIndex = 2
             End With 'cboNegativeNumbers
 
-            Dim Col As Column
+            Dim Col As FarPoint.Win.Spread.Column
             With DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
                 For Each Col In .Columns
                     ' Columns enumerates every column of the sheet, so the loop stops at

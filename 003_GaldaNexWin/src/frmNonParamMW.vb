@@ -119,7 +119,7 @@ Partial Public Class frmNonParamMW
     ''' Two-sided until the user picks another direction.
     ''' </summary>
     Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Response
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 
     ''' <summary>
     ''' Both help topics are bare file names and are resolved by whatever help viewer receives them.

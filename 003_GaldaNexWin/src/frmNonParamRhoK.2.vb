@@ -11,25 +11,6 @@ Partial Public Class frmNonParamRhoK
 
     Inherits System.Windows.Forms.Form
 
-    Private m_Loading As Boolean
-
-    Friend WithEvents cmdOK As System.Windows.Forms.Button
-    Friend WithEvents txtLevel As System.Windows.Forms.TextBox
-    Friend WithEvents lstStatistic As System.Windows.Forms.CheckedListBox
-    Friend WithEvents cboWindow As System.Windows.Forms.ComboBox
-    Friend WithEvents txtTitle As System.Windows.Forms.TextBox
-    Friend WithEvents cmdTabSet As System.Windows.Forms.Button
-    Friend WithEvents cmdTabClear As System.Windows.Forms.Button
-    Friend WithEvents cboTabStop As System.Windows.Forms.ComboBox
-    Friend WithEvents cboLeadingDigit As System.Windows.Forms.ComboBox
-    Friend WithEvents cboNegativeNumbers As System.Windows.Forms.ComboBox
-    Friend WithEvents cboDigitsAfterDecimal As System.Windows.Forms.ComboBox
-    Friend WithEvents cboGroupDigits As System.Windows.Forms.ComboBox
-    Friend WithEvents lstVariable As System.Windows.Forms.ListBox
-    Friend WithEvents lstVariable1 As System.Windows.Forms.ListBox
-    Friend WithEvents lstVariable2 As System.Windows.Forms.ListBox
-    Friend WithEvents lstFactor As System.Windows.Forms.ListBox
-    Friend WithEvents lstData As System.Windows.Forms.ListBox
 
     Private Sub frmNoParamRhoK_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -46,7 +27,7 @@ Partial Public Class frmNonParamRhoK
         'Windows9X_Patch - CheckedListBox  
         Call STAT.Windows9XCheckedListBox(Me)
 
-        Dim c As Column
+        Dim c As FarPoint.Win.Spread.Column
         Dim enumTabStop As String
         ' This runs before the Try, so an active child that is not a frmBook raises out of Load
         ' instead of reaching VST.SetMessage.

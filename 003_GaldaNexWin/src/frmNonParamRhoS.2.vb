@@ -16,7 +16,7 @@ Partial Public Class frmNonParamRhoS
 		
 		STAT.Windows9XCheckedListBox(Me)
 
-		Dim i As Column
+		Dim i As FarPoint.Win.Spread.Column
 		Dim s As String
         ' This cast runs outside the Try block, so it needs the active MDI child to be a frmBook;
         ' a failure here is not passed to VST.SetMessage.

@@ -32,7 +32,7 @@ Partial Class frmNonParamRhoS
     Private m_InsertData As Boolean = True
     Private m_Source As System.Windows.Forms.ListBox
     Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
-    Private m_ResponseType As STAT.ColumnType = STAT.ColumnType.Numeric
+    Private m_ResponseType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Private m_HelpTopic As String = "noparamrhos.html"
     Public Report As frmReport

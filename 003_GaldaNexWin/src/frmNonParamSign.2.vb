@@ -20,18 +20,16 @@ Partial Public Class frmNonParamSign
         currentSheet = New Sheet(CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, CType(VST.fMainForm.ActiveMdiChild, frmBook))
         Try
             Dim dap As Statistic
-            With STAT
-                If Not .DigitsAfterDecimalActivated Then
-                    .InitializeDigitsAfterDecimal()
+                If Not STAT.DigitsAfterDecimalActivated Then
+                    STAT.InitializeDigitsAfterDecimal()
                 End If
-                For Each s In .DigitsAfterDecimals
+                For Each s In STAT.DigitsAfterDecimals
                     cboDigitsAfterDecimal.Items.Add(s)
                 Next s
                 ' Selecting index 0 on an empty list would throw, hence the count check.
                 If cboDigitsAfterDecimal.Items.Count > 0 Then
                     cboDigitsAfterDecimal.SelectedIndex = 0
                 End If
-            End With
 
             cboLeadingDigit.DisplayMember = "Text"
             cboGroupDigits.DisplayMember = "Text"
@@ -84,16 +82,14 @@ Partial Public Class frmNonParamSign
                 If .Items.Count > 0 Then .SetSelected(0, True)
             End With
 
-            With STAT
-                If Not .StatisticActivated Then .InitializeStatistic()
-                For Each dap In .Statistics
+                If Not STAT.StatisticActivated Then STAT.InitializeStatistic()
+                For Each dap In STAT.Statistics
                     With lstStatistic
                         ' Items.Add returns the new item's index, which is used at once to restore
                         ' the item's MRUStat check state.
                         .SetItemChecked(.Items.Add(dap), dap.MRUStat)
                     End With
                 Next dap
-            End With
             lstStatistic.CheckOnClick = VST.optCheckOnClickStatistic
 
             ' Val always reads a period as the decimal point, and ToString writes it back in the

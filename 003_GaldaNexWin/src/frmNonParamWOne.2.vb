@@ -9,10 +9,8 @@ Partial Public Class frmNonParamWOne
     End Sub
 
     Private Sub frmNoParamWOne_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        With VST
             ' An expired license leaves the dialog usable but blocks running the test.
-            cmdOK.Enabled = Not .CurrentLicense.Expired
-        End With
+            cmdOK.Enabled = Not VST.CurrentLicense.Expired
         STAT.Windows9XCheckedListBox(Me)
         ' This runs outside the Try, so the active MDI child must be a frmBook or the cast
         ' exception escapes Load.

@@ -102,7 +102,7 @@ Partial Public Class frmNonParamWOne
     Dim m_Loading As Boolean = True
     Dim m_InsertData As Boolean = True
     Dim m_Source As ListBox
-    Dim m_NumericType As STAT.ColumnType = STAT.ColumnType.ColumnNumeric
+    Dim m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Private m_HelpTopic As String = "noparamwone.html"
 

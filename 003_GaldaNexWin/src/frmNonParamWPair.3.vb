@@ -88,7 +88,7 @@ Partial Public Class frmNonParamWPair
             End With
 
             With DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
-                For Each pColumn As Column In .Columns
+                For Each pColumn As FarPoint.Win.Spread.Column In .Columns
                     ' Only columns whose index is below NonEmptyColumnCount become variables; with
                     ' a count of 3, columns 0 to 2 are listed and the loop stops at column 3.
                     If pColumn.Index >= .NonEmptyColumnCount Then Exit For

@@ -95,7 +95,7 @@ Partial Public Class frmNonParamWPair
     ''' ColumnType values are combined with Or as bit flags, so this one value admits continuous,
     ''' discrete and ordinal columns together as responses.
     ''' </summary>
-    Private m_ResponseType As STAT.ColumnType = STAT.ColumnType.Continuous Or STAT.ColumnType.Discrete Or STAT.ColumnType.Ordinal
+    Private m_ResponseType As STAT.ColumnType = CType(485, STAT.ColumnType)
 
     ''' <summary>
     ''' Help page names are resolved relative to the help system: one for the variable selection

@@ -3,37 +3,6 @@ Option Explicit On
 Partial Public Class frmOptions
     Inherits System.Windows.Forms.Form
 
-    Dim WithEvents OpenFileDlg As OpenFileDialog
-    Private localres As Resources.ResourceManager
-    Private m_Loading As Boolean
-    Private m_HelpTopic As String
-
-    Friend WithEvents chkCheckOnClickVariable As System.Windows.Forms.CheckBox
-    Friend WithEvents chkCheckOnClickStatistic As System.Windows.Forms.CheckBox
-    Friend WithEvents chkFormattedData As System.Windows.Forms.CheckBox
-    Friend WithEvents chkPinFormattedData As System.Windows.Forms.CheckBox
-    Friend WithEvents chkMDIList As System.Windows.Forms.CheckBox
-    Friend WithEvents chkActivateChangedDocument As System.Windows.Forms.CheckBox
-    Friend WithEvents chkSetDefaultTabStop As System.Windows.Forms.CheckBox
-    Friend WithEvents chkResetPointChart As System.Windows.Forms.CheckBox
-    Friend WithEvents txtPath As System.Windows.Forms.TextBox
-    Friend WithEvents lstEvent As System.Windows.Forms.CheckedListBox
-    Friend WithEvents cboToolbarViewStyle As System.Windows.Forms.ComboBox
-    Friend WithEvents cboLanguage As System.Windows.Forms.ComboBox
-    Friend WithEvents lstCulture As System.Windows.Forms.ListBox
-    Friend WithEvents chkFullExMsg As System.Windows.Forms.CheckBox
-    Friend WithEvents chkAppend2Log As System.Windows.Forms.CheckBox
-    Friend WithEvents chkAutoAddColumn As System.Windows.Forms.CheckBox
-    Friend WithEvents rdbNonValidLevelAllow As System.Windows.Forms.RadioButton
-    Friend WithEvents rdbNonValidLevelBeep As System.Windows.Forms.RadioButton
-    Friend WithEvents rdbNonValidLevelAdd As System.Windows.Forms.RadioButton
-    Friend WithEvents chkFormulaOnCell As System.Windows.Forms.CheckBox
-    Friend WithEvents txtMaxMRUItems As System.Windows.Forms.TextBox
-    Friend WithEvents txtMaxWindowsMenuItems As System.Windows.Forms.TextBox
-    Friend WithEvents cboVSTStart As System.Windows.Forms.ComboBox
-    Friend WithEvents chkChartTipName As System.Windows.Forms.CheckBox
-    Friend WithEvents chkChartTipValue As System.Windows.Forms.CheckBox
-    Friend WithEvents chkChartMousePointerCross As System.Windows.Forms.CheckBox
 
    'Formulaire charg
     Private Sub frmOptions_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

@@ -96,7 +96,7 @@ Partial Public Class frmParamTTestOne
 					.LoadFile(GaldaNex.Library.RichText.VST.TabStopConvert(cboTabStop))
 				End If
 				'application header
-				.SelectedText = cHeader & vbCrLf
+				.SelectedText = VST.NEW_BLOCK & vbCrLf
 				'set log header
 				If VST.optLogVSTHeader Then
 					.SelectedText = STAT.SetLogHeader & vbCrLf
@@ -484,17 +484,17 @@ Partial Public Class frmParamTTestOne
 					Next
 					ChartValues(1)(0) = iMean
 					Select Case CInt(CType(Me.cboMeanOption.SelectedItem, XData).Data)
-						Case ChartTools.AutoError.MeanSE
+						Case ChartTools.AutoError.ci
 							' The MeanSE half-width is the same critical t * s / sqrt(n) used for
 							' the confidence bounds.
 							iRes = mpcObj.tInverse(dSig, iCount1 - 1, iTail) * iStd / Math.Sqrt(iCount1)
 							ChartValues(0)(0) = iMean - iRes
 							ChartValues(2)(0) = iMean + iRes
-						Case ChartTools.AutoError.MultipleSD
+						Case ChartTools.AutoError.stdev
 							iRes = iStd * CVal(Me.txtMultiplier.Text)
 							ChartValues(0)(0) = iMean - iRes
 							ChartValues(2)(0) = iMean + iRes
-						Case ChartTools.AutoError.MultipleSE
+						Case ChartTools.AutoError.stderr
 							iRes = iStd / Math.Sqrt(iCount1) * CVal(Me.txtMultiplier.Text)
 							ChartValues(0)(0) = iMean - iRes
 							ChartValues(2)(0) = iMean + iRes

@@ -82,7 +82,7 @@ Partial Public Class frmParamTTestOne
     ''' <summary>
     ''' Standard_Variables is the column type used until this is changed.
     ''' </summary>
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Standard_Variables
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Private m_HelpTopic As String = "ParamTTestOne.html"
 

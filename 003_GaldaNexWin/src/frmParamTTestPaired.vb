@@ -108,7 +108,7 @@ Partial Public Class frmParamTTestPaired
     ''' Defaults to two-sided.
     ''' </summary>
     Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Numeric
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Private m_HelpTopic As String = "ParamTTestPaired.html"
     ''' <summary>

@@ -29,7 +29,7 @@ Partial Public Class frmParamTTestTwo
         Call STAT.Windows9XCheckedListBox(Me)
 
 
-        Dim xVar As Column
+        Dim xVar As FarPoint.Win.Spread.Column
         Dim vVarName As String
         ' This runs before the Try, so an exception from these casts is not passed to SetMessage.
         Dim ps As New Sheet(CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, CType(fMainForm.ActiveMdiChild, frmBook))

@@ -75,7 +75,7 @@ Partial Public Class frmParamTTestTwo
     ''' The hypothesis direction defaults to two-sided until it is changed.
     ''' </summary>
     Private m_Tails As STAT.AlternativeHypothesis = STAT.AlternativeHypothesis.TwoSided
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.Numeric
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 
     ''' <summary>
     ''' These are help page names, not full paths.

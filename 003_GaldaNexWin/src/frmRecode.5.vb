@@ -1,3 +1,4 @@
+Imports GaldaNex.Win.XDataCoding
 Partial Public Class frmRecode
     Inherits System.Windows.Forms.Form
     Private Sub frmCode_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated

@@ -50,7 +50,7 @@ Partial Public Class frmRegister
 
 #End Region
 
-    Private Sub frmRegister_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmRegister_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
 
@@ -81,7 +81,7 @@ Partial Public Class frmRegister
 
     End Sub
 
-    Private Sub frmRegister_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmRegister_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Runs each time the form is activated, so focus returns to the user name whenever the
         ' window regains focus.
         Me.txtUserName.Focus()
@@ -92,7 +92,7 @@ Partial Public Class frmRegister
     ''' Any sender other than cmdNext moves back without validation. Moving forward is blocked while
     ''' the current page's check returns True.
     ''' </summary>
-    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click, cmdBack.Click
 
         Dim tab As UltraTab = Me.tabWizard.SelectedTab
 
@@ -130,7 +130,7 @@ Partial Public Class frmRegister
 
     End Sub
 
-    Private Sub tabWizard_SelectedTabChanged(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs)
+    Private Sub tabWizard_SelectedTabChanged(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles tabWizard.SelectedTabChanged
 
         Dim tab As UltraTab = Me.tabWizard.SelectedTab
 
@@ -228,7 +228,7 @@ Partial Public Class frmRegister
                     .Recipients.Add( _
                         "register@stats-vendor.example", _
                         "Sample Software Company", _
-                        GaldaNex.Library.Email.VST.RecipientType.TO)
+                        GaldaNex.Library.Email.VST.RecipientType.mapToList)
                     .Subject = "GaldaNex Product Registration"
                     .Text = msg
                     .Send()
@@ -260,7 +260,7 @@ Partial Public Class frmRegister
 
     End Sub
 
-    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' The cancellation notice is shown only when the user had chosen to send the registration.
         If chkSendRegistration.Checked Then MsgBox(localres.GetString("register.cancelled"), MsgBoxStyle.Information)
         Close()
@@ -326,34 +326,34 @@ Partial Public Class frmRegister
         Catch ex As RegistrationException
 
             Try
-                GaldaNex.Library.Registration.VST.CurrentEdition = CODE.VSTEdition.Pro
-                GaldaNex.Library.Registration.VST.CurrentLicense = _
+                VST.CurrentEdition = CODE.VSTEdition.Pro
+                VST.CurrentLicense = _
                     New GaldaNex.Library.Registration.License( _
-                        GaldaNex.Library.Registration.VST.CurrentRelease, _
-                        GaldaNex.Library.Registration.VST.CurrentEdition)
+                        VST.CurrentRelease, _
+                        VST.CurrentEdition)
 
                 ' A stored license that will not load is replaced by a fresh trial before the key
                 ' is tried.
-                If Not GaldaNex.Library.Registration.VST.CurrentLicense.Load Then GaldaNex.Library.Registration.VST.CurrentLicense.NewTrial()
+                If Not VST.CurrentLicense.Load Then VST.CurrentLicense.NewTrial()
 
-                If GaldaNex.Library.Registration.VST.CurrentLicense.Activate( _
+                If VST.CurrentLicense.Activate( _
                    Me.txtUserName.Text.Trim, _
                    Me.txtCompany.Text.Trim, _
                    Me.txtCDKey.Text.Trim) Then
 
-                    If GaldaNex.Library.Registration.VST.CurrentLicense.Expired Then
+                    If VST.CurrentLicense.Expired Then
                         MsgBox(VST.mainres.GetString("license.expired"), MsgBoxStyle.Critical)
                         Me.txtUserName.Focus()
                     Else
-                        GaldaNex.Library.Registration.VST.CurrentLicense.IsTrial = False
+                        VST.CurrentLicense.IsTrial = False
 
-                        If IsChanged Then MsgBox(GaldaNex.Library.Registration.VST.mainres.GetString("license.registered") & _
-                                                 GaldaNex.Library.Registration.VST.CurrentLicense.Title & _
+                        If IsChanged Then MsgBox(VST.mainres.GetString("license.registered") & _
+                                                 VST.CurrentLicense.Title & _
                                                  ControlChars.CrLf & _
-                                                 GaldaNex.Library.Registration.VST.CurrentLicense.EditionTitle, _
+                                                 VST.CurrentLicense.EditionTitle, _
                                                  MsgBoxStyle.Information)
 
-                        With GaldaNex.Library.Registration.VST.CurrentLicense
+                        With VST.CurrentLicense
                             m_CompanyName = .Registration.CompanyName
                             m_RegCode = .Registration.RegCode
                             m_Release = .Release
@@ -376,13 +376,13 @@ Partial Public Class frmRegister
                     ' Here CurrentEdition and CurrentLicense become Advanced, but the key is
                     ' checked against a separate BuyNow/Standard license. On success the cached
                     ' details come from that object, not from CurrentLicense.
-                    GaldaNex.Library.Registration.VST.CurrentEdition = CODE.VSTEdition.Advanced
-                    GaldaNex.Library.Registration.VST.CurrentLicense = _
+                    VST.CurrentEdition = CODE.VSTEdition.Advanced
+                    VST.CurrentLicense = _
                         New GaldaNex.Library.Registration.License( _
-                            GaldaNex.Library.Registration.VST.CurrentRelease, _
-                            GaldaNex.Library.Registration.VST.CurrentEdition)
+                            VST.CurrentRelease, _
+                            VST.CurrentEdition)
 
-                    If Not GaldaNex.Library.Registration.VST.CurrentLicense.Load Then GaldaNex.Library.Registration.VST.CurrentLicense.NewTrial()
+                    If Not VST.CurrentLicense.Load Then VST.CurrentLicense.NewTrial()
 
                     Dim fallbackLicense As New License(CODE.VSTRelease.BuyNow, CODE.VSTEdition.Standard)
 
@@ -504,12 +504,12 @@ Partial Public Class frmRegister
     End Function
 
 
-    Private Sub frm_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub frm_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
 
         ' Marking the event handled keeps it from also reaching parent controls.
         hlpevent.Handled = True
 
-        GaldaNex.Library.STAT.ShowHelpTopic(Me, m_HelpTopic)
+        STAT.ShowHelpTopic(Me, m_HelpTopic)
 
     End Sub
 

@@ -72,7 +72,7 @@ Partial Public Class frmRegressionBivariateCoor
 			lstData.DisplayMember = "Text"
 
 			With CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
-				Dim ACol As Column
+				Dim ACol As FarPoint.Win.Spread.Column
 				For Each ACol In .Columns
 					' Exit For assumes columns come in index order, so only columns 0 to
 					' NonEmptyColumnCount - 1 are listed.

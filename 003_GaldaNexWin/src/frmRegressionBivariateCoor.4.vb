@@ -101,35 +101,35 @@ Partial Public Class frmRegressionBivariateCoor
 
             With rtfRichText
                 If Me.cboTabStop.Items.Count > 0 Then Call .LoadFile(GaldaNex.Library.RichText.VST.TabStopConvert(Me.cboTabStop))
-                .SelectedText = "¤" & VST.Newlinecharacter
-                If VST.optLogVSTHeader Then .SelectedText = STAT.SetLogHeader() & VST.Newlinecharacter
+                .SelectedText = "¤" & ControlChars.NewLine
+                If VST.optLogVSTHeader Then .SelectedText = STAT.SetLogHeader() & ControlChars.NewLine
 
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
                 .SelectedText = ">>>>>>>>>>>>>>>>  " & Me.Text.ToUpper & "  <<<<<<<<<<<<<<<<"
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
-                .SelectedText = VST.Newlinecharacter & VST.Newlinecharacter
+                .SelectedText = ControlChars.NewLine & ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
                 If Me.txtTitle.Text <> "" Then
                     .SelectedText = VST.mainres.GetString("dialog.title")
                     .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
-                    .SelectedText = txtTitle.Text & VST.Newlinecharacter
+                    .SelectedText = txtTitle.Text & ControlChars.NewLine
                 End If
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
                 .SelectedText = VST.mainres.GetString("dialog.databook")
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
-                .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).FileName & VST.Newlinecharacter
+                .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).FileName & ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
                 .SelectedText = VST.mainres.GetString("dialog.activesheet")
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
-                .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.SheetName & VST.Newlinecharacter
+                .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.SheetName & ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-                .SelectedText = VST.mainres.GetString("dialog.variable.selected") & VST.Newlinecharacter
+                .SelectedText = VST.mainres.GetString("dialog.variable.selected") & ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
                 strValue = ""
                 For Each objVariable In Me.lstData.Items
-                    strValue &= VST.Tab & objVariable.ColumnLabel & VST.Newlinecharacter
+                    strValue &= ControlChars.Tab & objVariable.ColumnLabel & ControlChars.NewLine
                 Next objVariable
-                .SelectedText = strValue & VST.Newlinecharacter
+                .SelectedText = strValue & ControlChars.NewLine
                 strValue = ""
             End With
 
@@ -179,19 +179,19 @@ Partial Public Class frmRegressionBivariateCoor
             If lstStatistic.CheckedItems.Count > 0 Then
                 strValue = ""
                 With rtfRichText
-                    .SelectedText = VST.Newlinecharacter
+                    .SelectedText = ControlChars.NewLine
                     .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-                    .SelectedText = VST.mainres.GetString("test.stat") & VST.Newlinecharacter
+                    .SelectedText = VST.mainres.GetString("test.stat") & ControlChars.NewLine
                     .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
                     For Each objStatistic In lstStatistic.CheckedItems
-                        strValue &= objStatistic.Text & VST.Tab
+                        strValue &= objStatistic.Text & ControlChars.Tab
                     Next objStatistic
-                    .SelectedText = VST.Tab & strValue & VST.Newlinecharacter
+                    .SelectedText = ControlChars.Tab & strValue & ControlChars.NewLine
                 End With
                 strValue = ""
 
                 For vintItem = 0 To intStartItem - 1
-                    strValue &= objReportStatistic.GetColumnLabel(0, vintItem) & VST.Tab
+                    strValue &= objReportStatistic.GetColumnLabel(0, vintItem) & ControlChars.Tab
                     For Each objStatistic In lstStatistic.CheckedItems
                         ' For example "B1:B120" for scratch column 1 with 120 rows.
                         strCV = objReportStatistic.GetColumnAutoText(vintItem) & "1:" & objReportStatistic.GetColumnAutoText(vintItem) & objReportStatistic.RowCount.ToString
@@ -296,9 +296,9 @@ Partial Public Class frmRegressionBivariateCoor
                             ' Integer-valued statistics are printed with no decimals and default
                             ' settings; all others follow the user's display options.
                             If objStatistic.IsInteger Then
-                                strValue &= FormatNumber(Val(objCell.Value), 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & VST.Tab
+                                strValue &= FormatNumber(Val(objCell.Value), 0, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & ControlChars.Tab
                             Else
-                                strValue &= FormatNumber(Val(objCell.Value), intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & VST.Tab
+                                strValue &= FormatNumber(Val(objCell.Value), intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & ControlChars.Tab
                             End If
 
                         Catch ex As Exception
@@ -306,31 +306,31 @@ Partial Public Class frmRegressionBivariateCoor
                             ' "**ERROR**" into that cell only; the remaining statistics and
                             ' variables still run.
                             If TypeOf objCell.Value Is FarPoint.CalcEngine.CalcError Then
-                                strValue &= objCell.Value.ToString & VST.Tab
+                                strValue &= objCell.Value.ToString & ControlChars.Tab
                             Else
-                                strValue &= "**ERROR**" & VST.Tab
+                                strValue &= "**ERROR**" & ControlChars.Tab
                             End If
                         End Try
                     Next objStatistic
-                    strValue &= VST.Newlinecharacter
+                    strValue &= ControlChars.NewLine
                 Next vintItem 'for vintItem = 0
                 rtfRichText.SelectedText = strValue
                 strValue = ""
             End If
 
             With rtfRichText
-                .SelectedText = VST.Newlinecharacter
+                .SelectedText = ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-                .SelectedText = New String(" "c, 7) & VST.mainres.GetString("reg.coor") & VST.Newlinecharacter
+                .SelectedText = New String(" "c, 7) & VST.mainres.GetString("reg.coor") & ControlChars.NewLine
                 .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
             End With
 
             ' The matrix is lower-triangular: row i holds columns 0 to i−1, so the last variable
             ' never appears as a column header.
             For vintItem = 0 To intStartItem - 2
-                rtfRichText.SelectedText = VST.Tab & objReportStatistic.GetColumnLabel(0, vintItem)
+                rtfRichText.SelectedText = ControlChars.Tab & objReportStatistic.GetColumnLabel(0, vintItem)
             Next vintItem
-            rtfRichText.SelectedText = VST.Newlinecharacter
+            rtfRichText.SelectedText = ControlChars.NewLine
 
             strValue = ""
             colMathFormula = New System.Collections.ArrayList
@@ -339,7 +339,7 @@ Partial Public Class frmRegressionBivariateCoor
             ' Rows start at the second variable. With 4 variables, rows 1 to 3 hold 1, 2 and 3
             ' values.
             For vintItem = 1 To intStartItem - 1
-                strValue &= objReportStatistic.GetColumnLabel(0, vintItem) & VST.Tab
+                strValue &= objReportStatistic.GetColumnLabel(0, vintItem) & ControlChars.Tab
                 ' Cleared per row so that index vcItem in each list lines up with column vcItem of
                 ' the matrix.
                 colMathFormula.Clear()
@@ -350,7 +350,7 @@ Partial Public Class frmRegressionBivariateCoor
                     strCVP = objReportStatistic.GetColumnAutoText(vcItem) & "1:" & objReportStatistic.GetColumnAutoText(vcItem) & objReportStatistic.RowCount.ToString
                     objCell.Formula = "PEARSON(" & strCV & "," & strCVP & ")"
                     sngValue = Val(objCell.Value)
-                    strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & VST.Tab
+                    strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & ControlChars.Tab
                     If chkPValue.Checked Or chkNB.Checked Then
                         intID = 0
                         With objReportStatistic
@@ -382,52 +382,52 @@ Partial Public Class frmRegressionBivariateCoor
                         colCovariance.Add(FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits))
                     End If
                 Next vcItem
-                strValue &= VST.Newlinecharacter
+                strValue &= ControlChars.NewLine
                 If chkPValue.Checked Then
                     ' The leading Tab skips the label column so the extra values sit under their
                     ' correlation.
-                    strValue &= VST.Tab
+                    strValue &= ControlChars.Tab
                     For vcItem = 0 To vintItem - 1
                         sngValue = CDbl(colMathFormula.Item(vcItem))
-                        strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & VST.Tab
+                        strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & ControlChars.Tab
                     Next vcItem
-                    strValue &= VST.Newlinecharacter
+                    strValue &= ControlChars.NewLine
                 End If
                 If Me.chkCovariance.Checked Then
-                    strValue &= VST.Tab
+                    strValue &= ControlChars.Tab
                     For vcItem = 0 To vintItem - 1
                         sngValue = CDbl(colCovariance.Item(vcItem))
-                        strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & VST.Tab
+                        strValue &= FormatNumber(sngValue, intDigits, tsLeadingDigit, tsNegativeNumbers, tsGroupDigits) & ControlChars.Tab
                     Next vcItem
-                    strValue &= VST.Newlinecharacter
+                    strValue &= ControlChars.NewLine
                 End If
                 If Me.chkNB.Checked Then
-                    strValue &= VST.Tab
+                    strValue &= ControlChars.Tab
                     For vcItem = 0 To vintItem - 1
-                        strValue &= colEvents.Item(vcItem).ToString() & VST.Tab
+                        strValue &= colEvents.Item(vcItem).ToString() & ControlChars.Tab
                     Next vcItem
-                    strValue &= VST.Newlinecharacter
+                    strValue &= ControlChars.NewLine
                 End If
                 ' A blank line separates variable blocks only when each block has more than one
                 ' line.
                 If chkPValue.Checked Or chkCovariance.Checked Or chkNB.Checked Then
-                    strValue &= VST.Newlinecharacter
+                    strValue &= ControlChars.NewLine
                 End If
             Next vintItem
             'for vintItem = 1; to "intStartItem"
-            rtfRichText.SelectedText = strValue & VST.Newlinecharacter
+            rtfRichText.SelectedText = strValue & ControlChars.NewLine
             strValue = ""
             ' The legend lists the lines of each block in the order they are written: Pearson,
             ' then p-value, covariance and pair count.
-            strValue = strValue & VST.mainres.GetString("reg.coor.contents") & VST.Newlinecharacter
-            strValue = strValue & VST.Tab & VST.mainres.GetString("reg.coor.pearson") & VST.Newlinecharacter
-            If chkPValue.Checked Then strValue &= VST.Tab & VST.mainres.GetString("reg.coor.p-value") & VST.Newlinecharacter
-            If chkCovariance.Checked Then strValue &= VST.Tab & VST.mainres.GetString("reg.coor.covariance") & VST.Newlinecharacter
-            If chkNB.Checked Then strValue &= VST.Tab & VST.mainres.GetString("reg.coor.nb") & VST.Newlinecharacter
+            strValue = strValue & VST.mainres.GetString("reg.coor.contents") & ControlChars.NewLine
+            strValue = strValue & ControlChars.Tab & VST.mainres.GetString("reg.coor.pearson") & ControlChars.NewLine
+            If chkPValue.Checked Then strValue &= ControlChars.Tab & VST.mainres.GetString("reg.coor.p-value") & ControlChars.NewLine
+            If chkCovariance.Checked Then strValue &= ControlChars.Tab & VST.mainres.GetString("reg.coor.covariance") & ControlChars.NewLine
+            If chkNB.Checked Then strValue &= ControlChars.Tab & VST.mainres.GetString("reg.coor.nb") & ControlChars.NewLine
             rtfRichText.SelectedText = strValue
             strValue = ""
             objSheetView = Nothing
-            rtfRichText.SelectedText = VST.Newlinecharacter
+            rtfRichText.SelectedText = ControlChars.NewLine
 
             'Get current Report form and set its properties
             Me.Report = CType(CType(Me.cboWindow.SelectedItem, XData).Data, frmReport)

@@ -155,7 +155,7 @@ Partial Public Class frmRegressionLinear
 
 #Region " Variable List Box Drag & Drop "
     Private Sub lstVariable_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstVariable.DragEnter, lstDependent.DragEnter, lstIndependent.DragEnter
-        If e.Data.GetDataPresent(GetType(Biostat.Variable)) Then
+        If e.Data.GetDataPresent(GetType(Variable)) Then
             e.Effect = DragDropEffects.Move
         Else
             e.Effect = DragDropEffects.None

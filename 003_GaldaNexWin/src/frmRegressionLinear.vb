@@ -119,7 +119,7 @@ Partial Public Class frmRegressionLinear
 #Region " Declaration "
 
     Private m_Source As ListBox
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.BasicStatisticalColumn
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
     ''' <summary>
     ''' Variable selection has its own help page, separate from m_HelpTopic.
     ''' </summary>

@@ -9,7 +9,7 @@ Partial Public Class frmRowMoveCopy
 
     Public fromBook As frmBook
     Public fromSheetView As SheetView
-    Public fromRow As Row
+    Public fromRow As FarPoint.Win.Spread.Row
 
     Public Effect As DataEffects = DataEffects.Copy
 

@@ -71,7 +71,7 @@ Public Class frmSort
 
 #Region " Public methods "
 
-        Public Sub New(ByVal Column As Column, ByVal Parent As Sheet)
+        Public Sub New(ByVal Column As FarPoint.Win.Spread.Column, ByVal Parent As Sheet)
             MyBase.New(Column, Parent)
             ' New entries start ascending, matching the ascending button checked by default.
             m_Order = SortOrder.Ascending
@@ -128,7 +128,7 @@ Public Class frmSort
     End Sub
 
     Private Sub frmSort_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim Column As Column
+        Dim Column As FarPoint.Win.Spread.Column
         Dim Book As New Sheet(CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet, CType(fMainForm.ActiveMdiChild, frmBook))
 
         lstVariable.DisplayMember = "Text"

@@ -368,4 +368,7 @@ Partial Public Class frmSummaryCrossTabulation
 
 #End Region
 
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
 End Class

@@ -79,7 +79,7 @@ Partial Public Class frmSummaryCrossTabulation
 
             m_Sheet = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
             With m_Sheet
-                For Each col As Column In .Columns
+                For Each col As FarPoint.Win.Spread.Column In .Columns
                     ' Only columns before NonEmptyColumnCount are offered; trailing empty columns
                     ' are skipped, while empty columns before the last used one are still listed.
                     If col.Index >= .NonEmptyColumnCount Then Exit For
@@ -285,7 +285,7 @@ Partial Public Class frmSummaryCrossTabulation
                 iOffset += .RowHeader.Cells(iOffset, 0).RowSpan
             Next
 
-            For Each col As Column In .Columns
+            For Each col As FarPoint.Win.Spread.Column In .Columns
                 If IsNumberCellType Then
                     col.CellType = New NumberCellType
                 End If

@@ -46,7 +46,7 @@ Partial Public Class frmSummaryCrossTabulation
     ''' <summary>
     ''' Double is the numeric type used unless it is changed.
     ''' </summary>
-    Private m_NumericType As STAT.ColumnType = STAT.ColumnType.doubleType
+    Private m_NumericType As STAT.ColumnType = CType(485, STAT.ColumnType)
 
     ''' <summary>
     ''' Help page for choosing variables, kept apart from the help page for the dialog itself.

@@ -355,13 +355,13 @@ Partial Public Class frmSummaryDesc
                   Critical = t * System.Math.Sqrt(Variance) / System.Math.Sqrt(n)
                   ChartValues(0)(0) = Average - Critical
                   ChartValues(2)(0) = Average + Critical
-                Case AutoError.FixedValue
+                Case AutoError.stdev
                   ' The half-width is sd times the multiplier. A variance of 4 and a multiplier of
                   ' 2 around a mean of 10 give 6..14.
                   Critical = System.Math.Sqrt(Variance) * CVal(txtMultiplier.Text)
                   ChartValues(0)(0) = Average - Critical
                   ChartValues(2)(0) = Average + Critical
-                Case AutoError.Percentage
+                Case AutoError.stderr
                   ' The half-width is sqrt(variance/n) times the multiplier. A variance of 4, n =
                   ' 16 and a multiplier of 1.96 give 0.98.
                   Critical = System.Math.Sqrt(Variance / n) * CVal(txtMultiplier.Text)

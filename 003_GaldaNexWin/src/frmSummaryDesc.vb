@@ -80,7 +80,7 @@ Partial Public Class frmSummaryDesc
     Dim m_Loading As Boolean = True
     Dim m_CancelDecimalKey As Boolean
     Dim m_InsertData As Boolean = True
-    Dim m_DataType As STAT.ColumnType = STAT.ColumnType.Interval
+    Dim m_DataType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Dim m_Source As Object
     Dim m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Dim m_HelpTopic As String = "SummaryDesc.html"

@@ -641,7 +641,7 @@ Partial Public Class frmSummaryMean
                             For Lev = 0 To Addv - 1
                                 ChartValues(1)(Lev) = Mean(0)(Lev)
                                 Select Case CInt(DirectCast(cboMeanOption.SelectedItem, XData).Data)
-                                    Case ChartTools.AutoError.ConfidenceMean
+                                    Case ChartTools.AutoError.ci
                                         ' The confidence half-width is tInverse(Alpha, n - 1,
                                         ' tails) * Sqrt(variance) / Sqrt(n), and it needs n > 1
                                         ' for positive degrees of freedom. For example, variance
@@ -651,7 +651,7 @@ Partial Public Class frmSummaryMean
                                             ChartValues(0)(Lev) = Mean(0)(Lev) - NewLevel
                                             ChartValues(2)(Lev) = Mean(0)(Lev) + NewLevel
                                         End If
-                                    Case ChartTools.AutoError.ConfidenceStandardDeviation
+                                    Case ChartTools.AutoError.stdev
                                         If Count2(0)(Lev) > 1 Then
                                             ' The half-width is the standard deviation times the
                                             ' multiplier. For example, variance 9 with multiplier
@@ -663,7 +663,7 @@ Partial Public Class frmSummaryMean
                                         NewLevel = Sqrt(StandardDeviation(0)(Lev)) * STAT.CVal(txtMultiplier.Text)
                                         ChartValues(0)(Lev) = Mean(0)(Lev) - NewLevel
                                         ChartValues(2)(Lev) = Mean(0)(Lev) + NewLevel
-                                    Case ChartTools.AutoError.StandardDeviationMean
+                                    Case ChartTools.AutoError.stderr
                                         If Count2(0)(Lev) > 1 Then
                                             ' The half-width is the standard error times the
                                             ' multiplier. For example, variance 4, n 16 and

@@ -101,7 +101,7 @@ Partial Public Class frmSummaryMean
     ''' </summary>
     Private ChartValues As Double()() = Nothing
     Private m_InsertData As Boolean = True
-    Private m_DataType As STAT.ColumnType = STAT.ColumnType.Sequence
+    Private m_DataType As STAT.ColumnType = CType(485, STAT.ColumnType)
     Private m_Source As ListBox
     Private m_HelpTopicSelectVariable As String = "SelectingVariables.html"
     Private m_HelpTopic As String = "SummaryMean.html"

@@ -1,0 +1,12 @@
+' Splash window shown while the program starts (VST.Main) and while the last session's files are
+' reopened (frmMain.tabMDIManager_RestoreTab writes into lblLoading); hidden during the evaluation
+' notice and at the end of frmMain_Load.
+Public Class frmSplash
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        lblVersion.Text = "Version " & Application.ProductVersion
+    End Sub
+
+End Class

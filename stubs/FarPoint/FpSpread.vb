@@ -1,0 +1,659 @@
+' Stands in for FarPoint.Win.Spread.FpSpread, its sheet collection and its sheet tab strip: a visible,
+' editable grid control (a virtual-mode DataGridView over the active SheetView plus a tab strip) raising
+' the events the program handles; display options are stored.
+Imports System.ComponentModel
+Imports FarPoint.Win.Spread.Model
+
+Namespace FarPoint.Win.Spread
+    ''' <summary>The sheets of a spread. A sheet may belong to several spreads at once.</summary>
+    Public Class SheetViewCollection
+        Implements IEnumerable(Of SheetView)
+        Private ReadOnly m_List As New List(Of SheetView)
+        Private ReadOnly m_Owner As FpSpread
+        Friend Sub New(owner As FpSpread)
+            m_Owner = owner
+        End Sub
+        Default Public ReadOnly Property Item(index As Integer) As SheetView
+            Get
+                Return m_List(index)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return m_List.Count
+            End Get
+        End Property
+        Private Sub Name(sheet As SheetView)
+            If sheet.NameSet Then Return
+            Dim n = m_List.Count
+            Dim s As String
+            Do
+                n += 1 : s = "Sheet" & n
+            Loop While m_List.Any(Function(x) x IsNot sheet AndAlso x.SheetName = s)
+            sheet.SheetName = s
+        End Sub
+        Public Function Add(sheet As SheetView) As Integer
+            Name(sheet)
+            m_List.Add(sheet)
+            m_Owner.SheetsChanged()
+            Return m_List.Count - 1
+        End Function
+        Public Sub Insert(index As Integer, sheet As SheetView)
+            Name(sheet)
+            m_List.Insert(Math.Max(0, Math.Min(index, m_List.Count)), sheet)
+            m_Owner.SheetsChanged()
+        End Sub
+        Public Sub Remove(sheet As SheetView)
+            If m_List.Remove(sheet) Then m_Owner.SheetsChanged()
+        End Sub
+        Public Sub RemoveAt(index As Integer)
+            m_List.RemoveAt(index)
+            m_Owner.SheetsChanged()
+        End Sub
+        Public Sub Clear()
+            m_List.Clear()
+            m_Owner.SheetsChanged()
+        End Sub
+        Public Function IndexOf(sheet As SheetView) As Integer
+            Return m_List.IndexOf(sheet)
+        End Function
+        Public Function Contains(sheet As SheetView) As Boolean
+            Return m_List.Contains(sheet)
+        End Function
+        Public Function GetEnumerator() As IEnumerator(Of SheetView) Implements IEnumerable(Of SheetView).GetEnumerator
+            Return m_List.GetEnumerator
+        End Function
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return m_List.GetEnumerator
+        End Function
+    End Class
+
+    ''' <summary>One sheet's tab.</summary>
+    Public Class SheetTab
+        Private ReadOnly m_Sheet As SheetView
+        Private ReadOnly m_Spread As FpSpread
+        Friend Sub New(spread As FpSpread, sheet As SheetView)
+            m_Spread = spread : m_Sheet = sheet
+        End Sub
+        Public Property BackColor As Color
+            Get
+                Return m_Sheet.TabBackColor
+            End Get
+            Set(value As Color)
+                m_Sheet.TabBackColor = value
+                If m_Spread IsNot Nothing Then m_Spread.SheetsChanged()
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>The sheet tab strip of a spread.</summary>
+    Public Class TabStrip
+        Friend Spread As FpSpread
+        Public Sub New()
+        End Sub
+        Public Property Editable As Boolean
+        Public Property ButtonPolicy As TabStripButtonPolicy = TabStripButtonPolicy.AsNeeded
+        Default Public ReadOnly Property Item(index As Integer) As SheetTab
+            Get
+                Return New SheetTab(Spread, Spread.Sheets(index))
+            End Get
+        End Property
+    End Class
+
+    Partial Class SheetView
+        Friend TabBackColor As Color = Color.Empty
+    End Class
+
+    ''' <summary>The spreadsheet control.</summary>
+    Partial Public Class FpSpread
+        Inherits Control
+
+        Private ReadOnly m_Sheets As SheetViewCollection
+        Private m_Active As Integer = -1
+        Private m_Shown As SheetView
+        Private ReadOnly m_Grid As SpreadGrid
+        Private ReadOnly m_Tabs As ToolStrip
+        Private ReadOnly m_Maps As New Dictionary(Of InputMapMode, InputMap)
+        Private m_SyncPending As Boolean
+        Private m_AnchorRow, m_AnchorCol As Integer
+        Private m_Editing As Boolean
+
+        Public Event ActiveSheetChanged As EventHandler
+        Public Event ActiveSheetChanging As ActiveSheetChangingEventHandler
+        Public Event Advance As AdvanceEventHandler
+        Public Event CellClick As CellClickEventHandler
+        Public Event CellDoubleClick As CellClickEventHandler
+        Public Event Change As ChangeEventHandler
+        Public Event ColumnWidthChanged As ColumnWidthChangedEventHandler
+        Public Event RowHeightChanged As RowHeightChangedEventHandler
+        Public Event ComboDropDown As EditorNotifyEventHandler
+        Public Event DragDropBlock As DragDropBlockEventHandler
+        Public Event EditChange As EditorNotifyEventHandler
+        Public Event EditError As EditErrorEventHandler
+        Public Event EditModeOff As EventHandler
+        Public Event EnterCell As EnterCellEventHandler
+        Public Event LeaveCell As LeaveCellEventHandler
+        Public Event SelectionChanged As SelectionChangedEventHandler
+        Public Event SheetTabClick As SheetTabClickEventHandler
+        Public Event SheetTabDoubleClick As SheetTabDoubleClickEventHandler
+
+#Region "Stored display options"
+        Public Property AllowCellOverflow As Boolean
+        Public Property AllowDragDrop As Boolean
+        Public Property AllowDragFill As Boolean
+        Public Property AllowEditOverflow As Boolean
+        Public Property AllowUserFormulas As Boolean = True
+        Public Property AllowUserZoom As Boolean = True
+        Public Property AutoClipboard As Boolean = True
+        Public Property ButtonDrawMode As ButtonDrawModes = ButtonDrawModes.CurrentCell
+        Public Property CellNoteIndicatorVisible As Boolean = True
+        Public Property ColumnSplitBoxAlignment As SplitBoxAlignment = SplitBoxAlignment.Leading
+        Public Property RowSplitBoxAlignment As SplitBoxAlignment = SplitBoxAlignment.Leading
+        Public Property ColumnSplitBoxPolicy As SplitBoxPolicy = SplitBoxPolicy.AsNeeded
+        Public Property RowSplitBoxPolicy As SplitBoxPolicy = SplitBoxPolicy.AsNeeded
+        Public Property EditModePermanent As Boolean
+        Public Property EditModeReplace As Boolean
+        Public Property MoveActiveOnFocus As Boolean = True
+        Public Property RetainSelectionBlock As Boolean = True
+        Public Property ScrollBarMaxAlign As Boolean = True
+        Public Property ScrollBarShowMax As Boolean = True
+        Public Property ScrollBarTrackPolicy As ScrollBarTrackPolicy = ScrollBarTrackPolicy.Off
+        Public Property ScrollTipPolicy As ScrollTipPolicy = ScrollTipPolicy.Off
+        Public Property TextTipPolicy As TextTipPolicy = TextTipPolicy.Off
+        Public Property TabStripRatio As Double = 0.5
+        Public Property TabStripPolicy As TabStripPolicy = TabStripPolicy.AsNeeded
+        Public Property HorizontalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
+        Public Property VerticalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
+        Public ReadOnly Property TabStrip As New TabStrip
+#End Region
+
+        Public Sub New()
+            m_Sheets = New SheetViewCollection(Me)
+            TabStrip.Spread = Me
+            m_Grid = New SpreadGrid With {.Dock = DockStyle.Fill, .VirtualMode = True, .AllowUserToAddRows = False,
+                .AllowUserToDeleteRows = False, .AllowUserToResizeRows = True, .MultiSelect = False,
+                .SelectionMode = DataGridViewSelectionMode.CellSelect, .EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2,
+                .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing,
+                .RowHeadersWidthSizeMode = DataGridViewRowHeadersWidthSizeMode.DisableResizing,
+                .BackgroundColor = SystemColors.ControlDark, .Owner = Me}
+            m_Grid.RowTemplate.Height = CInt(SheetView.DefaultRowHeight)
+            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System}
+            Controls.Add(m_Grid)
+            Controls.Add(m_Tabs)
+            AddHandler m_Grid.CellValueNeeded, AddressOf Grid_CellValueNeeded
+            AddHandler m_Grid.CellValuePushed, AddressOf Grid_CellValuePushed
+            AddHandler m_Grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler m_Grid.CellPainting, AddressOf Grid_CellPainting
+            AddHandler m_Grid.MouseDown, AddressOf Grid_MouseDown
+            AddHandler m_Grid.CellMouseEnter, AddressOf Grid_CellMouseEnter
+            AddHandler m_Grid.MouseClick, AddressOf Grid_MouseClick
+            AddHandler m_Grid.MouseDoubleClick, AddressOf Grid_MouseDoubleClick
+            AddHandler m_Grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
+            AddHandler m_Grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
+            AddHandler m_Grid.CellEndEdit, AddressOf Grid_CellEndEdit
+            AddHandler m_Grid.EditingControlShowing, AddressOf Grid_EditingControlShowing
+            AddHandler m_Grid.ColumnWidthChanged, AddressOf Grid_ColumnWidthChanged
+            AddHandler m_Grid.RowHeightChanged, AddressOf Grid_RowHeightChanged
+            AddHandler m_Grid.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler m_Grid.KeyUp, Sub(s, e) OnKeyUp(e)
+            AddHandler m_Grid.KeyPress, Sub(s, e) OnKeyPress(e)
+            AddHandler m_Grid.MouseWheel, Sub(s, e) OnMouseWheel(e)
+            AddHandler m_Grid.DragDrop, Sub(s, e) OnDragDrop(e)
+            AddHandler m_Grid.DragOver, Sub(s, e) OnDragOver(e)
+            AddHandler m_Grid.DragLeave, Sub(s, e) OnDragLeave(e)
+            AddHandler m_Grid.DragEnter, Sub(s, e) OnDragEnter(e)
+        End Sub
+
+#Region "Sheets"
+        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+        Public ReadOnly Property Sheets As SheetViewCollection
+            Get
+                Return m_Sheets
+            End Get
+        End Property
+
+        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+        Public Property ActiveSheetIndex As Integer
+            Get
+                Return m_Active
+            End Get
+            Set(value As Integer)
+                If value < 0 OrElse value >= m_Sheets.Count OrElse value = m_Active Then Return
+                Dim e As New ActiveSheetChangingEventArgs(value)
+                RaiseEvent ActiveSheetChanging(Me, e)
+                If e.Cancel Then Return
+                m_Active = value
+                ShowSheet()
+                RaiseEvent ActiveSheetChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+        Public Property ActiveSheet As SheetView
+            Get
+                If m_Active < 0 OrElse m_Active >= m_Sheets.Count Then Return Nothing
+                Return m_Sheets(m_Active)
+            End Get
+            Set(value As SheetView)
+                Dim i = m_Sheets.IndexOf(value)
+                If i >= 0 Then ActiveSheetIndex = i
+            End Set
+        End Property
+
+        Friend Sub SheetsChanged()
+            If m_Sheets.Count = 0 Then
+                m_Active = -1
+            ElseIf m_Active < 0 Then
+                m_Active = 0
+            ElseIf m_Active >= m_Sheets.Count Then
+                m_Active = m_Sheets.Count - 1
+            End If
+            ShowSheet()
+            BuildTabs()
+        End Sub
+
+        Private Sub BuildTabs()
+            m_Tabs.SuspendLayout()
+            m_Tabs.Items.Clear()
+            For i = 0 To m_Sheets.Count - 1
+                Dim index = i
+                Dim b As New ToolStripButton(m_Sheets(i).SheetName) With {.Checked = (i = m_Active), .CheckOnClick = False}
+                If Not m_Sheets(i).TabBackColor.IsEmpty Then b.BackColor = m_Sheets(i).TabBackColor
+                AddHandler b.Click, Sub()
+                                        Dim e As New SheetTabClickEventArgs(index)
+                                        RaiseEvent SheetTabClick(Me, e)
+                                        If Not e.Cancel Then ActiveSheetIndex = index
+                                    End Sub
+                AddHandler b.DoubleClick, Sub() RaiseEvent SheetTabDoubleClick(Me, New SheetTabDoubleClickEventArgs(index))
+                b.DoubleClickEnabled = True
+                m_Tabs.Items.Add(b)
+            Next
+            m_Tabs.Visible = TabStripPolicy <> TabStripPolicy.Never
+            m_Tabs.ResumeLayout()
+        End Sub
+
+        ''' <summary>Puts the active sheet into the grid and follows its changes.</summary>
+        Private Sub ShowSheet()
+            Dim s = ActiveSheet
+            If s IsNot m_Shown Then
+                If m_Shown IsNot Nothing Then RemoveHandler m_Shown.Changed, AddressOf Sheet_Changed
+                m_Shown = s
+                If m_Shown IsNot Nothing Then AddHandler m_Shown.Changed, AddressOf Sheet_Changed
+            End If
+            SyncGrid()
+            For i = 0 To m_Tabs.Items.Count - 1
+                CType(m_Tabs.Items(i), ToolStripButton).Checked = (i = m_Active)
+            Next
+        End Sub
+
+        Private Sub Sheet_Changed(structural As Boolean)
+            If Not IsHandleCreated OrElse m_SyncPending Then Return
+            m_SyncPending = True
+            BeginInvoke(New MethodInvoker(AddressOf SyncGrid))
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            SyncGrid()
+        End Sub
+
+        ''' <summary>Brings the grid's shape, widths and header texts in line with the active sheet.</summary>
+        Private Sub SyncGrid()
+            m_SyncPending = False
+            Dim s = m_Shown
+            If s Is Nothing Then
+                m_Grid.RowCount = 0 : m_Grid.ColumnCount = 0
+                Return
+            End If
+            If m_Grid.IsCurrentCellInEditMode Then Return
+            Dim cc = s.ColumnCount
+            If m_Grid.ColumnCount <> cc Then
+                If m_Grid.ColumnCount > cc Then
+                    Do While m_Grid.Columns.Count > cc : m_Grid.Columns.RemoveAt(m_Grid.Columns.Count - 1) : Loop
+                Else
+                    Dim cols As New List(Of DataGridViewColumn)
+                    For i = m_Grid.ColumnCount To cc - 1
+                        cols.Add(New DataGridViewTextBoxColumn With {.FillWeight = 1, .SortMode = DataGridViewColumnSortMode.NotSortable})
+                    Next
+                    m_Grid.Columns.AddRange(cols.ToArray)
+                End If
+            End If
+            If m_Grid.RowCount <> s.RowCount Then m_Grid.RowCount = s.RowCount
+            Dim zoom = If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
+            Dim cols2 = s.Columns
+            For i = 0 To cc - 1
+                Dim col = cols2(i)
+                Dim gc = m_Grid.Columns(i)
+                Dim w = Math.Max(2, CInt(col.Width * zoom))
+                If gc.Width <> w Then gc.Width = w
+                Dim t = col.Label
+                If gc.HeaderText <> t Then gc.HeaderText = t
+                If gc.Visible <> col.Visible Then gc.Visible = col.Visible
+            Next
+            m_Grid.ColumnHeadersVisible = s.ColumnHeaderVisible
+            m_Grid.RowHeadersVisible = s.RowHeaderVisible
+            m_Grid.RowHeadersWidth = Math.Max(20, CInt(s.RowHeader.Columns(0).Width * zoom))
+            If s.RowCount > 0 AndAlso s.ColumnCount > 0 Then
+                Dim r = Math.Min(Math.Max(0, s.ActiveRowIndex), s.RowCount - 1), c = Math.Min(Math.Max(0, s.ActiveColumnIndex), s.ColumnCount - 1)
+                If m_Grid.CurrentCell Is Nothing OrElse m_Grid.CurrentCell.RowIndex <> r OrElse m_Grid.CurrentCell.ColumnIndex <> c Then
+                    m_InternalMove = True
+                    Try
+                        If m_Grid.Columns(c).Visible Then m_Grid.CurrentCell = m_Grid(c, r)
+                    Catch
+                    End Try
+                    m_InternalMove = False
+                End If
+            End If
+            For i = 0 To m_Tabs.Items.Count - 1
+                If i < m_Sheets.Count AndAlso m_Tabs.Items(i).Text <> m_Sheets(i).SheetName Then m_Tabs.Items(i).Text = m_Sheets(i).SheetName
+            Next
+            m_Grid.Invalidate()
+        End Sub
+        Private m_InternalMove As Boolean
+#End Region
+
+#Region "Grid events"
+        Private Sub Grid_CellValueNeeded(sender As Object, e As DataGridViewCellValueEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing Then Return
+            If m_Editing AndAlso m_Grid.CurrentCell IsNot Nothing AndAlso e.RowIndex = m_Grid.CurrentCell.RowIndex AndAlso e.ColumnIndex = m_Grid.CurrentCell.ColumnIndex Then
+                Dim f = s.GetFormula(e.RowIndex, e.ColumnIndex)
+                If f <> "" Then e.Value = "=" & f : Return
+            End If
+            e.Value = s.GetText(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Sub Grid_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing Then Return
+            Dim text = If(e.Value Is Nothing, "", e.Value.ToString)
+            RecordEdit(s, e.RowIndex, e.ColumnIndex)
+            Try
+                If text.StartsWith("=") AndAlso AllowUserFormulas Then
+                    s.SetFormula(e.RowIndex, e.ColumnIndex, text.Substring(1))
+                Else
+                    s.SetFormula(e.RowIndex, e.ColumnIndex, "")
+                    s.SetText(e.RowIndex, e.ColumnIndex, text)
+                End If
+                RaiseEvent Change(Me, New ChangeEventArgs(e.RowIndex, e.ColumnIndex))
+            Catch ex As ParseException
+                RaiseEvent EditError(Me, New EditErrorEventArgs(e.RowIndex, e.ColumnIndex, Spread.EditError.InvalidValue))
+            End Try
+        End Sub
+
+        Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim cell = s.Cells(e.RowIndex, e.ColumnIndex)
+            Dim back = cell.BackColor, fore = cell.ForeColor
+            If back.IsEmpty Then back = SystemColors.Window
+            If fore.IsEmpty Then fore = SystemColors.WindowText
+            If s.IsSelected(e.RowIndex, e.ColumnIndex) Then
+                back = Color.FromArgb((CInt(back.R) + s.SelectionBackColor.R * 2) \ 3 Mod 256, (CInt(back.G) + s.SelectionBackColor.G * 2) \ 3 Mod 256, (CInt(back.B) + s.SelectionBackColor.B * 2) \ 3 Mod 256)
+                fore = s.SelectionForeColor
+            End If
+            e.CellStyle.BackColor = back : e.CellStyle.ForeColor = fore
+            e.CellStyle.SelectionBackColor = back : e.CellStyle.SelectionForeColor = fore
+            Dim f = cell.Font
+            If f IsNot Nothing Then
+                If s.ZoomFactor <> 1 AndAlso s.ZoomFactor > 0 Then f = New Font(f.FontFamily, f.Size * s.ZoomFactor, f.Style)
+                e.CellStyle.Font = f
+            End If
+            Dim h = cell.HorizontalAlignment
+            If h = CellHorizontalAlignment.General Then
+                Dim v = s.GetValue(e.RowIndex, e.ColumnIndex)
+                h = If(TypeOf v Is Double OrElse TypeOf v Is Date, CellHorizontalAlignment.Right, If(TypeOf v Is Boolean OrElse TypeOf v Is CalcEngine.CalcError, CellHorizontalAlignment.Center, CellHorizontalAlignment.Left))
+            End If
+            Dim vt = cell.VerticalAlignment
+            Dim row = If(vt = CellVerticalAlignment.Top, 0, If(vt = CellVerticalAlignment.Center, 1, 2))
+            Dim col = If(h = CellHorizontalAlignment.Left, 0, If(h = CellHorizontalAlignment.Center, 1, 2))
+            Dim aligns = {DataGridViewContentAlignment.TopLeft, DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.TopRight,
+                          DataGridViewContentAlignment.MiddleLeft, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.MiddleRight,
+                          DataGridViewContentAlignment.BottomLeft, DataGridViewContentAlignment.BottomCenter, DataGridViewContentAlignment.BottomRight}
+            e.CellStyle.Alignment = aligns(row * 3 + col)
+        End Sub
+
+        ''' <summary>Row header labels and the note indicator.</summary>
+        Private Sub Grid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing Then Return
+            If e.ColumnIndex = -1 AndAlso e.RowIndex >= 0 Then
+                e.PaintBackground(e.ClipBounds, False)
+                TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.Font, e.CellBounds, SystemColors.ControlText,
+                                      TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                e.Handled = True
+            ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso CellNoteIndicatorVisible Then
+                Dim d = s.Data.GetCell(e.RowIndex, e.ColumnIndex)
+                If d IsNot Nothing AndAlso Not String.IsNullOrEmpty(d.Note) Then
+                    e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
+                    Dim b = e.CellBounds
+                    e.Graphics.FillPolygon(Brushes.Red, {New Point(b.Right - 6, b.Top), New Point(b.Right - 1, b.Top), New Point(b.Right - 1, b.Top + 5)})
+                    e.Handled = True
+                End If
+            End If
+        End Sub
+
+        Private Function Select1(r As Integer, c As Integer, rc As Integer, cc As Integer) As CellRange
+            Dim s = m_Shown
+            s.SelectionList.Clear()
+            s.SelectionList.Add(New CellRange(r, c, rc, cc))
+            Dim range = s.SelectionList(0)
+            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(range))
+            m_Grid.Invalidate()
+            Return range
+        End Function
+
+        ''' <summary>Where a mouse event fell: row/column index, -1 in a header, -2 outside the cells.</summary>
+        Private Function Hit(x As Integer, y As Integer, ByRef r As Integer, ByRef c As Integer) As Boolean
+            Dim h = m_Grid.HitTest(x, y)
+            Select Case h.Type
+                Case DataGridViewHitTestType.Cell : r = h.RowIndex : c = h.ColumnIndex
+                Case DataGridViewHitTestType.ColumnHeader : r = -1 : c = h.ColumnIndex
+                Case DataGridViewHitTestType.RowHeader : r = h.RowIndex : c = -1
+                Case DataGridViewHitTestType.TopLeftHeader : r = -1 : c = -1
+                Case Else : Return False
+            End Select
+            Return True
+        End Function
+
+        Private Sub Grid_MouseDown(sender As Object, e As MouseEventArgs)
+            Dim s = m_Shown
+            Dim r, c As Integer
+            If s Is Nothing OrElse e.Button <> MouseButtons.Left OrElse Not Hit(e.X, e.Y, r, c) Then Return
+            Dim shift = (ModifierKeys And Keys.Shift) = Keys.Shift
+            If r < 0 AndAlso c < 0 Then
+                Select1(-1, -1, -1, -1)
+            ElseIf r < 0 Then
+                If Not shift Then m_AnchorCol = c
+                Select1(-1, Math.Min(m_AnchorCol, c), -1, Math.Abs(c - m_AnchorCol) + 1)
+                s.SetActiveCell(Math.Max(0, s.ActiveRowIndex), c)
+            ElseIf c < 0 Then
+                If Not shift Then m_AnchorRow = r
+                Select1(Math.Min(m_AnchorRow, r), -1, Math.Abs(r - m_AnchorRow) + 1, -1)
+                s.SetActiveCell(r, Math.Max(0, s.ActiveColumnIndex))
+            Else
+                If Not shift Then m_AnchorRow = r : m_AnchorCol = c
+                SelectTo(r, c)
+            End If
+        End Sub
+        Private Sub SelectTo(r As Integer, c As Integer)
+            Select1(Math.Min(m_AnchorRow, r), Math.Min(m_AnchorCol, c), Math.Abs(r - m_AnchorRow) + 1, Math.Abs(c - m_AnchorCol) + 1)
+        End Sub
+        Private Sub Grid_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs)
+            If m_Shown Is Nothing OrElse (MouseButtons And MouseButtons.Left) = 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            SelectTo(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Function ClickArgs(e As MouseEventArgs) As CellClickEventArgs
+            Dim r, c As Integer
+            If m_Shown Is Nothing OrElse Not Hit(e.X, e.Y, r, c) Then Return Nothing
+            Return New CellClickEventArgs(m_Shown, Math.Max(r, 0), Math.Max(c, 0), e.X, e.Y, e.Button, r < 0, c < 0)
+        End Function
+        Private Sub Grid_MouseClick(sender As Object, e As MouseEventArgs)
+            Dim a = ClickArgs(e)
+            If a IsNot Nothing Then RaiseEvent CellClick(Me, a)
+        End Sub
+        Private Sub Grid_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+            Dim a = ClickArgs(e)
+            If a Is Nothing Then Return
+            RaiseEvent CellDoubleClick(Me, a)
+            If Not a.Cancel AndAlso Not a.ColumnHeader AndAlso Not a.RowHeader AndAlso Not m_Grid.IsCurrentCellInEditMode Then m_Grid.BeginEdit(True)
+        End Sub
+
+        Private Sub Grid_CurrentCellChanged(sender As Object, e As EventArgs)
+            Dim s = m_Shown
+            If s Is Nothing OrElse m_Grid.CurrentCell Is Nothing OrElse m_InternalMove Then Return
+            Dim r = m_Grid.CurrentCell.RowIndex, c = m_Grid.CurrentCell.ColumnIndex
+            If r = s.ActiveRowIndex AndAlso c = s.ActiveColumnIndex Then Return
+            RaiseEvent LeaveCell(Me, New LeaveCellEventArgs(s.ActiveRowIndex, s.ActiveColumnIndex, r, c))
+            s.SetActiveCell(r, c)
+            If (MouseButtons And (MouseButtons.Left Or MouseButtons.Right)) = 0 Then
+                If (ModifierKeys And Keys.Shift) = Keys.Shift Then
+                    SelectTo(r, c)
+                Else
+                    m_AnchorRow = r : m_AnchorCol = c
+                    s.SelectionList.Clear() : m_Grid.Invalidate()
+                End If
+            End If
+            RaiseEvent EnterCell(Me, New EnterCellEventArgs(r, c))
+        End Sub
+
+        Private Sub Grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing Then Return
+            If s.Protect AndAlso s.Cells(e.RowIndex, e.ColumnIndex).Locked Then
+                e.Cancel = True
+                RaiseEvent EditError(Me, New EditErrorEventArgs(e.RowIndex, e.ColumnIndex, Spread.EditError.CellLocked))
+                Return
+            End If
+            m_Editing = True
+        End Sub
+        Private Sub Grid_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+            Dim cur = m_Grid.CurrentCell
+            If cur Is Nothing Then Return
+            Dim r = cur.RowIndex, c = cur.ColumnIndex
+            RemoveHandler e.Control.TextChanged, AddressOf Editor_TextChanged
+            AddHandler e.Control.TextChanged, AddressOf Editor_TextChanged
+        End Sub
+        Private Sub Editor_TextChanged(sender As Object, e As EventArgs)
+            If Not m_Editing OrElse m_Grid.CurrentCell Is Nothing Then Return
+            RaiseEvent EditChange(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex, TryCast(sender, Control)))
+        End Sub
+        Private Sub Grid_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
+            m_Editing = False
+            m_Grid.InvalidateRow(e.RowIndex)
+            RaiseEvent EditModeOff(Me, EventArgs.Empty)
+            If m_SyncPending Then SyncGrid()
+        End Sub
+        Private Sub Grid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing OrElse m_SyncPending Then Return
+            Dim w = e.Column.Width / If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
+            If Math.Abs(s.Columns(e.Column.Index).Width - w) >= 1 Then
+                s.Data.EnsureCol(e.Column.Index).Size = w
+                RaiseEvent ColumnWidthChanged(Me, New ColumnWidthChangedEventArgs(e.Column.Index))
+            End If
+        End Sub
+        Private Sub Grid_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing OrElse e.Row.Index < 0 Then Return
+            s.Data.EnsureRow(e.Row.Index).Size = e.Row.Height
+            RaiseEvent RowHeightChanged(Me, New RowHeightChangedEventArgs(e.Row.Index))
+        End Sub
+
+        ''' <summary>Moves the active cell as the input map says for Enter/Tab keys.</summary>
+        Friend Function HandleKey(keyData As Keys) As Boolean
+            Dim s = m_Shown
+            If s Is Nothing Then Return False
+            Dim ks As New Keystroke(keyData And Keys.KeyCode, keyData And Keys.Modifiers)
+            Dim action = GetInputMap(InputMapMode.WhenFocused).Get(ks)
+            If action Is Nothing Then action = GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(ks)
+            If action Is Nothing Then Return False
+            If m_Grid.IsCurrentCellInEditMode Then m_Grid.EndEdit()
+            Dim r = s.ActiveRowIndex, c = s.ActiveColumnIndex
+            Dim lastR = s.RowCount - 1, lastC = s.ColumnCount - 1
+            Dim forward = True
+            If action Is SpreadActions.MoveToNextRow Then
+                r += 1
+            ElseIf action Is SpreadActions.MoveToPreviousRow Then
+                r -= 1 : forward = False
+            ElseIf action Is SpreadActions.MoveToNextColumn Then
+                c += 1
+            ElseIf action Is SpreadActions.MoveToPreviousColumn Then
+                c -= 1 : forward = False
+            ElseIf action Is SpreadActions.MoveToNextRowWrap Then
+                r += 1 : If r > lastR Then r = 0 : c += 1
+            ElseIf action Is SpreadActions.MoveToPreviousRowWrap Then
+                r -= 1 : forward = False : If r < 0 Then r = lastR : c -= 1
+            ElseIf action Is SpreadActions.MoveToNextColumnWrap Then
+                c += 1 : If c > lastC Then c = 0 : r += 1
+            ElseIf action Is SpreadActions.MoveToPreviousColumnWrap Then
+                c -= 1 : forward = False : If c < 0 Then c = lastC : r -= 1
+            ElseIf action Is SpreadActions.MoveToNextRowFirstColumn Then
+                r += 1 : c = 0
+            ElseIf action Is SpreadActions.MoveToNextColumnFirstRow Then
+                c += 1 : r = 0
+            ElseIf action Is SpreadActions.MoveToPreviousColumnFirstRow Then
+                c -= 1 : r = 0 : forward = False
+            ElseIf action Is SpreadActions.StartEditing Then
+                m_Grid.BeginEdit(True) : Return True
+            ElseIf action Is SpreadActions.StopEditing Then
+                Return True
+            Else
+                Return False
+            End If
+            RaiseEvent Advance(Me, New AdvanceEventArgs(c = s.ActiveColumnIndex, forward))
+            If r < 0 OrElse c < 0 OrElse r > lastR OrElse c > lastC Then Return True
+            m_Grid.CurrentCell = m_Grid(c, r)
+            Return True
+        End Function
+#End Region
+
+#Region "Methods"
+        Public Function GetInputMap(mode As InputMapMode) As InputMap
+            Dim m As InputMap = Nothing
+            If Not m_Maps.TryGetValue(mode, m) Then m = New InputMap : m_Maps(mode) = m
+            Return m
+        End Function
+
+        Public Sub ShowActiveCell(vertical As VerticalPosition, horizontal As HorizontalPosition)
+            Dim s = ActiveSheet
+            If s Is Nothing Then Return
+            SyncGrid()
+            Try
+                If s.ActiveRowIndex < m_Grid.RowCount Then m_Grid.FirstDisplayedScrollingRowIndex = Math.Max(0, s.ActiveRowIndex - If(vertical = VerticalPosition.Center, m_Grid.DisplayedRowCount(False) \ 2, 0))
+                If s.ActiveColumnIndex < m_Grid.ColumnCount AndAlso horizontal <> HorizontalPosition.Nearest Then m_Grid.FirstDisplayedScrollingColumnIndex = s.ActiveColumnIndex
+            Catch
+            End Try
+        End Sub
+
+        ''' <summary>The cell at a point of the control; Row/Column -1 outside the cells.</summary>
+        Public Function GetCellFromPixel(rowViewportIndex As Integer, columnViewportIndex As Integer, x As Integer, y As Integer) As CellRange
+            Dim h = m_Grid.HitTest(x, y)
+            Return New CellRange(h.RowIndex, h.ColumnIndex, 1, 1)
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso m_Shown IsNot Nothing Then RemoveHandler m_Shown.Changed, AddressOf Sheet_Changed : m_Shown = Nothing
+            MyBase.Dispose(disposing)
+        End Sub
+#End Region
+    End Class
+
+    ''' <summary>The DataGridView inside FpSpread; gives Enter/Tab to the spread's input maps.</summary>
+    Friend Class SpreadGrid
+        Inherits DataGridView
+        Friend Owner As FpSpread
+        Public Sub New()
+            DoubleBuffered = True
+        End Sub
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If Owner IsNot Nothing AndAlso Owner.HandleKey(keyData) Then Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If Owner IsNot Nothing AndAlso (e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Tab) AndAlso Owner.HandleKey(e.KeyData) Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+    End Class
+End Namespace

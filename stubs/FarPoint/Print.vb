@@ -1,0 +1,115 @@
+' Stands in for FarPoint Spread's printing (FpSpread.PrintSheet with the sheet's PrintInfo): pages are
+' drawn through System.Drawing.Printing, previewed with PrintPreviewDialog when PrintInfo.Preview is set.
+Imports System.Drawing.Printing
+
+Namespace FarPoint.Win.Spread
+    Partial Class FpSpread
+        ''' <summary>Prints one sheet, or every sheet for -1, as each sheet's PrintInfo says.</summary>
+        Public Sub PrintSheet(sheetIndex As Integer)
+            Dim list = If(sheetIndex < 0, Sheets.ToList, New List(Of SheetView) From {Sheets(sheetIndex)})
+            If list.Count = 0 Then Return
+            Dim info = list(0).PrintInfo
+            Using doc As New SheetPrintDocument(list)
+                If Not String.IsNullOrEmpty(info.Printer) Then doc.PrinterSettings.PrinterName = info.Printer
+                If info.Orientation <> PrintOrientation.Auto Then doc.DefaultPageSettings.Landscape = (info.Orientation = PrintOrientation.Landscape)
+                doc.DefaultPageSettings.Margins = New Margins(info.Margin.Left, info.Margin.Right, info.Margin.Top, info.Margin.Bottom)
+                doc.DocumentName = If(String.IsNullOrEmpty(info.JobName), list(0).SheetName, info.JobName)
+                If info.ShowPrintDialog AndAlso Not info.Preview Then
+                    Using dlg As New PrintDialog With {.Document = doc, .UseEXDialog = True}
+                        If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+                    End Using
+                End If
+                If info.Preview Then
+                    Using dlg As New PrintPreviewDialog With {.Document = doc, .Width = 800, .Height = 600}
+                        dlg.ShowDialog(Me)
+                    End Using
+                Else
+                    doc.Print()
+                End If
+            End Using
+        End Sub
+    End Class
+
+    ''' <summary>Lays the used cells of the sheets out on pages: rows down, then column bands across.</summary>
+    Friend Class SheetPrintDocument
+        Inherits PrintDocument
+        Private ReadOnly m_Sheets As List(Of SheetView)
+        Private m_Sheet, m_Row, m_Col, m_Page As Integer
+
+        Public Sub New(sheets As List(Of SheetView))
+            m_Sheets = sheets
+        End Sub
+        Protected Overrides Sub OnBeginPrint(e As PrintEventArgs)
+            m_Sheet = 0 : m_Row = 0 : m_Col = 0 : m_Page = 0
+            MyBase.OnBeginPrint(e)
+        End Sub
+        Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
+            MyBase.OnPrintPage(e)
+            Dim s = m_Sheets(m_Sheet)
+            Dim info = s.PrintInfo
+            Dim g = e.Graphics
+            Dim b = e.MarginBounds
+            Dim font = If(s.DefaultStyle.Font, Control.DefaultFont)
+            Dim lineH = font.GetHeight(g) + 4
+            m_Page += 1
+            Dim top = b.Top, bottom = b.Bottom
+            If Not String.IsNullOrEmpty(info.Header) Then
+                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, b.Top, b.Width, lineH))
+                top += CInt(lineH * 1.5)
+            End If
+            If Not String.IsNullOrEmpty(info.Footer) Then
+                bottom -= CInt(lineH * 1.5)
+                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, bottom + lineH / 2, b.Width, lineH))
+            End If
+            Dim nRows = Math.Max(1, s.NonEmptyRowCount), nCols = Math.Max(1, s.NonEmptyColumnCount)
+            Dim hdrW = If(info.ShowRowHeaders, s.PreferredRowHeaderWidth(Math.Max(0, s.HdrColCount - 1)), 0)
+            ' the columns of this band
+            Dim x As Single = b.Left + hdrW
+            Dim lastCol = m_Col
+            Do While lastCol < nCols AndAlso (lastCol = m_Col OrElse x + s.Columns(lastCol).Width <= b.Right)
+                x += s.Columns(lastCol).Width : lastCol += 1
+            Loop
+            Dim y As Single = top
+            Dim pen = Pens.Gray
+            Dim cellRect = Function(x0 As Single, y0 As Single, w As Single) New RectangleF(x0 + 2, y0 + 2, w - 4, lineH - 4)
+            If info.ShowColumnHeaders Then
+                x = b.Left + hdrW
+                For c = m_Col To lastCol - 1
+                    Dim w = s.Columns(c).Width
+                    g.FillRectangle(Brushes.Gainsboro, x, y, w, lineH) : g.DrawRectangle(pen, x, y, w, lineH)
+                    g.DrawString(s.Columns(c).Label, font, Brushes.Black, cellRect(x, y, w))
+                    x += w
+                Next
+                y += lineH
+            End If
+            Dim r = m_Row
+            Do While r < nRows AndAlso y + lineH <= bottom
+                x = b.Left
+                If info.ShowRowHeaders Then
+                    g.FillRectangle(Brushes.Gainsboro, x, y, hdrW, lineH) : g.DrawRectangle(pen, x, y, hdrW, lineH)
+                    g.DrawString(s.GetRowLabel(r, Math.Max(0, s.HdrColCount - 1)), font, Brushes.Black, cellRect(x, y, hdrW))
+                    x += hdrW
+                End If
+                For c = m_Col To lastCol - 1
+                    Dim w = s.Columns(c).Width
+                    If info.ShowGrid Then g.DrawRectangle(pen, x, y, w, lineH)
+                    Dim v = s.GetValue(r, c)
+                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
+                    If TypeOf v Is Double Then fmt.Alignment = StringAlignment.Far
+                    g.DrawString(s.GetText(r, c), If(s.Cells(r, c).Font, font), Brushes.Black, cellRect(x, y, w), fmt)
+                    x += w
+                Next
+                y += lineH : r += 1
+            Loop
+            ' next page: more rows of this band, else the next band, else the next sheet
+            If r < nRows Then
+                m_Row = r
+            ElseIf lastCol < nCols Then
+                m_Row = 0 : m_Col = lastCol
+            Else
+                m_Sheet += 1 : m_Row = 0 : m_Col = 0
+            End If
+            e.HasMorePages = m_Sheet < m_Sheets.Count
+        End Sub
+    End Class
+End Namespace

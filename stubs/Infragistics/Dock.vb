@@ -1,0 +1,420 @@
+' Stands in for Infragistics.Win.UltraWinDock (Infragistics NetAdvantage dock manager): panes by key
+' and by hosted control, docked in groups around the form's client (MDI) area with a caption, a
+' close button and tabs; a pane can be shown as an MDI child; layout saved in its own format.
+Imports System.ComponentModel
+Imports System.IO
+
+Namespace Infragistics.Win.UltraWinDock
+
+    Public Enum DockedLocation
+        DockedLeft = 0
+        DockedRight = 1
+        DockedTop = 2
+        DockedBottom = 3
+        Floating = 4
+    End Enum
+    Public Enum ChildPaneStyle
+        TabGroup = 0
+        VerticalSplit = 1
+        HorizontalSplit = 2
+    End Enum
+
+    Public NotInheritable Class Resources
+        Private Sub New()
+        End Sub
+        Public Shared ReadOnly Property Customizer As New Infragistics.Shared.ResourceCustomizer
+    End Class
+
+    ' Parts of the maker's docking layout that the program only declares.
+    Public Class DockableWindow
+        Inherits Panel
+    End Class
+    Public Class WindowDockingArea
+        Inherits Panel
+    End Class
+    Public Class UnpinnedTabArea
+        Inherits Panel
+    End Class
+    Public Class AutoHideControl
+        Inherits Panel
+    End Class
+
+    ''' <summary>The MDI child window that shows a pane whose IsMdiChild is True.</summary>
+    Public Class MdiChildForm
+        Inherits Form
+        Friend Pane As DockableControlPane
+        Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+            If e.CloseReason = CloseReason.UserClosing AndAlso Pane IsNot Nothing Then
+                e.Cancel = True
+                Pane.Closed = True
+            End If
+            MyBase.OnFormClosing(e)
+        End Sub
+    End Class
+
+    ''' <summary>A pane: shown or closed, pinned, with a caption.</summary>
+    Public MustInherit Class DockablePaneBase
+        Inherits Infragistics.Shared.SubObjectBase
+        Private m_Closed As Boolean, m_Text As String
+        Friend Area As DockAreaPane
+        Public Property Key As String
+        Public Property Pinned As Boolean = True
+        Public Property Closed As Boolean
+            Get
+                Return m_Closed
+            End Get
+            Set(value As Boolean)
+                If m_Closed = value Then Return
+                m_Closed = value
+                Changed()
+            End Set
+        End Property
+        Public Property Text As String
+            Get
+                Return m_Text
+            End Get
+            Set(value As String)
+                m_Text = value
+                Changed()
+            End Set
+        End Property
+        Friend Overridable Sub Changed()
+            If Area IsNot Nothing Then Area.UpdateView()
+        End Sub
+        Public MustOverride Sub Activate()
+        Public MustOverride ReadOnly Property IsActive As Boolean
+        Public Sub Close()
+            Closed = True
+        End Sub
+        Public Sub Show()
+            Closed = False
+        End Sub
+    End Class
+
+    ''' <summary>A pane hosting one control.</summary>
+    Public Class DockableControlPane
+        Inherits DockablePaneBase
+        Private m_IsMdiChild As Boolean
+        Private m_Form As MdiChildForm
+        Friend Manager As UltraDockManager
+        Public ReadOnly Property Control As Control
+        Public Sub New(control As Control)
+            Me.New(If(control Is Nothing, Nothing, control.Name), If(control Is Nothing, Nothing, control.Text), control)
+        End Sub
+        Public Sub New(key As String, text As String, control As Control)
+            Me.Key = key
+            Me.Control = control
+            MyBase.Text = text
+        End Sub
+        ''' <summary>True shows the control in an MDI child window of the managed form.</summary>
+        Public Property IsMdiChild As Boolean
+            Get
+                Return m_IsMdiChild
+            End Get
+            Set(value As Boolean)
+                If m_IsMdiChild = value Then Return
+                m_IsMdiChild = value
+                If Area IsNot Nothing Then Area.UpdateView()
+                Changed()
+            End Set
+        End Property
+        Friend Overrides Sub Changed()
+            MyBase.Changed()
+            If m_IsMdiChild Then ShowAsMdiChild()
+        End Sub
+        Private Sub ShowAsMdiChild()
+            Dim host = If(Manager Is Nothing, Nothing, TryCast(Manager.DockWithinContainer, Form))
+            If host Is Nothing OrElse Not host.IsMdiContainer OrElse Control Is Nothing Then Return
+            If m_Form Is Nothing OrElse m_Form.IsDisposed Then
+                m_Form = New MdiChildForm With {.Pane = Me, .MdiParent = host}
+                Control.Dock = DockStyle.Fill
+            End If
+            If Control.Parent IsNot m_Form Then Control.Parent = m_Form
+            m_Form.Text = Text
+            If Closed Then m_Form.Hide() Else m_Form.Show()
+        End Sub
+        Public Overrides Sub Activate()
+            Closed = False
+            If m_IsMdiChild AndAlso m_Form IsNot Nothing Then m_Form.Activate() : Return
+            If Area IsNot Nothing Then Area.SelectPane(Me)
+            If Control IsNot Nothing AndAlso Control.CanFocus Then Control.Focus()
+        End Sub
+        Public Overrides ReadOnly Property IsActive As Boolean
+            Get
+                Return Not Closed AndAlso Control IsNot Nothing AndAlso Control.ContainsFocus
+            End Get
+        End Property
+    End Class
+
+    Public Class DockablePanesCollection
+        Inherits System.Collections.ObjectModel.Collection(Of DockableControlPane)
+        Friend Owner As DockAreaPane
+        Public Overloads Function Add(pane As DockableControlPane) As DockableControlPane
+            MyBase.Add(pane)
+            Return pane
+        End Function
+        Public Sub AddRange(panes As DockablePaneBase())
+            For Each p In panes
+                If TypeOf p Is DockableControlPane Then Add(CType(p, DockableControlPane))
+            Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As DockableControlPane)
+            MyBase.InsertItem(index, item)
+            item.Area = Owner
+            If Owner IsNot Nothing AndAlso Owner.Manager IsNot Nothing Then Owner.Manager.Attach(item)
+        End Sub
+    End Class
+
+    ''' <summary>A group of panes docked on one side: caption with close button, the selected
+    ''' pane's control, and a tab per open pane when more than one is open.</summary>
+    Public Class DockAreaPane
+        Inherits DockablePaneBase
+        Friend Manager As UltraDockManager
+        Friend Panel As Panel
+        Friend Splitter As Splitter
+        Private m_Caption As Label, m_Content As Panel, m_Tabs As ToolStrip
+        Private m_Selected As DockableControlPane
+        Public ReadOnly Property Panes As New DockablePanesCollection
+        Public Property DockedLocation As DockedLocation
+        Public Property ChildPaneStyle As ChildPaneStyle
+        Public Property Size As Size = New Size(200, 200)
+        Public Sub New(location As DockedLocation)
+            Me.New(location, Nothing)
+        End Sub
+        Public Sub New(location As DockedLocation, key As String)
+            DockedLocation = location
+            Me.Key = key
+            Panes.Owner = Me
+        End Sub
+        Public Overrides Sub Activate()
+            Closed = False
+            If m_Selected IsNot Nothing Then m_Selected.Activate()
+        End Sub
+        Public Overrides ReadOnly Property IsActive As Boolean
+            Get
+                Return Panel IsNot Nothing AndAlso Panel.ContainsFocus
+            End Get
+        End Property
+        Friend Sub SelectPane(p As DockableControlPane)
+            m_Selected = p
+            UpdateView()
+        End Sub
+
+        Friend Sub Build(host As Control)
+            Panel = New Panel With {.Size = Size}
+            Select Case DockedLocation
+                Case DockedLocation.DockedRight : Panel.Dock = DockStyle.Right
+                Case DockedLocation.DockedTop : Panel.Dock = DockStyle.Top
+                Case DockedLocation.DockedBottom : Panel.Dock = DockStyle.Bottom
+                Case Else : Panel.Dock = DockStyle.Left
+            End Select
+            Splitter = New Splitter With {.Dock = Panel.Dock}
+            m_Content = New Panel With {.Dock = DockStyle.Fill}
+            m_Caption = New Label With {.Dock = DockStyle.Top, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.ActiveCaption, .ForeColor = SystemColors.ActiveCaptionText, .AutoEllipsis = True}
+            Dim closeBtn As New Button With {.Text = "×", .Dock = DockStyle.Right, .Width = 20, .FlatStyle = FlatStyle.Flat, .TabStop = False}
+            closeBtn.FlatAppearance.BorderSize = 0
+            AddHandler closeBtn.Click, Sub(s, e) If m_Selected IsNot Nothing Then m_Selected.Closed = True
+            m_Caption.Controls.Add(closeBtn)
+            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False}
+            Panel.Controls.Add(m_Content)
+            Panel.Controls.Add(m_Caption)
+            Panel.Controls.Add(m_Tabs)
+            host.Controls.Add(Panel)
+            host.Controls.Add(Splitter)
+            Panel.BringToFront()
+            Splitter.BringToFront()
+            UpdateView()
+        End Sub
+
+        Friend Sub UpdateView()
+            If Panel Is Nothing Then Return
+            Dim open = Panes.Where(Function(p) Not p.Closed AndAlso Not p.IsMdiChild).ToList()
+            If m_Selected Is Nothing OrElse Not open.Contains(m_Selected) Then m_Selected = open.FirstOrDefault()
+            Dim vis = Not Closed AndAlso open.Count > 0
+            Panel.Visible = vis
+            Splitter.Visible = vis
+            For Each p In Panes
+                If p.Control Is Nothing OrElse p.IsMdiChild Then Continue For
+                If p.Control.Parent IsNot m_Content Then
+                    p.Control.Parent = m_Content
+                    p.Control.Dock = DockStyle.Fill
+                End If
+                p.Control.Visible = p Is m_Selected
+            Next
+            m_Caption.Text = If(m_Selected Is Nothing, "", m_Selected.Text)
+            m_Tabs.Items.Clear()
+            m_Tabs.Visible = open.Count > 1
+            For Each p In open
+                Dim pane = p
+                Dim b As New ToolStripButton(p.Text) With {.Checked = p Is m_Selected}
+                AddHandler b.Click, Sub(s, e) pane.Activate()
+                m_Tabs.Items.Add(b)
+            Next
+        End Sub
+    End Class
+
+    Public Class DockAreasCollection
+        Inherits System.Collections.ObjectModel.Collection(Of DockAreaPane)
+        Friend Manager As UltraDockManager
+        Public Overloads Function Add(area As DockAreaPane) As DockAreaPane
+            MyBase.Add(area)
+            Return area
+        End Function
+        Public Sub AddRange(areas As DockAreaPane())
+            For Each a In areas
+                Add(a)
+            Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As DockAreaPane)
+            MyBase.InsertItem(index, item)
+            Manager.AttachArea(item)
+        End Sub
+    End Class
+
+    ''' <summary>The panes by key or by the control they host.</summary>
+    Public Class ControlPanesCollection
+        Implements IEnumerable(Of DockableControlPane)
+        Friend ReadOnly List As New List(Of DockableControlPane)
+        Public ReadOnly Property Count As Integer
+            Get
+                Return List.Count
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(index As Integer) As DockableControlPane
+            Get
+                Return List(index)
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(key As String) As DockableControlPane
+            Get
+                Dim p = List.Find(Function(x) x.Key = key)
+                If p Is Nothing Then Throw New ArgumentException("No pane with key " & key)
+                Return p
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(control As Control) As DockableControlPane
+            Get
+                Dim p = List.Find(Function(x) x.Control Is control)
+                If p Is Nothing Then Throw New ArgumentException("No pane for control " & If(control Is Nothing, "", control.Name))
+                Return p
+            End Get
+        End Property
+        Public Function Exists(key As String) As Boolean
+            Return List.Exists(Function(x) x.Key = key)
+        End Function
+        Public Function GetEnumerator() As IEnumerator(Of DockableControlPane) Implements IEnumerable(Of DockableControlPane).GetEnumerator
+            Return List.ToList().GetEnumerator()
+        End Function
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+    End Class
+
+    ''' <summary>Docks panes around the client area of DockWithinContainer.</summary>
+    Public Class UltraDockManager
+        Inherits Component
+        Implements ISupportInitialize
+        Private m_Container As Control
+        Private m_Initializing As Boolean
+        Public ReadOnly Property DockAreas As New DockAreasCollection
+        Public ReadOnly Property ControlPanes As New ControlPanesCollection
+        Public Sub New()
+            DockAreas.Manager = Me
+        End Sub
+        Public Sub New(container As IContainer)
+            Me.New()
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+        Public Property DockWithinContainer As Control
+            Get
+                Return m_Container
+            End Get
+            Set(value As Control)
+                m_Container = value
+                BuildAll()
+            End Set
+        End Property
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            m_Initializing = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            m_Initializing = False
+            BuildAll()
+        End Sub
+        ''' <summary>Docks the controls as one group of panes (keys = control names).</summary>
+        Public Function DockControls(controls As Control(), location As DockedLocation, style As ChildPaneStyle) As DockAreaPane
+            Dim a As New DockAreaPane(location) With {.ChildPaneStyle = style}
+            For Each c In controls
+                a.Panes.Add(New DockableControlPane(c))
+            Next
+            DockAreas.Add(a)
+            Return a
+        End Function
+
+        Friend Sub Attach(p As DockableControlPane)
+            p.Manager = Me
+            If Not ControlPanes.List.Contains(p) Then ControlPanes.List.Add(p)
+        End Sub
+        Friend Sub AttachArea(a As DockAreaPane)
+            a.Manager = Me
+            For Each p In a.Panes
+                Attach(p)
+            Next
+            BuildAll()
+        End Sub
+        Private Sub BuildAll()
+            If m_Initializing OrElse m_Container Is Nothing Then Return
+            For Each a In DockAreas
+                If a.Panel Is Nothing Then a.Build(m_Container)
+            Next
+            ' the client area (MDI client or a filling control) is laid out last, inside the panes
+            For Each c In m_Container.Controls.Cast(Of Control)().ToArray()
+                If TypeOf c Is MdiClient OrElse c.Dock = DockStyle.Fill Then c.BringToFront()
+            Next
+            For Each p In ControlPanes
+                If p.IsMdiChild Then p.Changed()
+            Next
+        End Sub
+
+        Private Const LayoutMagic As String = "GaldaNex.Dock.Layout.1"
+        ''' <summary>Writes each pane's key, closed and pinned state and each group's size.</summary>
+        Public Sub SaveAsBinary(stream As Stream)
+            Dim w As New BinaryWriter(stream)
+            w.Write(LayoutMagic)
+            w.Write(DockAreas.Count)
+            For Each a In DockAreas
+                Dim sz = If(a.Panel Is Nothing, a.Size, a.Panel.Size)
+                w.Write(sz.Width) : w.Write(sz.Height)
+            Next
+            w.Write(ControlPanes.Count)
+            For Each p In ControlPanes
+                w.Write(If(p.Key, "")) : w.Write(p.Closed) : w.Write(p.Pinned)
+            Next
+            w.Flush()
+        End Sub
+        ''' <summary>Reads what SaveAsBinary wrote; other data is left unread.</summary>
+        Public Sub LoadFromBinary(stream As Stream)
+            Dim r As New BinaryReader(stream)
+            Try
+                If r.ReadString() <> LayoutMagic Then Return
+                Dim n = r.ReadInt32()
+                For i = 0 To n - 1
+                    Dim sz As New Size(r.ReadInt32(), r.ReadInt32())
+                    If i < DockAreas.Count Then
+                        DockAreas(i).Size = sz
+                        If DockAreas(i).Panel IsNot Nothing Then DockAreas(i).Panel.Size = sz
+                    End If
+                Next
+                n = r.ReadInt32()
+                For i = 1 To n
+                    Dim key = r.ReadString(), closed = r.ReadBoolean(), pinned = r.ReadBoolean()
+                    If ControlPanes.Exists(key) Then
+                        ControlPanes(key).Closed = closed
+                        ControlPanes(key).Pinned = pinned
+                    End If
+                Next
+            Catch ex As EndOfStreamException
+            End Try
+        End Sub
+    End Class
+End Namespace

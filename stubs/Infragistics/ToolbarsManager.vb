@@ -1,0 +1,619 @@
+' Stands in for Infragistics.Win.UltraWinToolbars.UltraToolbarsManager and UltraToolbarsDockArea
+' (Infragistics NetAdvantage toolbars): draws the manager's main menu bar, toolbars and popups with
+' Windows Forms MenuStrip/ToolStrip/ContextMenuStrip on the form it docks in, merges the toolbars
+' of the active MDI child's manager into the MDI parent's and routes their events to the child.
+Imports System.ComponentModel
+Imports System.IO
+Imports Infragistics.Win
+
+Namespace Infragistics.Win.UltraWinToolbars
+
+    ''' <summary>Where the manager's strips of one side of the form go.</summary>
+    Public Class UltraToolbarsDockArea
+        Inherits Panel
+        Private m_Position As DockedPosition = DockedPosition.Top
+        Private m_Manager As UltraToolbarsManager
+        Public Sub New()
+            AutoSize = True
+            AutoSizeMode = AutoSizeMode.GrowAndShrink
+            Dock = DockStyle.Top
+        End Sub
+        Public Property DockedPosition As DockedPosition
+            Get
+                Return m_Position
+            End Get
+            Set(value As DockedPosition)
+                m_Position = value
+                Select Case value
+                    Case DockedPosition.Left : Dock = DockStyle.Left
+                    Case DockedPosition.Right : Dock = DockStyle.Right
+                    Case DockedPosition.Bottom : Dock = DockStyle.Bottom
+                    Case Else : Dock = DockStyle.Top
+                End Select
+            End Set
+        End Property
+        Public Property ToolbarsManager As UltraToolbarsManager
+            Get
+                Return m_Manager
+            End Get
+            Set(value As UltraToolbarsManager)
+                m_Manager = value
+                If value IsNot Nothing Then value.RegisterDockArea(Me)
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>Menus, toolbars and popups of a form, built from tools held by key.</summary>
+    Public Class UltraToolbarsManager
+        Inherits Component
+        Implements ISupportInitialize
+
+        Private Shared ReadOnly s_All As New List(Of WeakReference(Of UltraToolbarsManager))
+        Private m_Container As Control
+        Private m_Initializing As Boolean
+        Private m_Pending As Boolean
+        Private m_HookedForm As Form
+        Private m_Child As UltraToolbarsManager
+        Private m_Disposed As Boolean
+        Private ReadOnly m_Areas As New List(Of UltraToolbarsDockArea)
+        Private ReadOnly m_Strips As New List(Of Control)
+        Private ReadOnly m_Contexts As New Dictionary(Of String, ContextMenuStrip)
+
+        Public ReadOnly Property Tools As RootToolsCollection
+        Public ReadOnly Property Toolbars As UltraToolbarsCollection
+        Public ReadOnly Property OptionSets As New OptionSetsCollection
+        Public ReadOnly Property EventManager As New ToolbarsEventManager
+        Public Property ShowFullMenusDelay As Integer
+        Public Property ImageTransparentColor As Color
+        Public Property ImageListSmall As ImageList
+        Public Property ImageListLarge As ImageList
+        ''' <summary>False keeps an MDI child's toolbars out of the parent's.</summary>
+        Public Property MdiMergeable As Boolean = True
+        Private m_Style As ToolbarStyle
+
+        Public Event ToolClick(sender As Object, e As ToolClickEventArgs)
+        Public Event ToolValueChanged(sender As Object, e As ToolEventArgs)
+        Public Event ToolKeyPress(sender As Object, e As ToolKeyPressEventArgs)
+        Public Event BeforeToolDropdown(sender As Object, e As BeforeToolDropdownEventArgs)
+        Public Event AfterToolCloseup(sender As Object, e As ToolDropdownEventArgs)
+        Public Event AfterToolActivate(sender As Object, e As ToolEventArgs)
+        Public Event AfterToolDeactivate(sender As Object, e As ToolEventArgs)
+        Public Event TearawayToolbarCreated(sender As Object, e As TearawayToolbarCreatedEventArgs)
+
+        Public Sub New()
+            Tools = New RootToolsCollection(Me)
+            Toolbars = New UltraToolbarsCollection(Me)
+            SyncLock s_All
+                s_All.Add(New WeakReference(Of UltraToolbarsManager)(Me))
+            End SyncLock
+        End Sub
+        Public Sub New(container As IContainer)
+            Me.New()
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+
+        Public Property Style As ToolbarStyle
+            Get
+                Return m_Style
+            End Get
+            Set(value As ToolbarStyle)
+                m_Style = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>The form (or control) whose sides hold the strips.</summary>
+        Public Property DockWithinContainer As Control
+            Get
+                Return m_Container
+            End Get
+            Set(value As Control)
+                If m_Container IsNot Nothing Then RemoveHandler m_Container.HandleCreated, AddressOf OnContainerHandleCreated
+                m_Container = value
+                If value IsNot Nothing Then AddHandler value.HandleCreated, AddressOf OnContainerHandleCreated
+                Invalidate()
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            m_Initializing = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            m_Initializing = False
+            Rebuild()
+        End Sub
+
+        Friend Sub RegisterDockArea(a As UltraToolbarsDockArea)
+            If Not m_Areas.Contains(a) Then m_Areas.Add(a)
+        End Sub
+
+        '------------------------------------------------------------ events
+        Friend Sub RaiseToolClick(tool As ToolBase, item As ListToolItem)
+            If EventManager.IsEnabled(ToolbarEventIds.ToolClick) Then RaiseEvent ToolClick(Me, New ToolClickEventArgs(tool, item))
+        End Sub
+        Friend Sub RaiseToolValueChanged(tool As ToolBase)
+            If EventManager.IsEnabled(ToolbarEventIds.ToolValueChanged) Then RaiseEvent ToolValueChanged(Me, New ToolEventArgs(tool))
+        End Sub
+        Friend Function RaiseToolKeyPress(tool As ToolBase, c As Char) As Boolean
+            If Not EventManager.IsEnabled(ToolbarEventIds.ToolKeyPress) Then Return False
+            Dim e As New ToolKeyPressEventArgs(tool, c)
+            RaiseEvent ToolKeyPress(Me, e)
+            Return e.Handled
+        End Function
+        Friend Function RaiseBeforeToolDropdown(tool As ToolBase) As Boolean
+            If Not EventManager.IsEnabled(ToolbarEventIds.BeforeToolDropdown) Then Return False
+            Dim e As New BeforeToolDropdownEventArgs(tool)
+            RaiseEvent BeforeToolDropdown(Me, e)
+            Return e.Cancel
+        End Function
+        Friend Sub RaiseAfterToolCloseup(tool As ToolBase)
+            If EventManager.IsEnabled(ToolbarEventIds.AfterToolCloseup) Then RaiseEvent AfterToolCloseup(Me, New ToolDropdownEventArgs(tool))
+        End Sub
+        Friend Sub RaiseAfterToolActivate(tool As ToolBase)
+            If EventManager.IsEnabled(ToolbarEventIds.AfterToolActivate) Then RaiseEvent AfterToolActivate(Me, New ToolEventArgs(tool))
+        End Sub
+        Friend Sub RaiseAfterToolDeactivate(tool As ToolBase)
+            If EventManager.IsEnabled(ToolbarEventIds.AfterToolDeactivate) Then RaiseEvent AfterToolDeactivate(Me, New ToolEventArgs(tool))
+        End Sub
+
+        '------------------------------------------------------------ building the strips
+        Private Sub OnContainerHandleCreated(sender As Object, e As EventArgs)
+            Rebuild()
+        End Sub
+
+        ''' <summary>Asks for the strips to be rebuilt (at once before the form exists, else on the
+        ''' next message loop turn).</summary>
+        Friend Sub Invalidate()
+            If m_Initializing OrElse m_Container Is Nothing OrElse m_Pending Then Return
+            If m_Container.IsHandleCreated Then
+                m_Pending = True
+                m_Container.BeginInvoke(New MethodInvoker(Sub() If m_Pending Then Rebuild()))
+            End If
+        End Sub
+
+        Private Shared Function FindManager(c As Control) As UltraToolbarsManager
+            If c Is Nothing Then Return Nothing
+            SyncLock s_All
+                For i = s_All.Count - 1 To 0 Step -1
+                    Dim m As UltraToolbarsManager = Nothing
+                    If Not s_All(i).TryGetTarget(m) OrElse m.m_Disposed Then
+                        s_All.RemoveAt(i)
+                    ElseIf m.m_Container Is c Then
+                        Return m
+                    End If
+                Next
+            End SyncLock
+            Return Nothing
+        End Function
+
+        ''' <summary>The MDI parent's manager that shows this (MDI child's) manager's tools.</summary>
+        Private Function MergeParent() As UltraToolbarsManager
+            Dim f = TryCast(m_Container, Form)
+            If f Is Nothing OrElse f.MdiParent Is Nothing OrElse Not MdiMergeable Then Return Nothing
+            Return FindManager(f.MdiParent)
+        End Function
+
+        Private Sub HookMdi()
+            Dim f = TryCast(m_Container, Form)
+            If f Is Nothing OrElse Not f.IsMdiContainer OrElse m_HookedForm Is f Then Return
+            m_HookedForm = f
+            AddHandler f.MdiChildActivate, AddressOf OnMdiChildActivate
+        End Sub
+
+        Private Sub OnMdiChildActivate(sender As Object, e As EventArgs)
+            Dim act = m_HookedForm.ActiveMdiChild
+            Dim m = If(act Is Nothing, Nothing, FindManager(act))
+            If m IsNot Nothing AndAlso Not m.MdiMergeable Then m = Nothing
+            If m Is m_Child Then Return
+            m_Child = m
+            If m IsNot Nothing Then
+                m.ClearStrips()
+                RemoveHandler act.FormClosed, AddressOf OnChildClosed
+                AddHandler act.FormClosed, AddressOf OnChildClosed
+            End If
+            Rebuild()
+        End Sub
+        Private Sub OnChildClosed(sender As Object, e As FormClosedEventArgs)
+            If m_Child IsNot Nothing AndAlso m_Child.m_Container Is sender Then
+                m_Child = Nothing
+                If m_Container IsNot Nothing AndAlso Not m_Container.IsDisposed Then Rebuild()
+            End If
+        End Sub
+
+        ''' <summary>Removes the strips; they are disposed after the current event has finished
+        ''' (a click on one of their items may be what led here).</summary>
+        Private Sub ClearStrips()
+            If m_Strips.Count = 0 Then Return
+            Dim old = m_Strips.ToArray()
+            m_Strips.Clear()
+            For Each s In old
+                For Each ts In If(TypeOf s Is ToolStrip, {CType(s, ToolStrip)}, s.Controls.OfType(Of ToolStrip)().ToArray())
+                    HideDropDowns(ts.Items)
+                Next
+                s.Parent = Nothing
+            Next
+            Dim dispose As MethodInvoker = Sub()
+                                               For Each s In old
+                                                   s.Dispose()
+                                               Next
+                                           End Sub
+            If m_Container IsNot Nothing AndAlso m_Container.IsHandleCreated AndAlso Not m_Container.IsDisposed Then m_Container.BeginInvoke(dispose) Else dispose()
+        End Sub
+        Private Shared Sub HideDropDowns(items As ToolStripItemCollection)
+            For Each it In items.OfType(Of ToolStripDropDownItem)()
+                If it.HasDropDownItems AndAlso it.DropDown.Visible Then
+                    HideDropDowns(it.DropDownItems)
+                    it.HideDropDown()
+                End If
+            Next
+        End Sub
+
+        Private Function AreaFor(pos As DockedPosition) As UltraToolbarsDockArea
+            For Each a In m_Areas
+                If a.DockedPosition = pos AndAlso Not a.IsDisposed AndAlso a.Parent Is m_Container Then Return a
+            Next
+            Dim na As New UltraToolbarsDockArea With {.DockedPosition = pos}
+            na.ToolbarsManager = Me
+            m_Container.Controls.Add(na)
+            na.SendToBack()
+            Return na
+        End Function
+
+        ''' <summary>Rebuilds every strip of this manager (and of the merged MDI child).</summary>
+        Friend Sub Rebuild()
+            m_Pending = False
+            If m_Initializing OrElse m_Container Is Nothing OrElse m_Container.IsDisposed OrElse m_Disposed Then Return
+            ClearStrips()
+            Dim parent = MergeParent()
+            If parent IsNot Nothing Then
+                If parent.m_Child Is Me Then parent.Invalidate()
+                Return
+            End If
+            HookMdi()
+            Dim managers As New List(Of UltraToolbarsManager) From {Me}
+            If m_Child IsNot Nothing AndAlso Not m_Child.m_Disposed Then managers.Add(m_Child)
+            m_Container.SuspendLayout()
+            Try
+                Dim renderer = If(m_Style = ToolbarStyle.OfficeXP OrElse m_Style = ToolbarStyle.Office2003, ToolStripRenderMode.Professional, ToolStripRenderMode.System)
+                ' main menu bar: the main bars of this manager and the merged child, one menu
+                Dim menuSources As New List(Of Source)
+                For Each m In managers
+                    For Each tb In m.Toolbars
+                        If tb.IsMainMenuBar AndAlso tb.Visible Then menuSources.Add(New Source(m, tb.Tools))
+                    Next
+                Next
+                Dim rows As New SortedDictionary(Of Integer, List(Of ToolStrip))
+                Dim area = AreaFor(DockedPosition.Top)
+                Dim menuStrip As MenuStrip = Nothing
+                If menuSources.Count > 0 Then
+                    menuStrip = New MenuStrip With {.AllowMerge = False, .Dock = DockStyle.Top, .RenderMode = renderer}
+                    AddEntries(menuStrip.Items, BuildEntries(menuSources), True)
+                End If
+                ' toolbars, those of the same key merged
+                Dim bars As New List(Of KeyValuePair(Of UltraToolbar, List(Of Source)))
+                For Each m In managers
+                    For Each tb In m.Toolbars
+                        If tb.IsMainMenuBar OrElse Not tb.Visible Then Continue For
+                        Dim found = bars.FindIndex(Function(p) p.Key.Key = tb.Key)
+                        If found >= 0 Then
+                            bars(found).Value.Add(New Source(m, tb.Tools))
+                        Else
+                            bars.Add(New KeyValuePair(Of UltraToolbar, List(Of Source))(tb, New List(Of Source) From {New Source(m, tb.Tools)}))
+                        End If
+                    Next
+                Next
+                Dim perArea As New Dictionary(Of DockedPosition, SortedDictionary(Of Integer, List(Of KeyValuePair(Of Integer, ToolStrip))))
+                For Each p In bars
+                    Dim tb = p.Key
+                    Dim ts As New ToolStrip With {.AllowMerge = False, .GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .RenderMode = renderer, .Text = tb.Text, .Tag = tb}
+                    Dim pos = If(tb.DockedPosition = DockedPosition.Floating, DockedPosition.Top, tb.DockedPosition)
+                    If pos = DockedPosition.Left OrElse pos = DockedPosition.Right Then ts.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+                    AddEntries(ts.Items, BuildEntries(p.Value), False)
+                    If Not perArea.ContainsKey(pos) Then perArea(pos) = New SortedDictionary(Of Integer, List(Of KeyValuePair(Of Integer, ToolStrip)))
+                    Dim rowMap = perArea(pos)
+                    If Not rowMap.ContainsKey(tb.DockedRow) Then rowMap(tb.DockedRow) = New List(Of KeyValuePair(Of Integer, ToolStrip))
+                    rowMap(tb.DockedRow).Add(New KeyValuePair(Of Integer, ToolStrip)(tb.DockedColumn, ts))
+                Next
+                ' place: the menu first on top, then one row panel per docked row
+                If menuStrip IsNot Nothing Then
+                    area.Controls.Add(menuStrip)
+                    menuStrip.BringToFront()
+                    m_Strips.Add(menuStrip)
+                    Dim f = TryCast(m_Container, Form)
+                    If f IsNot Nothing AndAlso f.IsMdiContainer Then f.MainMenuStrip = menuStrip
+                End If
+                For Each kv In perArea
+                    Dim a = AreaFor(kv.Key)
+                    Dim vertical = kv.Key = DockedPosition.Left OrElse kv.Key = DockedPosition.Right
+                    For Each row In kv.Value
+                        Dim flow As New FlowLayoutPanel With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .WrapContents = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
+                        flow.FlowDirection = If(vertical, FlowDirection.TopDown, FlowDirection.LeftToRight)
+                        flow.Dock = If(vertical, If(kv.Key = DockedPosition.Left, DockStyle.Left, DockStyle.Right), If(kv.Key = DockedPosition.Bottom, DockStyle.Bottom, DockStyle.Top))
+                        For Each c In row.Value.OrderBy(Function(x) x.Key)
+                            c.Value.Margin = Padding.Empty
+                            flow.Controls.Add(c.Value)
+                        Next
+                        a.Controls.Add(flow)
+                        flow.BringToFront()
+                        m_Strips.Add(flow)
+                    Next
+                Next
+            Finally
+                m_Container.ResumeLayout(True)
+            End Try
+            ' context menus already handed out are refilled on their next opening
+        End Sub
+
+        '------------------------------------------------------------ entries (merged tool lists)
+        Private Class Source
+            Public ReadOnly Manager As UltraToolbarsManager
+            Public ReadOnly Tools As IEnumerable(Of ToolBase)
+            Public Sub New(m As UltraToolbarsManager, t As IEnumerable(Of ToolBase))
+                Manager = m
+                Tools = t
+            End Sub
+        End Class
+        Private Class Entry
+            Public Manager As UltraToolbarsManager
+            Public Root As ToolBase
+            Public Instance As ToolBase
+            Public Popups As New List(Of Source)
+            Public PopupRoots As New List(Of KeyValuePair(Of UltraToolbarsManager, PopupMenuTool))
+        End Class
+
+        Private Shared Function Resolve(m As UltraToolbarsManager, inst As ToolBase) As ToolBase
+            If inst.Manager Is m Then Return inst
+            If m.Tools.Exists(inst.Key) Then Return m.Tools(inst.Key)
+            Return inst
+        End Function
+
+        ''' <summary>The entries of several sources: popups of the same key from different managers
+        ''' become one menu; with more than one manager, ordered by SharedProps.MergeOrder.</summary>
+        Private Shared Function BuildEntries(sources As List(Of Source)) As List(Of Entry)
+            Dim list As New List(Of Entry)
+            Dim managers As New HashSet(Of UltraToolbarsManager)
+            For Each s In sources
+                managers.Add(s.Manager)
+                For Each inst In s.Tools
+                    Dim root = Resolve(s.Manager, inst)
+                    Dim p = TryCast(root, PopupMenuTool)
+                    If p IsNot Nothing Then
+                        Dim ex = list.Find(Function(en) TypeOf en.Root Is PopupMenuTool AndAlso en.Root.Key = inst.Key AndAlso en.Manager IsNot s.Manager)
+                        If ex IsNot Nothing Then
+                            ex.Popups.Add(New Source(s.Manager, p.Tools))
+                            ex.PopupRoots.Add(New KeyValuePair(Of UltraToolbarsManager, PopupMenuTool)(s.Manager, p))
+                            Continue For
+                        End If
+                    End If
+                    Dim en2 As New Entry With {.Manager = s.Manager, .Root = root, .Instance = inst}
+                    If p IsNot Nothing Then
+                        en2.Popups.Add(New Source(s.Manager, p.Tools))
+                        en2.PopupRoots.Add(New KeyValuePair(Of UltraToolbarsManager, PopupMenuTool)(s.Manager, p))
+                    End If
+                    list.Add(en2)
+                Next
+            Next
+            If managers.Count > 1 Then list = list.OrderBy(Function(en) en.Root.SharedProps.MergeOrder).ToList()
+            Return list
+        End Function
+
+        Private Shared Sub AddEntries(items As ToolStripItemCollection, entries As List(Of Entry), inMenu As Boolean)
+            Dim first = True
+            For Each en In entries
+                If en.Instance.InstanceProps.IsFirstInGroup AndAlso Not first Then items.Add(New ToolStripSeparator())
+                first = False
+                If TypeOf en.Root Is ListTool AndAlso inMenu Then
+                    AddListItems(items, en)
+                ElseIf TypeOf en.Root Is MdiWindowListTool AndAlso inMenu Then
+                    AddWindowItems(items, en)
+                Else
+                    items.Add(CreateView(en, inMenu))
+                End If
+            Next
+        End Sub
+
+        Private Shared Function CreateView(en As Entry, inMenu As Boolean) As ToolStripItem
+            Dim root = en.Root
+            Dim item = root.CreateItem(inMenu)
+            Dim tv As New ToolView With {.Manager = en.Manager, .Tool = root, .Instance = en.Instance}
+            item.Tag = tv
+            root.Views.Add(item)
+            root.UpdateView(item)
+            If TypeOf item Is ToolStripSplitButton Then
+            ElseIf Not (TypeOf item Is ToolStripControlHost) Then
+                AddHandler item.Click, Sub(s, e) root.OnViewClick(tv)
+            End If
+            AddHandler item.MouseEnter, Sub(s, e) tv.Manager.RaiseAfterToolActivate(root)
+            AddHandler item.MouseLeave, Sub(s, e) tv.Manager.RaiseAfterToolDeactivate(root)
+            If TypeOf root Is PopupMenuTool Then
+                Dim dd = CType(item, ToolStripDropDownItem)
+                FillDropDown(dd.DropDownItems, en)
+                AddHandler dd.DropDownOpening, Sub(s, e)
+                                                   For Each pr In en.PopupRoots
+                                                       pr.Key.RaiseBeforeToolDropdown(pr.Value)
+                                                   Next
+                                                   FillDropDown(dd.DropDownItems, en)
+                                               End Sub
+                AddHandler dd.DropDownClosed, Sub(s, e)
+                                                  For Each pr In en.PopupRoots
+                                                      pr.Key.RaiseAfterToolCloseup(pr.Value)
+                                                  Next
+                                              End Sub
+            ElseIf TypeOf root Is ListTool AndAlso Not inMenu Then
+                Dim b As New ToolStripDropDownButton(root.DisplayCaption(), root.SmallImage())
+                b.Tag = tv
+                root.Views.Add(b)
+                AddHandler b.DropDownOpening, Sub(s, e)
+                                                  ClearItems(b.DropDownItems)
+                                                  AddListItems(b.DropDownItems, en)
+                                              End Sub
+                b.DropDownItems.Add(New ToolStripMenuItem() With {.Visible = False})
+                Return b
+            End If
+            Return item
+        End Function
+
+        Private Shared Sub ClearItems(items As ToolStripItemCollection)
+            Dim old = items.Cast(Of ToolStripItem)().ToArray()
+            items.Clear()
+            For Each it In old
+                it.Dispose()
+            Next
+        End Sub
+
+        Private Shared Sub FillDropDown(items As ToolStripItemCollection, en As Entry)
+            ClearItems(items)
+            AddEntries(items, BuildEntries(en.Popups), True)
+            ' an empty menu still opens (and raises BeforeToolDropdown) with a hidden entry
+            If items.Count = 0 Then items.Add(New ToolStripMenuItem() With {.Visible = False})
+        End Sub
+
+        Private Shared Sub AddListItems(items As ToolStripItemCollection, en As Entry)
+            Dim lt = CType(en.Root, ListTool)
+            Dim n = 0
+            For Each li In lt.ListToolItems
+                If lt.MaxItemsToDisplay > 0 AndAlso n >= lt.MaxItemsToDisplay Then Exit For
+                n += 1
+                Dim cur = li
+                Dim mi As New ToolStripMenuItem(li.Text) With {.ToolTipText = li.Key, .Checked = lt.DisplayCheckmarks AndAlso lt.SelectedItem Is li}
+                AddHandler mi.Click, Sub(s, e)
+                                         lt.SelectedItem = cur
+                                         en.Manager.RaiseToolClick(lt, cur)
+                                     End Sub
+                items.Add(mi)
+            Next
+        End Sub
+
+        Private Shared Sub AddWindowItems(items As ToolStripItemCollection, en As Entry)
+            Dim f = TryCast(en.Manager.m_Container, Form)
+            If f Is Nothing Then Return
+            If f.MdiParent IsNot Nothing Then f = f.MdiParent
+            If Not f.IsMdiContainer Then Return
+            Dim i = 0
+            For Each c In f.MdiChildren
+                If Not c.Visible Then Continue For
+                i += 1
+                Dim child = c
+                Dim mi As New ToolStripMenuItem(If(i < 10, "&" & i & " ", "") & c.Text) With {.Checked = f.ActiveMdiChild Is c}
+                AddHandler mi.Click, Sub(s, e) child.Activate()
+                items.Add(mi)
+            Next
+        End Sub
+
+        '------------------------------------------------------------ context menus
+        ''' <summary>Gives the control the popup menu tool of this key as its context menu
+        ''' (Nothing or "" removes it).</summary>
+        Public Sub SetContextMenuUltra(control As Control, popupMenuKey As String)
+            If control Is Nothing Then Return
+            If String.IsNullOrEmpty(popupMenuKey) Then control.ContextMenuStrip = Nothing : Return
+            Dim cms As ContextMenuStrip = Nothing
+            If Not m_Contexts.TryGetValue(popupMenuKey, cms) Then
+                cms = New ContextMenuStrip()
+                Dim key = popupMenuKey
+                AddHandler cms.Opening, Sub(s, e)
+                                            If Not Tools.Exists(key) Then e.Cancel = True : Return
+                                            Dim p = CType(Tools(key), PopupMenuTool)
+                                            If RaiseBeforeToolDropdown(p) Then e.Cancel = True : Return
+                                            Dim en As New Entry With {.Manager = Me, .Root = p, .Instance = p}
+                                            en.Popups.Add(New Source(Me, p.Tools))
+                                            FillDropDown(cms.Items, en)
+                                            e.Cancel = False
+                                        End Sub
+                AddHandler cms.Closed, Sub(s, e) If Tools.Exists(key) Then RaiseAfterToolCloseup(Tools(key))
+                cms.Items.Add(New ToolStripMenuItem() With {.Visible = False})
+                m_Contexts(popupMenuKey) = cms
+            End If
+            control.ContextMenuStrip = cms
+        End Sub
+        Public Function GetContextMenuUltra(control As Control) As String
+            If control Is Nothing OrElse control.ContextMenuStrip Is Nothing Then Return Nothing
+            For Each kv In m_Contexts
+                If kv.Value Is control.ContextMenuStrip Then Return kv.Key
+            Next
+            Return Nothing
+        End Function
+
+        '------------------------------------------------------------ customize, layout
+        ''' <summary>A plain dialog showing and hiding the toolbars.</summary>
+        Public Sub Customize()
+            Using f As New Form, lst As New CheckedListBox, ok As New Button
+                f.Text = If(Resources.Customizer.GetCustomizedString("CustomizeDialog_Caption"), "Customize")
+                f.FormBorderStyle = FormBorderStyle.FixedDialog
+                f.StartPosition = FormStartPosition.CenterParent
+                f.MinimizeBox = False : f.MaximizeBox = False : f.ShowInTaskbar = False
+                f.ClientSize = New Size(260, 260)
+                lst.SetBounds(8, 8, 244, 206)
+                lst.CheckOnClick = True
+                ok.Text = "OK" : ok.DialogResult = DialogResult.OK
+                ok.SetBounds(172, 224, 80, 26)
+                f.AcceptButton = ok
+                f.Controls.AddRange(New Control() {lst, ok})
+                Dim bars = Toolbars.Where(Function(t) Not t.IsMainMenuBar).ToList()
+                For Each tb In bars
+                    lst.Items.Add(tb, tb.Visible)
+                Next
+                If f.ShowDialog(TryCast(m_Container, Form)) = DialogResult.OK Then
+                    For i = 0 To bars.Count - 1
+                        bars(i).Visible = lst.GetItemChecked(i)
+                    Next
+                End If
+            End Using
+        End Sub
+
+        Private Const LayoutMagic As String = "GaldaNex.Toolbars.Layout.1"
+        Public Sub SaveAsBinary(stream As Stream)
+            SaveAsBinary(stream, True)
+        End Sub
+        ''' <summary>Writes the toolbars' key, visibility and place.</summary>
+        Public Sub SaveAsBinary(stream As Stream, saveUserCustomizations As Boolean)
+            Dim w As New BinaryWriter(stream)
+            w.Write(LayoutMagic)
+            w.Write(Toolbars.Count)
+            For Each tb In Toolbars
+                w.Write(tb.Key)
+                w.Write(tb.Visible)
+                w.Write(CInt(tb.DockedPosition))
+                w.Write(tb.DockedRow)
+                w.Write(tb.DockedColumn)
+            Next
+            w.Flush()
+        End Sub
+        ''' <summary>Reads what SaveAsBinary wrote; other data is left unread.</summary>
+        Public Sub LoadFromBinary(stream As Stream)
+            Dim r As New BinaryReader(stream)
+            Dim start = If(stream.CanSeek, stream.Position, 0)
+            Try
+                If r.ReadString() <> LayoutMagic Then Return
+                Dim n = r.ReadInt32()
+                For i = 1 To n
+                    Dim key = r.ReadString(), vis = r.ReadBoolean(), pos = r.ReadInt32(), row = r.ReadInt32(), col = r.ReadInt32()
+                    If Toolbars.Exists(key) Then
+                        Dim tb = Toolbars(key)
+                        tb.DockedPosition = CType(pos, DockedPosition)
+                        tb.DockedRow = row
+                        tb.DockedColumn = col
+                        tb.Visible = vis
+                    End If
+                Next
+            Catch ex As EndOfStreamException
+            Catch ex As IOException
+            End Try
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Not m_Disposed Then
+                m_Disposed = True
+                Dim parent = MergeParent()
+                ClearStrips()
+                For Each c In m_Contexts.Values
+                    c.Dispose()
+                Next
+                m_Contexts.Clear()
+                If parent IsNot Nothing AndAlso parent.m_Child Is Me Then parent.m_Child = Nothing : parent.Invalidate()
+                If m_HookedForm IsNot Nothing Then RemoveHandler m_HookedForm.MdiChildActivate, AddressOf OnMdiChildActivate
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+    End Class
+End Namespace
