@@ -428,6 +428,22 @@ Module Matrix
     End Function
 
     ''' <summary>
+    ''' The same for a rectangular matrix, as the analysis engines hold it: element (i, j) is (i)(j).
+    ''' </summary>
+    Public Function Jacobi(ByRef EVectors(,) As Double, ByRef EValues() As Double, ByVal N As Integer, Optional ByVal EPSILON As Double = 0.0000001) As Boolean
+        Dim i, j As Integer
+        Dim V(EVectors.GetUpperBound(0))() As Double
+        For i = 0 To V.Length - 1
+            V(i) = New Double(EVectors.GetUpperBound(1)) {}
+            For j = 0 To V(i).Length - 1 : V(i)(j) = EVectors(i, j) : Next
+        Next
+        Jacobi = Jacobi(V, EValues, N, EPSILON)
+        For i = 0 To V.Length - 1
+            For j = 0 To V(i).Length - 1 : EVectors(i, j) = V(i)(j) : Next
+        Next
+    End Function
+
+    ''' <summary>
     ''' Indices run 0 to N-1, unlike Cholesky's 1 to n. Column pairs are rotated in place until
     ''' orthogonal, then replaced by unit vectors.
     ''' </summary>

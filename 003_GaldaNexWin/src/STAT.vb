@@ -177,6 +177,11 @@ Public Module STAT
     End Enum
 
     ''' <summary>
+    ''' The text file the analysis engines write their report to.
+    ''' </summary>
+    Public VSTOutput As StreamWriter
+
+    ''' <summary>
     ''' PlaySound flags: play the file in the background, with no default sound.
     ''' </summary>
     Public Enum SoundMode

@@ -289,7 +289,7 @@ Partial Public Class frmBook
                 End Select
 
                 'resolve duplicate names
-                If SheetNameDuplicated(New Sheet(lSheetView, lBook), lSheetView.SheetName) Then lSheetView.SheetName = lSheetView.SheetName & SheetGetFreeSuffixe(lBook.vspBook)
+                If STAT.SheetNameDuplicated(New Sheet(lSheetView, lBook), lSheetView.SheetName) Then lSheetView.SheetName = lSheetView.SheetName & SheetGetFreeSuffixe(lBook.vspBook)
 
                 ' The book node is fetched before the sheet node is inserted under it.
                 Dim ParentNode As UltraTreeNode = STAT.GetBookNodeFrom(lBook)

@@ -11,7 +11,7 @@ Imports System.CodeDom.Compiler
 Imports System.Runtime.Serialization.Formatters.Soap
 Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
-Imports Interop.FPSpreadADO
+Imports FPSpreadADO
 Imports FarPoint.PluginCalendar.WinForms
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model

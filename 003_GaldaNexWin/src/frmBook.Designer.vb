@@ -211,7 +211,7 @@ Partial Public Class frmBook
         AddPopup("mnuContextSheetRow", "Row", 0, "mnuEditCut", "mnuEditCopy", "mnuEditPaste", "|mnuInsertRow", "mnuEditDelete", "mnuEditErase", "|mnuFormatRowProperty", "mnuFormatRowLock", "|mnuStatRow")
         AddPopup("mnuContextSheetAll", "Sheet", 0, "mnuEditCut", "mnuEditCopy", "mnuEditPaste", "|mnuEditErase", "|mnuFormatFont", "mnuFormatLock", "|mnuFormatSheetProperty", "mnuFormatDocument")
         AddPopup("mnuContextSheetTab", "Sheet Tab", 0, "mnuInsertSheet", "mnuEditDeleteSheet", "|mnuFormatSheetRename", "mnuDataSheetMove", "mnuFormatTabColor", "|mnuFormatSheetInformation", "mnuFormatSheetProperty")
-        ' Toolbars: the main menu bar, then barStandard and barFormat side by side.
+        ' Toolbars: the main menu bar, then barStandard and barFormat below it.
         Dim UltraToolbar1 As New UltraToolbar("MenuBar")
         UltraToolbar1.DockedColumn = 0
         UltraToolbar1.DockedRow = 0
@@ -224,8 +224,8 @@ Partial Public Class frmBook
         UltraToolbar2.Text = "Standard"
         UltraToolbar2.Tools.AddRange(ToolInstances("mnuFileSave", "|mnuFilePrint", "mnuFilePreview", "|mnuEditCut", "mnuEditCopy", "mnuEditPaste", "|mnuEditUndo", "|mnuChartWizard", "|mnuViewZoomOut", "mnuViewZoomFactor", "mnuViewZoomIn"))
         Dim UltraToolbar3 As New UltraToolbar("barFormat")
-        UltraToolbar3.DockedColumn = 1
-        UltraToolbar3.DockedRow = 1
+        UltraToolbar3.DockedColumn = 0
+        UltraToolbar3.DockedRow = 2
         UltraToolbar3.Text = "Formatting"
         UltraToolbar3.Tools.AddRange(ToolInstances("mnuFormatFontName", "mnuFormatFontSize", "|cbtFormatBold", "cbtFormatItalic", "cbtFormatUnderline", "|cbtFormatLeft", "cbtFormatCenter", "cbtFormatRight", "|mnuFormatFontColor", "mnuFormatFillColor"))
         Me.tlbChildManager.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2, UltraToolbar3})
@@ -303,6 +303,11 @@ Partial Public Class frmBook
                 Instance = New ButtonTool(Key)
             End If
             If Item.StartsWith("|") Then Instance.InstanceProps.IsFirstInGroup = True
+            If TypeOf Instance Is FontListTool Then
+                Instance.InstanceProps.Width = 150
+            ElseIf TypeOf Instance Is ComboBoxTool Then
+                Instance.InstanceProps.Width = 66
+            End If
             Instances.Add(Instance)
         Next
         Return Instances.ToArray

@@ -1,3 +1,5 @@
+Imports MD = MathNet.Numerics.Distributions
+
 Partial Public Class frmDistribution
     Inherits System.Windows.Forms.Form
 
@@ -121,6 +123,13 @@ Partial Public Class frmDistribution
         ' while the button state is stale.
         If CurrentLicense.Expired Then Return
 
+        If cboDistribution.SelectedItem Is Nothing Then
+            MsgBox(mainres.GetString("select.one.atleast"), MsgBoxStyle.Critical)
+            tabOptions.SelectedTab = tabOptions.TabPages(0)
+            cboDistribution.Focus()
+            Return
+        End If
+
         If rdbInputVariable.Checked Then
             If cboVariable.SelectedItem Is Nothing Then
                 MsgBox(localres.GetString("variable.requires"), MsgBoxStyle.Critical)
@@ -135,13 +144,96 @@ Partial Public Class frmDistribution
                 cboVariable.Focus()
                 Return
             End If
+        ElseIf Not IsNumeric(txtValue.Text) Then
+            MsgBox(mainres.GetString("value.numeric.false"), MsgBoxStyle.Critical)
+            tabOptions.SelectedTab = tabOptions.TabPages(0)
+            txtValue.Focus()
+            Return
         End If
 
         Try
+            Cursor.Current = Cursors.WaitCursor
+            Dim Book As frmBook = DirectCast(fMainForm.ActiveMdiChild, frmBook)
+            Dim Dist As Distribution = CType(cboDistribution.SelectedItem, Distribution)
+            Dim Param() As Double = {CVal(txtParam0.Text), CVal(txtParam1.Text), CVal(txtParam2.Text)}
+            Dim i As Integer
+            ' The values typed stay with the distribution for the next time the dialog opens.
+            For i = 0 To Dist.ParamCount - 1
+                Dist(i) = Param(i)
+            Next
+            Dim nDigitsAfterDecimal As Integer = cboDigitsAfterDecimal.SelectedIndex - 1
+            Dim tLeadingDigit As TriState = CType(cboLeadingDigit.SelectedItem, FormatSetting).Constant
+            Dim tGroupDigits As TriState = CType(cboGroupDigits.SelectedItem, FormatSetting).Constant
+            Dim tNegativeNumbers As TriState = CType(cboNegativeNumbers.SelectedItem, FormatSetting).Constant
+
             Dim rtbTemp As New RichTextBox
-            ' The temporary box holds only a line break. In RTF mode it is indented and appended
-            ' as RTF, otherwise as plain text.
-            rtbTemp.SelectedText = vbCrLf
+            With rtbTemp
+                If cboTabStop.Items.Count > 0 Then .LoadFile(GaldaNex.Library.RichText.VST.TabStopConvert(cboTabStop))
+                .SelectedText = "¤" & vbCrLf
+                If optLogVSTHeader Then .SelectedText = SetLogHeader() & vbCrLf
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                .SelectedText = ">>>>>>>>>>>>>>>>  " & Me.Text.ToUpper & "  <<<<<<<<<<<<<<<<"
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                .SelectedText = vbCrLf & vbCrLf
+                If txtTitle.Text <> "" Then
+                    .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                    .SelectedText = mainres.GetString("dialog.title")
+                    .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                    .SelectedText = txtTitle.Text & vbCrLf
+                End If
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                .SelectedText = mainres.GetString("dialog.databook")
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                .SelectedText = Book.FileName & vbCrLf
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                .SelectedText = mainres.GetString("dialog.activesheet")
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                .SelectedText = Book.vspBook.ActiveSheet.SheetName & vbCrLf & vbCrLf
+
+                Dim strOut As String = Dist.Text & vbCrLf
+                For i = 0 To Dist.ParamCount - 1
+                    strOut &= vbTab & Dist.ParamText(i) & " = " & Param(i) & vbCrLf
+                Next
+                Dim sType As String = rdbTypeCDF.Text
+                If rdbTypePDF.Checked Then sType = rdbTypePDF.Text
+                If rdbTypeInvCDF.Checked Then sType = rdbTypeInvCDF.Text
+
+                If rdbInputConstant.Checked Then
+                    ' A constant gives one value, written to the report.
+                    strOut &= vbTab & sType & " (" & txtValue.Text.Trim & ") = " & _
+                        FormatNumber(DistributionValue(Dist.Name, CDbl(txtValue.Text), Param), nDigitsAfterDecimal, tLeadingDigit, tNegativeNumbers, tGroupDigits) & vbCrLf
+                Else
+                    ' A variable gives one value per numeric cell, in a new column after the last
+                    ' one in use; empty and non-numeric cells and undefined results stay empty.
+                    ' Every value is computed before the column is added, so an error adds none.
+                    Dim Var As Variable = CType(cboVariable.SelectedItem, Variable)
+                    Dim vsp As FarPoint.Win.Spread.SheetView = Book.vspBook.ActiveSheet
+                    Dim Values(vsp.NonEmptyRowCount - 1) As Object
+                    Dim Value As Object
+                    For i = 0 To Values.Length - 1
+                        Value = vsp.GetValue(i, Var.ColumnIndex)
+                        If Value IsNot Nothing AndAlso IsNumeric(Value) Then
+                            Value = DistributionValue(Dist.Name, CDbl(Value), Param)
+                            If Not Double.IsNaN(Value) Then Values(i) = Value
+                        End If
+                    Next
+                    With vsp
+                        If .ColumnCount = .NonEmptyColumnCount Then .ColumnCount += 1
+                        Dim NewCol As Integer = .NonEmptyColumnCount
+                        Dim sLabel As String = txtOutputColumn.Text.Trim
+                        If sLabel = "" Then sLabel = Dist.Text
+                        sLabel = ColumnSetLabel(sLabel, NewCol, vsp)
+                        For i = 0 To Values.Length - 1
+                            If Values(i) IsNot Nothing Then .SetValue(i, NewCol, Values(i))
+                        Next
+                        .Columns(NewCol).Width = .GetPreferredColumnWidth(NewCol)
+                        strOut &= vbTab & sType & " (" & Var.ColumnLabel & ") -> " & sLabel & vbCrLf
+                    End With
+                    Book.SetChange(True, vsp)
+                End If
+                .SelectedText = strOut & vbCrLf
+            End With
+
             ' A Data value of Nothing means a new report window is created instead of appending to
             ' an existing one.
             Report = CType(cboWindow.SelectedItem, XData).Data
@@ -174,13 +266,99 @@ Partial Public Class frmDistribution
             DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             SetMessage(ex)
-            ' Any failure while writing the report closes the dialog with Cancel, never OK.
+            ' Any failure closes the dialog with Cancel, never OK.
             DialogResult = Windows.Forms.DialogResult.Cancel
         Finally
             ' The dialog closes whether writing succeeded or failed.
             Me.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The density (the probability P(X = x) for a discrete distribution), the distribution
+    ''' function P(X &lt;= x) or its inverse (the x for the probability given), as the type option
+    ''' says, with the parameters in the order Distribution.vb labels them. Entisoft's functions
+    ''' serve where it has them, MathNet.Numerics where not. t keeps Entisoft's meaning, its second
+    ''' parameter being the number of tails: the CDF is the tail area beyond |x| and the inverse the
+    ''' positive t of tail area x. Gumbel, which has no parameter, is the standard one (location 0,
+    ''' scale 1). Gamma and Weibull take the shape then the scale; Geometric counts the trials up to
+    ''' the first success; Negative binomial counts the failures before the given number of
+    ''' successes. A discrete inverse is the smallest k whose P(X &lt;= k) reaches x.
+    ''' </summary>
+    Private Function DistributionValue(ByVal Name As STAT.DistributionFunction, ByVal x As Double, ByVal P() As Double) As Double
+        Dim mp As New EntisoftTools2_0.MathProbabilityClass
+        Dim bPDF As Boolean = rdbTypePDF.Checked
+        Dim bInv As Boolean = rdbTypeInvCDF.Checked
+        Dim Cdf As Func(Of Double, Double) = Nothing
+        If bPDF AndAlso x <> Math.Floor(x) AndAlso Array.IndexOf(New STAT.DistributionFunction() {STAT.DistributionFunction.Binomial, STAT.DistributionFunction.Geometric, _
+                STAT.DistributionFunction.HyperGeometric, STAT.DistributionFunction.NegativeBinomial, STAT.DistributionFunction.Poisson}, Name) >= 0 Then Return 0
+        Select Case Name
+            Case STAT.DistributionFunction.Beta
+                If bPDF Then Return MD.Beta.PDF(P(0), P(1), x)
+                If bInv Then Return mp.BetaInverse(x, P(0), P(1))
+                Return MD.Beta.CDF(P(0), P(1), x)
+            Case STAT.DistributionFunction.Binomial
+                If bPDF Then Return MD.Binomial.PMF(P(1), CInt(P(0)), CInt(x))
+                Cdf = Function(k) mp.BinomialCDF(k, CInt(P(0)), P(1))
+            Case STAT.DistributionFunction.ChiSquare
+                If bPDF Then Return MD.ChiSquared.PDF(P(0), x)
+                If bInv Then Return mp.ChiSquareInverse(x, P(0))
+                Return mp.ChiSquareCDF(x, P(0))
+            Case STAT.DistributionFunction.Exponential
+                If bPDF Then Return MD.Exponential.PDF(P(0), x)
+                If bInv Then Return MD.Exponential.InvCDF(P(0), x)
+                Return mp.ExponentialCDF(x, P(0))
+            Case STAT.DistributionFunction.F
+                If bPDF Then Return MD.FisherSnedecor.PDF(P(0), P(1), x)
+                If bInv Then Return mp.FInverse(x, P(0), P(1))
+                Return mp.FCDF(x, P(0), P(1))
+            Case STAT.DistributionFunction.Gamma
+                If bPDF Then Return MD.Gamma.PDF(P(0), 1 / P(1), x)
+                If bInv Then Return MD.Gamma.InvCDF(P(0), 1 / P(1), x)
+                Return mp.GammaCDF(x, P(0), P(1))
+            Case STAT.DistributionFunction.Geometric
+                If bPDF Then Return MD.Geometric.PMF(P(0), CInt(x))
+                Cdf = Function(k) MD.Geometric.CDF(P(0), k)
+            Case STAT.DistributionFunction.Gumbel
+                If bPDF Then Return Math.Exp(-x - Math.Exp(-x))
+                If bInv Then Return -Math.Log(-Math.Log(x))
+                Return mp.GumbelCDF(x, 0, 1)
+            Case STAT.DistributionFunction.HyperGeometric
+                ' Sample size, successes in the population, population size.
+                If bPDF Then Return MD.Hypergeometric.PMF(CInt(P(2)), CInt(P(1)), CInt(P(0)), CInt(x))
+                Cdf = Function(k) MD.Hypergeometric.CDF(CInt(P(2)), CInt(P(1)), CInt(P(0)), k)
+            Case STAT.DistributionFunction.LogNormal
+                If bPDF Then Return MD.LogNormal.PDF(P(0), P(1), x)
+                If bInv Then Return MD.LogNormal.InvCDF(P(0), P(1), x)
+                Return mp.LogNormalCDF(x, P(0), P(1))
+            Case STAT.DistributionFunction.NegativeBinomial
+                If bPDF Then Return MD.NegativeBinomial.PMF(P(0), P(1), CInt(x))
+                Cdf = Function(k) MD.NegativeBinomial.CDF(P(0), P(1), k)
+            Case STAT.DistributionFunction.Normal
+                If bPDF Then Return MD.Normal.PDF(P(0), P(1), x)
+                If bInv Then Return mp.NormalInverse(x, P(0), P(1))
+                Return mp.NormalCDF(x, P(0), P(1))
+            Case STAT.DistributionFunction.Poisson
+                If bPDF Then Return MD.Poisson.PMF(P(0), CInt(x))
+                Cdf = Function(k) MD.Poisson.CDF(P(0), k)
+            Case STAT.DistributionFunction.t
+                If bPDF Then Return MD.StudentT.PDF(0, 1, P(0), x)
+                If bInv Then Return mp.tInverse(x, P(0), CInt(P(1)))
+                Return mp.tCDF(x, P(0), CInt(P(1)))
+            Case STAT.DistributionFunction.Weibull
+                If bPDF Then Return MD.Weibull.PDF(P(0), P(1), x)
+                If bInv Then Return P(1) * (-Math.Log(1 - x)) ^ (1 / P(0))
+                Return mp.WeibullCDF(x, P(0), P(1))
+        End Select
+        If Not bInv Then Return Cdf(x)
+        If x < 0 OrElse x > 1 Then Throw New ArgumentOutOfRangeException("x", x, rdbTypeInvCDF.Text)
+        Dim n As Double = 0
+        ' The tolerance lets x = 1 end where the distribution function reaches 1 to rounding.
+        Do While Cdf(n) < x - 0.000000000001
+            n += 1
+        Loop
+        Return n
+    End Function
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
@@ -204,6 +382,10 @@ Partial Public Class frmDistribution
                 lblParam0.Text = .ParamText(0)
                 lblParam1.Text = .ParamText(1)
                 lblParam2.Text = .ParamText(2)
+                ' The values kept with the distribution (its defaults, or those last used).
+                txtParam0.Text = .ParamValue(0).ToString
+                txtParam1.Text = .ParamValue(1).ToString
+                txtParam2.Text = .ParamValue(2).ToString
             End With
         End If
     End Sub

@@ -416,34 +416,42 @@ Partial Class frmMain
         Me.tlbManager.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1, UltraToolbar2, UltraToolbar3, UltraToolbar4, UltraToolbar5})
         PopupMenuTool9.SharedProps.Caption = "&File"
         PopupMenuTool9.SharedProps.CustomizerDescription = "File"
+        PopupMenuTool9.SharedProps.MergeOrder = 0
         ButtonTool25.InstanceProps.IsFirstInGroup = True
         PopupMenuTool10.InstanceProps.IsFirstInGroup = True
         ButtonTool28.InstanceProps.IsFirstInGroup = True
         PopupMenuTool9.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool20, ButtonTool21, ButtonTool22, ButtonTool23, ButtonTool24, ButtonTool25, ButtonTool26, ButtonTool27, PopupMenuTool10, ButtonTool28})
         PopupMenuTool11.SharedProps.Caption = "&Edit"
         PopupMenuTool11.SharedProps.CustomizerDescription = "Edit"
+        PopupMenuTool11.SharedProps.MergeOrder = 1
         PopupMenuTool12.InstanceProps.IsFirstInGroup = True
         PopupMenuTool11.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool12})
         PopupMenuTool13.SharedProps.Caption = "&View"
         PopupMenuTool13.SharedProps.CustomizerDescription = "View"
+        PopupMenuTool13.SharedProps.MergeOrder = 2
         ButtonTool29.InstanceProps.IsFirstInGroup = True
         StateButtonTool5.InstanceProps.IsFirstInGroup = True
         PopupMenuTool13.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {PopupMenuTool14, StateButtonTool1, StateButtonTool2, StateButtonTool3, StateButtonTool4, ButtonTool29, ButtonTool30, ButtonTool31, ButtonTool32, ButtonTool33, ButtonTool34, ButtonTool35, StateButtonTool5, StateButtonTool6, StateButtonTool7, StateButtonTool8, StateButtonTool9, PopupMenuTool15})
         PopupMenuTool16.SharedProps.Caption = "&Insert"
         PopupMenuTool16.SharedProps.CustomizerDescription = "Insert"
+        PopupMenuTool16.SharedProps.MergeOrder = 3
         PopupMenuTool17.SharedProps.Caption = "F&ormat"
         PopupMenuTool17.SharedProps.CustomizerDescription = "Format"
+        PopupMenuTool17.SharedProps.MergeOrder = 4
         ButtonTool36.InstanceProps.IsFirstInGroup = True
         PopupMenuTool17.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool36})
         PopupMenuTool18.SharedProps.Caption = "&Tools"
         PopupMenuTool18.SharedProps.CustomizerDescription = "Tools"
+        PopupMenuTool18.SharedProps.MergeOrder = 8
         ButtonTool38.InstanceProps.IsFirstInGroup = True
         PopupMenuTool18.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool37, ButtonTool38, ButtonTool39})
         PopupMenuTool19.SharedProps.Caption = "&Windows"
         PopupMenuTool19.SharedProps.CustomizerDescription = "Windows"
+        PopupMenuTool19.SharedProps.MergeOrder = 9
         PopupMenuTool19.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {StateButtonTool10})
         PopupMenuTool20.SharedProps.Caption = "&Help"
         PopupMenuTool20.SharedProps.CustomizerDescription = "Help"
+        PopupMenuTool20.SharedProps.MergeOrder = 10
         ButtonTool46.InstanceProps.IsFirstInGroup = True
         ButtonTool54.InstanceProps.IsFirstInGroup = True
         ButtonTool56.InstanceProps.IsFirstInGroup = True
@@ -632,6 +640,7 @@ Partial Class frmMain
         ButtonTool126.SharedProps.CustomizerDescription = "Add to Favorites"
         ComboBoxTool2.SharedProps.Caption = "Address"
         ComboBoxTool2.SharedProps.CustomizerDescription = "Address"
+        ComboBoxTool2.SharedProps.Width = 300
         ComboBoxTool2.ValueList = ValueList1
         ButtonTool127.SharedProps.Caption = "Previous Topic"
         ButtonTool127.SharedProps.CustomizerDescription = "Previous Topic"
@@ -641,8 +650,10 @@ Partial Class frmMain
         ButtonTool129.SharedProps.CustomizerDescription = "Sync Contents"
         LabelTool2.SharedProps.Caption = "A1"
         LabelTool2.SharedProps.CustomizerDescription = "A1"
+        LabelTool2.SharedProps.Width = 60
         TextBoxTool2.SharedProps.Caption = "Formula"
         TextBoxTool2.SharedProps.CustomizerDescription = "Formula"
+        TextBoxTool2.SharedProps.Width = 500
         ButtonTool130.SharedProps.Caption = "&Activate"
         ButtonTool130.SharedProps.CustomizerDescription = "Activate"
         ButtonTool131.SharedProps.Caption = "&Close"

@@ -566,6 +566,95 @@ Partial Public Class frmMultivariatePCA
         End With
     End Function
 
+    ''' <summary>
+    ''' Fills the chart with the factor map named by typemap: "a x b" (as SetBiplotAxis writes it)
+    ''' plots axis a across and axis b up; an entry ending in a number k, like the default
+    ''' "Biplot 1", is the plane k x k+1. Main rows, main columns, supplementary rows and
+    ''' supplementary columns are drawn as ResolvePlot chose, in the order of the label list. A
+    ''' group whose labels are shown gets one series per point, named after the point, so the
+    ''' legend names it; any other group is one series named after the group. Returns False, with
+    ''' the chart disposed, when typemap names no computed pair of axes; a pair beyond NF is noted
+    ''' in the report.
+    ''' </summary>
+    Private Function setupData(ByVal fcht As frmChart, ByVal rtf As RichTextBox, ByVal iFactors As Double()(), _
+                ByVal jFactors As Double()(), ByVal typemap As String) As Boolean
+        Dim tAxis() As String = typemap.ToLower.Split("x"c)
+        Dim ax, ay, k, i, first, count As Integer
+        If tAxis.Length = 2 AndAlso IsNumeric(tAxis(0)) AndAlso IsNumeric(tAxis(1)) Then
+            ax = CInt(tAxis(0)) : ay = CInt(tAxis(1))
+        Else
+            tAxis = typemap.Trim.Split(" "c)
+            If Not IsNumeric(tAxis(tAxis.Length - 1)) Then fcht.Dispose() : Return False
+            ax = CInt(tAxis(tAxis.Length - 1)) : ay = ax + 1
+        End If
+        If ax < 1 OrElse ay < 1 OrElse ax > m_Info.nf OrElse ay > m_Info.nf Then
+            With rtf
+                .SelectionStart = .TextLength
+                .SelectedText = vbCrLf & mainres.GetString("multivariate.plot.factor") & " " & typemap & " : NF = " & m_Info.nf & vbCrLf
+            End With
+            fcht.Dispose()
+            Return False
+        End If
+        Dim tShape() As SymbolShapeEnum = {SymbolShapeEnum.Dot, SymbolShapeEnum.Tri, SymbolShapeEnum.Box, SymbolShapeEnum.Diamond}
+        Dim tColor() As Color = {Color.Blue, Color.Red, Color.DarkCyan, Color.DarkMagenta}
+        Dim tGroup() As String = {"multivariate.plot.row.main", "multivariate.plot.column.main", "multivariate.plot.row.supp", "multivariate.plot.column.supp"}
+        Dim tOn As Boolean
+        Dim tMap As Double()()
+        Dim tNames() As String
+        Dim tSerie As ChartDataSeries
+        With fcht.chtChart
+            Try
+                .Header.Text = Me.Text & " : " & ax & " x " & ay
+                .ChartGroups(0).ChartType = Chart2DTypeEnum.XYPlot
+                ' A new chart holds sample series.
+                .ChartGroups(0).ChartData.SeriesList.Clear()
+                .ChartGroups(1).ChartData.SeriesList.Clear()
+                .ChartArea.AxisX.Text = ax & "#F"
+                .ChartArea.AxisY.Text = ay & "#F"
+                .ChartArea.AxisY2.Visible = False
+                .ChartArea.AxisX.GridMajor.Visible = True
+                .ChartArea.AxisY.GridMajor.Visible = True
+                For k = 0 To 3
+                    ' Rows are F from index 0 (main) and nip (supp); columns are C from 0 and njp.
+                    Select Case k
+                        Case 0 : tOn = (m_IPlot And SelectPoint.Main) <> 0 : tMap = iFactors : tNames = m_Info.rnames : first = 0 : count = m_Info.nip
+                        Case 1 : tOn = (m_JPlot And SelectPoint.Main) <> 0 : tMap = jFactors : tNames = m_Info.cnames : first = 0 : count = m_Info.njp
+                        Case 2 : tOn = (m_IPlot And SelectPoint.Supp) <> 0 : tMap = iFactors : tNames = m_Info.rnames : first = m_Info.nip : count = m_Info.nis
+                        Case 3 : tOn = (m_JPlot And SelectPoint.Supp) <> 0 : tMap = jFactors : tNames = m_Info.cnames : first = m_Info.njp : count = m_Info.njs
+                    End Select
+                    If Not tOn OrElse count = 0 Then Continue For
+                    If CBool(ddbPointLabel.Tag) AndAlso m_ShowLabelCheckedListBox.GetItemChecked(k) Then
+                        For i = first To first + count - 1
+                            tSerie = .ChartGroups(0).ChartData.SeriesList.AddNewSeries
+                            tSerie.Label = tNames(i)
+                            tSerie.X.CopyDataIn(New Double() {tMap(ax - 1)(i)})
+                            tSerie.Y.CopyDataIn(New Double() {tMap(ay - 1)(i)})
+                            tSerie.LineStyle.Pattern = LinePatternEnum.None
+                            tSerie.SymbolStyle.Shape = tShape(k)
+                            tSerie.SymbolStyle.Size = 6
+                        Next
+                    Else
+                        Dim tX(count - 1), tY(count - 1) As Double
+                        Array.Copy(tMap(ax - 1), first, tX, 0, count)
+                        Array.Copy(tMap(ay - 1), first, tY, 0, count)
+                        tSerie = .ChartGroups(0).ChartData.SeriesList.AddNewSeries
+                        tSerie.Label = mainres.GetString(tGroup(k))
+                        tSerie.X.CopyDataIn(tX)
+                        tSerie.Y.CopyDataIn(tY)
+                        tSerie.LineStyle.Pattern = LinePatternEnum.None
+                        tSerie.SymbolStyle.Shape = tShape(k)
+                        tSerie.SymbolStyle.Color = tColor(k)
+                        tSerie.SymbolStyle.Size = 6
+                    End If
+                Next
+                Return True
+            Catch ex As Exception
+                fcht.Dispose()
+                SetMessage(ex)
+            End Try
+        End With
+    End Function
+
 #Region "Coordinate's"
 
     ''' <summary>

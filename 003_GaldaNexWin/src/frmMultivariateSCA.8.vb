@@ -273,6 +273,137 @@ Partial Public Class frmMultivariateSCA
     End Function
 
     ''' <summary>
+    ''' Fills the chart with the factor map named by typemap: "a x b" (as STAT.SetBiplotAxis writes
+    ''' it) plots axis a across and axis b up; an entry ending in a number k, like the default
+    ''' "Biplot 1", is the plane k x k+1. Main rows, main columns, supplementary rows and
+    ''' supplementary columns are drawn as ResolvePlotSym chose for this plot, in the order of the
+    ''' label list. Points are in principal coordinates, except the columns of the asymmetric row
+    ''' plot and the rows of the asymmetric column plot, which are in standard coordinates (divided
+    ''' by the square root of the axis' eigenvalue in variance). A group whose labels are shown gets
+    ''' one series per point, named after the point, so the legend names it; any other group is one
+    ''' series named after the group. Returns False, with the chart disposed, when typemap names no
+    ''' computed pair of axes; a pair beyond NF is noted in the report.
+    ''' </summary>
+    Private Function setupData(ByVal fcht As frmChart, ByVal rtf As RichTextBox, ByVal iFactors()() As Double, ByVal jFactors()() As Double, ByVal typemap As String, ByVal variance() As Double, ByVal asymRow As Boolean, ByVal asymCol As Boolean) As Boolean
+        Dim axis() As String = typemap.ToLower.Split("x"c)
+        Dim ax, ay, k, i, first, count As Integer
+        If axis.Length = 2 AndAlso IsNumeric(axis(0)) AndAlso IsNumeric(axis(1)) Then
+            ax = CInt(axis(0))
+            ay = CInt(axis(1))
+        Else
+            axis = typemap.Trim.Split(" "c)
+            If Not IsNumeric(axis(axis.Length - 1)) Then
+                fcht.Dispose()
+                Return False
+            End If
+            ax = CInt(axis(axis.Length - 1))
+            ay = ax + 1
+        End If
+        If ax < 1 OrElse ay < 1 OrElse ax > m_Info.nf OrElse ay > m_Info.nf Then
+            With rtf
+                .SelectionStart = .TextLength
+                .SelectedText = vbCrLf & VST.mainres.GetString("multivariate.plot.factor") & " " & typemap & " : NF = " & m_Info.nf & vbCrLf
+            End With
+            fcht.Dispose()
+            Return False
+        End If
+        Dim shapes() As C1.Win.C1Chart.SymbolShapeEnum = {C1.Win.C1Chart.SymbolShapeEnum.Dot, C1.Win.C1Chart.SymbolShapeEnum.Tri, C1.Win.C1Chart.SymbolShapeEnum.Box, C1.Win.C1Chart.SymbolShapeEnum.Diamond}
+        Dim colors() As Color = {Color.Blue, Color.Red, Color.DarkCyan, Color.DarkMagenta}
+        Dim groups() As String = {"multivariate.plot.row.main", "multivariate.plot.column.main", "multivariate.plot.row.supp", "multivariate.plot.column.supp"}
+        Dim plotted As Boolean
+        Dim map()() As Double
+        Dim names() As String
+        Dim scaleX, scaleY As Double
+        Dim serie As C1.Win.C1Chart.ChartDataSeries
+        With fcht.chtChart
+            Try
+                If asymRow Then
+                    .Header.Text = ddbPlotAsymRow.Text
+                ElseIf asymCol Then
+                    .Header.Text = ddbPlotAsymColumn.Text
+                Else
+                    .Header.Text = ddbPlotSym.Text
+                End If
+                .Header.Text &= " : " & ax & " x " & ay
+                .ChartGroups(0).ChartType = C1.Win.C1Chart.Chart2DTypeEnum.XYPlot
+                ' A new chart holds sample series.
+                .ChartGroups(0).ChartData.SeriesList.Clear()
+                .ChartGroups(1).ChartData.SeriesList.Clear()
+                .ChartArea.AxisX.Text = ax & "#F"
+                .ChartArea.AxisY.Text = ay & "#F"
+                .ChartArea.AxisY2.Visible = False
+                .ChartArea.AxisX.GridMajor.Visible = True
+                .ChartArea.AxisY.GridMajor.Visible = True
+                For k = 0 To 3
+                    ' Rows are FiK from index 0 (main) and nip (supp); columns are FjK from 0 and njp.
+                    Select Case k
+                        Case 0
+                            plotted = (m_IPlot And STAT.SelectPoint.Main) <> 0
+                            first = 0
+                            count = m_Info.nip
+                        Case 1
+                            plotted = (m_JPlot And STAT.SelectPoint.Main) <> 0
+                            first = 0
+                            count = m_Info.njp
+                        Case 2
+                            plotted = (m_IPlot And STAT.SelectPoint.Supp) <> 0
+                            first = m_Info.nip
+                            count = m_Info.nis
+                        Case 3
+                            plotted = (m_JPlot And STAT.SelectPoint.Supp) <> 0
+                            first = m_Info.njp
+                            count = m_Info.njs
+                    End Select
+                    If Not plotted OrElse count = 0 Then Continue For
+                    If k Mod 2 = 0 Then
+                        map = iFactors
+                        names = m_Info.rnames
+                    Else
+                        map = jFactors
+                        names = m_Info.cnames
+                    End If
+                    scaleX = 1
+                    scaleY = 1
+                    If (k Mod 2 = 0 AndAlso asymCol) OrElse (k Mod 2 = 1 AndAlso asymRow) Then
+                        scaleX = Math.Sqrt(variance(ax - 1))
+                        scaleY = Math.Sqrt(variance(ay - 1))
+                    End If
+                    Dim x(count - 1), y(count - 1) As Double
+                    For i = 0 To count - 1
+                        x(i) = map(ax - 1)(first + i) / scaleX
+                        y(i) = map(ay - 1)(first + i) / scaleY
+                    Next
+                    If CBool(ddbPointLabel.Tag) AndAlso m_ShowLabelCheckedListBox.GetItemChecked(k) Then
+                        For i = 0 To count - 1
+                            serie = .ChartGroups(0).ChartData.SeriesList.AddNewSeries
+                            serie.Label = names(first + i)
+                            serie.X.CopyDataIn(New Double() {x(i)})
+                            serie.Y.CopyDataIn(New Double() {y(i)})
+                            serie.LineStyle.Pattern = C1.Win.C1Chart.LinePatternEnum.None
+                            serie.SymbolStyle.Shape = shapes(k)
+                            serie.SymbolStyle.Size = 6
+                        Next
+                    Else
+                        serie = .ChartGroups(0).ChartData.SeriesList.AddNewSeries
+                        serie.Label = VST.mainres.GetString(groups(k))
+                        serie.X.CopyDataIn(x)
+                        serie.Y.CopyDataIn(y)
+                        serie.LineStyle.Pattern = C1.Win.C1Chart.LinePatternEnum.None
+                        serie.SymbolStyle.Shape = shapes(k)
+                        serie.SymbolStyle.Color = colors(k)
+                        serie.SymbolStyle.Size = 6
+                    End If
+                Next
+                Return True
+            Catch e As Exception
+                fcht.Dispose()
+                VST.SetMessage(e)
+                Return False
+            End Try
+        End With
+    End Function
+
+    ''' <summary>
     ''' Item indices are 0 for main rows, 1 for main columns, 2 for supplementary rows and 3 for
     ''' supplementary columns. The list needs at least four items. Returns False when neither rows
     ''' nor columns are selected.

@@ -15,7 +15,7 @@ Public Class frmReport
     Private WithEvents PageSetupDlg As New PageSetupDialog()
     Private WithEvents FontDlg As New FontDialog()
     Private m_HelpTopic As String = "index.html"
-    Private m_PageSettings As New System.Drawing.Printing.PageSettings()
+    Private m_PageSettings As New PageSettings()
     Private WithEvents pdoc As New System.Drawing.Printing.PrintDocument()
     Private WithEvents ppd As New System.Windows.Forms.PrintPreviewDialog()
 
@@ -40,6 +40,15 @@ Public Class frmReport
     ''' While a tool is active, the status bar shows its customizer description. Deactivation clears
     ''' it.
     ''' </summary>
+    ''' <summary>
+    ''' The page settings of this report, read and changed by frmPageSetup and the page setup command.
+    ''' </summary>
+    Public ReadOnly Property storedPageSettings() As PageSettings
+        Get
+            Return m_PageSettings
+        End Get
+    End Property
+
     Private Sub tlbChildManager_AfterToolActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles tlbChildManager.AfterToolActivate
         VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = e.Tool.SharedProps.CustomizerDescription
     End Sub

@@ -243,6 +243,7 @@ Partial Public Class frmSummaryFreq
                     strLevels(intSizeLevel + 1) = mainres.GetString("out.variable.error")
 
                     With rtfText
+                        Dim str As String = ""
                         'PLACE REPORT HEADER
                         .SelectedText = vbCrLf & vbCrLf
                         .SelectionFont = New System.Drawing.Font(.SelectionFont, System.Drawing.FontStyle.Bold)

@@ -1,5 +1,6 @@
 ' Stands in for ADODB (Microsoft ActiveX Data Objects): Connection, Recordset, Fields, Field and
-' SchemaEnum, as far as the database import (frmDataBase) lists the tables of a data source.
+' SchemaEnum, as far as the database import (frmDataBase) lists the tables of a data source and
+' reads the rows of a query (Connection.Execute).
 ' Works over System.Data.Odbc, so the data source is an ODBC one (unixODBC with odbc-postgresql
 ' or odbc-mariadb here). Open takes an ODBC connection string ("DSN=...;UID=...;PWD=..." or
 ' "Driver={...};Server=...;Database=...") or an ADO one for the ODBC provider MSDASQL
@@ -91,6 +92,26 @@ Namespace ADODB
                 End Using
             End If
             Return New Recordset(names, rows)
+        End Function
+
+        ''' <summary>Runs a command and reads its rows in full.</summary>
+        Public Function Execute(ByVal CommandText As String) As Recordset
+            If m_Connection Is Nothing Then Throw New InvalidOperationException("The connection is closed.")
+            Using cmd As New OdbcCommand(CommandText, m_Connection)
+                Using reader As OdbcDataReader = cmd.ExecuteReader()
+                    Dim names(reader.FieldCount - 1) As String
+                    For i As Integer = 0 To names.Length - 1
+                        names(i) = reader.GetName(i)
+                    Next
+                    Dim rows As New List(Of Object())
+                    While reader.Read()
+                        Dim row(names.Length - 1) As Object
+                        reader.GetValues(row)
+                        rows.Add(row)
+                    End While
+                    Return New Recordset(names, rows)
+                End Using
+            End Using
         End Function
 
         Public Sub Close()

@@ -22,11 +22,11 @@ Namespace EntisoftTools2_0
             Return Normal.InvCDF(Mean, StandardDeviation, Probability)
         End Function
 
-        Public Function tCDF(ByVal t As Double, ByVal DegreesOfFreedom As Double, ByVal Tails As Integer) As Double
+        Public Function tCDF(ByVal t As Double, ByVal DegreesOfFreedom As Double, ByVal Tails As Object) As Double
             Return TailCount(Tails) * StudentT.CDF(0, 1, DegreesOfFreedom, -Math.Abs(t))
         End Function
 
-        Public Function tInverse(ByVal Alpha As Double, ByVal DegreesOfFreedom As Double, ByVal Tails As Integer) As Double
+        Public Function tInverse(ByVal Alpha As Double, ByVal DegreesOfFreedom As Double, ByVal Tails As Object) As Double
             Return -StudentT.InvCDF(0, 1, DegreesOfFreedom, Alpha / TailCount(Tails))
         End Function
 

@@ -32,7 +32,24 @@ Namespace FarPoint.Win.Spread
             Register("GEOMEAN", New StatFunction(AddressOf GeoMean))
             Register("PEARSON", New PairFunction(AddressOf Pearson))
             Register("COVAR", New PairFunction(AddressOf Covar))
+            ' NPOI answers #NUM! for STDEV/VAR of a single number where Excel answers #DIV/0!
+            Replace("STDEV", New StatFunction(Function(x) If(x.Count < 2, CType(ErrorEval.DIV_ZERO, ValueEval), New NumberEval(Math.Sqrt(SampleVar(x))))))
+            Replace("VAR", New StatFunction(Function(x) If(x.Count < 2, CType(ErrorEval.DIV_ZERO, ValueEval), New NumberEval(SampleVar(x)))))
         End Sub
+        ''' <summary>Puts a function in place of NPOI's own one of that name (its function table).</summary>
+        Private Shared Sub Replace(name As String, f As NFunction)
+            Try
+                Dim table = TryCast(GetType(FunctionEval).GetField("functions", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(Nothing), NFunction())
+                Dim i = NPOI.SS.Formula.Function.FunctionMetadataRegistry.LookupIndexByName(name)
+                If table IsNot Nothing AndAlso i >= 0 AndAlso i < table.Length Then table(i) = f
+            Catch ex As Exception When TypeOf ex Is NullReferenceException OrElse TypeOf ex Is Reflection.TargetException OrElse TypeOf ex Is FieldAccessException
+                ' NPOI's own one stays
+            End Try
+        End Sub
+        Private Shared Function SampleVar(x As List(Of Double)) As Double
+            Dim m = x.Sum / x.Count
+            Return x.Sum(Function(v) (v - m) ^ 2) / (x.Count - 1)
+        End Function
         Private Shared Sub Register(name As String, f As NFunction)
             Try
                 WorkbookEvaluator.RegisterFunction(name, f)
@@ -169,6 +186,25 @@ Namespace FarPoint.Win.Spread
                                                        If m.Groups(3).Value = "" Then row += dr
                                                        If col < 0 OrElse row < 1 Then Return "#REF!"
                                                        Return m.Groups(1).Value & SheetView.ColumnLetters(col) & m.Groups(3).Value & row
+                                                   End Function)
+            Next
+            Return String.Join("""", parts)
+        End Function
+        ''' <summary>References at or after index at (0-based row or column) move by delta; those in a
+        ''' removed block become #REF!.</summary>
+        Friend Shared Function MoveReferences(formula As String, byRow As Boolean, at As Integer, delta As Integer) As String
+            Dim parts = formula.Split(""""c)
+            For i = 0 To parts.Length - 1 Step 2
+                parts(i) = s_Ref.Replace(parts(i), Function(m)
+                                                       Dim col = ColumnIndex(m.Groups(2).Value)
+                                                       Dim row = Integer.Parse(m.Groups(4).Value) - 1
+                                                       Dim idx = If(byRow, row, col)
+                                                       If idx >= at Then
+                                                           If delta < 0 AndAlso idx < at - delta Then Return "#REF!"
+                                                           idx += delta
+                                                       End If
+                                                       If byRow Then row = idx Else col = idx
+                                                       Return m.Groups(1).Value & SheetView.ColumnLetters(col) & m.Groups(3).Value & (row + 1)
                                                    End Function)
             Next
             Return String.Join("""", parts)

@@ -50,7 +50,7 @@ Namespace FarPoint.Win.Spread.CellType
         Friend Shared Function ParseGeneral(text As String) As Object
             If text Is Nothing OrElse text.Length = 0 Then Return Nothing
             Dim d As Double
-            If Double.TryParse(text, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, d) Then Return d
+            If Double.TryParse(text, NumberStyles.Float, CultureInfo.CurrentCulture, d) Then Return d
             If Double.TryParse(text, NumberStyles.Float, CultureInfo.InvariantCulture, d) AndAlso text.IndexOf(","c) < 0 Then Return d
             If String.Equals(text, "TRUE", StringComparison.OrdinalIgnoreCase) Then Return True
             If String.Equals(text, "FALSE", StringComparison.OrdinalIgnoreCase) Then Return False
@@ -91,11 +91,17 @@ Namespace FarPoint.Win.Spread.CellType
     <Serializable>
     Public Class GeneralCellType
         Inherits EditBaseCellType
-        Public Property DateTimeFormat As DateTimeFormatInfo = CultureInfo.CurrentCulture.DateTimeFormat
+        Public Property DateTimeFormat As DateTimeFormatInfo = DirectCast(CultureInfo.CurrentCulture.DateTimeFormat.Clone, DateTimeFormatInfo)
         Public Property FormatString As String = ""
         Public Property IsDateFormat As Boolean
         Public Property NegativeRed As Boolean
-        Public Property NumberFormat As NumberFormatInfo = CultureInfo.CurrentCulture.NumberFormat
+        Public Property NumberFormat As NumberFormatInfo = DirectCast(CultureInfo.CurrentCulture.NumberFormat.Clone, NumberFormatInfo)
+        Public Overrides Function Clone() As Object
+            Dim c = DirectCast(MyBase.Clone, GeneralCellType)
+            If DateTimeFormat IsNot Nothing Then c.DateTimeFormat = DirectCast(DateTimeFormat.Clone, DateTimeFormatInfo)
+            If NumberFormat IsNot Nothing Then c.NumberFormat = DirectCast(NumberFormat.Clone, NumberFormatInfo)
+            Return c
+        End Function
         Public Overrides Function Format(value As Object) As String
             If Not String.IsNullOrEmpty(FormatString) AndAlso value IsNot Nothing AndAlso TypeOf value IsNot String Then
                 Try

@@ -107,6 +107,11 @@ Namespace FarPoint.Win.Spread
     ''' <summary>The spreadsheet control.</summary>
     Partial Public Class FpSpread
         Inherits Control
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Private ReadOnly m_Sheets As SheetViewCollection
         Private m_Active As Integer = -1
@@ -161,9 +166,36 @@ Namespace FarPoint.Win.Spread
         Public Property ScrollTipPolicy As ScrollTipPolicy = ScrollTipPolicy.Off
         Public Property TextTipPolicy As TextTipPolicy = TextTipPolicy.Off
         Public Property TabStripRatio As Double = 0.5
-        Public Property TabStripPolicy As TabStripPolicy = TabStripPolicy.AsNeeded
-        Public Property HorizontalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
-        Public Property VerticalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
+        Private m_TabPolicy As TabStripPolicy = TabStripPolicy.AsNeeded
+        Private m_HPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded, m_VPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
+        Public Property TabStripPolicy As TabStripPolicy
+            Get
+                Return m_TabPolicy
+            End Get
+            Set(value As TabStripPolicy)
+                m_TabPolicy = value : m_Tabs.Visible = value <> TabStripPolicy.Never
+            End Set
+        End Property
+        Public Property HorizontalScrollBarPolicy As ScrollBarPolicy
+            Get
+                Return m_HPolicy
+            End Get
+            Set(value As ScrollBarPolicy)
+                m_HPolicy = value : ApplyScrollBars()
+            End Set
+        End Property
+        Public Property VerticalScrollBarPolicy As ScrollBarPolicy
+            Get
+                Return m_VPolicy
+            End Get
+            Set(value As ScrollBarPolicy)
+                m_VPolicy = value : ApplyScrollBars()
+            End Set
+        End Property
+        Private Sub ApplyScrollBars()
+            Dim h = m_HPolicy <> ScrollBarPolicy.Never, v = m_VPolicy <> ScrollBarPolicy.Never
+            m_Grid.ScrollBars = If(h AndAlso v, ScrollBars.Both, If(h, ScrollBars.Horizontal, If(v, ScrollBars.Vertical, ScrollBars.None)))
+        End Sub
         Public ReadOnly Property TabStrip As New TabStrip
 #End Region
 
@@ -194,6 +226,7 @@ Namespace FarPoint.Win.Spread
             AddHandler m_Grid.EditingControlShowing, AddressOf Grid_EditingControlShowing
             AddHandler m_Grid.ColumnWidthChanged, AddressOf Grid_ColumnWidthChanged
             AddHandler m_Grid.RowHeightChanged, AddressOf Grid_RowHeightChanged
+            AddHandler m_Grid.RowHeightInfoNeeded, AddressOf Grid_RowHeightInfoNeeded
             AddHandler m_Grid.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler m_Grid.KeyUp, Sub(s, e) OnKeyUp(e)
             AddHandler m_Grid.KeyPress, Sub(s, e) OnKeyPress(e)
@@ -268,19 +301,20 @@ Namespace FarPoint.Win.Spread
                 b.DoubleClickEnabled = True
                 m_Tabs.Items.Add(b)
             Next
-            m_Tabs.Visible = TabStripPolicy <> TabStripPolicy.Never
+            m_Tabs.Visible = m_TabPolicy <> TabStripPolicy.Never
             m_Tabs.ResumeLayout()
         End Sub
 
         ''' <summary>Puts the active sheet into the grid and follows its changes.</summary>
         Private Sub ShowSheet()
-            Dim s = ActiveSheet
+            ' only a spread on screen follows its sheet, so spreads made in passing hold no sheet's events
+            Dim s = If(IsHandleCreated, ActiveSheet, Nothing)
             If s IsNot m_Shown Then
                 If m_Shown IsNot Nothing Then RemoveHandler m_Shown.Changed, AddressOf Sheet_Changed
                 m_Shown = s
                 If m_Shown IsNot Nothing Then AddHandler m_Shown.Changed, AddressOf Sheet_Changed
             End If
-            SyncGrid()
+            If IsHandleCreated Then SyncGrid()
             For i = 0 To m_Tabs.Items.Count - 1
                 CType(m_Tabs.Items(i), ToolStripButton).Checked = (i = m_Active)
             Next
@@ -294,7 +328,11 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
-            SyncGrid()
+            ShowSheet()
+        End Sub
+        Protected Overrides Sub OnHandleDestroyed(e As EventArgs)
+            If m_Shown IsNot Nothing Then RemoveHandler m_Shown.Changed, AddressOf Sheet_Changed : m_Shown = Nothing
+            MyBase.OnHandleDestroyed(e)
         End Sub
 
         ''' <summary>Brings the grid's shape, widths and header texts in line with the active sheet.</summary>
@@ -327,10 +365,20 @@ Namespace FarPoint.Win.Spread
                 Dim w = Math.Max(2, CInt(col.Width * zoom))
                 If gc.Width <> w Then gc.Width = w
                 Dim t = col.Label
+                If s.HdrRowCount > 1 Then
+                    ' upper header rows (spanned texts start at their first column) above the label
+                    Dim parts As New List(Of String)
+                    For hr = 0 To s.HdrRowCount - 2 : parts.Add(s.GetColumnLabel(hr, i)) : Next
+                    parts.Add(t)
+                    t = String.Join(vbLf, parts)
+                End If
                 If gc.HeaderText <> t Then gc.HeaderText = t
                 If gc.Visible <> col.Visible Then gc.Visible = col.Visible
             Next
             m_Grid.ColumnHeadersVisible = s.ColumnHeaderVisible
+            Dim hh = 0
+            For hr = 0 To s.HdrRowCount - 1 : hh += CInt(s.ColumnHeader.Rows(hr).Height * zoom) : Next
+            If hh > 0 AndAlso m_Grid.ColumnHeadersHeight <> hh Then m_Grid.ColumnHeadersHeight = hh
             m_Grid.RowHeadersVisible = s.RowHeaderVisible
             m_Grid.RowHeadersWidth = Math.Max(20, CInt(s.RowHeader.Columns(0).Width * zoom))
             If s.RowCount > 0 AndAlso s.ColumnCount > 0 Then
@@ -547,17 +595,26 @@ Namespace FarPoint.Win.Spread
         End Sub
         Private Sub Grid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
             Dim s = m_Shown
-            If s Is Nothing OrElse m_SyncPending Then Return
+            If s Is Nothing OrElse m_SyncPending OrElse (MouseButtons And MouseButtons.Left) = 0 Then Return
             Dim w = e.Column.Width / If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
             If Math.Abs(s.Columns(e.Column.Index).Width - w) >= 1 Then
                 s.Data.EnsureCol(e.Column.Index).Size = w
                 RaiseEvent ColumnWidthChanged(Me, New ColumnWidthChangedEventArgs(e.Column.Index))
             End If
         End Sub
+        Private Sub Grid_RowHeightInfoNeeded(sender As Object, e As DataGridViewRowHeightInfoNeededEventArgs)
+            Dim s = m_Shown
+            If s Is Nothing Then Return
+            Dim a = s.Data.GetRow(e.RowIndex)
+            Dim h = If(a Is Nothing OrElse a.Size < 0, SheetView.DefaultRowHeight, a.Size)
+            If a IsNot Nothing AndAlso Not a.Visible Then h = 2
+            e.Height = Math.Max(2, CInt(h * If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)))
+            e.MinimumHeight = 2
+        End Sub
         Private Sub Grid_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs)
             Dim s = m_Shown
-            If s Is Nothing OrElse e.Row.Index < 0 Then Return
-            s.Data.EnsureRow(e.Row.Index).Size = e.Row.Height
+            If s Is Nothing OrElse e.Row.Index < 0 OrElse (MouseButtons And MouseButtons.Left) = 0 Then Return
+            s.Data.EnsureRow(e.Row.Index).Size = e.Row.Height / If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
             RaiseEvent RowHeightChanged(Me, New RowHeightChangedEventArgs(e.Row.Index))
         End Sub
 
@@ -602,14 +659,20 @@ Namespace FarPoint.Win.Spread
             Else
                 Return False
             End If
-            RaiseEvent Advance(Me, New AdvanceEventArgs(c = s.ActiveColumnIndex, forward))
-            If r < 0 OrElse c < 0 OrElse r > lastR OrElse c > lastC Then Return True
+            If r < 0 OrElse c < 0 OrElse r > lastR OrElse c > lastC Then
+                ' a move past the edge of the sheet
+                RaiseEvent Advance(Me, New AdvanceEventArgs(c = s.ActiveColumnIndex, forward))
+                Return True
+            End If
             m_Grid.CurrentCell = m_Grid(c, r)
             Return True
         End Function
 #End Region
 
 #Region "Methods"
+        Friend Sub AdvancePastEnd()
+            RaiseEvent Advance(Me, New AdvanceEventArgs(True, True))
+        End Sub
         Public Function GetInputMap(mode As InputMapMode) As InputMap
             Dim m As InputMap = Nothing
             If Not m_Maps.TryGetValue(mode, m) Then m = New InputMap : m_Maps(mode) = m
@@ -652,6 +715,10 @@ Namespace FarPoint.Win.Spread
             Return MyBase.ProcessDialogKey(keyData)
         End Function
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If Owner IsNot Nothing AndAlso e.KeyCode = Keys.Down AndAlso e.Modifiers = Keys.None AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = RowCount - 1 Then
+                Owner.AdvancePastEnd()
+                Return True
+            End If
             If Owner IsNot Nothing AndAlso (e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Tab) AndAlso Owner.HandleKey(e.KeyData) Then Return True
             Return MyBase.ProcessDataGridViewKey(e)
         End Function

@@ -202,6 +202,12 @@ Namespace FarPoint.Win.Spread
             Fnt(w, "font", DefaultStyle.Font)
             Col(w, "back", DefaultStyle.BackColor) : Col(w, "fore", DefaultStyle.ForeColor)
             w.WriteAttributeString("hAlign", CInt(DefaultStyle.HorizontalAlignment).ToString(inv))
+            w.WriteAttributeString("autoCalc", If(AutoCalculation, "1", "0"))
+            w.WriteAttributeString("iteration", If(Iteration, "1", "0"))
+            w.WriteAttributeString("maxChange", MaximumChange.ToString("R", inv))
+            w.WriteAttributeString("maxIterations", MaximumIterations.ToString(inv))
+            Col(w, "grayBack", GrayAreaBackColor) : Col(w, "lockBack", LockBackColor)
+            Col(w, "selBack", SelectionBackColor) : Col(w, "selFore", SelectionForeColor)
             For Each a In {AreaData, AreaColumnHeader, AreaRowHeader}
                 Dim g = GridOf(a)
                 For Each kv In g.Cells
@@ -277,6 +283,13 @@ Namespace FarPoint.Win.Spread
             s.TabBackColor = ColorOf(e, "tabColor")
             s.DefaultStyle.Font = FontOf(e, "font") : s.DefaultStyle.BackColor = ColorOf(e, "back") : s.DefaultStyle.ForeColor = ColorOf(e, "fore")
             s.DefaultStyle.HorizontalAlignment = CType(Int(e, "hAlign", 0), CellHorizontalAlignment)
+            s.AutoCalculation = Bool(e, "autoCalc", True) : s.Iteration = Bool(e, "iteration", False)
+            If e.Attribute("maxChange") IsNot Nothing Then s.MaximumChange = Double.Parse(e.Attribute("maxChange").Value, CultureInfo.InvariantCulture)
+            s.MaximumIterations = Int(e, "maxIterations", 1)
+            If e.Attribute("grayBack") IsNot Nothing Then s.GrayAreaBackColor = ColorOf(e, "grayBack")
+            s.LockBackColor = ColorOf(e, "lockBack")
+            If e.Attribute("selBack") IsNot Nothing Then s.SelectionBackColor = ColorOf(e, "selBack")
+            If e.Attribute("selFore") IsNot Nothing Then s.SelectionForeColor = ColorOf(e, "selFore")
             For Each ce In e.Elements("Cell")
                 Dim g = s.GridOf(Int(ce, "a", 0))
                 Dim d = g.EnsureCell(Int(ce, "r", 0), Int(ce, "c", 0))
@@ -516,6 +529,14 @@ Namespace FarPoint.Win.Spread
                 w.WriteStartElement("Spread")
                 w.WriteAttributeString("version", "1")
                 w.WriteAttributeString("activeSheet", ActiveSheetIndex.ToString(CultureInfo.InvariantCulture))
+                w.WriteStartElement("Options")
+                For Each p In OptionProperties()
+                    Dim v = p.GetValue(Me, Nothing)
+                    w.WriteAttributeString(p.Name, If(TypeOf v Is Double, CDbl(v).ToString("R", CultureInfo.InvariantCulture), Convert.ToInt32(v).ToString(CultureInfo.InvariantCulture)))
+                Next
+                w.WriteAttributeString("TabStripEditable", If(TabStrip.Editable, "1", "0"))
+                w.WriteAttributeString("TabStripButtonPolicy", CInt(TabStrip.ButtonPolicy).ToString(CultureInfo.InvariantCulture))
+                w.WriteEndElement()
                 For Each s In Sheets
                     s.WriteXml(w)
                 Next
@@ -542,12 +563,39 @@ Namespace FarPoint.Win.Spread
                 Return False
             End Try
             If doc.Root Is Nothing OrElse doc.Root.Name.LocalName <> "Spread" Then Return False
+            Dim opt = doc.Root.Element("Options")
+            If opt IsNot Nothing Then
+                For Each p In OptionProperties()
+                    Dim a0 = opt.Attribute(p.Name)
+                    If a0 Is Nothing Then Continue For
+                    Try
+                        If p.PropertyType Is GetType(Double) Then
+                            p.SetValue(Me, Double.Parse(a0.Value, CultureInfo.InvariantCulture), Nothing)
+                        ElseIf p.PropertyType Is GetType(Boolean) Then
+                            p.SetValue(Me, a0.Value <> "0", Nothing)
+                        Else
+                            p.SetValue(Me, [Enum].ToObject(p.PropertyType, Integer.Parse(a0.Value, CultureInfo.InvariantCulture)), Nothing)
+                        End If
+                    Catch ex As FormatException
+                    End Try
+                Next
+                TabStrip.Editable = Bool(opt, "TabStripEditable", False)
+                TabStrip.ButtonPolicy = CType(Int(opt, "TabStripButtonPolicy", 1), TabStripButtonPolicy)
+            End If
             Dim list = doc.Root.Elements("Sheet").Select(Function(e) SheetView.ReadXml(e)).ToList
             Sheets.Clear()
             For Each s In list : Sheets.Add(s) : Next
             Dim a = doc.Root.Attribute("activeSheet")
             If a IsNot Nothing Then ActiveSheetIndex = Integer.Parse(a.Value, CultureInfo.InvariantCulture)
             Return True
+        End Function
+
+        ''' <summary>The stored display options of the spread (Boolean, enum and Double properties).</summary>
+        Private Function OptionProperties() As IEnumerable(Of Reflection.PropertyInfo)
+            Return GetType(FpSpread).GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly).
+                Where(Function(p) p.CanRead AndAlso p.CanWrite AndAlso p.GetIndexParameters.Length = 0 AndAlso
+                          (p.PropertyType Is GetType(Boolean) OrElse p.PropertyType Is GetType(Double) OrElse p.PropertyType.IsEnum) AndAlso
+                          p.Name <> "ActiveSheetIndex")
         End Function
 
         ''' <summary>Writes every sheet to an Excel 97-2003 (.xls) workbook.</summary>

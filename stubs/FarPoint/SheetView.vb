@@ -8,7 +8,11 @@ Imports FarPoint.Win.Spread.Model
 
 Namespace FarPoint.Win.Spread
     Partial Public Class SheetView
-        Implements IDisposable
+        Implements IDisposable, ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Friend Const AreaData As Integer = 0, AreaColumnHeader As Integer = 1, AreaRowHeader As Integer = 2
         Friend Const DefaultColumnWidth As Single = 60, DefaultRowHeight As Single = 20, DefaultRowHeaderWidth As Single = 40
@@ -51,7 +55,7 @@ Namespace FarPoint.Win.Spread
                 Return m_SheetName
             End Get
             Set(value As String)
-                m_SheetName = value : NameSet = True : RaiseChanged(False)
+                m_SheetName = value : NameSet = True : Notify()
             End Set
         End Property
 #End Region
@@ -59,6 +63,20 @@ Namespace FarPoint.Win.Spread
         Friend Sub RaiseChanged(structural As Boolean)
             m_LastRow = -2 : m_LastCol = -2
             RaiseEvent Changed(structural)
+        End Sub
+        ''' <summary>Tells the views something other than data changed.</summary>
+        Friend Sub Notify()
+            RaiseEvent Changed(False)
+        End Sub
+        ''' <summary>Keeps the data extent up to date after one data cell changed.</summary>
+        Private Sub Touch(r As Integer, c As Integer, hasData As Boolean)
+            If m_LastRow = -2 Then Return
+            If hasData Then
+                If r > m_LastRow Then m_LastRow = r
+                If c > m_LastCol Then m_LastCol = c
+            ElseIf r >= m_LastRow OrElse c >= m_LastCol Then
+                m_LastRow = -2 : m_LastCol = -2
+            End If
         End Sub
 
 #Region "Counts and extents"
@@ -164,8 +182,8 @@ Namespace FarPoint.Win.Spread
             Dim d = If(v Is Nothing, g.GetCell(r, c), g.EnsureCell(r, c))
             If d Is Nothing Then Return
             d.Formula = Nothing : d.Value = v
-            If area = AreaData Then Calc.Update(r, c, d)
-            RaiseChanged(False)
+            If area = AreaData Then Calc.Update(r, c, d) : Touch(r, c, v IsNot Nothing)
+            Notify()
         End Sub
 
         Friend Sub PutFormula(area As Integer, r As Integer, c As Integer, f As String)
@@ -174,20 +192,21 @@ Namespace FarPoint.Win.Spread
             If area <> AreaData Then PutValue(area, r, c, f) : Return
             If String.IsNullOrEmpty(f) Then
                 Dim d0 = Data.GetCell(r, c)
-                If d0 IsNot Nothing AndAlso Not String.IsNullOrEmpty(d0.Formula) Then d0.Formula = Nothing : d0.Value = Nothing : Calc.Update(r, c, d0) : RaiseChanged(False)
+                If d0 IsNot Nothing AndAlso Not String.IsNullOrEmpty(d0.Formula) Then d0.Formula = Nothing : d0.Value = Nothing : Calc.Update(r, c, d0) : Touch(r, c, False) : Notify()
                 Return
             End If
             Calc.Check(f)
             Dim d = Data.EnsureCell(r, c)
             d.Formula = f : d.Value = Nothing
             Calc.Update(r, c, d)
-            RaiseChanged(False)
+            Touch(r, c, True) : Notify()
         End Sub
 
         ''' <summary>The cell type in force: the cell's, else its row's, else its column's (Nothing = general).</summary>
         Friend Function EffectiveType(area As Integer, r As Integer, c As Integer) As ICellType
             Dim d = GridOf(area).GetCell(r, c)
             If d IsNot Nothing AndAlso d.CellType IsNot Nothing Then Return d.CellType
+            If area <> AreaData Then Return Nothing
             Dim ra = RowMeta(area).GetRow(r)
             If ra IsNot Nothing AndAlso ra.CellType IsNot Nothing Then Return ra.CellType
             Dim ca = ColMeta(area).GetCol(c)
@@ -297,10 +316,10 @@ Namespace FarPoint.Win.Spread
                     Dim d = If(v Is Nothing, g.GetCell(r, c), g.EnsureCell(r, c))
                     If d Is Nothing Then Continue For
                     d.Formula = Nothing : d.Value = v
-                    If area = AreaData Then Calc.Update(r, c, d)
+                    If area = AreaData Then Calc.Update(r, c, d) : Touch(r, c, v IsNot Nothing)
                 Next
             Next
-            RaiseChanged(False)
+            Notify()
         End Sub
         Public Function GetClip(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer) As String
             Return ClipGet(AreaData, row, column, rowCount, columnCount, True)
@@ -448,28 +467,40 @@ Namespace FarPoint.Win.Spread
         Friend Sub InsertColumns(at As Integer, count As Integer)
             If count <= 0 Then Return
             Data.Shift(False, at, count) : ColHdr.Shift(False, at, count)
+            AdjustFormulas(False, at, count)
             m_ColumnCount += count
             Calc.Invalidate() : RaiseChanged(True)
         End Sub
         Friend Sub RemoveColumns(at As Integer, count As Integer)
             If count <= 0 OrElse at < 0 Then Return
             count = Math.Min(count, m_ColumnCount - at)
+            If count <= 0 Then Return
             Data.Shift(False, at, -count) : ColHdr.Shift(False, at, -count)
+            AdjustFormulas(False, at, -count)
             m_ColumnCount -= count
             Calc.Invalidate() : RaiseChanged(True)
         End Sub
         Friend Sub InsertRows(at As Integer, count As Integer)
             If count <= 0 Then Return
             Data.Shift(True, at, count) : RowHdr.Shift(True, at, count)
+            AdjustFormulas(True, at, count)
             m_RowCount += count
             Calc.Invalidate() : RaiseChanged(True)
         End Sub
         Friend Sub RemoveRows(at As Integer, count As Integer)
             If count <= 0 OrElse at < 0 Then Return
             count = Math.Min(count, m_RowCount - at)
+            If count <= 0 Then Return
             Data.Shift(True, at, -count) : RowHdr.Shift(True, at, -count)
+            AdjustFormulas(True, at, -count)
             m_RowCount -= count
             Calc.Invalidate() : RaiseChanged(True)
+        End Sub
+        ''' <summary>Keeps formula references on their cells when rows/columns are inserted or removed.</summary>
+        Private Sub AdjustFormulas(byRow As Boolean, at As Integer, delta As Integer)
+            For Each d In Data.Cells.Values
+                If Not String.IsNullOrEmpty(d.Formula) Then d.Formula = CalcSheet.MoveReferences(d.Formula, byRow, at, delta)
+            Next
         End Sub
         Friend Sub HeaderRowCount(value As Integer)
             If value < HdrRowCount Then ColHdr.Truncate(True, value)

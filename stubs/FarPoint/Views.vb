@@ -25,7 +25,7 @@ Namespace FarPoint.Win.Spread
             For Each p In Points()
                 action(g.EnsureCell(p.Y, p.X))
             Next
-            Sheet.RaiseChanged(False)
+            Sheet.Notify()
         End Sub
         Private Function RowA() As AxisData
             Return Sheet.RowMeta(Area).GetRow(R1)
@@ -214,7 +214,7 @@ Namespace FarPoint.Win.Spread
         End Function
         Friend Sub Apply(action As Action(Of AxisData))
             For i = Math.Max(I1, 0) To I2 : action(Meta(i, True)) : Next
-            Sheet.RaiseChanged(False)
+            Sheet.Notify()
         End Sub
         Public ReadOnly Property Index As Integer
             Get

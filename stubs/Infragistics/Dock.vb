@@ -172,7 +172,7 @@ Namespace Infragistics.Win.UltraWinDock
         Friend Manager As UltraDockManager
         Friend Panel As Panel
         Friend Splitter As Splitter
-        Private m_Caption As Label, m_Content As Panel, m_Tabs As ToolStrip
+        Private m_Caption As ToolStripLabel, m_Content As Panel, m_Tabs As ToolStrip
         Private m_Selected As DockableControlPane
         Public ReadOnly Property Panes As New DockablePanesCollection
         Public Property DockedLocation As DockedLocation
@@ -210,14 +210,15 @@ Namespace Infragistics.Win.UltraWinDock
             End Select
             Splitter = New Splitter With {.Dock = Panel.Dock}
             m_Content = New Panel With {.Dock = DockStyle.Fill}
-            m_Caption = New Label With {.Dock = DockStyle.Top, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft, .BackColor = SystemColors.ActiveCaption, .ForeColor = SystemColors.ActiveCaptionText, .AutoEllipsis = True}
-            Dim closeBtn As New Button With {.Text = "×", .Dock = DockStyle.Right, .Width = 20, .FlatStyle = FlatStyle.Flat, .TabStop = False}
-            closeBtn.FlatAppearance.BorderSize = 0
+            Dim header As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .CanOverflow = False}
+            m_Caption = New ToolStripLabel
+            Dim closeBtn As New ToolStripButton("x") With {.Alignment = ToolStripItemAlignment.Right}
             AddHandler closeBtn.Click, Sub(s, e) If m_Selected IsNot Nothing Then m_Selected.Closed = True
-            m_Caption.Controls.Add(closeBtn)
-            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False}
+            header.Items.Add(closeBtn)
+            header.Items.Add(m_Caption)
+            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .LayoutStyle = ToolStripLayoutStyle.Flow, .CanOverflow = False}
             Panel.Controls.Add(m_Content)
-            Panel.Controls.Add(m_Caption)
+            Panel.Controls.Add(header)
             Panel.Controls.Add(m_Tabs)
             host.Controls.Add(Panel)
             host.Controls.Add(Splitter)

@@ -136,6 +136,7 @@ Namespace Infragistics.Win.Misc
                 If m_Host IsNot Nothing Then m_Host.Dispose()
                 PopupControl.Visible = True
                 m_Host = New ToolStripControlHost(PopupControl) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = PopupControl.Size}
+                GC.SuppressFinalize(m_Host) ' Mono's host finalizer would dispose the control off the UI thread
                 m_Popup.Items.Add(m_Host)
             End If
             m_Popup.Show(location)

@@ -152,6 +152,8 @@ Namespace Infragistics.Win.UltraWinStatusBar
                 Case Else
                     it = New ToolStripStatusLabel With {.TextAlign = ContentAlignment.MiddleLeft, .BorderSides = ToolStripStatusLabelBorderSides.All, .BorderStyle = Border3DStyle.SunkenOuter}
             End Select
+            ' Mono's host finalizer would dispose the hosted control off the UI thread
+            If TypeOf it Is ToolStripControlHost Then GC.SuppressFinalize(it)
             it.AutoSize = SizingMode = PanelSizingMode.Automatic
             If Not it.AutoSize Then it.Width = Width
             If SizingMode = PanelSizingMode.Spring AndAlso TypeOf it Is ToolStripStatusLabel Then CType(it, ToolStripStatusLabel).Spring = True
@@ -262,6 +264,8 @@ Namespace Infragistics.Win.UltraWinStatusBar
             For Each c In f.MdiChildren
                 If Not c.Visible Then Continue For
                 Dim child = c
+                RemoveHandler c.FormClosed, AddressOf OnChildClosed
+                AddHandler c.FormClosed, AddressOf OnChildClosed
                 Dim b As New ToolStripButton(c.Text) With {.Checked = f.ActiveMdiChild Is c}
                 AddHandler b.Click, Sub(s, e) child.Activate()
                 Items.Add(b)
@@ -274,6 +278,9 @@ Namespace Infragistics.Win.UltraWinStatusBar
             If m_Form IsNot Nothing Then RemoveHandler m_Form.MdiChildActivate, AddressOf OnMdiChange
             m_Form = f
             If f IsNot Nothing Then AddHandler f.MdiChildActivate, AddressOf OnMdiChange
+        End Sub
+        Private Sub OnChildClosed(sender As Object, e As FormClosedEventArgs)
+            If IsHandleCreated AndAlso Not IsDisposed Then BeginInvoke(New MethodInvoker(AddressOf RebuildItems))
         End Sub
         Private Sub OnMdiChange(sender As Object, e As EventArgs)
             If Panels.Any(Function(p) p.Style = PanelStyle.MDIList) Then RebuildItems()

@@ -116,6 +116,8 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
             Refresh()
             Dim f = m_Parent.ActiveMdiChild
             If f Is Nothing OrElse Not m_Enabled Then Return
+            ' tabbed documents fill the MDI area
+            If f.WindowState <> FormWindowState.Maximized Then f.WindowState = FormWindowState.Maximized
             RaiseEvent TabSelected(Me, New MdiTabEventArgs(TabOf(f)))
             Refresh()
         End Sub

@@ -57,6 +57,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private m_Disposed As Boolean
         Private ReadOnly m_Areas As New List(Of UltraToolbarsDockArea)
         Private ReadOnly m_Strips As New List(Of Control)
+        Private m_Menu As MenuStrip
+        Private ReadOnly m_MenuItems As New List(Of ToolStripItem)
         Private ReadOnly m_Contexts As New Dictionary(Of String, ContextMenuStrip)
 
         Public ReadOnly Property Tools As RootToolsCollection
@@ -85,8 +87,49 @@ Namespace Infragistics.Win.UltraWinToolbars
             Toolbars = New UltraToolbarsCollection(Me)
             SyncLock s_All
                 s_All.Add(New WeakReference(Of UltraToolbarsManager)(Me))
+                If s_Filter Is Nothing Then
+                    s_Filter = New ShortcutFilter
+                    Application.AddMessageFilter(s_Filter)
+                End If
             End SyncLock
         End Sub
+
+        Private Shared s_Filter As ShortcutFilter
+        ''' <summary>Runs tool shortcuts (SharedProps.Shortcut) pressed in a form that has a manager
+        ''' or in an MDI child of one: the child's tools first, then the parent's.</summary>
+        Private Class ShortcutFilter
+            Implements IMessageFilter
+            Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                If m.Msg <> &H100 AndAlso m.Msg <> &H104 Then Return False
+                Dim keyData = CType(CInt(m.WParam.ToInt64() And &HFFFF), Keys) Or Control.ModifierKeys
+                If (keyData And Keys.KeyCode) = Keys.None OrElse (keyData And (Keys.Control Or Keys.Alt)) = Keys.None AndAlso (keyData And Keys.KeyCode) < Keys.F1 AndAlso (keyData And Keys.KeyCode) <> Keys.Delete AndAlso (keyData And Keys.KeyCode) <> Keys.Insert Then Return False
+                Dim c = Control.FromChildHandle(m.HWnd)
+                Dim f = If(c Is Nothing, Nothing, c.FindForm())
+                While f IsNot Nothing
+                    Dim mgr = FindManager(f)
+                    If mgr IsNot Nothing AndAlso mgr.RunShortcut(keyData) Then Return True
+                    f = f.MdiParent
+                End While
+                Return False
+            End Function
+        End Class
+        Friend Function RunShortcut(keyData As Keys) As Boolean
+            If m_Disposed OrElse m_Container Is Nothing OrElse Not m_Container.Visible Then Return False
+            Dim sources As New List(Of UltraToolbarsManager)
+            If m_Child IsNot Nothing AndAlso Not m_Child.m_Disposed Then sources.Add(m_Child)
+            sources.Add(Me)
+            For Each mgr In sources
+                For Each t In mgr.Tools
+                    Dim sp = t.SharedProps
+                    If sp.Shortcut <> Shortcut.None AndAlso CType(sp.Shortcut, Keys) = keyData Then
+                        If Not sp.Enabled OrElse Not sp.Visible Then Return False
+                        t.OnViewClick(New ToolView With {.Manager = mgr, .Tool = t, .Instance = t})
+                        Return True
+                    End If
+                Next
+            Next
+            Return False
+        End Function
         Public Sub New(container As IContainer)
             Me.New()
             If container IsNot Nothing Then container.Add(Me)
@@ -201,7 +244,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
 
         Private Sub OnMdiChildActivate(sender As Object, e As EventArgs)
+            If m_HookedForm Is Nothing OrElse m_HookedForm.IsDisposed Then Return
             Dim act = m_HookedForm.ActiveMdiChild
+            If act IsNot Nothing AndAlso (act.IsDisposed OrElse Not act.Visible) Then act = Nothing
             Dim m = If(act Is Nothing, Nothing, FindManager(act))
             If m IsNot Nothing AndAlso Not m.MdiMergeable Then m = Nothing
             If m Is m_Child Then Return
@@ -218,14 +263,27 @@ Namespace Infragistics.Win.UltraWinToolbars
                 m_Child = Nothing
                 If m_Container IsNot Nothing AndAlso Not m_Container.IsDisposed Then Rebuild()
             End If
+            ' the window that is active once the closing is over gets merged
+            If m_Container IsNot Nothing AndAlso m_Container.IsHandleCreated AndAlso Not m_Container.IsDisposed Then
+                m_Container.BeginInvoke(New MethodInvoker(Sub() OnMdiChildActivate(Me, EventArgs.Empty)))
+            End If
         End Sub
 
-        ''' <summary>Removes the strips; they are disposed after the current event has finished
-        ''' (a click on one of their items may be what led here).</summary>
+        ''' <summary>Removes the strips and the menu bar's items; they are disposed after the current
+        ''' event has finished (a click on one of their items may be what led here).</summary>
         Private Sub ClearStrips()
-            If m_Strips.Count = 0 Then Return
             Dim old = m_Strips.ToArray()
             m_Strips.Clear()
+            Dim oldItems = m_MenuItems.ToArray()
+            m_MenuItems.Clear()
+            If m_Menu IsNot Nothing Then
+                HideDropDowns(m_Menu.Items)
+                For Each it In oldItems
+                    m_Menu.Items.Remove(it)
+                Next
+                m_Menu.Visible = False
+            End If
+            If old.Length = 0 AndAlso oldItems.Length = 0 Then Return
             For Each s In old
                 For Each ts In If(TypeOf s Is ToolStrip, {CType(s, ToolStrip)}, s.Controls.OfType(Of ToolStrip)().ToArray())
                     HideDropDowns(ts.Items)
@@ -233,7 +291,15 @@ Namespace Infragistics.Win.UltraWinToolbars
                 s.Parent = Nothing
             Next
             Dim dispose As MethodInvoker = Sub()
+                                               For Each it In oldItems
+                                                   Dim dd = TryCast(it, ToolStripDropDownItem)
+                                                   If dd IsNot Nothing AndAlso dd.HasDropDownItems Then ClearItems(dd.DropDownItems)
+                                                   it.Dispose()
+                                               Next
                                                For Each s In old
+                                                   For Each ts In If(TypeOf s Is ToolStrip, {CType(s, ToolStrip)}, s.Controls.OfType(Of ToolStrip)().ToArray())
+                                                       ClearItems(ts.Items)
+                                                   Next
                                                    s.Dispose()
                                                Next
                                            End Sub
@@ -284,11 +350,8 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Next
                 Dim rows As New SortedDictionary(Of Integer, List(Of ToolStrip))
                 Dim area = AreaFor(DockedPosition.Top)
-                Dim menuStrip As MenuStrip = Nothing
-                If menuSources.Count > 0 Then
-                    menuStrip = New MenuStrip With {.AllowMerge = False, .Dock = DockStyle.Top, .RenderMode = renderer}
-                    AddEntries(menuStrip.Items, BuildEntries(menuSources), True)
-                End If
+                Dim menuItems As New ToolStripMenuItem
+                If menuSources.Count > 0 Then AddEntries(menuItems.DropDownItems, BuildEntries(menuSources), True)
                 ' toolbars, those of the same key merged
                 Dim bars As New List(Of KeyValuePair(Of UltraToolbar, List(Of Source)))
                 For Each m In managers
@@ -305,7 +368,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Dim perArea As New Dictionary(Of DockedPosition, SortedDictionary(Of Integer, List(Of KeyValuePair(Of Integer, ToolStrip))))
                 For Each p In bars
                     Dim tb = p.Key
-                    Dim ts As New ToolStrip With {.AllowMerge = False, .GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .RenderMode = renderer, .Text = tb.Text, .Tag = tb}
+                    Dim ts As New ToolStrip With {.AllowMerge = False, .CanOverflow = False, .GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .RenderMode = renderer, .Text = tb.Text, .Tag = tb}
                     Dim pos = If(tb.DockedPosition = DockedPosition.Floating, DockedPosition.Top, tb.DockedPosition)
                     If pos = DockedPosition.Left OrElse pos = DockedPosition.Right Then ts.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
                     AddEntries(ts.Items, BuildEntries(p.Value), False)
@@ -315,13 +378,27 @@ Namespace Infragistics.Win.UltraWinToolbars
                     rowMap(tb.DockedRow).Add(New KeyValuePair(Of Integer, ToolStrip)(tb.DockedColumn, ts))
                 Next
                 ' place: the menu first on top, then one row panel per docked row
-                If menuStrip IsNot Nothing Then
-                    area.Controls.Add(menuStrip)
-                    menuStrip.BringToFront()
-                    m_Strips.Add(menuStrip)
-                    Dim f = TryCast(m_Container, Form)
-                    If f IsNot Nothing AndAlso f.IsMdiContainer Then f.MainMenuStrip = menuStrip
+                If menuSources.Count > 0 Then
+                    ' one MenuStrip for the manager's life (the form's MainMenuStrip): only its items change
+                    If m_Menu Is Nothing OrElse m_Menu.IsDisposed Then
+                        m_Menu = New MenuStrip With {.AllowMerge = False, .Dock = DockStyle.Top}
+                        area.Controls.Add(m_Menu)
+                        m_Menu.BringToFront()
+                        Dim f = TryCast(m_Container, Form)
+                        If f IsNot Nothing AndAlso f.IsMdiContainer Then f.MainMenuStrip = m_Menu
+                    End If
+                    m_Menu.RenderMode = renderer
+                    Dim items = menuItems.DropDownItems.Cast(Of ToolStripItem)().ToArray()
+                    menuItems.DropDownItems.Clear()
+                    m_Menu.SuspendLayout()
+                    For i = 0 To items.Length - 1
+                        m_Menu.Items.Insert(i, items(i))
+                        m_MenuItems.Add(items(i))
+                    Next
+                    m_Menu.ResumeLayout()
+                    m_Menu.Visible = True
                 End If
+                menuItems.Dispose()
                 For Each kv In perArea
                     Dim a = AreaFor(kv.Key)
                     Dim vertical = kv.Key = DockedPosition.Left OrElse kv.Key = DockedPosition.Right
@@ -332,6 +409,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                         For Each c In row.Value.OrderBy(Function(x) x.Key)
                             c.Value.Margin = Padding.Empty
                             flow.Controls.Add(c.Value)
+                            FitStrip(c.Value, vertical)
                         Next
                         a.Controls.Add(flow)
                         flow.BringToFront()
@@ -342,6 +420,23 @@ Namespace Infragistics.Win.UltraWinToolbars
                 m_Container.ResumeLayout(True)
             End Try
             ' context menus already handed out are refilled on their next opening
+        End Sub
+
+        ''' <summary>Sizes a toolbar to its items (the strip's own auto-size misses hosted boxes).</summary>
+        Private Shared Sub FitStrip(ts As ToolStrip, vertical As Boolean)
+            Dim w = ts.Padding.Horizontal + 4, h = ts.Padding.Vertical + 4
+            For Each it As ToolStripItem In ts.Items
+                If Not it.Available AndAlso it.Owner IsNot Nothing AndAlso Not it.Visible Then Continue For
+                Dim sz = If(TypeOf it Is ToolStripControlHost, it.Size, it.GetPreferredSize(Size.Empty))
+                If vertical Then
+                    h += sz.Height + it.Margin.Vertical : w = Math.Max(w, sz.Width + it.Margin.Horizontal + ts.Padding.Horizontal + 4)
+                Else
+                    w += sz.Width + it.Margin.Horizontal : h = Math.Max(h, sz.Height + it.Margin.Vertical + ts.Padding.Vertical + 2)
+                End If
+            Next
+            ts.AutoSize = False
+            ts.Size = New Size(w, h)
+            ts.PerformLayout()
         End Sub
 
         '------------------------------------------------------------ entries (merged tool lists)
@@ -457,6 +552,8 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim old = items.Cast(Of ToolStripItem)().ToArray()
             items.Clear()
             For Each it In old
+                Dim dd = TryCast(it, ToolStripDropDownItem)
+                If dd IsNot Nothing AndAlso dd.HasDropDownItems Then ClearItems(dd.DropDownItems)
                 it.Dispose()
             Next
         End Sub

@@ -203,6 +203,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             Return img
         End Function
 
+        Private Shared ReadOnly s_Keys As New KeysConverter
         Friend Sub RefreshViews()
             Dim r = Root
             If r IsNot Me Then r.RefreshViews() : Return
@@ -221,12 +222,8 @@ Namespace Infragistics.Win.UltraWinToolbars
             v.Visible = sp.Visible
             v.ToolTipText = If(String.IsNullOrEmpty(sp.ToolTipText), cap.Replace("&", ""), sp.ToolTipText)
             Dim mi = TryCast(v, ToolStripMenuItem)
-            If mi IsNot Nothing AndAlso sp.Shortcut <> Shortcut.None Then
-                Try
-                    mi.ShortcutKeys = CType(sp.Shortcut, Keys)
-                Catch ex As Exception
-                End Try
-            End If
+            ' shown only: the manager's key filter runs the shortcuts (merged ones too)
+            If mi IsNot Nothing AndAlso sp.Shortcut <> Shortcut.None Then mi.ShortcutKeyDisplayString = s_Keys.ConvertToString(CType(sp.Shortcut, Keys))
         End Sub
         Friend Overridable Function CreateItem(inMenu As Boolean) As ToolStripItem
             Dim img = SmallImage()
@@ -457,13 +454,14 @@ Namespace Infragistics.Win.UltraWinToolbars
             If SharedProps.Width > 0 OrElse (TryCast(v.Tag, ToolView) IsNot Nothing AndAlso CType(v.Tag, ToolView).Instance.InstanceProps.Width > 0) Then
                 Dim w = CType(v.Tag, ToolView).Instance.InstanceProps.Width
                 If w <= 0 Then w = SharedProps.Width
-                v.Width = w
+                v.Size = New Size(w, v.Height)
             End If
         End Sub
         Friend Overrides Function CreateItem(inMenu As Boolean) As ToolStripItem
             Dim t As New ToolStripTextBox()
+            GC.SuppressFinalize(t) ' Mono's host finalizer would dispose the box off the UI thread
             t.AutoSize = False
-            t.Width = 150
+            t.Size = New Size(150, t.Height)
             t.Text = m_Text
             AddHandler t.TextChanged, Sub(s, e) If Not Syncing Then SetText(t.Text, t)
             AddHandler t.KeyPress, Sub(s, e) HandleKeyPress(t, e)
@@ -583,8 +581,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
         Friend Overrides Function CreateItem(inMenu As Boolean) As ToolStripItem
             Dim c As New ToolStripComboBox()
+            GC.SuppressFinalize(c) ' Mono's host finalizer would dispose the box off the UI thread
             c.AutoSize = False
-            c.Width = 120
+            c.Size = New Size(120, c.Height)
             c.DropDownStyle = If(DropDownStyle = DropDownStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
             FillCombo(c)
             AddHandler c.SelectedIndexChanged, Sub(s, e)
@@ -801,9 +800,13 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If p IsNot Nothing AndAlso p.Manager Is Nothing Then p.Tools.Attach(m)
             Next
         End Sub
+        ''' <summary>A toolbar's change redraws the strips; a popup's entries are rebuilt each time
+        ''' it opens (so BeforeToolDropdown may refill it without closing the menu).</summary>
         Private Sub Changed()
             Dim m = Manager
-            If m IsNot Nothing Then Attach(m) : m.Invalidate()
+            If m Is Nothing Then Return
+            Attach(m)
+            If OwnerToolbar IsNot Nothing Then m.Invalidate()
         End Sub
         Public ReadOnly Property Count As Integer
             Get
@@ -907,7 +910,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             tool.Manager = m_Manager
             Dim p = TryCast(tool, PopupMenuTool)
             If p IsNot Nothing Then p.Tools.Attach(m_Manager)
-            m_Manager.Invalidate()
+            If m_Manager.Toolbars.Any(Function(tb) tb.Tools.Exists(tool.Key)) Then m_Manager.Invalidate()
             Return tool
         End Function
         Public Sub AddRange(tools As ToolBase())

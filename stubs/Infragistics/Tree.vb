@@ -358,9 +358,9 @@ Namespace Infragistics.Win.UltraWinTree
                                             If n IsNot Nothing AndAlso Not m_Selected.Contains(n) Then m_View.SelectedNode = n.View
                                             RaiseEvent SelectionDragStart(Me, EventArgs.Empty)
                                         End Sub
-            AddHandler m_View.MouseDown, Sub(s, e) OnMouseDown(e)
-            AddHandler m_View.MouseUp, Sub(s, e) OnMouseUp(e)
-            AddHandler m_View.MouseMove, Sub(s, e) OnMouseMove(e)
+            AddHandler m_View.MouseDown, Sub(s, e) OnMouseDown(ToTree(e))
+            AddHandler m_View.MouseUp, Sub(s, e) OnMouseUp(ToTree(e))
+            AddHandler m_View.MouseMove, Sub(s, e) OnMouseMove(ToTree(e))
             AddHandler m_View.Click, Sub(s, e) OnClick(e)
             AddHandler m_View.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler m_View.KeyDown, Sub(s, e) OnKeyDown(e)
@@ -440,8 +440,15 @@ Namespace Infragistics.Win.UltraWinTree
                 If value IsNot Nothing Then RaiseEvent AfterActivate(Me, New NodeEventArgs(value))
             End Set
         End Property
+        ''' <summary>Mouse events of the inner TreeView in this control's coordinates.</summary>
+        Private Function ToTree(e As MouseEventArgs) As MouseEventArgs
+            Dim p = PointToClient(m_View.PointToScreen(e.Location))
+            Return New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta)
+        End Function
+        ''' <summary>The node at a point in this control's client coordinates.</summary>
         Public Function GetNodeFromPoint(x As Integer, y As Integer) As UltraTreeNode
-            Dim t = m_View.GetNodeAt(x, y)
+            Dim p = m_View.PointToClient(PointToScreen(New Point(x, y)))
+            Dim t = m_View.GetNodeAt(p.X, p.Y)
             Return If(t Is Nothing, Nothing, CType(t.Tag, UltraTreeNode))
         End Function
         Public Function GetNodeFromPoint(p As Point) As UltraTreeNode
@@ -471,6 +478,26 @@ Namespace Infragistics.Win.UltraWinTree
         Public Overloads Sub EndUpdate()
             m_View.EndUpdate()
         End Sub
+        Private m_DropNode As UltraTreeNode
+        ''' <summary>Shows the drop target the draw filter names (its DropHightLightNode) as a
+        ''' highlighted node; the program invalidates the tree when it changes.</summary>
+        Protected Overrides Sub OnInvalidated(e As InvalidateEventArgs)
+            MyBase.OnInvalidated(e)
+            If DrawFilter Is Nothing Then Return
+            Dim n As UltraTreeNode = Nothing
+            Try
+                n = TryCast(DrawFilter.DropHightLightNode, UltraTreeNode)
+            Catch ex As MissingMemberException
+                Return
+            End Try
+            If n Is m_DropNode Then Return
+            If m_DropNode IsNot Nothing Then PaintSelection(m_DropNode, m_Selected.Contains(m_DropNode))
+            m_DropNode = n
+            If n IsNot Nothing AndAlso n.View IsNot m_View.SelectedNode Then
+                n.View.BackColor = SystemColors.Highlight
+                n.View.ForeColor = SystemColors.HighlightText
+            End If
+        End Sub
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             m_View.Focus()
@@ -481,9 +508,9 @@ Namespace Infragistics.Win.UltraWinTree
             n.View.BeginEdit()
         End Sub
         Friend Sub Forget(n As UltraTreeNode)
-            If m_Selected.List.Remove(n) Then Paint(n, False)
+            If m_Selected.List.Remove(n) Then PaintSelection(n, False)
         End Sub
-        Private Sub Paint(n As UltraTreeNode, sel As Boolean)
+        Private Sub PaintSelection(n As UltraTreeNode, sel As Boolean)
             If n.View Is m_View.SelectedNode Then Return
             n.View.BackColor = If(sel, SystemColors.Highlight, Color.Empty)
             n.View.ForeColor = If(sel, SystemColors.HighlightText, If(n.Override.NodeAppearance.ForeColor.IsEmpty, Color.Empty, n.Override.NodeAppearance.ForeColor))
@@ -491,7 +518,7 @@ Namespace Infragistics.Win.UltraWinTree
         Friend Sub ClearSelection()
             For Each n In m_Selected.List.ToArray()
                 m_Selected.List.Remove(n)
-                Paint(n, False)
+                PaintSelection(n, False)
             Next
         End Sub
         Friend Sub SetSelected(n As UltraTreeNode, value As Boolean)
@@ -502,7 +529,7 @@ Namespace Infragistics.Win.UltraWinTree
                     m_View.SelectedNode = n.View
                     m_Sync = False
                 End If
-                Paint(n, True)
+                PaintSelection(n, True)
             Else
                 Forget(n)
             End If
