@@ -7,6 +7,22 @@ Imports System.Threading
 Partial Module VST
 
     Public Sub Main()
+        If Not Startup() Then Exit Sub
+        Application.Run(fMainForm)
+
+        If mainlog IsNot Nothing Then
+            Try
+                mainlog.WriteLine("**** End of Job ****")
+                mainlog.Close()
+            Catch
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Everything Main does before the message loop; False when the program must not go on.
+    ''' </summary>
+    Public Function Startup() As Boolean
         Application.EnableVisualStyles()
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
         AddHandler Application.ThreadException, AddressOf Application_ThreadException
@@ -39,7 +55,7 @@ Partial Module VST
 
         If PrevInstance() Then
             MsgBox(Application.ProductName & " is already running.", MsgBoxStyle.Exclamation)
-            Exit Sub
+            Return False
         End If
 
         fSplash = New frmSplash
@@ -61,19 +77,11 @@ Partial Module VST
             fSplash.Hide()
             Dim fex As New frmException(ex)
             fex.ShowDialog()
-            Exit Sub
+            Return False
         End Try
 
-        Application.Run(fMainForm)
-
-        If mainlog IsNot Nothing Then
-            Try
-                mainlog.WriteLine("**** End of Job ****")
-                mainlog.Close()
-            Catch
-            End Try
-        End If
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Unhandled exceptions of the message loop: frmException shows them; Quit ends the program

@@ -84,9 +84,9 @@ Partial Public Class frmBook
             SetProps(New ButtonTool("mnuViewZoomIn"), "Zoom &In", 2), _
             SetProps(New ButtonTool("mnuViewZoomOut"), "Zoom &Out", 2), _
             SetProps(cboZoom, "Zoom", 2), _
-            SetProps(New ButtonTool("mnuInsertColumn"), "&Columns", 3), _
-            SetProps(New ButtonTool("mnuInsertRow"), "&Rows", 3), _
-            SetProps(New ButtonTool("mnuInsertSheet"), "&Worksheet", 3), _
+            SetProps(New ButtonTool("mnuInsertColumn"), "Insert &Columns", 3), _
+            SetProps(New ButtonTool("mnuInsertRow"), "Insert &Rows", 3), _
+            SetProps(New ButtonTool("mnuInsertSheet"), "Insert &Worksheet", 3), _
             SetProps(New ButtonTool("mnuInsertPageBreak"), "Page &Break", 3), _
             SetProps(New ButtonTool("mnuInsertComment"), "Co&mment", 3), _
             SetProps(New ButtonTool("mnuFormatFont"), "&Font...", 4), _

@@ -69,7 +69,7 @@ Partial Class frmReportSelect
         Me.MinimizeBox = False
         Me.Name = "frmReportSelect"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Select Report"
         Me.ResumeLayout(False)
         Me.PerformLayout()

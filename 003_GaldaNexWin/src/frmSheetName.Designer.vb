@@ -69,7 +69,7 @@ Partial Class frmSheetName
         Me.MinimizeBox = False
         Me.Name = "frmSheetName"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Rename Sheet"
         Me.ResumeLayout(False)
         Me.PerformLayout()

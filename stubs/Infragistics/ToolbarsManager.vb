@@ -384,9 +384,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                         m_Menu = New MenuStrip With {.AllowMerge = False, .Dock = DockStyle.Top}
                         area.Controls.Add(m_Menu)
                         m_Menu.BringToFront()
-                        Dim f = TryCast(m_Container, Form)
-                        If f IsNot Nothing AndAlso f.IsMdiContainer Then f.MainMenuStrip = m_Menu
                     End If
+                    Dim f = TryCast(m_Container, Form)
+                    If f IsNot Nothing AndAlso f.IsMdiContainer AndAlso f.MainMenuStrip IsNot m_Menu Then f.MainMenuStrip = m_Menu
                     m_Menu.RenderMode = renderer
                     Dim items = menuItems.DropDownItems.Cast(Of ToolStripItem)().ToArray()
                     menuItems.DropDownItems.Clear()
@@ -509,6 +509,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
         Private Shared Function CreateView(en As Entry, inMenu As Boolean) As ToolStripItem
             Dim root = en.Root
+            If TypeOf root Is ListTool AndAlso Not inMenu Then Return CreateListButton(en)
             Dim item = root.CreateItem(inMenu)
             Dim tv As New ToolView With {.Manager = en.Manager, .Tool = root, .Instance = en.Instance}
             item.Tag = tv
@@ -534,18 +535,22 @@ Namespace Infragistics.Win.UltraWinToolbars
                                                       pr.Key.RaiseAfterToolCloseup(pr.Value)
                                                   Next
                                               End Sub
-            ElseIf TypeOf root Is ListTool AndAlso Not inMenu Then
-                Dim b As New ToolStripDropDownButton(root.DisplayCaption(), root.SmallImage())
-                b.Tag = tv
-                root.Views.Add(b)
-                AddHandler b.DropDownOpening, Sub(s, e)
-                                                  ClearItems(b.DropDownItems)
-                                                  AddListItems(b.DropDownItems, en)
-                                              End Sub
-                b.DropDownItems.Add(New ToolStripMenuItem() With {.Visible = False})
-                Return b
             End If
             Return item
+        End Function
+
+        ''' <summary>A list tool on a toolbar: a drop-down button listing its items.</summary>
+        Private Shared Function CreateListButton(en As Entry) As ToolStripItem
+            Dim root = en.Root
+            Dim tv As New ToolView With {.Manager = en.Manager, .Tool = root, .Instance = en.Instance}
+            Dim b As New ToolStripDropDownButton(root.DisplayCaption(), root.SmallImage()) With {.Tag = tv}
+            root.Views.Add(b)
+            AddHandler b.DropDownOpening, Sub(s, e)
+                                              ClearItems(b.DropDownItems)
+                                              AddListItems(b.DropDownItems, en)
+                                          End Sub
+            b.DropDownItems.Add(New ToolStripMenuItem() With {.Visible = False})
+            Return b
         End Function
 
         Private Shared Sub ClearItems(items As ToolStripItemCollection)
@@ -631,29 +636,30 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Function
 
         '------------------------------------------------------------ customize, layout
-        ''' <summary>A plain dialog showing and hiding the toolbars.</summary>
+        ''' <summary>A plain dialog that shows and hides the toolbars (captions from Resources.Customizer).</summary>
         Public Sub Customize()
-            Using f As New Form, lst As New CheckedListBox, ok As New Button
-                f.Text = If(Resources.Customizer.GetCustomizedString("CustomizeDialog_Caption"), "Customize")
+            Dim res = Resources.Customizer
+            Using f As New Form, lbl As New Label, lst As New CheckedListBox, ok As New Button
+                f.Text = If(res.GetCustomizedString("CustomizeDialog_Caption"), "Customize")
                 f.FormBorderStyle = FormBorderStyle.FixedDialog
                 f.StartPosition = FormStartPosition.CenterParent
                 f.MinimizeBox = False : f.MaximizeBox = False : f.ShowInTaskbar = False
-                f.ClientSize = New Size(260, 260)
-                lst.SetBounds(8, 8, 244, 206)
+                f.ClientSize = New Size(260, 280)
+                lbl.Text = If(res.GetCustomizedString("CustomizeDialog_Toolbars"), "Toolbars").Replace("&", "")
+                lbl.SetBounds(8, 6, 244, 18)
+                lst.SetBounds(8, 26, 244, 208)
                 lst.CheckOnClick = True
-                ok.Text = "OK" : ok.DialogResult = DialogResult.OK
-                ok.SetBounds(172, 224, 80, 26)
-                f.AcceptButton = ok
-                f.Controls.AddRange(New Control() {lst, ok})
+                ok.Text = If(res.GetCustomizedString("CustomizeDialog_CloseNoAmp"), "Close")
+                ok.DialogResult = DialogResult.OK
+                ok.SetBounds(172, 244, 80, 26)
+                f.AcceptButton = ok : f.CancelButton = ok
+                f.Controls.AddRange(New Control() {lbl, lst, ok})
                 Dim bars = Toolbars.Where(Function(t) Not t.IsMainMenuBar).ToList()
                 For Each tb In bars
                     lst.Items.Add(tb, tb.Visible)
                 Next
-                If f.ShowDialog(TryCast(m_Container, Form)) = DialogResult.OK Then
-                    For i = 0 To bars.Count - 1
-                        bars(i).Visible = lst.GetItemChecked(i)
-                    Next
-                End If
+                AddHandler lst.ItemCheck, Sub(s, e) bars(e.Index).Visible = (e.NewValue = CheckState.Checked)
+                f.ShowDialog(TryCast(m_Container, Form))
             End Using
         End Sub
 
