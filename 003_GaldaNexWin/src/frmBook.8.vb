@@ -12,9 +12,14 @@ Partial Public Class frmBook
     Inherits Document
 
     ''' <summary>
-    ''' Page settings of the book as frmPageSetup reads and edits them.
+    ''' Page settings of the book as frmPageSetup reads and edits them: the ones the page setup
+    ''' command and printing use.
     ''' </summary>
-    Public storedPageSettings As New PageSettings
+    Public ReadOnly Property storedPageSettings() As PageSettings
+        Get
+            Return m_PageSettings
+        End Get
+    End Property
 
     ''' <summary>
     ''' The key is matched without "Session", so the commands forwarded from the session explorer

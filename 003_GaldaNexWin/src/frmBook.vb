@@ -101,7 +101,7 @@ Partial Public Class frmBook
     ''' <summary>
     ''' Kept for the life of the window, so page and printer choices carry over between dialogs.
     ''' </summary>
-    Dim m_PageSettings As New System.Drawing.Printing.PageSettings
+    Dim m_PageSettings As New PageSettings
     Dim m_PrinterSettings As New System.Drawing.Printing.PrinterSettings
 
     ' declare voice object
