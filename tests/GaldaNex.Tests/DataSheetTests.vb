@@ -1,0 +1,190 @@
+Imports GaldaNex.Win
+Imports FarPoint.Win.Spread
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The data book's Data-menu and sheet jobs, each through its menu command and dialog as a user
+''' does them, checked against the sheet the job should give.
+''' </summary>
+<Collection("Program")>
+Public Class DataSheetTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    ''' <summary>A new data book whose first sheet holds the rows given (a column per item).</summary>
+    Private Shared Function NewBook(ByVal ParamArray rows()() As Object) As frmBook
+        Dim book As frmBook = VST.fMainForm.NewDataBook(True, 1)
+        For r As Integer = 0 To rows.Length - 1
+            For c As Integer = 0 To rows(r).Length - 1
+                book.vspBook.ActiveSheet.SetValue(r, c, rows(r)(c))
+            Next
+        Next
+        Return book
+    End Function
+
+    ''' <summary>Clicks a command of the book; an error the command records fails the test.</summary>
+    Private Shared Sub Click(ByVal book As frmBook, ByVal key As String, Optional ByVal sender As Object = Nothing)
+        VST.fMainForm.rtfMessages.Clear()
+        book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+        Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+    End Sub
+
+    ''' <summary>The values of one column of a sheet, down to its last non-empty row.</summary>
+    Private Shared Function ColumnValues(ByVal sv As SheetView, ByVal column As Integer) As Object()
+        Dim last As Integer = sv.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
+        Return Enumerable.Range(0, last + 1).Select(Function(r) sv.GetValue(r, column)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SortOrdersRowsByKeyColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({3.0, "c"}, {1.0, "a"}, {2.0, "b"})
+                  ProgramFixture.Answer(Of frmSort)(Sub(f)
+                                                        f.lstVariable.ClearSelected()
+                                                        f.lstVariable.SelectedIndex = 1
+                                                        f.cmdInsertData.PerformClick()
+                                                        f.lstColumn.SelectedIndex = 0
+                                                        f.rdbOrderDescending.Checked = True
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuDataSort")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {3.0, 2.0, 1.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {"c", "b", "a"}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    ''' <summary>A book with labelled columns x = 1, 2, 3 and y = 4, 5, 6, column x active.</summary>
+    Private Shared Function NewXYBook() As frmBook
+        Dim book As frmBook = NewBook({1.0, 4.0}, {2.0, 5.0}, {3.0, 6.0})
+        book.vspBook.ActiveSheet.Columns(0).Label = "x"
+        book.vspBook.ActiveSheet.Columns(1).Label = "y"
+        book.vspBook.ActiveSheet.SetActiveCell(0, 0)
+        Return book
+    End Function
+
+    ''' <summary>Picks the items of a list box whose text is one of those given, and only those.</summary>
+    Private Shared Sub Pick(ByVal lst As ListBox, ByVal ParamArray texts() As String)
+        lst.ClearSelected()
+        For i As Integer = 0 To lst.Items.Count - 1
+            If texts.Contains(lst.GetItemText(lst.Items(i)).Trim) Then lst.SetSelected(i, True)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ColumnCopyToEndRepeatsValues()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "y")
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnCopy")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 2))
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 1))
+                  Assert.StartsWith("y", sv.Columns(2).Label)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnMoveToEndShiftsOthers()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "x")
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnMove")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal({"y", "x"}, {sv.Columns(0).Label, sv.Columns(1).Label})
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnClearAndDelete()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "x")
+                                                                  f.chkDataOnly.Checked = True
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnClear")
+                  Assert.Null(sv.GetValue(1, 0))
+                  Assert.Equal("x", sv.Columns(0).Label)
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "x")
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnDelete")
+                  Assert.Equal("y", sv.Columns(0).Label)
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 0))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnTransposeToNewBookGivesLabelledRows()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  f.cboToDataBook.SelectedIndex = f.cboToDataBook.Items.Count - 1
+                                                                  Pick(f.lstFromColumn, "x", "y")
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnTranspose")
+                  Dim target As frmBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+                  Assert.NotSame(book, target)
+                  Dim sv As SheetView = target.vspBook.ActiveSheet
+                  For r As Integer = 0 To 1
+                      Dim first As Double = If(sv.Rows(r).Label = "x", 1.0, 4.0)
+                      Assert.Equal({first, first + 1, first + 2}, {CDbl(sv.GetValue(r, 0)), CDbl(sv.GetValue(r, 1)), CDbl(sv.GetValue(r, 2))})
+                  Next
+                  Assert.NotEqual(sv.Rows(0).Label, sv.Rows(1).Label)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnStackWithGroupColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "x", "y")
+                                                                  f.txtStackColumnLabel.Text = "v"
+                                                                  f.chkGroupColumn.Checked = True
+                                                                  f.txtGroupColumnLabel.Text = "g"
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnStack")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal({"v", "g"}, {sv.Columns(2).Label, sv.Columns(3).Label})
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 2))
+                  Assert.Equal(New Object() {"x", "x", "x", "y", "y", "y"}, ColumnValues(sv, 3))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnUnstackByFactor()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({1.0, "a"}, {2.0, "b"}, {3.0, "a"}, {4.0, "b"})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.Columns(0).Label = "v"
+                  sv.Columns(1).Label = "g"
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  f.cboColumnSplit.SelectedIndex = 0
+                                                                  f.cboColumnFactor.SelectedIndex = 1
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnUnstack")
+                  Assert.Equal({"g_a", "g_b"}, {sv.Columns(2).Label, sv.Columns(3).Label})
+                  Assert.Equal({1.0, 3.0, 2.0, 4.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3)), CDbl(sv.GetValue(1, 3))})
+                  Assert.Null(sv.GetValue(2, 2))
+              End Sub)
+    End Sub
+End Class
