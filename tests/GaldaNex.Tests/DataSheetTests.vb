@@ -187,4 +187,55 @@ Public Class DataSheetTests
                   Assert.Null(sv.GetValue(2, 2))
               End Sub)
     End Sub
+
+    ''' <summary>Runs a Rows command of the data menu on the rows typed (destination: end of the sheet).</summary>
+    Private Shared Sub RowCommand(ByVal book As frmBook, ByVal key As String, ByVal rows As String, Optional ByVal newBook As Boolean = False)
+        ProgramFixture.Answer(Of frmRowMoveCopy)(Sub(f)
+                                                     If newBook Then f.cboToDataBook.SelectedIndex = f.cboToDataBook.Items.Count - 1
+                                                     f.txtfromRow.Text = rows
+                                                     f.txttoRow.Text = ""
+                                                     f.txttoColumn.Text = ""
+                                                     f.cmdOK.PerformClick()
+                                                 End Sub)
+        Click(book, key)
+    End Sub
+
+    <Fact>
+    Public Sub RowCopyRangeToEnd()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  RowCommand(book, "mnuDataRowCopy", "1:2")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0, 1.0, 2.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0, 4.0, 5.0}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RowMoveClearDelete()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  RowCommand(book, "mnuDataRowMove", "1")
+                  Assert.Equal(New Object() {2.0, 3.0, 1.0}, ColumnValues(sv, 0))
+                  RowCommand(book, "mnuDataRowClear", "1")
+                  Assert.Equal(New Object() {Nothing, 3.0, 1.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {Nothing, 6.0, 4.0}, ColumnValues(sv, 1))
+                  RowCommand(book, "mnuDataRowDelete", "2")
+                  Assert.Equal(New Object() {Nothing, 1.0}, ColumnValues(sv, 0))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RowTransposeToNewBook()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  RowCommand(book, "mnuDataRowTranspose", "2:3", True)
+                  Dim target As frmBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+                  Assert.NotSame(book, target)
+                  Dim sv As SheetView = target.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {2.0, 5.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
 End Class
