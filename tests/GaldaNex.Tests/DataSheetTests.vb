@@ -238,4 +238,89 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 1))
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SheetMoveToEndAndCopyToNewBook()
+        P.Run(Sub()
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 3)
+                  Dim first As SheetView = book.vspBook.Sheets(0)
+                  first.SetValue(0, 0, 7.0)
+                  book.vspBook.ActiveSheet = first
+                  ProgramFixture.Answer(Of frmSheetMove)(Sub(f)
+                                                             f.lstSheet.SelectedIndex = f.lstSheet.Items.Count - 1
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuDataSheetMove")
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+                  Assert.Same(first, book.vspBook.Sheets(2))
+                  ProgramFixture.Answer(Of frmSheetMove)(Sub(f)
+                                                             f.cboBook.SelectedIndex = f.cboBook.Items.Count - 1
+                                                             f.chkCopy.Checked = True
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuDataSheetMove")
+                  Dim target As frmBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+                  Assert.NotSame(book, target)
+                  Assert.Equal(1, target.vspBook.Sheets.Count)
+                  Assert.Equal(7.0, CDbl(target.vspBook.Sheets(0).GetValue(0, 0)))
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SheetMergeByRowsAndByColumns()
+        P.Run(Sub()
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim s1 As SheetView = book.vspBook.Sheets(0), s2 As SheetView = book.vspBook.Sheets(1)
+                  s1.Columns(0).Label = "a" : s1.Columns(1).Label = "b"
+                  s1.SetValue(0, 0, 1.0) : s1.SetValue(0, 1, 2.0) : s1.SetValue(1, 0, 3.0) : s1.SetValue(1, 1, 4.0)
+                  s2.Columns(0).Label = "b" : s2.Columns(1).Label = "c"
+                  s2.SetValue(0, 0, 5.0) : s2.SetValue(0, 1, 6.0)
+                  book.vspBook.ActiveSheet = s1
+                  ProgramFixture.Answer(Of frmSheetMerge)(Sub(f)
+                                                              f.cboSheet2.SelectedIndex = 1
+                                                              f.exbMerge.SelectedGroup = f.exbMerge.Groups("grpMergeByRow")
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                  Click(book, "mnuDataSheetMerge")
+                  Dim m As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+                  Assert.Equal({"a", "b", "c"}, {m.Columns(0).Label, m.Columns(1).Label, m.Columns(2).Label})
+                  Assert.Equal(New Object() {1.0, 3.0, Nothing}, ColumnValues(m, 0))
+                  Assert.Equal(New Object() {2.0, 4.0, 5.0}, ColumnValues(m, 1))
+                  Assert.Equal(New Object() {Nothing, Nothing, 6.0}, ColumnValues(m, 2))
+                  book.vspBook.ActiveSheet = s1
+                  ProgramFixture.Answer(Of frmSheetMerge)(Sub(f)
+                                                              f.cboSheet2.SelectedIndex = 1
+                                                              f.exbMerge.SelectedGroup = f.exbMerge.Groups("grpMergeByColumns")
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                  Click(book, "mnuDataSheetMerge")
+                  m = book.vspBook.ActiveSheet
+                  Assert.Equal({"a.1", "b.1", "b.2", "c.2"}, Enumerable.Range(0, 4).Select(Function(c) m.Columns(c).Label).ToArray())
+                  Assert.Equal(New Object() {1.0, 2.0, 5.0, 6.0}, Enumerable.Range(0, 4).Select(Function(c) m.GetValue(0, c)).ToArray())
+                  Assert.Equal(New Object() {3.0, 4.0, Nothing, Nothing}, Enumerable.Range(0, 4).Select(Function(c) m.GetValue(1, c)).ToArray())
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SheetSplitByGroupColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({1.0, "a"}, {2.0, "b"}, {3.0, "a"})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.Columns(0).Label = "v" : sv.Columns(1).Label = "g"
+                  sv.SetActiveCell(0, 1)
+                  ProgramFixture.Answer(Of frmSheetSplit)(Sub(f)
+                                                              f.cboToSheet.SelectedIndex = f.cboToSheet.Items.Count - 1
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                  Click(book, "mnuDataSheetSplit")
+                  Dim sa As SheetView = book.vspBook.Sheets.Cast(Of SheetView).Single(Function(s) s.SheetName = sv.SheetName & ".a")
+                  Dim sb As SheetView = book.vspBook.Sheets.Cast(Of SheetView).Single(Function(s) s.SheetName = sv.SheetName & ".b")
+                  Assert.Equal(New Object() {1.0, 3.0}, ColumnValues(sa, 0))
+                  Assert.Equal(New Object() {"a", "a"}, ColumnValues(sa, 1))
+                  Assert.Equal(New Object() {2.0}, ColumnValues(sb, 0))
+                  Assert.Equal("g", sb.Columns(1).Label)
+              End Sub)
+    End Sub
 End Class
