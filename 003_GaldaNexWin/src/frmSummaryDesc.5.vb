@@ -349,7 +349,7 @@ Partial Public Class frmSummaryDesc
               ChartValues(1)(0) = Average
 
               Select Case CType(CType(cboMeanOption.SelectedItem, XData).Data, AutoError)
-                Case AutoError.StdErr
+                Case AutoError.ci
                   ' Uses n - 1 degrees of freedom. The half-width is t*sd/sqrt(n).
                   t = CDbl(Math.tInverse(mean, n - 1, Tails))
                   Critical = t * System.Math.Sqrt(Variance) / System.Math.Sqrt(n)
