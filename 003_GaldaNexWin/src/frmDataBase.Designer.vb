@@ -144,7 +144,6 @@ Partial Class frmDataBase
         Me.txtDataSource.Multiline = CType(resources.GetObject("txtDataSource.Multiline"), Boolean)
         Me.txtDataSource.Name = "txtDataSource"
         Me.txtDataSource.PasswordChar = CType(resources.GetObject("txtDataSource.PasswordChar"), Char)
-        Me.txtDataSource.ReadOnly = True
         Me.txtDataSource.RightToLeft = CType(resources.GetObject("txtDataSource.RightToLeft"), System.Windows.Forms.RightToLeft)
         Me.txtDataSource.ScrollBars = CType(resources.GetObject("txtDataSource.ScrollBars"), System.Windows.Forms.ScrollBars)
         Me.txtDataSource.Size = CType(resources.GetObject("txtDataSource.Size"), System.Drawing.Size)

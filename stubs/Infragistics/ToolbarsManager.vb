@@ -403,13 +403,13 @@ Namespace Infragistics.Win.UltraWinToolbars
                     Dim a = AreaFor(kv.Key)
                     Dim vertical = kv.Key = DockedPosition.Left OrElse kv.Key = DockedPosition.Right
                     For Each row In kv.Value
-                        Dim flow As New FlowLayoutPanel With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .WrapContents = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
+                        Dim flow As New FlowLayoutPanel With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .WrapContents = Not vertical, .Margin = Padding.Empty, .Padding = Padding.Empty}
                         flow.FlowDirection = If(vertical, FlowDirection.TopDown, FlowDirection.LeftToRight)
                         flow.Dock = If(vertical, If(kv.Key = DockedPosition.Left, DockStyle.Left, DockStyle.Right), If(kv.Key = DockedPosition.Bottom, DockStyle.Bottom, DockStyle.Top))
                         For Each c In row.Value.OrderBy(Function(x) x.Key)
                             c.Value.Margin = Padding.Empty
                             flow.Controls.Add(c.Value)
-                            FitStrip(c.Value, vertical)
+                            FitStrip(c.Value, vertical, m_Container.ClientSize.Width)
                         Next
                         a.Controls.Add(flow)
                         flow.BringToFront()
@@ -422,8 +422,9 @@ Namespace Infragistics.Win.UltraWinToolbars
             ' context menus already handed out are refilled on their next opening
         End Sub
 
-        ''' <summary>Sizes a toolbar to its items (the strip's own auto-size misses hosted boxes).</summary>
-        Private Shared Sub FitStrip(ts As ToolStrip, vertical As Boolean)
+        ''' <summary>Sizes a toolbar to its items (the strip's own auto-size misses hosted boxes); a
+        ''' horizontal one wider than the form keeps the items that don't fit in its overflow button.</summary>
+        Private Shared Sub FitStrip(ts As ToolStrip, vertical As Boolean, maxWidth As Integer)
             Dim w = ts.Padding.Horizontal + 4, h = ts.Padding.Vertical + 4
             For Each it As ToolStripItem In ts.Items
                 If Not it.Available AndAlso it.Owner IsNot Nothing AndAlso Not it.Visible Then Continue For
@@ -434,6 +435,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                     w += sz.Width + it.Margin.Horizontal : h = Math.Max(h, sz.Height + it.Margin.Vertical + ts.Padding.Vertical + 2)
                 End If
             Next
+            If Not vertical AndAlso maxWidth > 0 AndAlso w > maxWidth Then w = maxWidth : ts.CanOverflow = True
             ts.AutoSize = False
             ts.Size = New Size(w, h)
             ts.PerformLayout()
@@ -463,7 +465,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Function
 
         ''' <summary>The entries of several sources: popups of the same key from different managers
-        ''' become one menu; with more than one manager, ordered by SharedProps.MergeOrder.</summary>
+        ''' become one menu, other tools of the same key one tool (the later manager's); with more
+        ''' than one manager, ordered by SharedProps.MergeOrder.</summary>
         Private Shared Function BuildEntries(sources As List(Of Source)) As List(Of Entry)
             Dim list As New List(Of Entry)
             Dim managers As New HashSet(Of UltraToolbarsManager)
@@ -479,6 +482,12 @@ Namespace Infragistics.Win.UltraWinToolbars
                             ex.PopupRoots.Add(New KeyValuePair(Of UltraToolbarsManager, PopupMenuTool)(s.Manager, p))
                             Continue For
                         End If
+                    End If
+                    ' a tool of the same key in parent and child is one entry: the child's (the later source)
+                    Dim same = If(p Is Nothing, list.Find(Function(en) Not TypeOf en.Root Is PopupMenuTool AndAlso en.Root.Key = inst.Key AndAlso en.Manager IsNot s.Manager), Nothing)
+                    If same IsNot Nothing Then
+                        same.Manager = s.Manager : same.Root = root : same.Instance = inst
+                        Continue For
                     End If
                     Dim en2 As New Entry With {.Manager = s.Manager, .Root = root, .Instance = inst}
                     If p IsNot Nothing Then
