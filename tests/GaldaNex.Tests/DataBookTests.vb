@@ -44,6 +44,26 @@ Public Class DataBookTests
         AnswerNamed("MessageBoxForm", Sub(f) f.DialogResult = result)
     End Sub
 
+
+    ''' <summary>The common dialog (print, page setup, file) a DialogForm is shown for.</summary>
+    Private Shared Function OwnerOf(ByVal f As Form) As Object
+        Return f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+    End Function
+
+    Private Shared Function FindControl(ByVal c As Control, ByVal text As String) As Control
+        For Each child As Control In c.Controls
+            If child.Text.Replace("&", "") = text Then Return child
+            Dim found As Control = FindControl(child, text)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Mono's print and page setup dialogs need an installed printer (cups-pdf).</summary>
+    Private Shared Function NoPrinter() As Boolean
+        Return Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0
+    End Function
+
     Private Shared Function TempFile(ByVal ext As String) As String
         Return IO.Path.Combine(IO.Path.GetTempPath, "book" & Guid.NewGuid.ToString("N").Substring(0, 8) & ext)
     End Function
@@ -154,6 +174,56 @@ Public Class DataBookTests
         IO.File.Delete(file)
     End Sub
 
+
+    <Fact>
+    Public Sub PrintShowsPrintDialogForActiveSheet()
+        If NoPrinter() Then Return
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim docName As String = Nothing
+                  AnswerNamed("DialogForm", Sub(f)
+                                                docName = DirectCast(OwnerOf(f), PrintDialog).Document.DocumentName
+                                                f.DialogResult = DialogResult.Cancel
+                                            End Sub)
+                  Click(book, "mnuFilePrint")
+                  Assert.Equal(book.vspBook.ActiveSheet.SheetName, docName)
+                  Assert.False(book.vspBook.ActiveSheet.PrintInfo.Preview)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsActiveSheet()
+        If NoPrinter() Then Return
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim docName As String = Nothing
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   docName = f.Document.DocumentName
+                                                                   f.Close()
+                                                               End Sub)
+                  Click(book, "mnuFilePreview")
+                  Assert.Equal(book.vspBook.ActiveSheet.SheetName, docName)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PageSetupLandscapeGoesToSheet()
+        If NoPrinter() Then Return
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  AnswerNamed("DialogForm", Sub(f)
+                                                DirectCast(FindControl(f, "Landscape"), RadioButton).Checked = True
+                                                DirectCast(FindControl(f, "OK"), Button).PerformClick()
+                                            End Sub)
+                  Click(book, "mnuFilePageSetup")
+                  Assert.True(book.storedPageSettings.Landscape)
+                  Assert.Equal(PrintOrientation.Landscape, book.vspBook.ActiveSheet.PrintInfo.Orientation)
+                  Discard(book)
+              End Sub)
+    End Sub
+
     <Fact>
     Public Sub FilePropertiesEditSummary()
         P.Run(Sub()
@@ -206,6 +276,351 @@ Public Class DataBookTests
                   AnswerMessage(DialogResult.No)
                   Click(book, "mnuFileClose")
                   Assert.True(book.IsDisposed)
+              End Sub)
+    End Sub
+
+    ' ---- Edit
+
+    <Fact>
+    Public Sub CutCopyPasteMoveCells()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  With book.vspBook.ActiveSheet
+                      .ClearSelection() : .AddSelection(0, 0, 3, 1)
+                      Click(book, "mnuEditCopy")
+                      .ClearSelection() : .SetActiveCell(0, 3)
+                      Click(book, "mnuEditPaste")
+                      Assert.Equal(9.0, CDbl(.GetValue(2, 3)))
+                      Assert.Equal(2.0, CDbl(.GetValue(0, 0)))
+                      .ClearSelection() : .AddSelection(0, 1, 3, 1)
+                      Click(book, "mnuEditCut")
+                      Assert.Null(.GetValue(1, 1))
+                      .ClearSelection() : .SetActiveCell(4, 0)
+                      Click(book, "mnuEditPaste")
+                      Assert.Equal(5.0, CDbl(.GetValue(6, 0)))
+                  End With
+                  Assert.True(book.ChangeMade)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesSelectedColumnOrRowEraseClears()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  With book.vspBook.ActiveSheet
+                      Dim columns As Integer = .ColumnCount, rows As Integer = .RowCount
+                      .ClearSelection() : .AddSelection(-1, 0, -1, 1)
+                      Click(book, "mnuEditDelete")
+                      Assert.Equal(columns - 1, .ColumnCount)
+                      Assert.Equal(3.0, CDbl(.GetValue(1, 0)))
+                      .ClearSelection() : .AddSelection(0, -1, 1, -1)
+                      Click(book, "mnuEditDelete")
+                      Assert.Equal(rows - 1, .RowCount)
+                      Assert.Equal(3.0, CDbl(.GetValue(0, 0)))
+                      .ClearSelection() : .AddSelection(0, 0, 1, 1)
+                      Click(book, "mnuEditErase")
+                      Assert.Null(.GetValue(0, 0))
+                      Assert.Equal(5.0, CDbl(.GetValue(1, 0)))
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectAllSelectsWholeSheet()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Click(book, "mnuEditSelAll")
+                  With book.vspBook.ActiveSheet.GetSelection(0)
+                      Assert.Equal(-1, .Row)
+                      Assert.Equal(-1, .Column)
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindReplaceAndFindNext()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  book.vspBook.ActiveSheet.SetValue(4, 1, 4)
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "4"
+                                                        f.cmdNext.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuEditFind")
+                  Assert.Equal(1, book.vspBook.ActiveSheet.ActiveRowIndex)
+                  Assert.Equal(0, book.vspBook.ActiveSheet.ActiveColumnIndex)
+                  Click(book, "mnuEditFindNext")
+                  Assert.Equal(4, book.vspBook.ActiveSheet.ActiveRowIndex)
+                  Assert.Equal(1, book.vspBook.ActiveSheet.ActiveColumnIndex)
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "4"
+                                                        f.cboReplace.Text = "8"
+                                                        f.cmdReplaceAll.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  AnswerMessage(DialogResult.OK)
+                  Click(book, "mnuEditFindReplace")
+                  Assert.Equal("8", book.vspBook.ActiveSheet.GetText(1, 0))
+                  Assert.Equal("8", book.vspBook.ActiveSheet.GetText(4, 1))
+                  Assert.Equal("9", book.vspBook.ActiveSheet.GetText(2, 0))
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GotoMovesActiveCell()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  ProgramFixture.Answer(Of frmGoto)(Sub(f)
+                                                        f.cboColumn.SelectedIndex = 1
+                                                        f.cboRow.SelectedIndex = 2
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuEditFindGoto")
+                  Assert.Equal(1, book.vspBook.ActiveSheet.ActiveColumnIndex)
+                  Assert.Equal(2, book.vspBook.ActiveSheet.ActiveRowIndex)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PinBlockToColumnAndRowHeader()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  With book.vspBook.ActiveSheet
+                      .ClearSelection() : .AddSelection(0, 0, 1, 2)
+                      Click(book, "mnuEditPinBlockToColumnHeader")
+                      Assert.Equal("2", .Columns(0).Label)
+                      Assert.Equal("1", .Columns(1).Label)
+                      Assert.Null(.GetValue(0, 0))
+                      .ClearSelection() : .AddSelection(1, 1, 2, 1)
+                      Click(book, "mnuEditPinBlockToRowHeader")
+                      Assert.Equal("3", .Rows(1).Label)
+                      Assert.Equal("5", .Rows(2).Label)
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ' ---- Insert
+
+    <Fact>
+    Public Sub InsertColumnRowSheetAndPageBreak()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  With book.vspBook.ActiveSheet
+                      .ClearSelection() : .SetActiveCell(1, 0)
+                      Click(book, "mnuInsertColumn")
+                      Assert.Null(.GetValue(1, 0))
+                      Assert.Equal(4.0, CDbl(.GetValue(1, 1)))
+                      Click(book, "mnuInsertRow")
+                      Assert.Null(.GetValue(1, 1))
+                      Assert.Equal(4.0, CDbl(.GetValue(2, 1)))
+                      Click(book, "mnuInsertPageBreak")
+                      Assert.True(.Rows(1).PageBreak)
+                  End With
+                  Click(book, "mnuInsertSheet")
+                  Assert.Equal(4, book.vspBook.Sheets.Count)
+                  Assert.Equal(0, book.vspBook.ActiveSheetIndex)
+                  Assert.Null(book.vspBook.ActiveSheet.GetValue(0, 0))
+                  Assert.Equal(4, STAT.GetBookNodeFrom(book).Nodes.Count)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ' ---- Format
+
+    <Fact>
+    Public Sub FontDialogSetsSelectionFont()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  book.vspBook.ActiveSheet.ClearSelection() : book.vspBook.ActiveSheet.AddSelection(0, 0, 2, 1)
+                  AnswerNamed("DialogForm", Sub(f)
+                                                DirectCast(OwnerOf(f), FontDialog).Font = New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
+                                                DirectCast(FindControl(f, "OK"), Button).PerformClick()
+                                            End Sub)
+                  Click(book, "mnuFormatFont")
+                  Assert.Equal(14.0F, book.vspBook.ActiveSheet.Cells(1, 0).Font.Size)
+                  Assert.True(book.vspBook.ActiveSheet.Cells(1, 0).Font.Bold)
+                  Assert.Null(book.vspBook.ActiveSheet.Cells(2, 0).Font)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BoldItalicUnderlineAndAlignmentButtons()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  ' A click on the header of column B: the column selected, its first cell active.
+                  Sv.ClearSelection() : Sv.SetActiveCell(0, 1) : Sv.AddSelection(-1, 1, -1, 1)
+                  For Each key As String In {"cbtFormatBold", "cbtFormatItalic", "cbtFormatUnderline", "cbtFormatRight"}
+                      DirectCast(book.tlbChildManager.Tools(key), StateButtonTool).Checked = True
+                  Next
+                  Dim font As Font = Sv.Columns(1).Font
+                  Assert.Equal(FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline, font.Style)
+                  Assert.Equal(CellHorizontalAlignment.Right, Sv.Columns(1).HorizontalAlignment)
+                  DirectCast(book.tlbChildManager.Tools("cbtFormatItalic"), StateButtonTool).Checked = False
+                  Assert.Equal(FontStyle.Bold Or FontStyle.Underline, Sv.Columns(1).Font.Style)
+                  Assert.Null(Sv.Columns(0).Font)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FontAndFillColours()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  Sv.ClearSelection() : Sv.AddSelection(0, 0, 1, 2)
+                  DirectCast(book.tlbChildManager.Tools("mnuFormatFontColor"), PopupColorPickerTool).SelectedColor = Color.Red
+                  DirectCast(book.tlbChildManager.Tools("mnuFormatFillColor"), PopupColorPickerTool).SelectedColor = Color.Yellow
+                  Assert.Equal(Color.Red, Sv.Cells(0, 1).ForeColor)
+                  Assert.Equal(Color.Yellow, Sv.Cells(0, 0).BackColor)
+                  Assert.NotEqual(Color.Yellow, Sv.Cells(1, 0).BackColor)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LockCellsColumnsRows()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  Sv.ClearSelection() : Sv.AddSelection(0, 0, 1, 1)
+                  DirectCast(book.tlbChildManager.Tools("mnuFormatLock"), StateButtonTool).Checked = True
+                  Assert.True(Sv.Cells(0, 0).Locked)
+                  Sv.ClearSelection() : Sv.AddSelection(-1, 1, -1, 1)
+                  DirectCast(book.tlbChildManager.Tools("mnuFormatColumnLock"), StateButtonTool).Checked = True
+                  Assert.True(Sv.Columns(1).Locked)
+                  Sv.ClearSelection() : Sv.AddSelection(2, -1, 1, -1)
+                  DirectCast(book.tlbChildManager.Tools("mnuFormatRowLock"), StateButtonTool).Checked = True
+                  Assert.True(Sv.Rows(2).Locked)
+                  Assert.False(Sv.Rows(1).Locked)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RenameSheetRefusesDuplicate()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim second As String = book.vspBook.Sheets(1).SheetName
+                  ProgramFixture.Answer(Of frmSheetName)(Sub(f)
+                                                             f.txtSheetName.Text = second
+                                                             AnswerMessage(DialogResult.OK)
+                                                             f.cmdOK.PerformClick()
+                                                             f.txtSheetName.Text = "Heights"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuFormatSheetRename")
+                  Assert.Equal("Heights", book.vspBook.Sheets(0).SheetName)
+                  Assert.Equal("Heights", STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)).Text)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SheetInformationGoesToChosenReport()
+        P.Run(Sub()
+                  Dim report As frmReport = VST.fMainForm.NewReport(True)
+                  Dim book As frmBook = NewBook()
+                  ProgramFixture.Answer(Of frmReportSelect)(Sub(f)
+                                                                For Each item As Object In f.cboWindow.Items
+                                                                    If DirectCast(item, XData).Data Is report Then f.cboWindow.SelectedItem = item
+                                                                Next
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuFormatSheetInformation")
+                  Assert.Contains("INFORMATION", report.rtfReport.Text)
+                  Assert.Contains(book.vspBook.ActiveSheet.SheetName, report.rtfReport.Text)
+                  Assert.Matches("0\tx", report.rtfReport.Text)
+                  Assert.Matches("1\ty", report.rtfReport.Text)
+                  report.ChangeMade = False
+                  report.Close()
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ' ---- View
+
+    <Fact>
+    Public Sub ZoomDialogAndZoomInOut()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  ProgramFixture.Answer(Of frmZoom)(Sub(f)
+                                                        f.optZoom150.Checked = True
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuViewZoom")
+                  Assert.Equal(1.5F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Click(book, "mnuViewZoomOut")
+                  Assert.Equal(1.25F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Click(book, "mnuViewZoomIn")
+                  Click(book, "mnuViewZoomIn")
+                  Assert.Equal(2.0F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Click(book, "mnuViewZoomIn")
+                  Assert.Equal(2.0F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Assert.Equal("200%", DirectCast(book.tlbChildManager.Tools("mnuViewZoomFactor"), ComboBoxTool).Text)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ' ---- Tools
+
+    <Fact>
+    Public Sub ReadAloudPauseAndProgressBar()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim bar As Infragistics.Win.UltraWinStatusBar.UltraStatusPanel = VST.fMainForm.stbMain.Panels("cbtStatusProgressBar")
+                  book.vspBook.ActiveSheet.ClearSelection() : book.vspBook.ActiveSheet.AddSelection(0, 0, 3, 2)
+                  Click(book, "mnuToolsVoiceRead")
+                  Assert.True(bar.Visible)
+                  DirectCast(book.tlbChildManager.Tools("mnuToolsVoicePause"), StateButtonTool).Checked = True
+                  Pump(1500)
+                  Assert.True(bar.Visible)
+                  DirectCast(book.tlbChildManager.Tools("mnuToolsVoicePause"), StateButtonTool).Checked = False
+                  Pump(3000)
+                  Assert.False(bar.Visible)
+                  Assert.True(VST.fMainForm.stbMain.Panels("cbtStatusMsg").Visible)
+                  Click(book, "mnuToolsVoiceRead")
+                  DirectCast(book.tlbChildManager.Tools("mnuToolsVoiceProgressBar"), StateButtonTool).Checked = False
+                  Assert.False(bar.Visible)
+                  DirectCast(book.tlbChildManager.Tools("mnuToolsVoiceProgressBar"), StateButtonTool).Checked = True
+                  Pump(3000)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    Private Shared Sub Pump(ByVal ms As Integer)
+        Dim until As Date = Now.AddMilliseconds(ms)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub ColumnAndRowQuickStatistics()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  Sv.ClearSelection() : Sv.AddSelection(-1, 0, -1, 2)
+                  VST.fMainForm.rtfMessages.Clear()
+                  Click(book, "mnuStatColumnMean")
+                  Click(book, "mnuStatColumnStdDev")
+                  Sv.ClearSelection() : Sv.AddSelection(2, -1, 1, -1)
+                  Click(book, "mnuStatRowSum")
+                  Dim text As String = VST.fMainForm.rtfMessages.Text
+                  Assert.Contains("x: Mean = 5", text)
+                  Assert.Contains("y: Mean = 3", text)
+                  Assert.Contains("x: StdDev = " & Math.Sqrt(13).ToString, text)
+                  Assert.Contains(": Sum = 14", text)
+                  Discard(book)
               End Sub)
     End Sub
 
