@@ -126,9 +126,8 @@ Public Class frmSheetSubset
                         newView.SetClipValue(newView.NonEmptyRowCount, -1, 1, -1, fromSheetView.GetClipValue(i2, -1, 1, -1))
                     End If
                 Next
-                'delete the column
+                'delete the column (the new sheet, as wide as the used columns, never got it)
                 fromSheetView.ColumnCount -= 1
-                newView.ColumnCount -= 1
                 ' Trims the sheet to the matched rows. For example, 100 source rows with 7 matches
                 ' leave 7 rows.
                 newView.RowCount = newView.NonEmptyRowCount

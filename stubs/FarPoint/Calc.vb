@@ -1,5 +1,5 @@
 ' Stands in for FarPoint's calc engine: formulas of a sheet are parsed and evaluated by NPOI's
-' HSSF formula evaluator over a mirror of the sheet's cells; the Excel statistics functions NPOI lacks
+' XSSF formula evaluator over a mirror of the sheet's cells (the sheet's 500 columns exceed HSSF's 256); the Excel statistics functions NPOI lacks
 ' (STDEVP, QUARTILE, SKEW, KURT, HARMEAN, GEOMEAN, PEARSON, COVAR) are registered with it here.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -14,11 +14,11 @@ Imports FarPoint.CalcEngine
 Namespace FarPoint.Win.Spread
     ''' <summary>The NPOI mirror of one sheet, built when a formula first needs it.</summary>
     Friend Class CalcSheet
-        Private Const MaxRows As Integer = 65536, MaxCols As Integer = 256
+        Private Const MaxRows As Integer = 1048576, MaxCols As Integer = 16384
         Private ReadOnly m_Owner As SheetView
-        Private m_Book As HSSFWorkbook
+        Private m_Book As NPOI.XSSF.UserModel.XSSFWorkbook
         Private m_Sheet As NPOI.SS.UserModel.ISheet
-        Private m_Eval As HSSFFormulaEvaluator
+        Private m_Eval As NPOI.XSSF.UserModel.XSSFFormulaEvaluator
         Private Shared ReadOnly s_ParseBook As HSSFWorkbook
 
         Shared Sub New()
@@ -67,12 +67,12 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub Build()
-            m_Book = New HSSFWorkbook
+            m_Book = New NPOI.XSSF.UserModel.XSSFWorkbook
             m_Sheet = m_Book.CreateSheet("Sheet1")
             For Each kv In m_Owner.Data.Cells
                 If kv.Value.HasData Then Write(Grid.RowOf(kv.Key), Grid.ColOf(kv.Key), kv.Value)
             Next
-            m_Eval = New HSSFFormulaEvaluator(m_Book)
+            m_Eval = New NPOI.XSSF.UserModel.XSSFFormulaEvaluator(m_Book)
         End Sub
 
         ''' <summary>Mirrors one changed cell when the mirror exists.</summary>

@@ -29,7 +29,7 @@ Public Class DataSheetTests
     Private Shared Sub Click(ByVal book As frmBook, ByVal key As String, Optional ByVal sender As Object = Nothing)
         VST.fMainForm.rtfMessages.Clear()
         book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
-        Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+        If VST.fMainForm.rtfMessages.Text <> "" Then Assert.Fail(VST.fMainForm.rtfMessages.Text)
     End Sub
 
     ''' <summary>The values of one column of a sheet, down to its last non-empty row.</summary>
@@ -321,6 +321,82 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {"a", "a"}, ColumnValues(sa, 1))
                   Assert.Equal(New Object() {2.0}, ColumnValues(sb, 0))
                   Assert.Equal("g", sb.Columns(1).Label)
+              End Sub)
+    End Sub
+
+    ''' <summary>A double-click on a control, as the mouse gives it.</summary>
+    Private Shared Sub DoubleClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub SheetSubsetRowsWhereFormulaFromEditor()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sheets As Integer = book.vspBook.Sheets.Count
+                  ProgramFixture.Answer(Of frmSheetSubset)(Sub(f)
+                                                               ProgramFixture.Answer(Of frmFormula)(Sub(fe)
+                                                                                                        Pick(fe.lstVariable, "y")
+                                                                                                        fe.txtFormula.Text = ""
+                                                                                                        DoubleClick(fe.lstVariable)
+                                                                                                        fe.cmdOperatorGreatThan.PerformClick()
+                                                                                                        fe.txtFormula.SelectedText = "4"
+                                                                                                        fe.cmdOK.PerformClick()
+                                                                                                    End Sub)
+                                                               f.cmdFormulaEditor.PerformClick()
+                                                               Assert.Equal("y > 4", f.txtSubset.Text)
+                                                               Assert.True(f.rdbSubsetRowsWith.Checked)
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuDataSheetSubset")
+                  Assert.Equal(sheets + 1, book.vspBook.Sheets.Count)
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal({"x", "y"}, {sv.Columns(0).Label, sv.Columns(1).Label})
+                  Assert.Equal(New Object() {2.0, 3.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {5.0, 6.0}, ColumnValues(sv, 1))
+                  Assert.Equal(2, sv.ColumnCount)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SheetTransposeSwapsRowsAndColumns()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmSheetTranspose)(Sub(f) f.cmdOK.PerformClick())
+                  Click(book, "mnuDataSheetTranspose")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal({2, 3}, {sv.RowCount, sv.ColumnCount})
+                  Assert.Equal({"x", "y"}, {sv.Rows(0).Label, sv.Rows(1).Label})
+                  Assert.Equal(New Object() {1.0, 4.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 2))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RankOfColumnToNewColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({30.0}, {10.0}, {20.0}, {10.0})
+                  ProgramFixture.Answer(Of frmSheetRank)(Sub(f) f.cmdOK.PerformClick())
+                  Click(book, "mnuDataRank")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {4.0, 1.0, 3.0, 1.0}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FormulaToNewNamedColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmFormula)(Sub(f)
+                                                           f.cboTargetColumn.SelectedIndex = -1
+                                                           f.cboTargetColumn.Text = "z"
+                                                           f.txtFormula.Text = "x * 2 + y"
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                  Click(book, "mnuDataFormula")
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal("z", sv.Columns(2).Label)
+                  Assert.Equal(New Object() {6.0, 9.0, 12.0}, ColumnValues(sv, 2))
               End Sub)
     End Sub
 End Class
