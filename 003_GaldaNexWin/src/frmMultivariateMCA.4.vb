@@ -684,8 +684,9 @@ Partial Public Class frmMultivariateMCA
             Next I
             For J As Integer = 0 To .NonEmptyRowCount - 1
                 ' Rows are matched by index between the variable's sheet and tSheet. For example,
-                ' levels {"a","b","c"} with value "b" give 0, 1, 0.
-                I = Array.IndexOf(lev, Sheet.GetValue(J, ColRef))
+                ' levels {"a","b","c"} with value "b" give 0, 1, 0; a number is looked up by its
+                ' text (3 as "3"), as the levels hold it.
+                I = Variable.Item(Sheet.GetValue(J, ColRef))
                 If I = -1 Then Continue For
                 .SetValue(J, begColumn + I, 1)
             Next J

@@ -165,15 +165,6 @@ Partial Public Class frmMultivariateMCA
                 For j = 0 To Nz - 1
                     Z(Ni)(j) = Val(MySheet.GetValue(r, CInt(ColIndex(j))))
                 Next
-                If rdbDataCategory.Checked Then
-                    ' AddDisjuntiveData compares the cell's value with the level texts, so a number
-                    ' finds no level there; the level is found here from the value's text.
-                    For j = 0 To Vars.Count - 1
-                        Dim vrb As Variable = CType(Vars(j), Variable)
-                        i = Array.IndexOf(vrb.Levels, (Sheet.GetValue(r, vrb.ColumnIndex) & "").ToString)
-                        If i >= 0 Then Z(Ni)(ColVar.IndexOf(j) + i) = 1
-                    Next
-                End If
                 N(Ni) = Sheet.RowHeader.Rows(r).Label
                 Ni += 1
                 If k < IndexRow.Count Then N1 = Ni

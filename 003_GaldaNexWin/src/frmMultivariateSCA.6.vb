@@ -56,7 +56,6 @@ Partial Public Class frmMultivariateSCA
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
 
-            Dim Report As frmReport
             Dim revuP As New RichTextBox
 
             IndexRow = New ArrayList

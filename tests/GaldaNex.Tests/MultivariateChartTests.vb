@@ -1,0 +1,216 @@
+Imports GaldaNex.Win
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' Multivariate analyses from the data book's Statistics menu (PCA, simple and multiple
+''' correspondence analysis, clustering of rows), checked against values worked out by hand, and
+''' the chart documents: new, from a dialog, from the chart wizard; saved, closed, opened again.
+''' </summary>
+<Collection("Program")>
+Public Class MultivariateChartTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    ''' <summary>A new data book whose first sheet holds the rows given.</summary>
+    Private Shared Function NewBook(ByVal rows As Object()()) As frmBook
+        Dim book As frmBook = VST.fMainForm.NewDataBook(True, 3)
+        For i As Integer = 0 To rows.Length - 1
+            For j As Integer = 0 To rows(i).Length - 1
+                book.vspBook.ActiveSheet.SetValue(i, j, rows(i)(j))
+            Next
+        Next
+        Return book
+    End Function
+
+    ''' <summary>Clicks the book's menu command; no message may be written on the way.</summary>
+    Private Shared Sub Click(ByVal book As frmBook, ByVal key As String)
+        Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+        book.tlbChildManager_ToolClick(book, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+        Dim msg As String = VST.fMainForm.rtfMessages.Text.Substring(msgs)
+        Assert.True(msg = "", msg)
+    End Sub
+
+    ''' <summary>The text of the active report.</summary>
+    Private Shared Function ReportText() As String
+        Return DirectCast(VST.fMainForm.ActiveMdiChild, frmReport).rtfReport.Text
+    End Function
+
+    ''' <summary>Selects every variable of the list and moves it with the button.</summary>
+    Private Shared Sub MoveAll(ByVal lst As ListBox, ByVal cmd As Button, Optional ByVal count As Integer = -1)
+        If count < 0 Then count = lst.Items.Count
+        For i As Integer = 0 To lst.Items.Count - 1
+            lst.SetSelected(i, i < count)
+        Next
+        Press(cmd)
+    End Sub
+
+    ''' <summary>A mouse click on a button that takes no focus (PerformClick would do nothing).</summary>
+    Private Shared Sub Press(ByVal cmd As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cmd, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The charts open in the main window.</summary>
+    Private Shared Function Charts() As List(Of frmChart)
+        Return VST.fMainForm.MdiChildren.OfType(Of frmChart).ToList
+    End Function
+
+    <Fact>
+    Public Sub PrincipalComponents()
+        P.Run(Sub()
+                  ' x = 1..4, y = 2,1,4,3: r = 3/5, so the correlation matrix has eigenvalues
+                  ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis.
+                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {3, 4}, New Object() {4, 3}})
+                  Dim before As Integer = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          f.chkPlotRow.Checked = True
+                          f.chkPlotColumn.Checked = True
+                          f.chkSaveColumn.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Dim text As String = ReportText()
+                  Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
+                  Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
+                  Console.WriteLine(text)
+                  ' One symmetric plot, plane 1 x 2, shown: rows and columns as two series.
+                  Dim chart As frmChart = Charts.Last
+                  Assert.Equal(before + 1, Charts.Count)
+                  Assert.True(chart.Visible)
+                  Console.WriteLine(chart.chtChart.Header.Text)
+                  For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
+                  Next
+                  ' The column coordinates in a new book: each variable at sqrt(0.8) on axis 1.
+                  Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
+                  Assert.NotSame(book, saved)
+                  With saved.vspBook.ActiveSheet
+                      Console.WriteLine(.RowCount & " x " & .ColumnCount)
+                      Assert.Equal(Math.Sqrt(0.8), Math.Abs(CDbl(.GetValue(0, 0))), 6)
+                      Assert.Equal(Math.Sqrt(0.8), Math.Abs(CDbl(.GetValue(1, 0))), 6)
+                      Assert.Equal(Math.Sqrt(0.2), Math.Abs(CDbl(.GetValue(1, 1))), 6)
+                  End With
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SimpleCorrespondence()
+        P.Run(Sub()
+                  ' Table [[5,1,2],[1,5,2],[2,2,4]], all margins 8, n = 24: chi2 = 7.5, total
+                  ' inertia 0.3125 = 0.25 + 0.0625 (axis 1 opposes levels 1 and 2 at
+                  ' +-sqrt(0.25 * 24 / 8 / 2) = 0.612372; axis 2 puts level 3 at
+                  ' -2 * sqrt(0.0625 * 3 / 6) = -0.353553).
+                  Dim book As frmBook = NewBook({New Object() {5, 1, 2}, New Object() {1, 5, 2}, New Object() {2, 2, 4}})
+                  Dim before As Integer = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariateSCA)(
+                      Sub(f)
+                          f.exbData.Groups(1).Selected = True
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          Press(f.ddbPlotSym)
+                          Press(f.ddbSavePrincipalCoord)
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateSCA")
+                  Dim text As String = ReportText()
+                  Console.WriteLine(text)
+                  Assert.Contains("Val(0) = 1.00000000", text)
+                  Assert.Contains("    1 | 0.250000 | 0.8000 | 0.8000 |", text)
+                  Assert.Contains("    2 | 0.062500 | 0.2000 | 1.0000 |", text)
+                  Assert.Equal(before + 1, Charts.Count)
+                  Dim chart As frmChart = Charts.Last
+                  Assert.True(chart.Visible)
+                  Console.WriteLine(chart.chtChart.Header.Text)
+                  For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
+                  Next
+                  ' Principal coordinates of the rows in a new book.
+                  Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
+                  Assert.NotSame(book, saved)
+                  With saved.vspBook.ActiveSheet
+                      Console.WriteLine(.SheetName & " " & .RowCount & " x " & .ColumnCount)
+                      Assert.Equal(3, .RowCount)
+                      Assert.Equal(0.612372, Math.Abs(CDbl(.GetValue(0, 0))), 6)
+                      Assert.Equal(-CDbl(.GetValue(0, 0)), CDbl(.GetValue(1, 0)), 6)
+                      Assert.Equal(0.0, CDbl(.GetValue(2, 0)), 6)
+                      Assert.Equal(0.353553, Math.Abs(CDbl(.GetValue(2, 1))), 6)
+                  End With
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MultipleCorrespondence()
+        P.Run(Sub()
+                  ' Two variables coded 1/2 that cross as [[3,1],[1,3]] (phi = 0.5): the indicator
+                  ' table has eigenvalues (1 + 0.5) / 2 = 0.75 and (1 - 0.5) / 2 = 0.25, summing to
+                  ' (J - Q) / Q = 1; every category weighs 1/4, so it lies at sqrt(0.75) on axis 1
+                  ' and at sqrt(0.25) on axis 2.
+                  Dim book As frmBook = NewBook({New Object() {1, 1}, New Object() {1, 1}, New Object() {1, 1}, New Object() {1, 2},
+                                                 New Object() {2, 1}, New Object() {2, 2}, New Object() {2, 2}, New Object() {2, 2}})
+                  Dim before As Integer = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariateMCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          f.chkPlotColumn.Checked = True
+                          f.chkSaveColumn.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateMCA")
+                  Dim text As String = ReportText()
+                  Console.WriteLine(text)
+                  Assert.Contains("    1 | 0.750000 | 0.7500 | 0.7500 |", text)
+                  Assert.Contains("    2 | 0.250000 | 0.2500 | 1.0000 |", text)
+                  Assert.Equal(before + 1, Charts.Count)
+                  Assert.True(Charts.Last.Visible)
+                  Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
+                  Assert.NotSame(book, saved)
+                  With saved.vspBook.ActiveSheet
+                      Assert.Equal(4, .RowCount)
+                      For i As Integer = 0 To 3
+                          Console.WriteLine(.RowHeader.Rows(i).Label & " " & CStr(.GetValue(i, 0)) & " " & CStr(.GetValue(i, 1)))
+                          Assert.Equal(Math.Sqrt(0.75), Math.Abs(CDbl(.GetValue(i, 0))), 6)
+                          Assert.Equal(0.5, Math.Abs(CDbl(.GetValue(i, 1))), 6)
+                      Next
+                  End With
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClusterRows()
+        P.Run(Sub()
+                  ' Two tight pairs far apart: cut in two clusters, rows 1-2 and rows 3-4.
+                  Dim book As frmBook = NewBook({New Object() {1, 1}, New Object() {2, 1}, New Object() {10, 10}, New Object() {11, 10}})
+                  ProgramFixture.Answer(Of frmMultivariateCR)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdData)
+                          f.rdbMeasureEuclid.Checked = True
+                          f.chkSaveCluster.Checked = True
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateCR")
+                  Console.WriteLine(ReportText())
+                  ' The membership column goes next to the data of the active sheet.
+                  With book.vspBook.ActiveSheet
+                      Console.WriteLine(.Columns(2).Label)
+                      Dim id() As Integer = Enumerable.Range(0, 4).Select(Function(i) CInt(.GetValue(i, 2))).ToArray
+                      Assert.Equal(id(0), id(1))
+                      Assert.Equal(id(2), id(3))
+                      Assert.NotEqual(id(0), id(2))
+                      Assert.Equal({1, 2}, id.Distinct.OrderBy(Function(i) i).ToArray)
+                  End With
+              End Sub)
+    End Sub
+End Class
+
+
+
