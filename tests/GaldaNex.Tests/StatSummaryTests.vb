@@ -15,7 +15,8 @@ Public Class StatSummaryTests
 
     ''' <summary>
     ''' A new data book holding the columns (named as given), the command run with the dialog
-    ''' filled by Fill (which clicks OK); returns the report shown and the charts shown.
+    ''' filled by Fill (which clicks OK); returns the output the job added to the report shown (from
+    ''' its marker ¤) and the charts shown.
     ''' </summary>
     Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Charts As List(Of frmChart) = Nothing) As String
         Dim text As String = Nothing, shown As New List(Of frmChart)
@@ -35,6 +36,7 @@ Public Class StatSummaryTests
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(messages))
                   Dim rpt As frmReport = Assert.IsType(Of frmReport)(VST.fMainForm.ActiveMdiChild)
                   text = rpt.rtfReport.Text
+                  text = text.Substring(text.LastIndexOf("¤"))
                   For Each f As Form In VST.fMainForm.MdiChildren
                       If TypeOf f Is frmChart AndAlso Not before.Contains(f) Then shown.Add(CType(f, frmChart))
                   Next
@@ -66,12 +68,12 @@ Public Class StatSummaryTests
         Move.PerformClick()
     End Sub
 
-    ''' <summary>The number that follows Label on its line of the report.</summary>
+    ''' <summary>The Index-th number that follows Label after Label, the first cell of a line of the report.</summary>
     Private Shared Function Value(ByVal Report As String, ByVal Label As String, Optional ByVal Index As Integer = 0) As Double
         For Each line As String In Report.Split(CChar(vbLf))
-            Dim at As Integer = line.IndexOf(Label)
-            If at >= 0 Then
-                Dim parts() As String = line.Substring(at + Label.Length).Split(New Char() {CChar(vbTab), " "c, CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
+            Dim parts() As String = line.Trim().Split(CChar(vbTab))
+            If parts(0).Trim = Label Then
+                parts = line.Trim().Substring(Label.Length).Split(New Char() {CChar(vbTab), " "c}, StringSplitOptions.RemoveEmptyEntries)
                 Return Double.Parse(parts(Index), Globalization.CultureInfo.InvariantCulture)
             End If
         Next
@@ -108,5 +110,26 @@ Public Class StatSummaryTests
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal(5 - 1.78749, CDbl(bar.Y(0)), 4)
         Assert.Equal(5 + 1.78749, CDbl(bar.Y1(0)), 4)
+    End Sub
+
+    <Fact>
+    Public Sub Frequencies()
+        ' a b a (blank) c b a: a 3, b 2, c 1 of 6 valid, 7 with the missing one; a bar chart of counts.
+        Dim charts As List(Of frmChart) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryFreq)("mnuStatSummaryFreq", {"G"}, {New Object() {"a", "b", "a", Nothing, "c", "b", "a"}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 3
+                f.chkIncludeMissingValue.Checked = True
+                f.rdbPlotBar.Checked = True
+                f.rdbPlotCount.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, charts)
+        Assert.Equal({3, 42.86, 50, 50}, {Value(rpt, "a"), Value(rpt, "a", 1), Value(rpt, "a", 2), Value(rpt, "a", 3)})
+        Assert.Equal({2, 28.57, 33.33, 83.33}, {Value(rpt, "b"), Value(rpt, "b", 1), Value(rpt, "b", 2), Value(rpt, "b", 3)})
+        Assert.Equal({1, 14.29, 16.67, 100}, {Value(rpt, "c"), Value(rpt, "c", 1), Value(rpt, "c", 2), Value(rpt, "c", 3)})
+        Assert.Equal({7, 100, 100}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.0, 2, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) CDbl(bars.Y(i))).ToArray)
     End Sub
 End Class
