@@ -132,4 +132,31 @@ Public Class StatSummaryTests
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.0, 2, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) CDbl(bars.Y(i))).ToArray)
     End Sub
+
+    ''' <summary>Checks exactly the named statistics of a dialog's statistics list.</summary>
+    Private Shared Sub Check(ByVal List As CheckedListBox, ByVal ParamArray Names() As STAT.CommonStatistic)
+        For i As Integer = 0 To List.Items.Count - 1
+            List.SetItemChecked(i, Array.IndexOf(Names, CType(List.Items(i), Statistic).Name) >= 0)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MeansByGroup()
+        ' Group 1: 2 4 4 4, mean 3.5, s 1; group 2: 5 5 7 9, mean 6.5, s² 11/3, s 1.9149.
+        Dim charts As List(Of frmChart) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "Y")
+                Pick(f.lstVariable, f.cmdInsertLayer1, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
+                f.chkBarChart.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, charts)
+        Assert.Equal({3.5, 4, 1}, {Value(rpt, "1"), Value(rpt, "1", 1), Value(rpt, "1", 2)})
+        Assert.Equal({6.5, 4, 1.9149}, {Value(rpt, "2"), Value(rpt, "2", 1), Value(rpt, "2", 2)})
+        Assert.Equal({5, 8, 2.1381}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.5, 6.5}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
+    End Sub
 End Class
