@@ -1237,6 +1237,8 @@ REM #End Region
 
             If optNotificationNewReport Then PlaySound(gsNotificationNewReport, 1, 3)
 
+            ' The book that took the saved cell contents is shown once the data were read.
+            If Book IsNot Nothing Then Book.Show()
             ' DialogResult is set before Close so the caller sees OK.
             DialogResult = DialogResult.OK
             Close()

@@ -16,10 +16,11 @@ Public Class StatSummaryTests
     ''' <summary>
     ''' A new data book holding the columns (named as given), the command run with the dialog
     ''' filled by Fill (which clicks OK); returns the output the job added to the report shown (from
-    ''' its marker ¤) and the charts shown.
+    ''' its marker ¤) and the other windows it
+    ''' showed (each chart checked shown and drawn).
     ''' </summary>
-    Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Charts As List(Of frmChart) = Nothing) As String
-        Dim text As String = Nothing, shown As New List(Of frmChart)
+    Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Shown As List(Of Form) = Nothing) As String
+        Dim text As String = Nothing, added As New List(Of Form)
         P.Run(Sub()
                   Dim book As frmBook = VST.fMainForm.NewDataBook(True, 1)
                   Dim sv As FarPoint.Win.Spread.SheetView = book.vspBook.ActiveSheet
@@ -38,9 +39,9 @@ Public Class StatSummaryTests
                   text = rpt.rtfReport.Text
                   text = text.Substring(text.LastIndexOf("¤"))
                   For Each f As Form In VST.fMainForm.MdiChildren
-                      If TypeOf f Is frmChart AndAlso Not before.Contains(f) Then shown.Add(CType(f, frmChart))
+                      If Not before.Contains(f) AndAlso f IsNot rpt Then added.Add(f)
                   Next
-                  For Each f As frmChart In shown
+                  For Each f As frmChart In added.OfType(Of frmChart)
                       Assert.True(f.Visible)
                       Using bmp As New Bitmap(f.chtChart.Width, f.chtChart.Height)
                           f.chtChart.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
@@ -54,7 +55,7 @@ Public Class StatSummaryTests
                       End Using
                   Next
               End Sub)
-        Charts = shown
+        Shown = added
         Return text
     End Function
 
@@ -85,7 +86,7 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub DescriptiveStatistics()
         ' 2,4,4,4,5,5,7,9: n 8, mean 5, s² = 32/7 = 4.5714, s = 2.1381; 95% CI 5 ± t(7) s/√8.
-        Dim charts As List(Of frmChart) = Nothing
+        Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {Data},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "X")
@@ -100,14 +101,14 @@ Public Class StatSummaryTests
                 Next
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
-            End Sub, charts)
+            End Sub, shown)
         Assert.Equal(8, Value(rpt, "Count"))
         Assert.Equal(5.0, Value(rpt, "Mean"))
         Assert.Equal(2.1381, Value(rpt, "Standard deviation"))
         Assert.Equal(4.5714, Value(rpt, "Variance"))
         Assert.Equal(4.5, Value(rpt, "Median"))
         ' The error bar is the 95% interval: t(0.975; 7) = 2.364624 (table) gives 5 ± 1.78749.
-        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal(5 - 1.78749, CDbl(bar.Y(0)), 4)
         Assert.Equal(5 + 1.78749, CDbl(bar.Y1(0)), 4)
     End Sub
@@ -115,7 +116,7 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub Frequencies()
         ' a b a (blank) c b a: a 3, b 2, c 1 of 6 valid, 7 with the missing one; a bar chart of counts.
-        Dim charts As List(Of frmChart) = Nothing
+        Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryFreq)("mnuStatSummaryFreq", {"G"}, {New Object() {"a", "b", "a", Nothing, "c", "b", "a"}},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "G")
@@ -124,12 +125,12 @@ Public Class StatSummaryTests
                 f.rdbPlotBar.Checked = True
                 f.rdbPlotCount.Checked = True
                 f.cmdOK.PerformClick()
-            End Sub, charts)
+            End Sub, shown)
         Assert.Equal({3, 42.86, 50, 50}, {Value(rpt, "a"), Value(rpt, "a", 1), Value(rpt, "a", 2), Value(rpt, "a", 3)})
         Assert.Equal({2, 28.57, 33.33, 83.33}, {Value(rpt, "b"), Value(rpt, "b", 1), Value(rpt, "b", 2), Value(rpt, "b", 3)})
         Assert.Equal({1, 14.29, 16.67, 100}, {Value(rpt, "c"), Value(rpt, "c", 1), Value(rpt, "c", 2), Value(rpt, "c", 3)})
         Assert.Equal({7, 100, 100}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
-        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.0, 2, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) CDbl(bars.Y(i))).ToArray)
     End Sub
 
@@ -143,7 +144,7 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub MeansByGroup()
         ' Group 1: 2 4 4 4, mean 3.5, s 1; group 2: 5 5 7 9, mean 6.5, s² 11/3, s 1.9149.
-        Dim charts As List(Of frmChart) = Nothing
+        Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "Y")
@@ -152,11 +153,42 @@ Public Class StatSummaryTests
                 Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
                 f.chkBarChart.Checked = True
                 f.cmdOK.PerformClick()
-            End Sub, charts)
+            End Sub, shown)
         Assert.Equal({3.5, 4, 1}, {Value(rpt, "1"), Value(rpt, "1", 1), Value(rpt, "1", 2)})
         Assert.Equal({6.5, 4, 1.9149}, {Value(rpt, "2"), Value(rpt, "2", 1), Value(rpt, "2", 2)})
         Assert.Equal({5, 8, 2.1381}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
-        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.5, 6.5}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
+    End Sub
+
+    <Fact>
+    Public Sub CrossTabulation()
+        ' M: Y Y Y N, F: Y N N N; every expected count 2, Pearson χ² = 4·(1²/2) = 2 on 1 df, p =
+        ' erfc(1) = 0.15730; G² = 2(6 ln 1.5 − 2 ln 2) = 2.09299, p 0.14798.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryCrossTabulation)("mnuStatSummaryCrossTabulation", {"Sex", "Answer"},
+            {New Object() {"M", "M", "M", "M", "F", "F", "F", "F"}, New Object() {"Y", "Y", "Y", "N", "Y", "N", "N", "N"}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertRowCategory, "Sex")
+                Pick(f.lstVariable, f.cmdInsertColumnCategory, "Answer")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkTestPearson.Checked = True
+                f.chkTestLikelihoodRatio.Checked = True
+                f.rdbPlotBar.Checked = True
+                f.chkSaveCellContent.Checked = True
+                f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3, 1, 4}, {Value(rpt, "M"), Value(rpt, "M", 1), Value(rpt, "M", 2)})
+        Assert.Equal({2, 1, 0.1573}, {Value(rpt, "Test Pearson"), Value(rpt, "Test Pearson", 1), Value(rpt, "Test Pearson", 2)})
+        Assert.Equal({2.09299, 1, 0.14798}, {Value(rpt, "Test likelihood ratio"), Value(rpt, "Test likelihood ratio", 1), Value(rpt, "Test likelihood ratio", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.0, 1}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
+        ' The counts saved on a sheet of a new book.
+        P.Run(Sub()
+                  Dim book As frmBook = Assert.Single(shown.OfType(Of frmBook))
+                  Assert.True(book.Visible)
+                  Assert.Equal("3" & vbTab & "1" & vbCrLf & "1" & vbTab & "3", book.vspBook.Sheets(0).GetClipValue(0, 0, 2, 2).TrimEnd)
+              End Sub)
     End Sub
 End Class
