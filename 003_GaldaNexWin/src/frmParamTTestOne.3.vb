@@ -150,6 +150,7 @@ Partial Public Class frmParamTTestOne
 			''''''''''''''''''''''''''''''''''''''''''''''
 			' Determine test statistics
 			With xDaTe
+				.Mean = CVal(Me.txtMean.Text)
 				If Me.rdbHypLeftSided.Checked Then
 					.Hypothesis = STAT.AlternativeHypothesis.LeftSided
 					' The tail count, 1 for one-sided and 2 for two-sided, is passed to both tCDF

@@ -191,4 +191,26 @@ Public Class StatSummaryTests
                   Assert.Equal("3" & vbTab & "1" & vbCrLf & "1" & vbTab & "3", book.vspBook.Sheets(0).GetClipValue(0, 0, 2, 2).TrimEnd)
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OneSampleTTest()
+        ' H0 mu = 4: t = (5 - 4)/(2.1381/√8) = 1.3229 on 7 df, two-sided p = 0.2275; t(0.975; 7) =
+        ' 2.3646 (table), 95% CI 5 ± 1.7875.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.txtMean.Text = "4"
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal(4, Value(rpt, "Value expected"))
+        Assert.Equal(7, Value(rpt, "Degrees of freedom"))
+        Assert.Equal(1.3229, Value(rpt, "Statistic t"))
+        Assert.Equal(0.2275, Value(rpt, "P value"))
+        Assert.Equal(2.3646, Value(rpt, "Critical t"))
+        Assert.Equal(3.2125, Value(rpt, "Lower 95%Confidence interval"))
+        Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
+    End Sub
 End Class
