@@ -59,9 +59,12 @@ Public Class StatSummaryTests
         Return text
     End Function
 
-    ''' <summary>Selects the named items of the source list and clicks the move button.</summary>
+    ''' <summary>
+    ''' Enters the source list (its Enter event sets the move direction), selects the named items
+    ''' and clicks the move button.
+    ''' </summary>
     Private Shared Sub Pick(ByVal Source As ListBox, ByVal Move As Button, ByVal ParamArray Names() As String)
-        Source.Focus()
+        Source.FindForm.ActiveControl = Source
         Source.ClearSelected()
         For i As Integer = 0 To Source.Items.Count - 1
             If Array.IndexOf(Names, Source.GetItemText(Source.Items(i)).Trim) >= 0 Then Source.SetSelected(i, True)
@@ -69,9 +72,9 @@ Public Class StatSummaryTests
         Move.PerformClick()
     End Sub
 
-    ''' <summary>The Index-th number that follows Label after Label, the first cell of a line of the report.</summary>
+    ''' <summary>The Index-th number after Label on the last line of the report whose first cell is Label.</summary>
     Private Shared Function Value(ByVal Report As String, ByVal Label As String, Optional ByVal Index As Integer = 0) As Double
-        For Each line As String In Report.Split(CChar(vbLf))
+        For Each line As String In Report.Split(CChar(vbLf)).Reverse
             Dim parts() As String = line.Trim().Split(CChar(vbTab))
             If parts(0).Trim = Label Then
                 parts = line.Trim().Substring(Label.Length).Split(New Char() {CChar(vbTab), " "c}, StringSplitOptions.RemoveEmptyEntries)
@@ -212,5 +215,32 @@ Public Class StatSummaryTests
         Assert.Equal(2.3646, Value(rpt, "Critical t"))
         Assert.Equal(3.2125, Value(rpt, "Lower 95%Confidence interval"))
         Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
+    End Sub
+
+    <Fact>
+    Public Sub TwoSampleTTest()
+        ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
+        ' = 1.0801, t = -2.7775 on 6 df, two-sided p = 0.0321; t(0.975; 6) = 2.4469 (table), 95% CI
+        ' -3 ± 2.6430.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
+            Sub(f)
+                f.exbData.Groups("egpFactor").Selected = True
+                Pick(f.lstVariable, f.cmdInsertData, "Y")
+                Pick(f.lstVariable, f.cmdInsertFactor, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkEqualVariance.Checked = True
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3.5, 6.5}, {Value(rpt, "Mean"), Value(rpt, "Mean", 1)})
+        Assert.Equal(-3, Value(rpt, "Difference mean"))
+        Assert.Equal(1.0801, Value(rpt, "Standard deviation"))
+        Assert.Equal(6, Value(rpt, "Degrees of freedom"))
+        Assert.Equal(-2.7775, Value(rpt, "Statistic t"))
+        Assert.Equal(0.0321, Value(rpt, "P value"))
+        Assert.Equal(2.4469, Value(rpt, "Critical t"))
+        Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Single(shown.OfType(Of frmChart))
     End Sub
 End Class
