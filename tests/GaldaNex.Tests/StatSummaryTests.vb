@@ -243,4 +243,24 @@ Public Class StatSummaryTests
         Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
         Assert.Single(shown.OfType(Of frmChart))
     End Sub
+
+    <Fact>
+    Public Sub PairedTTest()
+        ' Differences 2 1 0 2 3: mean 1.6, s² 1.3, se = √(1.3/5) = 0.5099, t = 3.1379 on 4 df,
+        ' two-sided p = 0.0349; t(0.975; 4) = 2.7764 (table), 95% CI 1.6 ± 1.4157.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestPaired)("mnuStatTTestPaired", {"A", "B"}, {New Object() {10, 12, 9, 11, 13}, New Object() {8, 11, 9, 9, 10}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertVariable1, "A")
+                Pick(f.lstVariable, f.cmdInsertVariable2, "B")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({1.6, 0.5099, 4}, {Value(rpt, "Mean difference"), Value(rpt, "Standard error"), Value(rpt, "Degrees of freedom")})
+        Assert.Equal({3.1379, 0.0349, 2.7764}, {Value(rpt, "Statistic t"), Value(rpt, "P value"), Value(rpt, "Critical t")})
+        Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
+    End Sub
 End Class
