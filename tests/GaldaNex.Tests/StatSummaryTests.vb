@@ -15,10 +15,12 @@ Public Class StatSummaryTests
 
     ''' <summary>
     ''' A new data book holding the columns (named as given), the command run with the dialog
-    ''' filled by Fill (which clicks OK); returns the report shown and the charts shown.
+    ''' filled by Fill (which clicks OK); returns the output the job added to the report shown (from
+    ''' its marker ¤) and the other windows it
+    ''' showed (each chart checked shown and drawn).
     ''' </summary>
-    Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Charts As List(Of frmChart) = Nothing) As String
-        Dim text As String = Nothing, shown As New List(Of frmChart)
+    Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Shown As List(Of Form) = Nothing) As String
+        Dim text As String = Nothing, added As New List(Of Form)
         P.Run(Sub()
                   Dim book As frmBook = VST.fMainForm.NewDataBook(True, 1)
                   Dim sv As FarPoint.Win.Spread.SheetView = book.vspBook.ActiveSheet
@@ -35,10 +37,11 @@ Public Class StatSummaryTests
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(messages))
                   Dim rpt As frmReport = Assert.IsType(Of frmReport)(VST.fMainForm.ActiveMdiChild)
                   text = rpt.rtfReport.Text
+                  text = text.Substring(text.LastIndexOf("¤"))
                   For Each f As Form In VST.fMainForm.MdiChildren
-                      If TypeOf f Is frmChart AndAlso Not before.Contains(f) Then shown.Add(CType(f, frmChart))
+                      If Not before.Contains(f) AndAlso f IsNot rpt Then added.Add(f)
                   Next
-                  For Each f As frmChart In shown
+                  For Each f As frmChart In added.OfType(Of frmChart)
                       Assert.True(f.Visible)
                       Using bmp As New Bitmap(f.chtChart.Width, f.chtChart.Height)
                           f.chtChart.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
@@ -52,13 +55,16 @@ Public Class StatSummaryTests
                       End Using
                   Next
               End Sub)
-        Charts = shown
+        Shown = added
         Return text
     End Function
 
-    ''' <summary>Selects the named items of the source list and clicks the move button.</summary>
+    ''' <summary>
+    ''' Enters the source list (its Enter event sets the move direction), selects the named items
+    ''' and clicks the move button.
+    ''' </summary>
     Private Shared Sub Pick(ByVal Source As ListBox, ByVal Move As Button, ByVal ParamArray Names() As String)
-        Source.Focus()
+        Source.FindForm.ActiveControl = Source
         Source.ClearSelected()
         For i As Integer = 0 To Source.Items.Count - 1
             If Array.IndexOf(Names, Source.GetItemText(Source.Items(i)).Trim) >= 0 Then Source.SetSelected(i, True)
@@ -66,12 +72,12 @@ Public Class StatSummaryTests
         Move.PerformClick()
     End Sub
 
-    ''' <summary>The number that follows Label on its line of the report.</summary>
+    ''' <summary>The Index-th number after Label on the last line of the report whose first cell is Label.</summary>
     Private Shared Function Value(ByVal Report As String, ByVal Label As String, Optional ByVal Index As Integer = 0) As Double
-        For Each line As String In Report.Split(CChar(vbLf))
-            Dim at As Integer = line.IndexOf(Label)
-            If at >= 0 Then
-                Dim parts() As String = line.Substring(at + Label.Length).Split(New Char() {CChar(vbTab), " "c, CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
+        For Each line As String In Report.Split(CChar(vbLf)).Reverse
+            Dim parts() As String = line.Trim().Split(CChar(vbTab))
+            If parts(0).Trim = Label Then
+                parts = line.Trim().Substring(Label.Length).Split(New Char() {CChar(vbTab), " "c}, StringSplitOptions.RemoveEmptyEntries)
                 Return Double.Parse(parts(Index), Globalization.CultureInfo.InvariantCulture)
             End If
         Next
@@ -83,7 +89,7 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub DescriptiveStatistics()
         ' 2,4,4,4,5,5,7,9: n 8, mean 5, s² = 32/7 = 4.5714, s = 2.1381; 95% CI 5 ± t(7) s/√8.
-        Dim charts As List(Of frmChart) = Nothing
+        Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {Data},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "X")
@@ -98,15 +104,163 @@ Public Class StatSummaryTests
                 Next
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
-            End Sub, charts)
+            End Sub, shown)
         Assert.Equal(8, Value(rpt, "Count"))
         Assert.Equal(5.0, Value(rpt, "Mean"))
         Assert.Equal(2.1381, Value(rpt, "Standard deviation"))
         Assert.Equal(4.5714, Value(rpt, "Variance"))
         Assert.Equal(4.5, Value(rpt, "Median"))
         ' The error bar is the 95% interval: t(0.975; 7) = 2.364624 (table) gives 5 ± 1.78749.
-        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(charts).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal(5 - 1.78749, CDbl(bar.Y(0)), 4)
         Assert.Equal(5 + 1.78749, CDbl(bar.Y1(0)), 4)
+    End Sub
+
+    <Fact>
+    Public Sub Frequencies()
+        ' a b a (blank) c b a: a 3, b 2, c 1 of 6 valid, 7 with the missing one; a bar chart of counts.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryFreq)("mnuStatSummaryFreq", {"G"}, {New Object() {"a", "b", "a", Nothing, "c", "b", "a"}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 3
+                f.chkIncludeMissingValue.Checked = True
+                f.rdbPlotBar.Checked = True
+                f.rdbPlotCount.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3, 42.86, 50, 50}, {Value(rpt, "a"), Value(rpt, "a", 1), Value(rpt, "a", 2), Value(rpt, "a", 3)})
+        Assert.Equal({2, 28.57, 33.33, 83.33}, {Value(rpt, "b"), Value(rpt, "b", 1), Value(rpt, "b", 2), Value(rpt, "b", 3)})
+        Assert.Equal({1, 14.29, 16.67, 100}, {Value(rpt, "c"), Value(rpt, "c", 1), Value(rpt, "c", 2), Value(rpt, "c", 3)})
+        Assert.Equal({7, 100, 100}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.0, 2, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) CDbl(bars.Y(i))).ToArray)
+    End Sub
+
+    ''' <summary>Checks exactly the named statistics of a dialog's statistics list.</summary>
+    Private Shared Sub Check(ByVal List As CheckedListBox, ByVal ParamArray Names() As STAT.CommonStatistic)
+        For i As Integer = 0 To List.Items.Count - 1
+            List.SetItemChecked(i, Array.IndexOf(Names, CType(List.Items(i), Statistic).Name) >= 0)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MeansByGroup()
+        ' Group 1: 2 4 4 4, mean 3.5, s 1; group 2: 5 5 7 9, mean 6.5, s² 11/3, s 1.9149.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "Y")
+                Pick(f.lstVariable, f.cmdInsertLayer1, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
+                f.chkBarChart.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3.5, 4, 1}, {Value(rpt, "1"), Value(rpt, "1", 1), Value(rpt, "1", 2)})
+        Assert.Equal({6.5, 4, 1.9149}, {Value(rpt, "2"), Value(rpt, "2", 1), Value(rpt, "2", 2)})
+        Assert.Equal({5, 8, 2.1381}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.5, 6.5}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
+    End Sub
+
+    <Fact>
+    Public Sub CrossTabulation()
+        ' M: Y Y Y N, F: Y N N N; every expected count 2, Pearson χ² = 4·(1²/2) = 2 on 1 df, p =
+        ' erfc(1) = 0.15730; G² = 2(6 ln 1.5 − 2 ln 2) = 2.09299, p 0.14798.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmSummaryCrossTabulation)("mnuStatSummaryCrossTabulation", {"Sex", "Answer"},
+            {New Object() {"M", "M", "M", "M", "F", "F", "F", "F"}, New Object() {"Y", "Y", "Y", "N", "Y", "N", "N", "N"}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertRowCategory, "Sex")
+                Pick(f.lstVariable, f.cmdInsertColumnCategory, "Answer")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkTestPearson.Checked = True
+                f.chkTestLikelihoodRatio.Checked = True
+                f.rdbPlotBar.Checked = True
+                f.chkSaveCellContent.Checked = True
+                f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3, 1, 4}, {Value(rpt, "M"), Value(rpt, "M", 1), Value(rpt, "M", 2)})
+        Assert.Equal({2, 1, 0.1573}, {Value(rpt, "Test Pearson"), Value(rpt, "Test Pearson", 1), Value(rpt, "Test Pearson", 2)})
+        Assert.Equal({2.09299, 1, 0.14798}, {Value(rpt, "Test likelihood ratio"), Value(rpt, "Test likelihood ratio", 1), Value(rpt, "Test likelihood ratio", 2)})
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.0, 1}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
+        ' The counts saved on a sheet of a new book.
+        P.Run(Sub()
+                  Dim book As frmBook = Assert.Single(shown.OfType(Of frmBook))
+                  Assert.True(book.Visible)
+                  Assert.Equal("3" & vbTab & "1" & vbCrLf & "1" & vbTab & "3", book.vspBook.Sheets(0).GetClipValue(0, 0, 2, 2).TrimEnd)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OneSampleTTest()
+        ' H0 mu = 4: t = (5 - 4)/(2.1381/√8) = 1.3229 on 7 df, two-sided p = 0.2275; t(0.975; 7) =
+        ' 2.3646 (table), 95% CI 5 ± 1.7875.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.txtMean.Text = "4"
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal(4, Value(rpt, "Value expected"))
+        Assert.Equal(7, Value(rpt, "Degrees of freedom"))
+        Assert.Equal(1.3229, Value(rpt, "Statistic t"))
+        Assert.Equal(0.2275, Value(rpt, "P value"))
+        Assert.Equal(2.3646, Value(rpt, "Critical t"))
+        Assert.Equal(3.2125, Value(rpt, "Lower 95%Confidence interval"))
+        Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
+    End Sub
+
+    <Fact>
+    Public Sub TwoSampleTTest()
+        ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
+        ' = 1.0801, t = -2.7775 on 6 df, two-sided p = 0.0321; t(0.975; 6) = 2.4469 (table), 95% CI
+        ' -3 ± 2.6430.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
+            Sub(f)
+                f.exbData.Groups("egpFactor").Selected = True
+                Pick(f.lstVariable, f.cmdInsertData, "Y")
+                Pick(f.lstVariable, f.cmdInsertFactor, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkEqualVariance.Checked = True
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({3.5, 6.5}, {Value(rpt, "Mean"), Value(rpt, "Mean", 1)})
+        Assert.Equal(-3, Value(rpt, "Difference mean"))
+        Assert.Equal(1.0801, Value(rpt, "Standard deviation"))
+        Assert.Equal(6, Value(rpt, "Degrees of freedom"))
+        Assert.Equal(-2.7775, Value(rpt, "Statistic t"))
+        Assert.Equal(0.0321, Value(rpt, "P value"))
+        Assert.Equal(2.4469, Value(rpt, "Critical t"))
+        Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Single(shown.OfType(Of frmChart))
+    End Sub
+
+    <Fact>
+    Public Sub PairedTTest()
+        ' Differences 2 1 0 2 3: mean 1.6, s² 1.3, se = √(1.3/5) = 0.5099, t = 3.1379 on 4 df,
+        ' two-sided p = 0.0349; t(0.975; 4) = 2.7764 (table), 95% CI 1.6 ± 1.4157.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmParamTTestPaired)("mnuStatTTestPaired", {"A", "B"}, {New Object() {10, 12, 9, 11, 13}, New Object() {8, 11, 9, 9, 10}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertVariable1, "A")
+                Pick(f.lstVariable, f.cmdInsertVariable2, "B")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkErrorBar.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({1.6, 0.5099, 4}, {Value(rpt, "Mean difference"), Value(rpt, "Standard error"), Value(rpt, "Degrees of freedom")})
+        Assert.Equal({3.1379, 0.0349, 2.7764}, {Value(rpt, "Statistic t"), Value(rpt, "P value"), Value(rpt, "Critical t")})
+        Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
     End Sub
 End Class
