@@ -1,0 +1,69 @@
+Imports System.Data.Odbc
+Imports GaldaNex.Win
+
+''' <summary>
+''' File > Open Database (frmDataBase) against an ODBC data source: the connection string is taken
+''' from the environment variable GALDANEX_TEST_ODBC, e.g.
+''' Driver={PostgreSQL Unicode};Server=localhost;Port=5432;Database=galda;Uid=galda;Pwd=galda
+''' </summary>
+<Collection("Program")>
+Public Class DatabaseTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    ''' <summary>Connect, pick the table and two of its three columns, OK: a new data book holds
+    ''' the rows, the field names as column labels.</summary>
+    <Fact>
+    Public Sub ImportTwoColumnsOfATableIntoANewBook()
+        Dim cs As String = Environment.GetEnvironmentVariable("GALDANEX_TEST_ODBC")
+        ' No database server configured: nothing to import from, the test passes without running.
+        If String.IsNullOrEmpty(cs) Then Return
+        Dim table As String = "galdanex_test_" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Using cn As New OdbcConnection(cs)
+            cn.Open()
+            Using cmd As New OdbcCommand("CREATE TABLE " & table & " (id integer, label varchar(10), x double precision)", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+            Try
+                For Each row In {New Object() {1, "a", 1.5}, New Object() {2, "b", 2.5}, New Object() {3, "c", 4.0}}
+                    Using cmd As New OdbcCommand("INSERT INTO " & table & " VALUES (?, ?, ?)", cn)
+                        cmd.Parameters.AddWithValue("id", row(0))
+                        cmd.Parameters.AddWithValue("label", row(1))
+                        cmd.Parameters.AddWithValue("x", row(2))
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+                P.Run(Sub()
+                          ProgramFixture.Answer(Of frmDataBase)(Sub(f)
+                                                                    f.txtDataSource.Text = cs
+                                                                    f.cmdConnect.PerformClick()
+                                                                    f.lstTables.ClearSelected()
+                                                                    f.lstTables.SetSelected(f.lstTables.Items.IndexOf(table), True)
+                                                                    f.lstColumn.ClearSelected()
+                                                                    f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("label"), True)
+                                                                    f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("x"), True)
+                                                                    f.cmdOK.PerformClick()
+                                                                End Sub)
+                          Dim fileMenu = VST.fMainForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text.Replace("&", "") = "File")
+                          fileMenu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text.Replace("&", "").StartsWith("Open Database")).PerformClick()
+                          Dim book = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+                          With book.vspBook.ActiveSheet
+                              Assert.Equal("label", .Columns(0).Label)
+                              Assert.Equal("x", .Columns(1).Label)
+                              Assert.Equal("c", CStr(.GetValue(2, 0)))
+                              Assert.Equal(8.0, CDbl(.GetValue(0, 1)) + CDbl(.GetValue(1, 1)) + CDbl(.GetValue(2, 1)))
+                          End With
+                          book.SetChange(False)
+                          book.Close()
+                      End Sub)
+            Finally
+                Using cmd As New OdbcCommand("DROP TABLE " & table, cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Try
+        End Using
+    End Sub
+End Class
