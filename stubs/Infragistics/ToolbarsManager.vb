@@ -391,8 +391,10 @@ Namespace Infragistics.Win.UltraWinToolbars
                     Dim items = menuItems.DropDownItems.Cast(Of ToolStripItem)().ToArray()
                     menuItems.DropDownItems.Clear()
                     m_Menu.SuspendLayout()
+                    ' after the maximized MDI child's system menu icon, which stays first
+                    Dim at = m_Menu.Items.Cast(Of ToolStripItem)().Count(Function(x) x.Alignment = ToolStripItemAlignment.Left)
                     For i = 0 To items.Length - 1
-                        m_Menu.Items.Insert(i, items(i))
+                        m_Menu.Items.Insert(at + i, items(i))
                         m_MenuItems.Add(items(i))
                     Next
                     m_Menu.ResumeLayout()

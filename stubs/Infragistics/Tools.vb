@@ -192,7 +192,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Function DisplayCaption() As String
             If Not String.IsNullOrEmpty(m_Instance.Caption) Then Return m_Instance.Caption
             Dim c = SharedProps.Caption
-            If String.IsNullOrEmpty(c) Then c = m_Key
+            ' a caption set to "" shows nothing; one never set shows the key
+            If c Is Nothing Then c = m_Key
             Return c
         End Function
         Friend Function SmallImage() As Image

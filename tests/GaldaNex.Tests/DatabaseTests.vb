@@ -47,8 +47,8 @@ Public Class DatabaseTests
                                                                     f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("x"), True)
                                                                     f.cmdOK.PerformClick()
                                                                 End Sub)
-                          Dim fileMenu = VST.fMainForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text.Replace("&", "") = "File")
-                          fileMenu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) i.Text.Replace("&", "").StartsWith("Open Database")).PerformClick()
+                          Dim fileMenu = VST.fMainForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = "File")
+                          fileMenu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "").StartsWith("Open Database")).PerformClick()
                           Dim book = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
                           With book.vspBook.ActiveSheet
                               Assert.Equal("label", .Columns(0).Label)
