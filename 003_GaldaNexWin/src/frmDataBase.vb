@@ -69,10 +69,10 @@ Public Class frmDataBase
 
         Dim l_ColumnCount As Integer = lstColumn.SelectedItems.Count
         Dim l_Index As Integer
-        ' With every column selected, the text becomes m_CommandText rather than a generated
+        ' With every column selected, the text is the whole table's query rather than a generated
         ' column list.
         If l_ColumnCount = lstColumn.Items.Count Then
-            txtSQL.Text = m_CommandText
+            txtSQL.Text = "SELECT * FROM " & """" & lstTables.SelectedItem.ToString & """"
         Else
             If l_ColumnCount = 0 Then
                 txtSQL.Text = ""

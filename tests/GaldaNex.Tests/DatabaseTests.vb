@@ -5,6 +5,7 @@ Imports GaldaNex.Win
 ''' File > Open Database (frmDataBase) against an ODBC data source: the connection string is taken
 ''' from the environment variable GALDANEX_TEST_ODBC, e.g.
 ''' Driver={PostgreSQL Unicode};Server=localhost;Port=5432;Database=galda;Uid=galda;Pwd=galda
+''' Without it (no database server configured) the tests pass without running.
 ''' </summary>
 <Collection("Program")>
 Public Class DatabaseTests
@@ -18,8 +19,37 @@ Public Class DatabaseTests
     ''' the rows, the field names as column labels.</summary>
     <Fact>
     Public Sub ImportTwoColumnsOfATableIntoANewBook()
+        Import(Sub(f)
+                   f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("label"), True)
+                   f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("x"), True)
+               End Sub,
+               Sub(sheet)
+                   Assert.Equal("label", sheet.Columns(0).Label)
+                   Assert.Equal("x", sheet.Columns(1).Label)
+                   Assert.Equal("c", CStr(sheet.GetValue(2, 0)))
+                   Assert.Equal(8.0, CDbl(sheet.GetValue(0, 1)) + CDbl(sheet.GetValue(1, 1)) + CDbl(sheet.GetValue(2, 1)))
+               End Sub)
+    End Sub
+
+    ''' <summary>One column picked, then the others too: every column is imported.</summary>
+    <Fact>
+    Public Sub ColumnsPickedOneByOneUpToAllImportEveryColumn()
+        Import(Sub(f)
+                   For Each c In {"x", "id", "label"}
+                       f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf(c), True)
+                   Next
+               End Sub,
+               Sub(sheet)
+                   Assert.Equal("id", sheet.Columns(0).Label)
+                   Assert.Equal("x", sheet.Columns(2).Label)
+                   Assert.Equal(6, CInt(sheet.GetValue(0, 0)) + CInt(sheet.GetValue(1, 0)) + CInt(sheet.GetValue(2, 0)))
+               End Sub)
+    End Sub
+
+    ''' <summary>Makes a table (id, label, x) of three rows, runs the dialog on it: connect, pick the
+    ''' table, clear the columns, pick, OK; checks the new book's first sheet; drops the table.</summary>
+    Private Sub Import(ByVal pick As Action(Of frmDataBase), ByVal check As Action(Of FarPoint.Win.Spread.SheetView))
         Dim cs As String = Environment.GetEnvironmentVariable("GALDANEX_TEST_ODBC")
-        ' No database server configured: nothing to import from, the test passes without running.
         If String.IsNullOrEmpty(cs) Then Return
         Dim table As String = "galdanex_test_" & Guid.NewGuid.ToString("N").Substring(0, 8)
         Using cn As New OdbcConnection(cs)
@@ -43,19 +73,13 @@ Public Class DatabaseTests
                                                                     f.lstTables.ClearSelected()
                                                                     f.lstTables.SetSelected(f.lstTables.Items.IndexOf(table), True)
                                                                     f.lstColumn.ClearSelected()
-                                                                    f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("label"), True)
-                                                                    f.lstColumn.SetSelected(f.lstColumn.Items.IndexOf("x"), True)
+                                                                    pick(f)
                                                                     f.cmdOK.PerformClick()
                                                                 End Sub)
                           Dim fileMenu = VST.fMainForm.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = "File")
                           fileMenu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "").StartsWith("Open Database")).PerformClick()
                           Dim book = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
-                          With book.vspBook.ActiveSheet
-                              Assert.Equal("label", .Columns(0).Label)
-                              Assert.Equal("x", .Columns(1).Label)
-                              Assert.Equal("c", CStr(.GetValue(2, 0)))
-                              Assert.Equal(8.0, CDbl(.GetValue(0, 1)) + CDbl(.GetValue(1, 1)) + CDbl(.GetValue(2, 1)))
-                          End With
+                          check(book.vspBook.ActiveSheet)
                           book.SetChange(False)
                           book.Close()
                       End Sub)
