@@ -506,7 +506,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private Shared Sub AddEntries(items As ToolStripItemCollection, entries As List(Of Entry), inMenu As Boolean)
             Dim first = True
             For Each en In entries
-                If en.Instance.InstanceProps.IsFirstInGroup AndAlso Not first Then items.Add(New ToolStripSeparator())
+                ' a hidden tool starts no group (menus are refilled as they open)
+                If en.Instance.InstanceProps.IsFirstInGroup AndAlso Not first AndAlso en.Root.SharedProps.Visible Then items.Add(New ToolStripSeparator())
                 first = False
                 If TypeOf en.Root Is ListTool AndAlso inMenu Then
                     AddListItems(items, en)
