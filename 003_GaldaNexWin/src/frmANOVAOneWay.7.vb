@@ -255,10 +255,10 @@ Partial Public Class frmANOVAOneWay
                         col2 = CType(lstFactor.Items(0), Variable).ColumnIndex
                         For row1 = 0 To Nrows - 1
                             nObj(row1) = .GetValue(row1, col1)
-                            ' Array.IndexOf matches the factor cell against the Category entries
-                            ' with Equals. A row whose factor value is not among the levels gets
+                            ' Array.IndexOf matches the factor cell's text against the Category
+                            ' entries (level texts). A row whose factor value is not among the levels gets
                             ' group -1 and is skipped in every later statistic.
-                            c = System.Array.IndexOf(Category, .GetValue(row1, col2))
+                            c = System.Array.IndexOf(Category, Convert.ToString(.GetValue(row1, col2)))
                             iGroup(row1) = c
                             If c <> -1 Then iObj(c) = iObj(c) + 1
                             ' The total slot is incremented for every row read, even when the

@@ -34,7 +34,8 @@ Public Class StatSummaryTests
                   Dim messages As Integer = VST.fMainForm.rtfMessages.TextLength
                   ProgramFixture.Answer(Of T)(Fill)
                   book.tlbChildManager_ToolClick(book, New ToolClickEventArgs(book.tlbChildManager.Tools(Key), Nothing))
-                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(messages))
+                  Dim said As String = VST.fMainForm.rtfMessages.Text.Substring(messages)
+                  Assert.True(said = "", said)
                   Dim rpt As frmReport = Assert.IsType(Of frmReport)(VST.fMainForm.ActiveMdiChild)
                   text = rpt.rtfReport.Text
                   text = text.Substring(text.LastIndexOf("¤"))
@@ -262,5 +263,37 @@ Public Class StatSummaryTests
         Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
+    End Sub
+
+    <Fact>
+    Public Sub OneWayANOVA()
+        ' Groups coded 1 2 3 in a number column. Means 3.5 6.5 8 about 6: SSB = 4(2.5² + 0.5² + 2²)
+        ' = 42 on 2 df, SSW = 3 + 11 + 8 = 22 on 9 df, F = 21/2.4444 = 8.5909, p = (1 + 2F/9)^-4.5
+        ' = 0.0082, F(0.95; 2, 9) = 4.2565 (table). Levene on |x - mean|: F = 0.5833/0.75 = 0.7778.
+        ' Fisher LSD 1 vs 2: -3 ± t(0.975; 9)·√(2.4444/2) = -3 ± 2.2622·1.1055.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmANOVAOneWay)("mnuStatANOVAOneWay", {"Y", "G"},
+            {New Object() {2, 4, 4, 4, 5, 5, 7, 9, 6, 8, 8, 10}, New Object() {1, 1, 1, 1, 2, 2, 2, 2, 3, 3, 3, 3}},
+            Sub(f)
+                f.exbData.Groups("egpFactor").Selected = True
+                Pick(f.lstVariable, f.cmdInsertResponse, "Y")
+                Pick(f.lstVariable, f.cmdInsertFactor, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkDes.Checked = True
+                f.chkLevene.Checked = True
+                f.chkFisher.Checked = True
+                f.chkBarChart.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        ' Group 1: 3.5 ± t(0.975; 3)·0.5 = 3.5 ± 3.1824·0.5.
+        Assert.Contains("1" & vbTab & "4" & vbTab & "3.5000" & vbTab & "1.0000" & vbTab & "0.5000" & vbTab & "2.0000" & vbTab & "4.0000" & vbTab & "1.9088" & vbTab & "5.0912", rpt)
+        Assert.Equal({2, 42, 21, 8.5909, 0.0082}, Enumerable.Range(0, 5).Select(Function(i) Value(rpt, "Group between groups", i)).ToArray)
+        Assert.Equal({9, 22, 2.4444}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Group within groups", i)).ToArray)
+        Assert.Equal({11, 64}, {Value(rpt, "Total"), Value(rpt, "Total", 1)})
+        Assert.Equal("4.2565*", rpt.Split(CChar(vbLf)).First(Function(l) l.StartsWith("Group between groups")).Split(CChar(vbTab))(6).Trim)
+        Assert.Equal({2, 9, 0.7778}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Levene", i)).ToArray)
+        Assert.Contains("1" & vbTab & "2" & vbTab & "-3.0000" & vbTab & "1.1055" & vbTab & "3.8376" & vbTab & "-5.5009" & vbTab & "-0.4991", rpt)
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.5, 6.5, 8}, Enumerable.Range(0, 3).Select(Function(i) CDbl(bars.Y(i))).ToArray)
     End Sub
 End Class
