@@ -296,4 +296,23 @@ Public Class StatSummaryTests
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.5, 6.5, 8}, Enumerable.Range(0, 3).Select(Function(i) CDbl(bars.Y(i))).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub TwoSampleTTestUnequalVariances()
+        ' Welch, two columns: se = √(1/4 + (11/3)/4) = 1.0801, df = 1.1667²/((1/4)²/3 + (11/12)²/3) =
+        ' 4.5231, t = -2.7775; exact two-sided p 0.0436 and t(0.975; 4.5231) = 2.6543, which the
+        ' program's own approximations (4-decimal tail area, Cornish-Fisher inverse) come near.
+        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"A", "B"}, {New Object() {2, 4, 4, 4}, New Object() {5, 5, 7, 9}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertVariable1, "A")
+                Pick(f.lstVariable, f.cmdInsertVariable2, "B")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkEqualVariance.Checked = False
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal({1.0801, 4.5231, -2.7775}, {Value(rpt, "Standard deviation"), Value(rpt, "Degrees of freedom"), Value(rpt, "Statistic t")})
+        Assert.Equal(0.0436, Value(rpt, "P value"), 0.0005)
+        Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95%Confidence interval"), 0.02)
+        Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95%Confidence interval"), 0.02)
+    End Sub
 End Class
