@@ -218,6 +218,29 @@ Public Class StatSummaryTests
         Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
     End Sub
 
+    ''' <summary>
+    ''' One-sided alternatives, H0 mu = 4, t = 1.3229 on 7 df: the upper tail 0.1137 is the p of
+    ''' "greater"; "less" takes its complement 0.8863; the one bound is 5 ∓ t(0.95; 7)·se =
+    ''' 5 ∓ 1.8946·0.7559 (table), the other NA.
+    ''' </summary>
+    <Theory>
+    <InlineData(True, 0.1137, "Lower", 3.5678)>
+    <InlineData(False, 0.8863, "Upper", 6.4322)>
+    Public Sub OneSampleTTestOneSided(ByVal Greater As Boolean, ByVal PValue As Double, ByVal Bound As String, ByVal Limit As Double)
+        Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.txtMean.Text = "4"
+                If Greater Then f.rdbHypRightSided.Checked = True Else f.rdbHypLeftSided.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal(PValue, Value(rpt, "P value"))
+        Assert.Equal(1.8946, Value(rpt, "Critical t"))
+        Assert.Equal(Limit, Value(rpt, Bound & " 95%Confidence interval"))
+        Assert.Contains(If(Greater, "Upper", "Lower") & " 95%Confidence interval" & vbTab & "NA", rpt)
+    End Sub
+
     <Fact>
     Public Sub TwoSampleTTest()
         ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
