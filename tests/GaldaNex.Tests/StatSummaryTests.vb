@@ -338,4 +338,25 @@ Public Class StatSummaryTests
         Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95%Confidence interval"), 0.02)
         Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95%Confidence interval"), 0.02)
     End Sub
+
+    <Fact>
+    Public Sub OneWayANOVAByColumnsPostHoc()
+        ' The same three groups as columns; A vs B: -3 ± c·1.1055 with c the Bonferroni t(1 - 0.05/6;
+        ' 9) = 2.9333, the Šidák t(1 - (1 - 0.95^(1/3))/2; 9) = 2.9229, the Scheffé √(2·F(0.95; 2, 9))
+        ' = √(2·4.2565) = 2.9177.
+        Dim rpt As String = RunJob(Of frmANOVAOneWay)("mnuStatANOVAOneWay", {"A", "B", "C"},
+            {New Object() {2, 4, 4, 4}, New Object() {5, 5, 7, 9}, New Object() {6, 8, 8, 10}},
+            Sub(f)
+                f.exbData.Groups("egpColumn").Selected = True
+                Pick(f.lstVariable, f.cmdInsertData, "A", "B", "C")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkBonferroni.Checked = True
+                f.chkSidak.Checked = True
+                f.chkScheffe.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal(8.5909, Value(rpt, "Group between groups", 3))
+        Dim rows() As String = rpt.Split(CChar(vbLf)).Where(Function(l) l.StartsWith("A" & vbTab & "B")).ToArray
+        Assert.Equal({"-6.2429", "-6.2314", "-6.2256"}, rows.Select(Function(l) l.Split(CChar(vbTab))(5)).ToArray)
+    End Sub
 End Class
