@@ -493,15 +493,15 @@ Partial Public Class frmSummaryDesc
   Private Sub cboMeanOption_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMeanOption.SelectedIndexChanged
 
     If m_Loading Then Exit Sub
-    ' Only FixedValue and Percentage use the multiplier. StdErr uses the t value instead.
-    txtMultiplier.Enabled = (CInt(CType(cboMeanOption.SelectedItem, XData).Data) <> AutoError.StdErr)
+    ' Only the std err and std dev bars use the multiplier. The confidence interval uses the t value.
+    txtMultiplier.Enabled = (CInt(CType(cboMeanOption.SelectedItem, XData).Data) <> AutoError.ci)
   End Sub
 
   Private Sub cboOrientation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOrientation.SelectedIndexChanged
 
     ' m_Loading suppresses this while the form is being filled.
     If m_Loading Then Exit Sub
-    txtMultiplier.Enabled = (CInt(CType(cboMeanOption.SelectedItem, XData).Data) <> AutoError.StdErr)
+    txtMultiplier.Enabled = (CInt(CType(cboMeanOption.SelectedItem, XData).Data) <> AutoError.ci)
   End Sub
 
 #End Region

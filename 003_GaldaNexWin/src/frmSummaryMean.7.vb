@@ -367,7 +367,7 @@ Partial Public Class frmSummaryMean
                                                 Try
                                                     Select Case FmtX.Name
                                                         Case STAT.CommonStatistic.CSS
-                                                            .Formula = "SUMSQ(" & Rng & ")"
+                                                            .Formula = "DEVSQ(" & Rng & ")"
                                                         Case STAT.CommonStatistic.CV
                                                             ' CV is STDEV / AVERAGE * 100; for example, STDEV 2
                                                             ' and mean 8 give 25. The formula is cleared and the
@@ -858,7 +858,7 @@ Partial Public Class frmSummaryMean
                                                     Try
                                                         Select Case FmtX.Name
                                                             Case STAT.CommonStatistic.CSS
-                                                                .Formula = "SUMSQ(" & Rng & ")"
+                                                                .Formula = "DEVSQ(" & Rng & ")"
                                                             Case STAT.CommonStatistic.CV
                                                                 .Formula = "STDEV(" & Rng & ")"
                                                                 NewLevel = Val(.Value)

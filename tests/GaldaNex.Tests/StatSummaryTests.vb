@@ -118,6 +118,26 @@ Public Class StatSummaryTests
     End Sub
 
     <Fact>
+    Public Sub DescriptiveStatisticsStdErrBar()
+        ' The std err bar takes the multiplier the user types: 5 ± 2·2.1381/√8 = 5 ± 1.5119.
+        Dim shown As List(Of Form) = Nothing
+        Dim enabled As Boolean
+        RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                Check(f.lstStatistic, STAT.CommonStatistic.MEAN)
+                f.chkErrorBar.Checked = True
+                f.cboMeanOption.SelectedIndex = 1
+                enabled = f.txtMultiplier.Enabled
+                f.txtMultiplier.Text = "2"
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.True(enabled)
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({5 - 1.5119, 5 + 1.5119}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
+    End Sub
+
+    <Fact>
     Public Sub Frequencies()
         ' a b a (blank) c b a: a 3, b 2, c 1 of 6 valid, 7 with the missing one; a bar chart of counts.
         Dim shown As List(Of Form) = Nothing
@@ -147,20 +167,21 @@ Public Class StatSummaryTests
 
     <Fact>
     Public Sub MeansByGroup()
-        ' Group 1: 2 4 4 4, mean 3.5, s 1; group 2: 5 5 7 9, mean 6.5, s² 11/3, s 1.9149.
+        ' Group 1: 2 4 4 4, mean 3.5, s 1, Σ(x - mean)² 3; group 2: 5 5 7 9, mean 6.5, s² 11/3,
+        ' s 1.9149, Σ(x - mean)² 11.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "Y")
                 Pick(f.lstVariable, f.cmdInsertLayer1, "G")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
-                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
+                Check(f.lstStatistic, STAT.CommonStatistic.CSS, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
                 f.chkBarChart.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
-        Assert.Equal({3.5, 4, 1}, {Value(rpt, "1"), Value(rpt, "1", 1), Value(rpt, "1", 2)})
-        Assert.Equal({6.5, 4, 1.9149}, {Value(rpt, "2"), Value(rpt, "2", 1), Value(rpt, "2", 2)})
-        Assert.Equal({5, 8, 2.1381}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Assert.Equal({3, 3.5, 4, 1}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "1", i)).ToArray)
+        Assert.Equal({11, 6.5, 4, 1.9149}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "2", i)).ToArray)
+        Assert.Equal({32, 5, 8, 2.1381}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "Total", i)).ToArray)
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.5, 6.5}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
     End Sub
