@@ -15,9 +15,9 @@ Public Class StatSummaryTests
 
     ''' <summary>
     ''' A new data book holding the columns (named as given), the command run with the dialog
-    ''' filled by Fill (which clicks OK); returns the output the job added to the report shown (from
-    ''' its marker ¤) and the other windows it
-    ''' showed (each chart checked shown and drawn).
+    ''' filled by Fill (which clicks OK), no message said; returns the output the job added to the
+    ''' report shown (from its marker ¤) and the other windows it showed (each chart checked shown
+    ''' and drawn).
     ''' </summary>
     Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Shown As List(Of Form) = Nothing) As String
         Dim text As String = Nothing, added As New List(Of Form)
@@ -95,14 +95,7 @@ Public Class StatSummaryTests
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "X")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
-                For i As Integer = 0 To f.lstStatistic.Items.Count - 1
-                    Select Case CType(f.lstStatistic.Items(i), Statistic).Name
-                        Case STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV, STAT.CommonStatistic.VAR, STAT.CommonStatistic.MEDIAN
-                            f.lstStatistic.SetItemChecked(i, True)
-                        Case Else
-                            f.lstStatistic.SetItemChecked(i, False)
-                    End Select
-                Next
+                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV, STAT.CommonStatistic.VAR, STAT.CommonStatistic.MEDIAN)
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
