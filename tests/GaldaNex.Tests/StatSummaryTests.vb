@@ -15,9 +15,9 @@ Public Class StatSummaryTests
 
     ''' <summary>
     ''' A new data book holding the columns (named as given), the command run with the dialog
-    ''' filled by Fill (which clicks OK); returns the output the job added to the report shown (from
-    ''' its marker ¤) and the other windows it
-    ''' showed (each chart checked shown and drawn).
+    ''' filled by Fill (which clicks OK), no message said; returns the output the job added to the
+    ''' report shown (from its marker ¤) and the other windows it showed (each chart checked shown
+    ''' and drawn).
     ''' </summary>
     Private Function RunJob(Of T As Form)(ByVal Key As String, ByVal Names() As String, ByVal Columns()() As Object, ByVal Fill As Action(Of T), Optional ByRef Shown As List(Of Form) = Nothing) As String
         Dim text As String = Nothing, added As New List(Of Form)
@@ -34,7 +34,8 @@ Public Class StatSummaryTests
                   Dim messages As Integer = VST.fMainForm.rtfMessages.TextLength
                   ProgramFixture.Answer(Of T)(Fill)
                   book.tlbChildManager_ToolClick(book, New ToolClickEventArgs(book.tlbChildManager.Tools(Key), Nothing))
-                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(messages))
+                  Dim said As String = VST.fMainForm.rtfMessages.Text.Substring(messages)
+                  Assert.True(said = "", said)
                   Dim rpt As frmReport = Assert.IsType(Of frmReport)(VST.fMainForm.ActiveMdiChild)
                   text = rpt.rtfReport.Text
                   text = text.Substring(text.LastIndexOf("¤"))
@@ -94,14 +95,7 @@ Public Class StatSummaryTests
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "X")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
-                For i As Integer = 0 To f.lstStatistic.Items.Count - 1
-                    Select Case CType(f.lstStatistic.Items(i), Statistic).Name
-                        Case STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV, STAT.CommonStatistic.VAR, STAT.CommonStatistic.MEDIAN
-                            f.lstStatistic.SetItemChecked(i, True)
-                        Case Else
-                            f.lstStatistic.SetItemChecked(i, False)
-                    End Select
-                Next
+                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV, STAT.CommonStatistic.VAR, STAT.CommonStatistic.MEDIAN)
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
@@ -114,6 +108,26 @@ Public Class StatSummaryTests
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal(5 - 1.78749, CDbl(bar.Y(0)), 4)
         Assert.Equal(5 + 1.78749, CDbl(bar.Y1(0)), 4)
+    End Sub
+
+    <Fact>
+    Public Sub DescriptiveStatisticsStdErrBar()
+        ' The std err bar takes the multiplier the user types: 5 ± 2·2.1381/√8 = 5 ± 1.5119.
+        Dim shown As List(Of Form) = Nothing
+        Dim enabled As Boolean
+        RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                Check(f.lstStatistic, STAT.CommonStatistic.MEAN)
+                f.chkErrorBar.Checked = True
+                f.cboMeanOption.SelectedIndex = 1
+                enabled = f.txtMultiplier.Enabled
+                f.txtMultiplier.Text = "2"
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.True(enabled)
+        Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({5 - 1.5119, 5 + 1.5119}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
     End Sub
 
     <Fact>
@@ -146,20 +160,21 @@ Public Class StatSummaryTests
 
     <Fact>
     Public Sub MeansByGroup()
-        ' Group 1: 2 4 4 4, mean 3.5, s 1; group 2: 5 5 7 9, mean 6.5, s² 11/3, s 1.9149.
+        ' Group 1: 2 4 4 4, mean 3.5, s 1, Σ(x - mean)² 3; group 2: 5 5 7 9, mean 6.5, s² 11/3,
+        ' s 1.9149, Σ(x - mean)² 11.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "Y")
                 Pick(f.lstVariable, f.cmdInsertLayer1, "G")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
-                Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
+                Check(f.lstStatistic, STAT.CommonStatistic.CSS, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV)
                 f.chkBarChart.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
-        Assert.Equal({3.5, 4, 1}, {Value(rpt, "1"), Value(rpt, "1", 1), Value(rpt, "1", 2)})
-        Assert.Equal({6.5, 4, 1.9149}, {Value(rpt, "2"), Value(rpt, "2", 1), Value(rpt, "2", 2)})
-        Assert.Equal({5, 8, 2.1381}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
+        Assert.Equal({3, 3.5, 4, 1}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "1", i)).ToArray)
+        Assert.Equal({11, 6.5, 4, 1.9149}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "2", i)).ToArray)
+        Assert.Equal({32, 5, 8, 2.1381}, Enumerable.Range(0, 4).Select(Function(i) Value(rpt, "Total", i)).ToArray)
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.5, 6.5}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
     End Sub
@@ -217,6 +232,29 @@ Public Class StatSummaryTests
         Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
     End Sub
 
+    ''' <summary>
+    ''' One-sided alternatives, H0 mu = 4, t = 1.3229 on 7 df: the upper tail 0.1137 is the p of
+    ''' "greater"; "less" takes its complement 0.8863; the one bound is 5 ∓ t(0.95; 7)·se =
+    ''' 5 ∓ 1.8946·0.7559 (table), the other NA.
+    ''' </summary>
+    <Theory>
+    <InlineData(True, 0.1137, "Lower", 3.5678)>
+    <InlineData(False, 0.8863, "Upper", 6.4322)>
+    Public Sub OneSampleTTestOneSided(ByVal Greater As Boolean, ByVal PValue As Double, ByVal Bound As String, ByVal Limit As Double)
+        Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.txtMean.Text = "4"
+                If Greater Then f.rdbHypRightSided.Checked = True Else f.rdbHypLeftSided.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal(PValue, Value(rpt, "P value"))
+        Assert.Equal(1.8946, Value(rpt, "Critical t"))
+        Assert.Equal(Limit, Value(rpt, Bound & " 95%Confidence interval"))
+        Assert.Contains(If(Greater, "Upper", "Lower") & " 95%Confidence interval" & vbTab & "NA", rpt)
+    End Sub
+
     <Fact>
     Public Sub TwoSampleTTest()
         ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
@@ -262,5 +300,77 @@ Public Class StatSummaryTests
         Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
+    End Sub
+
+    <Fact>
+    Public Sub OneWayANOVA()
+        ' Groups coded 1 2 3 in a number column. Means 3.5 6.5 8 about 6: SSB = 4(2.5² + 0.5² + 2²)
+        ' = 42 on 2 df, SSW = 3 + 11 + 8 = 22 on 9 df, F = 21/2.4444 = 8.5909, p = (1 + 2F/9)^-4.5
+        ' = 0.0082, F(0.95; 2, 9) = 4.2565 (table). Levene on |x - mean|: F = 0.5833/0.75 = 0.7778.
+        ' Fisher LSD 1 vs 2: -3 ± t(0.975; 9)·√(2.4444/2) = -3 ± 2.2622·1.1055.
+        Dim shown As List(Of Form) = Nothing
+        Dim rpt As String = RunJob(Of frmANOVAOneWay)("mnuStatANOVAOneWay", {"Y", "G"},
+            {New Object() {2, 4, 4, 4, 5, 5, 7, 9, 6, 8, 8, 10}, New Object() {1, 1, 1, 1, 2, 2, 2, 2, 3, 3, 3, 3}},
+            Sub(f)
+                f.exbData.Groups("egpFactor").Selected = True
+                Pick(f.lstVariable, f.cmdInsertResponse, "Y")
+                Pick(f.lstVariable, f.cmdInsertFactor, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkDes.Checked = True
+                f.chkLevene.Checked = True
+                f.chkFisher.Checked = True
+                f.chkBarChart.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        ' Group 1: 3.5 ± t(0.975; 3)·0.5 = 3.5 ± 3.1824·0.5.
+        Assert.Contains("1" & vbTab & "4" & vbTab & "3.5000" & vbTab & "1.0000" & vbTab & "0.5000" & vbTab & "2.0000" & vbTab & "4.0000" & vbTab & "1.9088" & vbTab & "5.0912", rpt)
+        Assert.Equal({2, 42, 21, 8.5909, 0.0082}, Enumerable.Range(0, 5).Select(Function(i) Value(rpt, "Group between groups", i)).ToArray)
+        Assert.Equal({9, 22, 2.4444}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Group within groups", i)).ToArray)
+        Assert.Equal({11, 64}, {Value(rpt, "Total"), Value(rpt, "Total", 1)})
+        Assert.Equal("4.2565*", rpt.Split(CChar(vbLf)).First(Function(l) l.StartsWith("Group between groups")).Split(CChar(vbTab))(6).Trim)
+        Assert.Equal({2, 9, 0.7778}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Levene", i)).ToArray)
+        Assert.Contains("1" & vbTab & "2" & vbTab & "-3.0000" & vbTab & "1.1055" & vbTab & "3.8376" & vbTab & "-5.5009" & vbTab & "-0.4991", rpt)
+        Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
+        Assert.Equal({3.5, 6.5, 8}, Enumerable.Range(0, 3).Select(Function(i) CDbl(bars.Y(i))).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub TwoSampleTTestUnequalVariances()
+        ' Welch, two columns: se = √(1/4 + (11/3)/4) = 1.0801, df = 1.1667²/((1/4)²/3 + (11/12)²/3) =
+        ' 4.5231, t = -2.7775; exact two-sided p 0.0436 and t(0.975; 4.5231) = 2.6543, which the
+        ' program's own approximations (4-decimal tail area, Cornish-Fisher inverse) come near.
+        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"A", "B"}, {New Object() {2, 4, 4, 4}, New Object() {5, 5, 7, 9}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertVariable1, "A")
+                Pick(f.lstVariable, f.cmdInsertVariable2, "B")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkEqualVariance.Checked = False
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal({1.0801, 4.5231, -2.7775}, {Value(rpt, "Standard deviation"), Value(rpt, "Degrees of freedom"), Value(rpt, "Statistic t")})
+        Assert.Equal(0.0436, Value(rpt, "P value"), 0.0005)
+        Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95%Confidence interval"), 0.02)
+        Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95%Confidence interval"), 0.02)
+    End Sub
+
+    <Fact>
+    Public Sub OneWayANOVAByColumnsPostHoc()
+        ' The same three groups as columns; A vs B: -3 ± c·1.1055 with c the Bonferroni t(1 - 0.05/6;
+        ' 9) = 2.9333, the Šidák t(1 - (1 - 0.95^(1/3))/2; 9) = 2.9229, the Scheffé √(2·F(0.95; 2, 9))
+        ' = √(2·4.2565) = 2.9177.
+        Dim rpt As String = RunJob(Of frmANOVAOneWay)("mnuStatANOVAOneWay", {"A", "B", "C"},
+            {New Object() {2, 4, 4, 4}, New Object() {5, 5, 7, 9}, New Object() {6, 8, 8, 10}},
+            Sub(f)
+                f.exbData.Groups("egpColumn").Selected = True
+                Pick(f.lstVariable, f.cmdInsertData, "A", "B", "C")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkBonferroni.Checked = True
+                f.chkSidak.Checked = True
+                f.chkScheffe.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal(8.5909, Value(rpt, "Group between groups", 3))
+        Dim rows() As String = rpt.Split(CChar(vbLf)).Where(Function(l) l.StartsWith("A" & vbTab & "B")).ToArray
+        Assert.Equal({"-6.2429", "-6.2314", "-6.2256"}, rows.Select(Function(l) l.Split(CChar(vbTab))(5)).ToArray)
     End Sub
 End Class
