@@ -105,18 +105,18 @@ Public Class frmReport
                         ' The zoom list runs from 200% down to 25%, so Zoom Out moves the index up
                         ' and Zoom In moves it down. Typed text that is not in the list is mapped
                         ' to an index first.
-                        If .SelectedIndex = -1 Then .SelectedIndex = STAT.GetZoomIndex(STAT.CVal(.Text), cboZoom)
+                        If .SelectedIndex = -1 Then .SelectedIndex = STAT.GetZoomIndex(Val(.Text), cboZoom)
                         If .SelectedIndex + 1 < .ValueList.ValueListItems.Count Then .SelectedIndex = .SelectedIndex + 1
                         ' The percent text is divided by 100, so "150%" gives 1.5.
-                        UpdateZoomText(CSng(STAT.CVal(.Text)) / 100)
+                        UpdateZoomText(CSng(Val(.Text)) / 100)
                     End With
                     SetChange(True)
                 Case "mnuViewZoomIn"
                     Dim cboZoom As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(tlbChildManager.Tools("mnuViewZoomFactor"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
                     With cboZoom
-                        If .SelectedIndex = -1 Then .SelectedIndex = STAT.GetZoomIndex(STAT.CVal(.Text), cboZoom)
+                        If .SelectedIndex = -1 Then .SelectedIndex = STAT.GetZoomIndex(Val(.Text), cboZoom)
                         If .SelectedIndex > 0 Then .SelectedIndex = .SelectedIndex - 1
-                        UpdateZoomText(CSng(STAT.CVal(.Text)) / 100)
+                        UpdateZoomText(CSng(Val(.Text)) / 100)
                     End With
                     SetChange(True)
                 Case "mnuFileProperties"

@@ -624,4 +624,156 @@ Public Class DataBookTests
               End Sub)
     End Sub
 
+    ' ---- The report window's own commands (frmReport)
+
+    Private Shared Sub ClickReport(ByVal report As frmReport, ByVal key As String)
+        report.tlbChildManager_ToolClick(report.tlbChildManager, New ToolClickEventArgs(report.tlbChildManager.Tools(key), Nothing))
+    End Sub
+
+    Private Shared Function NewReport(ByVal text As String) As frmReport
+        Dim report As frmReport = VST.fMainForm.NewReport(True)
+        report.rtfReport.Text = text
+        Return report
+    End Function
+
+    Private Shared Sub Discard(ByVal report As frmReport)
+        report.ChangeMade = False
+        report.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportSaveAsVsrAndOpenAgain()
+        Dim file As String = TempFile(".vsr")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean" & vbTab & "12.5")
+                  report.Summary.Title = "Heights"
+                  AnswerFile(file)
+                  ClickReport(report, "mnuFileSaveAs")
+                  Assert.True(IO.File.Exists(file))
+                  Assert.Equal(file, report.FileName)
+                  Assert.False(report.ChangeMade)
+                  report.Close()
+                  Dim again As frmReport = DirectCast(VST.fMainForm.OpenDocument(file), frmReport)
+                  Assert.Equal("Mean" & vbTab & "12.5", again.rtfReport.Text.TrimEnd())
+                  Assert.Equal("Heights", again.Summary.Title)
+                  Discard(again)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportExportTxt()
+        Dim file As String = TempFile(".txt")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean" & vbTab & "12.5")
+                  AnswerFile(file)
+                  AnswerMessage(DialogResult.Yes)
+                  ClickReport(report, "mnuFileExport")
+                  Assert.Equal("Mean" & vbTab & "12.5", IO.File.ReadAllText(file).TrimEnd())
+                  Assert.NotEqual(file, report.FileName)
+                  Discard(report)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportFindAndReplaceAll()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("n = 12, mean = 12.5")
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "mean"
+                                                        f.cmdNext.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  ClickReport(report, "mnuEditFind")
+                  Assert.Equal(8, report.rtfReport.SelectionStart)
+                  Assert.Equal("mean", report.rtfReport.SelectedText)
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "12"
+                                                        f.cboReplace.Text = "14"
+                                                        f.cmdReplaceAll.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  AnswerMessage(DialogResult.OK)
+                  ClickReport(report, "mnuEditFindReplace")
+                  Assert.Equal("n = 14, mean = 14.5", report.rtfReport.Text)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportFontOfSelection()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  report.rtfReport.Select(0, 4)
+                  AnswerNamed("DialogForm", Sub(f)
+                                                DirectCast(OwnerOf(f), FontDialog).Font = New Font(FontFamily.GenericSansSerif, 16, FontStyle.Italic)
+                                                DirectCast(FindControl(f, "OK"), Button).PerformClick()
+                                            End Sub)
+                  ClickReport(report, "mnuFormatFont")
+                  Assert.Equal(16.0F, report.rtfReport.SelectionFont.Size)
+                  Assert.True(report.rtfReport.SelectionFont.Italic)
+                  report.rtfReport.Select(6, 2)
+                  Assert.NotEqual(16.0F, report.rtfReport.SelectionFont.Size)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportZoomDialogAndZoomInOut()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  ProgramFixture.Answer(Of frmZoom)(Sub(f)
+                                                        f.optZoom75.Checked = True
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  ClickReport(report, "mnuViewZoom")
+                  Assert.Equal(0.75F, report.rtfReport.ZoomFactor)
+                  ClickReport(report, "mnuViewZoomIn")
+                  Assert.Equal(1.0F, report.rtfReport.ZoomFactor)
+                  ClickReport(report, "mnuViewZoomOut")
+                  ClickReport(report, "mnuViewZoomOut")
+                  Assert.Equal(0.5F, report.rtfReport.ZoomFactor)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportPropertiesShowFile()
+        Dim file As String = TempFile(".vsr")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  AnswerFile(file)
+                  ClickReport(report, "mnuFileSaveAs")
+                  Dim shown As String = Nothing
+                  ProgramFixture.Answer(Of frmFileProperty)(Sub(f)
+                                                                shown = f.txtFile.Text & "|" & f.txtLocation.Text
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  ClickReport(report, "mnuFileProperties")
+                  Assert.Equal(IO.Path.GetFileName(file) & "|" & IO.Path.GetDirectoryName(file), shown)
+                  Discard(report)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSendToRecipient()
+        Dim outbox As String = IO.Path.Combine(IO.Path.GetTempPath, "outbox" & Guid.NewGuid.ToString("N"))
+        Environment.SetEnvironmentVariable("GALDANEX_OUTBOX", outbox)
+        Try
+            P.Run(Sub()
+                      Dim report As frmReport = NewReport("Mean 12.5")
+                      ClickReport(report, "mnuFileSendRecipient")
+                      Dim eml As String = IO.File.ReadAllText(IO.Directory.GetFiles(outbox, "*.eml")(0))
+                      Assert.Contains("Subject: " & report.Text.Replace("*", ""), eml)
+                      Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Mean 12.5")), eml)
+                      Discard(report)
+                  End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("GALDANEX_OUTBOX", Nothing)
+            If IO.Directory.Exists(outbox) Then IO.Directory.Delete(outbox, True)
+        End Try
+    End Sub
+
 End Class
