@@ -624,6 +624,90 @@ Public Class DataBookTests
               End Sub)
     End Sub
 
+    ' ---- The same commands from the session explorer (frmMain passes the Sheet or Variable on)
+
+    ''' <summary>Selects node in the session tree, then item index of the list beside it, as a user's clicks do.</summary>
+    Private Shared Sub SelectInSession(ByVal node As Infragistics.Win.UltraWinTree.UltraTreeNode, ByVal index As Integer)
+        VST.fMainForm.treSession.SelectedNodes.Clear()
+        node.Selected = True
+        Dim item As ListViewItem = VST.fMainForm.lvwSession.Items(index)
+        item.Selected = True
+        VST.fMainForm.lvwSession.FocusedItem = item
+    End Sub
+
+    ''' <summary>A click on a session explorer command (frmMain's tool handler).</summary>
+    Private Shared Sub ClickSession(ByVal key As String)
+        GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools(key), Nothing)})
+    End Sub
+
+    <Fact>
+    Public Sub SessionSheetCopyPasteAsNewSheetAndDelete()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  SelectInSession(STAT.GetBookNodeFrom(book), 0)
+                  Assert.IsType(Of Sheet)(VST.fMainForm.lvwSession.SelectedItems(0).Tag)
+                  ClickSession("mnuEditCopySession")
+                  ProgramFixture.Answer(Of frmSheetPaste)(Sub(f)
+                                                             f.txtSheetName.Text = "Copy"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuEditPasteSheet")
+                  Assert.Equal(4, book.vspBook.Sheets.Count)
+                  Assert.Equal("Copy", book.vspBook.Sheets(3).SheetName)
+                  Assert.Equal(9.0, CDbl(book.vspBook.Sheets(3).GetValue(2, 0)))
+                  Assert.Equal(5.0, CDbl(book.vspBook.Sheets(3).GetValue(2, 1)))
+                  Dim first As SheetView = book.vspBook.Sheets(0)
+                  SelectInSession(STAT.GetBookNodeFrom(book), 0)
+                  AnswerMessage(DialogResult.Yes)
+                  ClickSession("mnuEditDeleteSheetSession")
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+                  Assert.DoesNotContain(first, book.vspBook.Sheets.Cast(Of SheetView))
+                  Assert.Equal(3, STAT.GetBookNodeFrom(book).Nodes.Count)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionVariableDeleteRemovesItsColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  SelectInSession(STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)), 0)
+                  Assert.IsType(Of Variable)(VST.fMainForm.lvwSession.SelectedItems(0).Tag)
+                  ClickSession("mnuEditDeleteSession")
+                  With book.vspBook.Sheets(0)
+                      Assert.Equal("y", .Columns(0).Label)
+                      Assert.Equal(3.0, CDbl(.GetValue(1, 0)))
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionSheetExportUsesSheetName()
+        Dim file As String = TempFile(".txt")
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  book.vspBook.Sheets(1).SetValue(0, 0, 42)
+                  SelectInSession(STAT.GetBookNodeFrom(book), 1)
+                  Dim proposed As String = Nothing
+                  AnswerNamed("DialogForm", Sub(f)
+                                                Dim t As Type = GetType(FileDialog)
+                                                Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                                Dim box As ComboBox = DirectCast(t.GetField("fileNameComboBox", fl).GetValue(OwnerOf(f)), ComboBox)
+                                                proposed = box.Text
+                                                box.Text = file
+                                                DirectCast(t.GetField("openSaveButton", fl).GetValue(OwnerOf(f)), Button).PerformClick()
+                                            End Sub)
+                  AnswerMessage(DialogResult.Yes)
+                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
+                  ClickSession("mnuFileExportSession")
+                  Assert.Equal(book.vspBook.Sheets(1).SheetName, proposed)
+                  Assert.Equal("42", IO.File.ReadAllText(file).Trim())
+                  Discard(book)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
     ' ---- The report window's own commands (frmReport)
 
     Private Shared Sub ClickReport(ByVal report As frmReport, ByVal key As String)
