@@ -305,6 +305,30 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub UndoTakesBackTypedCell()
+        Dim book As frmBook = Nothing, cell As Drawing.Point
+        P.Run(Sub()
+                  book = NewBook()
+                  cell = book.vspBook.PointToScreen(New Drawing.Point(60, 42))
+              End Sub)
+        ' Typed as a user does (xdotool), the program's message loop running: a click into cell
+        ' A2, then 7 and Enter.
+        Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 7", cell.X, cell.Y))
+        Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal(7.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
+                  Click(book, "mnuEditUndo")
+                  Assert.Equal(4.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    Private Shared Sub Xdotool(ByVal args As String)
+        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Threading.Thread.Sleep(500)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesSelectedColumnOrRowEraseClears()
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
