@@ -476,6 +476,45 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub FontSizeAndNameFromFormattingBar()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  Sv.ClearSelection() : Sv.SetActiveCell(0, 0) : Sv.AddSelection(0, 0, 2, 1)
+                  Dim size As ToolStripComboBox = FindCombo(VST.fMainForm, "72")
+                  size.SelectedIndex = size.Items.IndexOf("14")
+                  CloseUp(size)
+                  Assert.Equal(14.0F, Sv.Cells(1, 0).Font.Size)
+                  Assert.Null(Sv.Cells(2, 0).Font)
+                  Dim name As ToolStripComboBox = FindCombo(VST.fMainForm, "DejaVu Sans")
+                  name.SelectedIndex = name.Items.IndexOf("DejaVu Sans")
+                  CloseUp(name)
+                  Assert.Equal("DejaVu Sans", Sv.Cells(1, 0).Font.Name)
+                  Assert.Equal(14.0F, Sv.Cells(1, 0).Font.Size)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ''' <summary>The combo box of the main window's toolbars whose list holds item.</summary>
+    Private Shared Function FindCombo(ByVal c As Control, ByVal item As String) As ToolStripComboBox
+        If TypeOf c Is ToolStrip Then
+            For Each i As ToolStripItem In DirectCast(c, ToolStrip).Items
+                If TypeOf i Is ToolStripComboBox AndAlso DirectCast(i, ToolStripComboBox).Items.Contains(item) Then Return DirectCast(i, ToolStripComboBox)
+            Next
+        End If
+        For Each child As Control In c.Controls
+            Dim found As ToolStripComboBox = FindCombo(child, item)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The list of a toolbar combo box closes after the user's choice.</summary>
+    Private Shared Sub CloseUp(ByVal combo As ToolStripComboBox)
+        GetType(ToolStripComboBox).GetMethod("OnDropDownClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
     Public Sub BoldItalicUnderlineAndAlignmentButtons()
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
