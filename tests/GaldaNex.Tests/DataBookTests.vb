@@ -176,20 +176,28 @@ Public Class DataBookTests
 
 
     <Fact>
-    Public Sub PrintShowsPrintDialogForActiveSheet()
+    Public Sub PrintActiveSheetThroughPrintDialog()
         If NoPrinter() Then Return
+        ' cups-pdf writes each job as a PDF into ~/PDF.
+        Dim pdfs As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As Integer = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Length, 0)
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
                   Dim docName As String = Nothing
                   AnswerNamed("DialogForm", Sub(f)
                                                 docName = DirectCast(OwnerOf(f), PrintDialog).Document.DocumentName
-                                                f.DialogResult = DialogResult.Cancel
+                                                f.DialogResult = DialogResult.OK
                                             End Sub)
                   Click(book, "mnuFilePrint")
                   Assert.Equal(book.vspBook.ActiveSheet.SheetName, docName)
                   Assert.False(book.vspBook.ActiveSheet.PrintInfo.Preview)
                   Discard(book)
               End Sub)
+        Dim until As Date = Now.AddSeconds(15)
+        Do While Now < until AndAlso If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Length, 0) = before
+            Threading.Thread.Sleep(200)
+        Loop
+        Assert.True(IO.Directory.GetFiles(pdfs).Length > before)
     End Sub
 
     <Fact>
