@@ -130,7 +130,7 @@ Public Class DataBookTests
                   AnswerMessage(DialogResult.Yes)
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
                   Click(book, "mnuFileExport")
-                  Assert.True(IO.File.Exists(file), VST.fMainForm.rtfMessages.Text & String.Join(",", IO.Directory.GetFiles(IO.Path.GetTempPath, "book*")))
+                  Assert.True(IO.File.Exists(file))
                   Assert.NotEqual(file, book.FileName)
                   AnswerFile(file)
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
