@@ -130,7 +130,7 @@ Public Class DataBookTests
                   AnswerMessage(DialogResult.Yes)
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
                   Click(book, "mnuFileExport")
-                  Assert.True(IO.File.Exists(file), VST.fMainForm.rtfMessages.Text & String.Join(",", IO.Directory.GetFiles(IO.Path.GetTempPath, "book*")))
+                  Assert.True(IO.File.Exists(file))
                   Assert.NotEqual(file, book.FileName)
                   AnswerFile(file)
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
@@ -176,20 +176,28 @@ Public Class DataBookTests
 
 
     <Fact>
-    Public Sub PrintShowsPrintDialogForActiveSheet()
+    Public Sub PrintActiveSheetThroughPrintDialog()
         If NoPrinter() Then Return
+        ' cups-pdf writes each job as a PDF into ~/PDF.
+        Dim pdfs As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As Integer = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Length, 0)
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
                   Dim docName As String = Nothing
                   AnswerNamed("DialogForm", Sub(f)
                                                 docName = DirectCast(OwnerOf(f), PrintDialog).Document.DocumentName
-                                                f.DialogResult = DialogResult.Cancel
+                                                f.DialogResult = DialogResult.OK
                                             End Sub)
                   Click(book, "mnuFilePrint")
                   Assert.Equal(book.vspBook.ActiveSheet.SheetName, docName)
                   Assert.False(book.vspBook.ActiveSheet.PrintInfo.Preview)
                   Discard(book)
               End Sub)
+        Dim until As Date = Now.AddSeconds(15)
+        Do While Now < until AndAlso If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Length, 0) = before
+            Threading.Thread.Sleep(200)
+        Loop
+        Assert.True(IO.Directory.GetFiles(pdfs).Length > before)
     End Sub
 
     <Fact>
@@ -302,6 +310,30 @@ Public Class DataBookTests
                   Assert.True(book.ChangeMade)
                   Discard(book)
               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UndoTakesBackTypedCell()
+        Dim book As frmBook = Nothing, cell As Drawing.Point
+        P.Run(Sub()
+                  book = NewBook()
+                  cell = book.vspBook.PointToScreen(New Drawing.Point(60, 42))
+              End Sub)
+        ' Typed as a user does (xdotool), the program's message loop running: a click into cell
+        ' A2, then 7 and Enter.
+        Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 7", cell.X, cell.Y))
+        Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal(7.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
+                  Click(book, "mnuEditUndo")
+                  Assert.Equal(4.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    Private Shared Sub Xdotool(ByVal args As String)
+        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Threading.Thread.Sleep(500)
     End Sub
 
     <Fact>
@@ -449,6 +481,45 @@ Public Class DataBookTests
                   Assert.Null(book.vspBook.ActiveSheet.Cells(2, 0).Font)
                   Discard(book)
               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FontSizeAndNameFromFormattingBar()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim Sv As SheetView = book.vspBook.ActiveSheet
+                  Sv.ClearSelection() : Sv.SetActiveCell(0, 0) : Sv.AddSelection(0, 0, 2, 1)
+                  Dim size As ToolStripComboBox = FindCombo(VST.fMainForm, "72")
+                  size.SelectedIndex = size.Items.IndexOf("14")
+                  CloseUp(size)
+                  Assert.Equal(14.0F, Sv.Cells(1, 0).Font.Size)
+                  Assert.Null(Sv.Cells(2, 0).Font)
+                  Dim name As ToolStripComboBox = FindCombo(VST.fMainForm, "DejaVu Sans")
+                  name.SelectedIndex = name.Items.IndexOf("DejaVu Sans")
+                  CloseUp(name)
+                  Assert.Equal("DejaVu Sans", Sv.Cells(1, 0).Font.Name)
+                  Assert.Equal(14.0F, Sv.Cells(1, 0).Font.Size)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    ''' <summary>The combo box of the main window's toolbars whose list holds item.</summary>
+    Private Shared Function FindCombo(ByVal c As Control, ByVal item As String) As ToolStripComboBox
+        If TypeOf c Is ToolStrip Then
+            For Each i As ToolStripItem In DirectCast(c, ToolStrip).Items
+                If TypeOf i Is ToolStripComboBox AndAlso DirectCast(i, ToolStripComboBox).Items.Contains(item) Then Return DirectCast(i, ToolStripComboBox)
+            Next
+        End If
+        For Each child As Control In c.Controls
+            Dim found As ToolStripComboBox = FindCombo(child, item)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The list of a toolbar combo box closes after the user's choice.</summary>
+    Private Shared Sub CloseUp(ByVal combo As ToolStripComboBox)
+        GetType(ToolStripComboBox).GetMethod("OnDropDownClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, New Object() {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -622,6 +693,242 @@ Public Class DataBookTests
                   Assert.Contains(": Sum = 14", text)
                   Discard(book)
               End Sub)
+    End Sub
+
+    ' ---- The same commands from the session explorer (frmMain passes the Sheet or Variable on)
+
+    ''' <summary>Selects node in the session tree, then item index of the list beside it, as a user's clicks do.</summary>
+    Private Shared Sub SelectInSession(ByVal node As Infragistics.Win.UltraWinTree.UltraTreeNode, ByVal index As Integer)
+        VST.fMainForm.treSession.SelectedNodes.Clear()
+        node.Selected = True
+        Dim item As ListViewItem = VST.fMainForm.lvwSession.Items(index)
+        item.Selected = True
+        VST.fMainForm.lvwSession.FocusedItem = item
+    End Sub
+
+    ''' <summary>A click on a session explorer command (frmMain's tool handler).</summary>
+    Private Shared Sub ClickSession(ByVal key As String)
+        GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools(key), Nothing)})
+    End Sub
+
+    <Fact>
+    Public Sub SessionSheetCopyPasteAsNewSheetAndDelete()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  SelectInSession(STAT.GetBookNodeFrom(book), 0)
+                  Assert.IsType(Of Sheet)(VST.fMainForm.lvwSession.SelectedItems(0).Tag)
+                  ClickSession("mnuEditCopySession")
+                  ProgramFixture.Answer(Of frmSheetPaste)(Sub(f)
+                                                             f.txtSheetName.Text = "Copy"
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuEditPasteSheet")
+                  Assert.Equal(4, book.vspBook.Sheets.Count)
+                  Assert.Equal("Copy", book.vspBook.Sheets(3).SheetName)
+                  Assert.Equal(9.0, CDbl(book.vspBook.Sheets(3).GetValue(2, 0)))
+                  Assert.Equal(5.0, CDbl(book.vspBook.Sheets(3).GetValue(2, 1)))
+                  Dim first As SheetView = book.vspBook.Sheets(0)
+                  SelectInSession(STAT.GetBookNodeFrom(book), 0)
+                  AnswerMessage(DialogResult.Yes)
+                  ClickSession("mnuEditDeleteSheetSession")
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+                  Assert.DoesNotContain(first, book.vspBook.Sheets.Cast(Of SheetView))
+                  Assert.Equal(3, STAT.GetBookNodeFrom(book).Nodes.Count)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionVariableDeleteRemovesItsColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  SelectInSession(STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)), 0)
+                  Assert.IsType(Of Variable)(VST.fMainForm.lvwSession.SelectedItems(0).Tag)
+                  ClickSession("mnuEditDeleteSession")
+                  With book.vspBook.Sheets(0)
+                      Assert.Equal("y", .Columns(0).Label)
+                      Assert.Equal(3.0, CDbl(.GetValue(1, 0)))
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionSheetExportUsesSheetName()
+        Dim file As String = TempFile(".txt")
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  book.vspBook.Sheets(1).SetValue(0, 0, 42)
+                  SelectInSession(STAT.GetBookNodeFrom(book), 1)
+                  Dim proposed As String = Nothing
+                  AnswerNamed("DialogForm", Sub(f)
+                                                Dim t As Type = GetType(FileDialog)
+                                                Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                                Dim box As ComboBox = DirectCast(t.GetField("fileNameComboBox", fl).GetValue(OwnerOf(f)), ComboBox)
+                                                proposed = box.Text
+                                                box.Text = file
+                                                DirectCast(t.GetField("openSaveButton", fl).GetValue(OwnerOf(f)), Button).PerformClick()
+                                            End Sub)
+                  AnswerMessage(DialogResult.Yes)
+                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
+                  ClickSession("mnuFileExportSession")
+                  Assert.Equal(book.vspBook.Sheets(1).SheetName, proposed)
+                  Assert.Equal("42", IO.File.ReadAllText(file).Trim())
+                  Discard(book)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    ' ---- The report window's own commands (frmReport)
+
+    Private Shared Sub ClickReport(ByVal report As frmReport, ByVal key As String)
+        report.tlbChildManager_ToolClick(report.tlbChildManager, New ToolClickEventArgs(report.tlbChildManager.Tools(key), Nothing))
+    End Sub
+
+    Private Shared Function NewReport(ByVal text As String) As frmReport
+        Dim report As frmReport = VST.fMainForm.NewReport(True)
+        report.rtfReport.Text = text
+        Return report
+    End Function
+
+    Private Shared Sub Discard(ByVal report As frmReport)
+        report.ChangeMade = False
+        report.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReportSaveAsVsrAndOpenAgain()
+        Dim file As String = TempFile(".vsr")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean" & vbTab & "12.5")
+                  report.Summary.Title = "Heights"
+                  AnswerFile(file)
+                  ClickReport(report, "mnuFileSaveAs")
+                  Assert.True(IO.File.Exists(file))
+                  Assert.Equal(file, report.FileName)
+                  Assert.False(report.ChangeMade)
+                  report.Close()
+                  Dim again As frmReport = DirectCast(VST.fMainForm.OpenDocument(file), frmReport)
+                  Assert.Equal("Mean" & vbTab & "12.5", again.rtfReport.Text.TrimEnd())
+                  Assert.Equal("Heights", again.Summary.Title)
+                  Discard(again)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportExportTxt()
+        Dim file As String = TempFile(".txt")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean" & vbTab & "12.5")
+                  AnswerFile(file)
+                  AnswerMessage(DialogResult.Yes)
+                  ClickReport(report, "mnuFileExport")
+                  Assert.Equal("Mean" & vbTab & "12.5", IO.File.ReadAllText(file).TrimEnd())
+                  Assert.NotEqual(file, report.FileName)
+                  Discard(report)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportFindAndReplaceAll()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("n = 12, mean = 12.5")
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "mean"
+                                                        f.cmdNext.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  ClickReport(report, "mnuEditFind")
+                  Assert.Equal(8, report.rtfReport.SelectionStart)
+                  Assert.Equal("mean", report.rtfReport.SelectedText)
+                  ProgramFixture.Answer(Of frmFind)(Sub(f)
+                                                        f.cboFind.Text = "12"
+                                                        f.cboReplace.Text = "14"
+                                                        f.cmdReplaceAll.PerformClick()
+                                                        f.cmdClose.PerformClick()
+                                                    End Sub)
+                  AnswerMessage(DialogResult.OK)
+                  ClickReport(report, "mnuEditFindReplace")
+                  Assert.Equal("n = 14, mean = 14.5", report.rtfReport.Text)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportFontOfSelection()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  report.rtfReport.Select(0, 4)
+                  AnswerNamed("DialogForm", Sub(f)
+                                                DirectCast(OwnerOf(f), FontDialog).Font = New Font(FontFamily.GenericSansSerif, 16, FontStyle.Italic)
+                                                DirectCast(FindControl(f, "OK"), Button).PerformClick()
+                                            End Sub)
+                  ClickReport(report, "mnuFormatFont")
+                  Assert.Equal(16.0F, report.rtfReport.SelectionFont.Size)
+                  Assert.True(report.rtfReport.SelectionFont.Italic)
+                  report.rtfReport.Select(6, 2)
+                  Assert.NotEqual(16.0F, report.rtfReport.SelectionFont.Size)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportZoomDialogAndZoomInOut()
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  ProgramFixture.Answer(Of frmZoom)(Sub(f)
+                                                        f.optZoom75.Checked = True
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  ClickReport(report, "mnuViewZoom")
+                  Assert.Equal(0.75F, report.rtfReport.ZoomFactor)
+                  ClickReport(report, "mnuViewZoomIn")
+                  Assert.Equal(1.0F, report.rtfReport.ZoomFactor)
+                  ClickReport(report, "mnuViewZoomOut")
+                  ClickReport(report, "mnuViewZoomOut")
+                  Assert.Equal(0.5F, report.rtfReport.ZoomFactor)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportPropertiesShowFile()
+        Dim file As String = TempFile(".vsr")
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  AnswerFile(file)
+                  ClickReport(report, "mnuFileSaveAs")
+                  Dim shown As String = Nothing
+                  ProgramFixture.Answer(Of frmFileProperty)(Sub(f)
+                                                                shown = f.txtFile.Text & "|" & f.txtLocation.Text
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  ClickReport(report, "mnuFileProperties")
+                  Assert.Equal(IO.Path.GetFileName(file) & "|" & IO.Path.GetDirectoryName(file), shown)
+                  Discard(report)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSendToRecipient()
+        Dim outbox As String = IO.Path.Combine(IO.Path.GetTempPath, "outbox" & Guid.NewGuid.ToString("N"))
+        Environment.SetEnvironmentVariable("GALDANEX_OUTBOX", outbox)
+        Try
+            P.Run(Sub()
+                      Dim report As frmReport = NewReport("Mean 12.5")
+                      ClickReport(report, "mnuFileSendRecipient")
+                      Dim eml As String = IO.File.ReadAllText(IO.Directory.GetFiles(outbox, "*.eml")(0))
+                      Assert.Contains("Subject: " & report.Text.Replace("*", ""), eml)
+                      Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("Mean 12.5")), eml)
+                      Discard(report)
+                  End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("GALDANEX_OUTBOX", Nothing)
+            If IO.Directory.Exists(outbox) Then IO.Directory.Delete(outbox, True)
+        End Try
     End Sub
 
 End Class
