@@ -1930,7 +1930,7 @@ Public Module STAT
                 ElseIf TypeOf .Items(Index) Is XData Then
                     Label.Text = CType(.Items(Index), XData).Text
                 End If
-                Width = Math.Max(Width, Label.Width)
+                Width = Math.Max(Width, Label.PreferredWidth)
             Next
             If .Items.Count > .MaxDropDownItems Then
                 Width += 18
