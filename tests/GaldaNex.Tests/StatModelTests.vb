@@ -161,12 +161,13 @@ Public Class StatModelTests
         Ctl(Of Button)(f, "cmdInsertData").PerformClick()
     End Sub
 
-    ' x = 1..5, y = 2 4 5 4 5, z = 5 3 4 2 1: r(y,x) = 0.7745967 (t = 2.1213, 3 df, two-sided
-    ' p = 0.1240271), population covariance 1.2; r(z,x) = −0.9, p = 0.0373861; r(z,y) = −0.6454972.
+    ' x = 1..5 and a sixth row without x; y = 2 4 5 4 5 7, z = 5 3 4 2 1 9. Pairs with x use the
+    ' 5 complete rows: r(y,x) = 0.7745967 (t = 2.1213, 3 df, two-sided p = 0.1240271), population
+    ' covariance 1.2; r(z,x) = −0.9, p = 0.0373861. r(z,y) uses all 6: 0.4303315, p = 0.3943483.
     <Fact>
     Public Sub CorrelationMatrix()
         P.Run(Sub()
-                  Dim book As frmBook = NewBook({New Object() {1, 2, 5}, New Object() {2, 4, 3}, New Object() {3, 5, 4}, New Object() {4, 4, 2}, New Object() {5, 5, 1}})
+                  Dim book As frmBook = NewBook({New Object() {1, 2, 5}, New Object() {2, 4, 3}, New Object() {3, 5, 4}, New Object() {4, 4, 2}, New Object() {5, 5, 1}, New Object() {Nothing, 7, 9}})
                   ProgramFixture.Answer(Of frmRegressionBivariateCoor)(
                       Sub(f)
                           f.cboDigitsAfterDecimal.SelectedIndex = 9
@@ -184,19 +185,20 @@ Public Class StatModelTests
                   Assert.Equal(0.1240271, cells(1)(0), 6)
                   Assert.Equal(1.2, cells(2)(0), 6)
                   Assert.Equal(5, cells(3)(0))
-                  Assert.Equal({-0.9, -0.6454972}, cells(5), New RoundedComparer(6))
-                  Assert.Equal(0.0373861, cells(6)(0), 6)
+                  Assert.Equal({-0.9, 0.4303315}, cells(5), New RoundedComparer(6))
+                  Assert.Equal({0.0373861, 0.3943483}, cells(6), New RoundedComparer(6))
+                  Assert.Equal({5.0, 6.0}, cells(8))
               End Sub)
     End Sub
 
-    Private Class RoundedComparer
+    Private Class RoundedComparer ' equal to within half a unit of the given decimal place
         Implements IEqualityComparer(Of Double)
         Private ReadOnly m_Digits As Integer
         Public Sub New(ByVal digits As Integer)
             m_Digits = digits
         End Sub
         Public Overloads Function Equals(ByVal x As Double, ByVal y As Double) As Boolean Implements IEqualityComparer(Of Double).Equals
-            Return Math.Round(x, m_Digits) = Math.Round(y, m_Digits)
+            Return Math.Abs(x - y) < 0.5 * 10 ^ -m_Digits
         End Function
         Public Overloads Function GetHashCode(ByVal obj As Double) As Integer Implements IEqualityComparer(Of Double).GetHashCode
             Return 0
