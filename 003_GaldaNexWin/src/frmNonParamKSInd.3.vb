@@ -356,9 +356,9 @@ Partial Public Class frmNonParamKSInd
                 FarSheet.ColumnCount = 10
 
                 For h As Integer = 0 To 2
-                    ' A series holds at most two values per sheet row, hence 2 × RowCount slots.
-                    ' Index 0 of dy is not a group; the groups are 1 and 2.
-                    ReDim dy(h)(2 * FarSheet.RowCount - 1)
+                    ' A series holds at most two values per sheet row, hence 2 × RowCount slots
+                    ' after slot 0. Index 0 of dy is not a group; the groups are 1 and 2.
+                    ReDim dy(h)(2 * FarSheet.RowCount)
                 Next h
 
                 ' Create array to hold data in fistr column of slot FA datset

@@ -393,7 +393,7 @@ Partial Public Class frmNonParamKSOne
                             ' 0.25 = 0.05.
                             For iStart = 1 To iRowLast
                                 d = Val(dData(iStart - 1))
-                                p = oMath.betainverse(d, m_Distribution.ParamValue(0), m_Distribution.ParamValue(1))
+                                p = MathNet.Numerics.Distributions.Beta.CDF(m_Distribution.ParamValue(0), m_Distribution.ParamValue(1), d)
                                 d = p - iStart / iRowLast + 1 / iRowLast
                                 If d > dDMin Then
                                     dDMin = d

@@ -625,17 +625,17 @@ Partial Public Class frmNonParamRhoK
                         ' 0.301 = 0.60.
                         dProb = CType(pbl.NormalCDF(-Math.Abs(dVal), 0, 1), Double)
                         dProb = 2 * dProb
-                        bReject = dProb > (dAlpha / 2) And dProb < (1 - (dAlpha / 2))
+                        bReject = dProb < dAlpha
 
                     Case STAT.AlternativeHypothesis.RightSided
                         ' For a right-sided test the p-value is the upper tail, Phi(-z). For a
                         ' left-sided test it is Phi(z).
                         dProb = CType(pbl.NormalCDF(-dVal, 0, 1), Double)
-                        bReject = dProb > dAlpha
+                        bReject = dProb < dAlpha
 
                     Case STAT.AlternativeHypothesis.LeftSided
                         dProb = CType(pbl.NormalCDF(dVal, 0, 1), Double)
-                        bReject = dProb > dAlpha
+                        bReject = dProb < dAlpha
 
                 End Select
 

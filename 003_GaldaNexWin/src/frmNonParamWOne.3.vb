@@ -167,6 +167,7 @@ Partial Public Class frmNonParamWOne
 
                 '--> Create Data Object
                 With test
+                    .Mean = CVal(txtMean.Text)
                     If rdbHypLeftSided.Checked Then
                         'VAR TEST ONE TAIL Ha ...X1 < X2
                         .Hypothesis = STAT.AlternativeHypothesis.LeftSided

@@ -1,0 +1,254 @@
+Imports GaldaNex.Win
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The nonparametric tests, each from the data book's Statistics menu, checked against values
+''' worked out by hand.
+''' </summary>
+<Collection("Program")>
+Public Class StatNonParamTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    ''' <summary>A new data book whose first sheet holds the columns given.</summary>
+    Private Shared Function NewBook(ParamArray ByVal cols As Double()()) As frmBook
+        Dim book As frmBook = VST.fMainForm.NewDataBook(True, 3)
+        For j As Integer = 0 To cols.Length - 1
+            For i As Integer = 0 To cols(j).Length - 1
+                book.vspBook.ActiveSheet.SetValue(i, j, cols(j)(i))
+            Next
+        Next
+        Return book
+    End Function
+
+    ''' <summary>Moves the first variable of the list of variables with the button given.</summary>
+    Private Shared Sub Take(ByVal lst As ListBox, ByVal btn As Button)
+        lst.ClearSelected()
+        lst.SetSelected(0, True)
+        btn.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks the book's menu command; returns the text of the report it shows.</summary>
+    Private Shared Function Click(ByVal book As frmBook, ByVal key As String) As String
+        Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+        book.tlbChildManager_ToolClick(book, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+        Dim msg As String = VST.fMainForm.rtfMessages.Text.Substring(msgs)
+        Assert.True(msg = "", msg)
+        Dim rpt As frmReport = TryCast(VST.fMainForm.ActiveMdiChild, frmReport)
+        Assert.NotNull(rpt)
+        Return rpt.rtfReport.Text
+    End Function
+
+    ''' <summary>The number after the nth report line whose label (the text before its tab) is label.</summary>
+    Private Shared Function Value(ByVal text As String, ByVal label As String, Optional ByVal nth As Integer = 0) As Double
+        Dim line As String = text.Split(ControlChars.Lf).Where(Function(l) l.Contains(ControlChars.Tab) AndAlso l.Split(ControlChars.Tab)(0).Trim = label).ElementAt(nth)
+        Return Double.Parse(line.Split(ControlChars.Tab).Last.Trim, Globalization.CultureInfo.CurrentCulture)
+    End Function
+
+    <Fact>
+    Public Sub Chi2GoodnessOfFit()
+        P.Run(Sub()
+                  ' Counts 10, 20, 30 against 20 each: chi2 = (100 + 0 + 100) / 20 = 10, df 2, p = exp(-5).
+                  Dim book As frmBook = NewBook(Enumerable.Repeat(1.0, 10).Concat(Enumerable.Repeat(2.0, 20)).Concat(Enumerable.Repeat(3.0, 30)).ToArray)
+                  ProgramFixture.Answer(Of frmNonParamChi2GOF)(Sub(f)
+                                                                  f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                  f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                  Take(f.lstVariable, f.cmdInsertData)
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamChi2GOF")
+                  Assert.Equal(10.0, Value(text, "Chi-square"), 5)
+                  Assert.Equal(2.0, Value(text, "Degrees of freedom"))
+                  Assert.Equal(Math.Exp(-5), Value(text, "P value"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SignTest()
+        P.Run(Sub()
+                  ' Differences 2, 1, 0, 2, 4, -1, 3, 2: 6 plus, 1 minus, the tie dropped; exact two-sided p = 2 * 8 / 128.
+                  Dim book As frmBook = NewBook({5, 7, 8, 6, 9, 4, 7, 8}, {3, 6, 8, 4, 5, 5, 4, 6})
+                  ProgramFixture.Answer(Of frmNonParamSign)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.chkExact.Checked = True
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamSign")
+                  Assert.Equal(6.0, Value(text, "Diff", 0))
+                  Assert.Equal(1.0, Value(text, "Diff", 1))
+                  Assert.Equal(0.125, Value(text, "P value"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WilcoxonOneSample()
+        P.Run(Sub()
+                  ' Against 10: |d| 2 2 3 4 1 3 5 6 1 3, ranks with ties 3.5 3.5 6 8 1.5 6 9 10 1.5 6; W+ = 44, W- = 11.
+                  Dim book As frmBook = NewBook({12, 8, 13, 14, 11, 7, 15, 16, 9, 13})
+                  ProgramFixture.Answer(Of frmNonParamWOne)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertData)
+                                                               f.txtMean.Text = "10"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamWOne")
+                  ' The report gives the signed rank sum W+ - W- = 33 and z = 33 / sqrt(sum of squared ranks = 382).
+                  Assert.Equal(10.0, Value(text, "Value expected"))
+                  Assert.Equal(33.0, Value(text, "Rank sum"), 5)
+                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
+                  Assert.Equal(0.091329, Value(text, "P value"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WilcoxonPaired()
+        P.Run(Sub()
+                  ' Same differences as the one-sample case: W+ = 44, W- = 11.
+                  Dim book As frmBook = NewBook({12, 8, 13, 14, 11, 7, 15, 16, 9, 13}, {10, 10, 10, 10, 10, 10, 10, 10, 10, 10})
+                  ProgramFixture.Answer(Of frmNonParamWPair)(Sub(f)
+                                                                f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                Take(f.lstVariable, f.cmdInsertVariable1)
+                                                                Take(f.lstVariable, f.cmdInsertVariable2)
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamWPair")
+                  Assert.Equal(2.5, Value(text, "Median difference"), 5)
+                  Assert.Equal(33.0, Value(text, "Rank sum"), 5)
+                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MannWhitney()
+        P.Run(Sub()
+                  ' Ranks 1 2.5 4 6 | 2.5 5 7 8 9: R1 = 13.5, U1 = 13.5 - 10 = 3.5, U2 = 16.5.
+                  Dim book As frmBook = NewBook({1, 3, 5, 7}, {3, 6, 8, 9, 10})
+                  ProgramFixture.Answer(Of frmNonParamMW)(Sub(f)
+                                                             f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                             f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                             Take(f.lstVariable, f.cmdInsertVariable1)
+                                                             Take(f.lstVariable, f.cmdInsertVariable2)
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamMW")
+                  ' z with the ties correction: var = 20 / 12 * (10 - 6 / 72), z = (3.5 - 10) / sqrt(var).
+                  Assert.Equal(3.5, Value(text, "Statistic u"), 5)
+                  Assert.Equal(13.5, Value(text, "Statistic w"), 5)
+                  Assert.Equal(-6.5 / Math.Sqrt(20 / 12 * (10 - 6 / 72)), Value(text, "Statistic z"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KruskalWallis()
+        P.Run(Sub()
+                  ' Rank sums 6, 15, 24: H = 12 / 90 * (12 + 75 + 192) - 30 = 7.2, df 2, p = exp(-3.6).
+                  Dim book As frmBook = NewBook({1, 2, 3}, {4, 5, 6}, {7, 8, 9})
+                  ProgramFixture.Answer(Of frmNonParamKW)(Sub(f)
+                                                             f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                             f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                             Take(f.lstVariable, f.cmdInsertData)
+                                                             Take(f.lstVariable, f.cmdInsertData)
+                                                             Take(f.lstVariable, f.cmdInsertData)
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamKW")
+                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+                  Assert.Equal(Math.Exp(-3.6), Value(text, "P value"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KolmogorovSmirnovOneSampleBeta()
+        P.Run(Sub()
+                  ' Beta(2, 1) has F(x) = x^2: F = .01 .16 .49 .81; D+ = max(i/4 - F) = .34, D- = max(F - (i-1)/4) = .06.
+                  Dim book As frmBook = NewBook({0.1, 0.4, 0.7, 0.9})
+                  ProgramFixture.Answer(Of frmNonParamKSOne)(Sub(f)
+                                                                f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                Take(f.lstVariable, f.cmdInsertData)
+                                                                f.cboDistribution.SelectedIndex = 0
+                                                                ' The parameters are taken as the user leaves each box.
+                                                                f.tabOptions.SelectedTab = f.tbpHypothesis
+                                                                f.txtParam0.Focus()
+                                                                f.txtParam0.Text = "2"
+                                                                f.txtParam1.Focus()
+                                                                f.txtParam1.Text = "1"
+                                                                f.cmdOK.Focus()
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamKSOne")
+                  Assert.Equal(0.34, Value(text, "Max diff +"), 5)
+                  Assert.Equal(0.06, Value(text, "Max diff -"), 5)
+                  Assert.Equal(0.34, Value(text, "D statistic"), 5)
+                  ' The exact two-sided 5% critical value for n = 4.
+                  Assert.Equal(0.624, Value(text, "Critical"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KolmogorovSmirnovTwoSamples()
+        P.Run(Sub()
+                  ' Three 3s across both samples: at 3 the d.f.s are 1 and 0.25, D = 0.75.
+                  Dim book As frmBook = NewBook({1, 2, 3, 3}, {3, 5, 6, 7})
+                  ProgramFixture.Answer(Of frmNonParamKSInd)(Sub(f)
+                                                                f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                Take(f.lstVariable, f.cmdInsertVariable1)
+                                                                Take(f.lstVariable, f.cmdInsertVariable2)
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamKSInd")
+                  Assert.Equal(0.75, Value(text, "D statistic"), 5)
+                  Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical"), 4)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpearmanRho()
+        P.Run(Sub()
+                  ' d = -1 1 -1 1 0: rho = 1 - 6 * 4 / (5 * 24) = 0.8.
+                  Dim book As frmBook = NewBook({1, 2, 3, 4, 5}, {2, 1, 4, 3, 5})
+                  ProgramFixture.Answer(Of frmNonParamRhoS)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamRhoS")
+                  Assert.Equal(0.8, Value(text, "Statistic rho"), 5)
+                  Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "Statistic t"), 5)
+                  Assert.Equal(0.104088, Value(text, "P value"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KendallTau()
+        P.Run(Sub()
+                  ' 8 concordant, 2 discordant pairs of 10: tau = 0.6.
+                  Dim book As frmBook = NewBook({1, 2, 3, 4, 5}, {2, 1, 4, 3, 5})
+                  ProgramFixture.Answer(Of frmNonParamRhoK)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamRhoK")
+                  ' z = S / sqrt(n(n - 1)(2n + 5) / 18) = 6 / sqrt(50 / 3); p = 0.1416 keeps the null hypothesis.
+                  Assert.Equal(6.0, Value(text, "Statistic k"))
+                  Assert.Equal(0.6, Value(text, "Statistic tau"), 5)
+                  Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "Statistic t"), 5)
+                  Assert.Equal(0.141645, Value(text, "P value"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
+              End Sub)
+    End Sub
+End Class
