@@ -305,7 +305,7 @@ Test1:
                             ' k is the position of the factor value in the level list. It is
                             ' -1 when the value is not one of the levels; such rows are
                             ' counted in the total slot but left out of every group.
-                            k = Array.IndexOf(sState, .GetValue(i, nColumnDup))
+                            k = Array.IndexOf(sState, Convert.ToString(.GetValue(i, nColumnDup)))
                             ' Despite its name, nVarSampleSize stores each row's group index
                             ' (or -1). It is not a size.
                             nVarSampleSize(i) = k

@@ -633,7 +633,7 @@ Partial Public Class frmNonParamRhoS
                     End If
                     Select Case Alternative
                         Case STAT.AlternativeHypothesis.LeftSided
-                            Rejected = Not ((dblpvalue > (ConfidenceLevel / 2)) And (dblpvalue < (1 - (ConfidenceLevel / 2))))
+                            Rejected = (dblpvalue < ConfidenceLevel)
                         Case Else
                             Rejected = (dblpvalue < ConfidenceLevel)
                     End Select

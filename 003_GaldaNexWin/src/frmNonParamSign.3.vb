@@ -558,9 +558,10 @@ Partial Public Class frmNonParamSign
                     ' In exact mode the reported statistic is the count of positive differences.
                     strTempReport &= VST.mainres.GetString("test.stat.z") & vbTab & lngDelta1PlusDelta2 & vbCrLf
                     ' Exact mode uses Binomial(n, 0.5), with n counting only nonzero differences.
-                    ' The CDF is taken at n - plus, which by the symmetry of p = 0.5 equals P(X >=
-                    ' plus). Example: n 10, plus 8 gives CDF(2) = 56/1024, about 0.0547.
-                    dblPValue = CDbl(cMath.BinomialCDF(lngActual - lngDelta1PlusDelta2, lngActual, 0.5))
+                    ' The CDF is taken at n - max(plus, minus), which by the symmetry of p = 0.5 is
+                    ' the smaller tail, as in the normal approximation below. Example: n 10, plus 8
+                    ' gives CDF(2) = 56/1024, about 0.0547.
+                    dblPValue = CDbl(cMath.BinomialCDF(lngActual - Math.Max(lngDelta1MinusDelta2, lngDelta1PlusDelta2), lngActual, 0.5))
                     strTempReport &= "Distribution" & vbTab & VST.mainres.GetString("test.exact") & vbCrLf
                 Else
                     ' Normal approximation with ties dropped: z = -(max(plus, minus) - c - n/2) /

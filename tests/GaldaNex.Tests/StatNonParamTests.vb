@@ -251,4 +251,53 @@ Public Class StatNonParamTests
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
               End Sub)
     End Sub
+    <Fact>
+    Public Sub KruskalWallisByNumericFactor()
+        P.Run(Sub()
+                  ' The same groups as KruskalWallis, given as a response and a factor coded 1, 2, 3.
+                  Dim book As frmBook = NewBook({1, 2, 3, 4, 5, 6, 7, 8, 9}, {1, 1, 1, 2, 2, 2, 3, 3, 3})
+                  ProgramFixture.Answer(Of frmNonParamKW)(Sub(f)
+                                                             f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                             f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                             f.exbData.Groups("egpFactor").Selected = True
+                                                             Take(f.lstVariable, f.cmdInsertResponse)
+                                                             Take(f.lstVariable, f.cmdInsertFactor)
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamKW")
+                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DecisionsWithTheSmallerSideAndOneSided()
+        P.Run(Sub()
+                  ' Sign test, exact, the columns the other way round: 1 plus, 6 minus, p = 2 * 8 / 128 still.
+                  Dim book As frmBook = NewBook({3, 6, 8, 4, 5, 5, 4, 6}, {5, 7, 8, 6, 9, 4, 7, 8})
+                  ProgramFixture.Answer(Of frmNonParamSign)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.chkExact.Checked = True
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Assert.Equal(0.125, Value(Click(book, "mnuStatNonParamSign"), "P value"), 5)
+
+                  ' Spearman, left-sided: d = -3 -4 -2 2 2 5, rho = 1 - 6 * 62 / 210; t = -2.43 on 4 df, p = 0.036 < 5%.
+                  book = NewBook({1, 2, 3, 4, 5, 6}, {4, 6, 5, 2, 3, 1})
+                  ProgramFixture.Answer(Of frmNonParamRhoS)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.rdbHypLeftSided.Checked = True
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Dim text As String = Click(book, "mnuStatNonParamRhoS")
+                  Assert.Equal(1 - 6 * 62 / 210, Value(text, "Statistic rho"), 5)
+                  Assert.InRange(Value(text, "P value"), 0.025, 0.05)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is rejected", text)
+              End Sub)
+    End Sub
 End Class
