@@ -554,11 +554,7 @@ Partial Public Class frmNonParamKSInd
                     ' Counts number of equal values...
                     '-----------------------------------------------
                     If x(k) = x(k - 1) Then
-                        If iGroup(k) = iGroup(k - 1) Then
-                            dy(iGroup(k))(iRowIndex) = dy(iGroup(k))(iRowIndex) + 1
-                        Else
-                            dy(iGroup(k))(iRowIndex) = 1
-                        End If
+                        dy(iGroup(k))(iRowIndex) = dy(iGroup(k))(iRowIndex) + 1
                     Else
                         iRowIndex = iRowIndex + 1
                         dy(iGroup(k))(iRowIndex) = 1

@@ -196,8 +196,8 @@ Public Class StatNonParamTests
     <Fact>
     Public Sub KolmogorovSmirnovTwoSamples()
         P.Run(Sub()
-                  ' Three 3s across both samples: at 3 the d.f.s are 1 and 0.25, D = 0.75.
-                  Dim book As frmBook = NewBook({1, 2, 3, 3}, {3, 5, 6, 7})
+                  ' Ties across the samples (four 3s, two 2s): at 3 the d.f.s are 1 and 0.5, D = 0.5.
+                  Dim book As frmBook = NewBook({2, 3, 3, 3}, {4, 3, 4, 2})
                   ProgramFixture.Answer(Of frmNonParamKSInd)(Sub(f)
                                                                 f.cboDigitsAfterDecimal.SelectedIndex = 7
                                                                 f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
@@ -206,7 +206,7 @@ Public Class StatNonParamTests
                                                                 f.cmdOK.PerformClick()
                                                             End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKSInd")
-                  Assert.Equal(0.75, Value(text, "D statistic"), 5)
+                  Assert.Equal(0.5, Value(text, "D statistic"), 5)
                   Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical"), 4)
               End Sub)
     End Sub
