@@ -13,7 +13,7 @@ Imports GaldaNex.Registration
 Partial Public Class frmChartWizard
     Inherits System.Windows.Forms.Form
     
-    Private Sub frmChartWizard_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmChartWizard_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
         m_Loading = False
     End Sub
 

@@ -87,7 +87,12 @@ Public Class MultivariateChartTests
                   For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
                       Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
                   Next
+                  ' The plot is a chart document like any other: saved, closed, opened again.
+                  Dim opened As frmChart = SaveCloseOpen(chart)
+                  Assert.Equal("Biplot 1", opened.Summary.Title)
+                  opened.Close()
                   ' The column coordinates in a new book: each variable at sqrt(0.8) on axis 1.
+
                   Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
                   Assert.NotSame(book, saved)
                   With saved.vspBook.ActiveSheet
@@ -210,7 +215,90 @@ Public Class MultivariateChartTests
                   End With
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ChartWizardOpensItsChart()
+        P.Run(Sub()
+                  ' X = 1, 1, 2: the bar chart counts 2 rows at level 1 and 1 at level 2.
+                  Dim book As frmBook = NewBook({New Object() {1, 5}, New Object() {1, 7}, New Object() {2, 9}})
+                  Dim before As Integer = Charts.Count
+                  ' The user picks the X variable; the preview follows (bar chart of counts).
+                  ProgramFixture.Answer(Of frmChartWizard)(
+                      Sub(f)
+                          f.cboXAxis.SelectedIndex = 0
+                          f.cmdFinish.PerformClick()
+                      End Sub)
+                  Click(book, "mnuChartWizard")
+                  Assert.Equal(before + 1, Charts.Count)
+                  Dim chart As frmChart = Charts.Last
+                  Assert.True(chart.Visible)
+                  Assert.Same(chart, VST.fMainForm.ActiveMdiChild)
+                  With chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Assert.Equal(1, .Count)
+                      Assert.Equal({1.0, 2.0}, Enumerable.Range(0, .Item(0).X.Length).Select(Function(i) CDbl(.Item(0).X(i))))
+                      Assert.Equal({2.0, 1.0}, Enumerable.Range(0, .Item(0).X.Length).Select(Function(i) CDbl(.Item(0).Y(i))))
+                  End With
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the chart document (2D .vsc or 3D .vsc3d), closes it with its Close command and opens
+    ''' the file again as the user does (frmMain.Open); the chart strings before and after must be
+    ''' the same. Returns the document opened.
+    ''' </summary>
+    Private Shared Function SaveCloseOpen(Of T As Document)(ByVal chart As T) As T
+        Dim is2D As Boolean = TypeOf chart Is frmChart
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString("N") & If(is2D, ".vsc", ".vsc3d"))
+        Dim chartString As Func(Of Form, String) = Function(f) If(is2D, DirectCast(f, frmChart).chtChart.SaveChartToString, DirectCast(f, frmChart3D).chtChart3D.SaveChartToString)
+        Try
+            Dim saved As String = chartString(chart)
+            Dim tools As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = If(is2D, DirectCast(CObj(chart), frmChart).tlbChildManager, DirectCast(CObj(chart), frmChart3D).tlbChildManager)
+            Assert.Equal(VST.VSTResult.OK, If(is2D, DirectCast(CObj(chart), frmChart).Save(file), DirectCast(CObj(chart), frmChart3D).Save(file)))
+            Assert.Equal(IO.Path.GetFileName(file), chart.Text)
+            Dim e As New ToolClickEventArgs(tools.Tools("mnuFileClose"), Nothing)
+            If is2D Then DirectCast(CObj(chart), frmChart).tlbChildManager_ToolClick(chart, e) Else DirectCast(CObj(chart), frmChart3D).tlbChildManager_ToolClick(chart, e)
+            Assert.True(chart.IsDisposed)
+            Dim opened As T = TryCast(VST.fMainForm.Open(file, False), T)
+            Assert.NotNull(opened)
+            Assert.Equal(IO.Path.GetFileName(file), opened.Text)
+            Assert.Equal(saved, chartString(opened))
+            Return opened
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Function
+
+    ''' <summary>A command of the main window's menu, through its own handler.</summary>
+    Private Shared Sub MainCommand(ByVal key As String)
+        GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools(key), Nothing)})
+    End Sub
+
+    <Fact>
+    Public Sub NewChartSavedClosedOpenedAgain()
+        P.Run(Sub()
+                  MainCommand("mnuFileNewDataChart")
+                  Dim chart As frmChart = TryCast(VST.fMainForm.ActiveMdiChild, frmChart)
+                  Assert.NotNull(chart)
+                  chart.chtChart.Header.Text = "Round trip"
+                  Dim opened As frmChart = SaveCloseOpen(chart)
+                  Assert.Equal("Round trip", opened.chtChart.Header.Text)
+                  opened.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub New3DChartSavedClosedOpenedAgain()
+        P.Run(Sub()
+                  MainCommand("mnuFileNewDataChart3D")
+                  Dim chart As frmChart3D = TryCast(VST.fMainForm.ActiveMdiChild, frmChart3D)
+                  Assert.NotNull(chart)
+                  SaveCloseOpen(chart).Close()
+
+              End Sub)
+    End Sub
+
 End Class
+
 
 
 
