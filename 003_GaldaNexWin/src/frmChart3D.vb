@@ -170,6 +170,8 @@ Public Class frmChart3D
         dlg.UseEXDialog = True
         If dlg.ShowDialog() = DialogResult.OK Then
             Cursor.Current = Cursors.WaitCursor
+            ' Mono's preview leaves its preview controller on the document: print to the printer.
+            pdoc.PrintController = New System.Drawing.Printing.StandardPrintController()
             pdoc.Print()
             Return True
         End If

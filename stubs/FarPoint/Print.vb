@@ -51,15 +51,17 @@ Namespace FarPoint.Win.Spread
             Dim b = e.MarginBounds
             Dim font = If(s.DefaultStyle.Font, Control.DefaultFont)
             Dim lineH = font.GetHeight(g) + 4
+            ' NoClip: Mono lays printed text out in printer pixels, so a line clipped to its cell would vanish.
+            Dim hdrFmt As New StringFormat With {.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
             m_Page += 1
             Dim top = b.Top, bottom = b.Bottom
             If Not String.IsNullOrEmpty(info.Header) Then
-                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, b.Top, b.Width, lineH))
+                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, b.Top, b.Width, lineH), hdrFmt)
                 top += CInt(lineH * 1.5)
             End If
             If Not String.IsNullOrEmpty(info.Footer) Then
                 bottom -= CInt(lineH * 1.5)
-                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, bottom + lineH / 2, b.Width, lineH))
+                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, bottom + lineH / 2, b.Width, lineH), hdrFmt)
             End If
             Dim nRows = Math.Max(1, s.NonEmptyRowCount), nCols = Math.Max(1, s.NonEmptyColumnCount)
             Dim hdrW = If(info.ShowRowHeaders, s.PreferredRowHeaderWidth(Math.Max(0, s.HdrColCount - 1)), 0)
@@ -77,7 +79,7 @@ Namespace FarPoint.Win.Spread
                 For c = m_Col To lastCol - 1
                     Dim w = s.Columns(c).Width
                     g.FillRectangle(Brushes.Gainsboro, x, y, w, lineH) : g.DrawRectangle(pen, x, y, w, lineH)
-                    g.DrawString(s.Columns(c).Label, font, Brushes.Black, cellRect(x, y, w))
+                    g.DrawString(s.Columns(c).Label, font, Brushes.Black, cellRect(x, y, w), hdrFmt)
                     x += w
                 Next
                 y += lineH
@@ -87,14 +89,14 @@ Namespace FarPoint.Win.Spread
                 x = b.Left
                 If info.ShowRowHeaders Then
                     g.FillRectangle(Brushes.Gainsboro, x, y, hdrW, lineH) : g.DrawRectangle(pen, x, y, hdrW, lineH)
-                    g.DrawString(s.GetRowLabel(r, Math.Max(0, s.HdrColCount - 1)), font, Brushes.Black, cellRect(x, y, hdrW))
+                    g.DrawString(s.GetRowLabel(r, Math.Max(0, s.HdrColCount - 1)), font, Brushes.Black, cellRect(x, y, hdrW), hdrFmt)
                     x += hdrW
                 End If
                 For c = m_Col To lastCol - 1
                     Dim w = s.Columns(c).Width
                     If info.ShowGrid Then g.DrawRectangle(pen, x, y, w, lineH)
                     Dim v = s.GetValue(r, c)
-                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
+                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
                     If TypeOf v Is Double Then fmt.Alignment = StringAlignment.Far
                     g.DrawString(s.GetText(r, c), If(s.Cells(r, c).Font, font), Brushes.Black, cellRect(x, y, w), fmt)
                     x += w

@@ -268,7 +268,93 @@ Public Class MultivariateChartTests
         End Try
     End Function
 
+    ''' <summary>
+    ''' Answers the print dialog (a form of Mono's own, titled "Print") that the next step opens:
+    ''' OK on the printer it offers.
+    ''' </summary>
+    Private Shared Sub AnswerPrintDialog()
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.Visible AndAlso f.Modal AndAlso f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then
+                                         tmr.Stop()
+                                         tmr.Dispose()
+                                         f.AcceptButton.PerformClick()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Runs a print step and returns the PDF that the print queue (CUPS with its PDF printer, see
+    ''' the README) writes for it into ~/PDF.
+    ''' </summary>
+    Private Shared Function PrintedPdf(ByVal print As Action) As String
+        Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "no printer: cups and printer-driver-cups-pdf, with cupsd started")
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As New HashSet(Of String)(If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {}))
+        print()
+        For i As Integer = 1 To 300
+            If IO.Directory.Exists(folder) Then
+                Dim pdf As String = IO.Directory.GetFiles(folder, "*.pdf").FirstOrDefault(Function(p) Not before.Contains(p))
+                If pdf IsNot Nothing Then Return pdf
+            End If
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub ChartPrintedAndPreviewed()
+        P.Run(Sub()
+                  Dim chart As frmChart = VST.fMainForm.NewChart("", True)
+                  Dim click As Action(Of String) = Sub(key) chart.tlbChildManager_ToolClick(chart.tlbChildManager, New ToolClickEventArgs(chart.tlbChildManager.Tools(key), Nothing))
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  Dim previewed As Boolean
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   previewed = f.Document IsNot Nothing
+                                                                   f.Close()
+                                                               End Sub)
+                  click("mnuFilePreview")
+                  Assert.True(previewed)
+                  Dim pdf As String = PrintedPdf(Sub()
+                                                     AnswerPrintDialog()
+                                                     click("mnuFilePrint")
+                                                 End Sub)
+                  Assert.NotNull(pdf)
+                  Assert.True(New IO.FileInfo(pdf).Length > 1000)
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+                  chart.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DataBookPrintedAndPreviewed()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {3, 4}})
+                  Dim click As Action(Of String) = Sub(key) book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  Dim previewed As Boolean
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   previewed = f.Document IsNot Nothing
+                                                                   f.Close()
+                                                               End Sub)
+                  click("mnuFilePreview")
+                  Assert.True(previewed)
+                  Dim pdf As String = PrintedPdf(Sub()
+                                                     AnswerPrintDialog()
+                                                     click("mnuFilePrint")
+                                                 End Sub)
+                  Assert.NotNull(pdf)
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+              End Sub)
+    End Sub
+
     ''' <summary>A command of the main window's menu, through its own handler.</summary>
+
     Private Shared Sub MainCommand(ByVal key As String)
         GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools(key), Nothing)})
     End Sub
