@@ -848,6 +848,7 @@ Partial Class frmMain
         '
         Me.cboProperty.Dock = System.Windows.Forms.DockStyle.Top
         Me.cboProperty.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboProperty.DisplayMember = "Text"
         Me.cboProperty.Name = "cboProperty"
         Me.cboProperty.TabIndex = 0
         Me.PropertyGrid.Dock = System.Windows.Forms.DockStyle.Fill

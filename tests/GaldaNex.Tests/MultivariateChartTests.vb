@@ -366,6 +366,17 @@ Public Class MultivariateChartTests
                   Dim chart As frmChart = TryCast(VST.fMainForm.ActiveMdiChild, frmChart)
                   Assert.NotNull(chart)
                   chart.chtChart.Header.Text = "Round trip"
+                  ' Format > Document: the property pane lists the summary, each series, header,
+                  ' footer, legend and print setting, by name, and shows the first.
+                  chart.tlbChildManager_ToolClick(chart.tlbChildManager, New ToolClickEventArgs(chart.tlbChildManager.Tools("mnuFormatDocument"), Nothing))
+                  With VST.fMainForm.cboProperty
+                      Dim series As C1.Win.C1Chart.ChartDataSeriesCollection = chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Dim texts As List(Of String) = .Items.Cast(Of Object).Select(Function(i) .GetItemText(i)).ToList
+                      Assert.Equal(series.Count + 5, texts.Count)
+                      Assert.Contains(series(0).Label & """", texts(1))
+                      Assert.Same(chart.Summary, VST.fMainForm.PropertyGrid.SelectedObject)
+                  End With
+
                   Dim opened As frmChart = SaveCloseOpen(chart)
                   Assert.Equal("Round trip", opened.chtChart.Header.Text)
                   opened.Close()
