@@ -151,7 +151,72 @@ Public Class MultivariateChartTests
     End Sub
 
     <Fact>
+    Public Sub SimpleCorrespondenceOfTwoFactors()
+        P.Run(Sub()
+                  ' The same table as above, counted from one row per case: the row factor
+                  ' crossed with the column factor gives [[5,1,2],[1,5,2],[2,2,4]].
+                  Dim counts(,) As Integer = {{5, 1, 2}, {1, 5, 2}, {2, 2, 4}}
+                  Dim rows As New List(Of Object())
+                  For i As Integer = 0 To 2
+                      For j As Integer = 0 To 2
+                          For n As Integer = 1 To counts(i, j)
+                              rows.Add(New Object() {"abc"(i).ToString, "xyz"(j).ToString})
+                          Next
+                      Next
+                  Next
+                  Dim book As frmBook = NewBook(rows.ToArray)
+                  ProgramFixture.Answer(Of frmMultivariateSCA)(
+                      Sub(f)
+                          f.exbData.Groups(0).Selected = True
+                          MoveAll(f.lstVariable, f.cmdRow, 1)
+                          MoveAll(f.lstVariable, f.cmdColumn, 1)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateSCA")
+                  Dim text As String = ReportText()
+                  Assert.Contains("    1 | 0.250000 | 0.8000 | 0.8000 |", text)
+                  Assert.Contains("    2 | 0.062500 | 0.2000 | 1.0000 |", text)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrincipalComponentsWithSupplementaryRow()
+        P.Run(Sub()
+                  ' Rows typed 1 make the axes (as in PrincipalComponents: 1.6 and 0.4, along
+                  ' (1,1) and (1,-1)); the row typed 2, (3, 2), standardizes to (1, -1) / sqrt(5),
+                  ' so it is projected at 0 on axis 1 and at sqrt(2/5) on axis 2.
+                  Dim book As frmBook = NewBook({New Object() {1, 2, 1}, New Object() {2, 1, 1}, New Object() {3, 2, 2},
+                                                 New Object() {3, 4, 1}, New Object() {4, 3, 1}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                          MoveAll(f.lstVariable, f.cmdRowType, 1)
+                          f.chkSaveRow.Checked = True
+                          f.chkSaveRowSupp.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Dim text As String = ReportText()
+                  Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
+                  Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
+                  With saved.vspBook.ActiveSheet
+                      ' Main rows first (the first one at -sqrt(1.6) on axis 1), then the
+                      ' supplementary row.
+                      Assert.Equal(5, .RowCount)
+                      Assert.Equal(Math.Sqrt(1.6), Math.Abs(CDbl(.GetValue(0, 0))), 6)
+                      Assert.Equal("3", .RowHeader.Rows(4).Label)
+                      Assert.Equal(0.0, CDbl(.GetValue(4, 0)), 9)
+                      Assert.Equal(Math.Sqrt(0.4), Math.Abs(CDbl(.GetValue(4, 1))), 6)
+                  End With
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MultipleCorrespondence()
+
         P.Run(Sub()
                   ' Two variables coded 1/2 that cross as [[3,1],[1,3]] (phi = 0.5): the indicator
                   ' table has eigenvalues (1 + 0.5) / 2 = 0.75 and (1 - 0.5) / 2 = 0.25, summing to
