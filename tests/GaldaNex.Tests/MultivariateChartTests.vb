@@ -373,28 +373,35 @@ Public Class MultivariateChartTests
     End Function
 
     <Fact>
-    Public Sub ChartPrintedAndPreviewed()
+    Public Sub ChartsPrintedAndPreviewed()
         P.Run(Sub()
-                  Dim chart As frmChart = VST.fMainForm.NewChart("", True)
-                  Dim click As Action(Of String) = Sub(key) chart.tlbChildManager_ToolClick(chart.tlbChildManager, New ToolClickEventArgs(chart.tlbChildManager.Tools(key), Nothing))
-                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
-                  Dim previewed As Boolean
-                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
-                                                                   previewed = f.Document IsNot Nothing
-                                                                   f.Close()
-                                                               End Sub)
-                  click("mnuFilePreview")
-                  Assert.True(previewed)
-                  Dim pdf As String = PrintedPdf(Sub()
-                                                     AnswerPrintDialog()
-                                                     click("mnuFilePrint")
-                                                 End Sub)
-                  Assert.NotNull(pdf)
-                  Assert.True(New IO.FileInfo(pdf).Length > 1000)
-                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
-                  chart.Close()
+                  ' A 2D and a 3D chart: preview, then print (a printed picture of the chart).
+                  Dim chart2D As frmChart = VST.fMainForm.NewChart("", True)
+                  VST.fMainForm.NewChart3D()
+                  Dim chart3D As frmChart3D = DirectCast(VST.fMainForm.ActiveMdiChild, frmChart3D)
+                  For Each click As Action(Of String) In {Sub(key As String) chart2D.tlbChildManager_ToolClick(chart2D.tlbChildManager, New ToolClickEventArgs(chart2D.tlbChildManager.Tools(key), Nothing)),
+                                                          Sub(key As String) chart3D.tlbChildManager_ToolClick(chart3D.tlbChildManager, New ToolClickEventArgs(chart3D.tlbChildManager.Tools(key), Nothing))}
+                      Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                      Dim previewed As Boolean = False
+                      ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                       previewed = f.Document IsNot Nothing
+                                                                       f.Close()
+                                                                   End Sub)
+                      click("mnuFilePreview")
+                      Assert.True(previewed)
+                      Dim pdf As String = PrintedPdf(Sub()
+                                                         AnswerPrintDialog()
+                                                         click("mnuFilePrint")
+                                                     End Sub)
+                      Assert.NotNull(pdf)
+                      Assert.True(New IO.FileInfo(pdf).Length > 1000)
+                      Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+                  Next
+                  chart2D.Close()
+                  chart3D.Close()
               End Sub)
     End Sub
+
 
     <Fact>
     Public Sub DataBookPrintedAndPreviewed()
