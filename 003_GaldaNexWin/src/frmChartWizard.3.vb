@@ -567,7 +567,7 @@ Partial Public Class frmChartWizard
 
     Private Sub rdbYAxisCount_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbYAxisFunction.CheckedChanged, rdbYAxisCount.CheckedChanged, rdbYAxisPercent.CheckedChanged
 
-		' m_Loading is cleared when the form is activated. m_Exit is set while other handlers
+		' m_Loading is cleared when the form is shown or activated. m_Exit is set while other handlers
 		' change these controls in code.
 		If m_Loading Then Exit Sub
 		If m_Exit Then Exit Sub
