@@ -87,7 +87,12 @@ Public Class MultivariateChartTests
                   For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
                       Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
                   Next
+                  ' The plot is a chart document like any other: saved, closed, opened again.
+                  Dim opened As frmChart = SaveCloseOpen(chart)
+                  Assert.Equal("Biplot 1", opened.Summary.Title)
+                  opened.Close()
                   ' The column coordinates in a new book: each variable at sqrt(0.8) on axis 1.
+
                   Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
                   Assert.NotSame(book, saved)
                   With saved.vspBook.ActiveSheet
@@ -146,7 +151,72 @@ Public Class MultivariateChartTests
     End Sub
 
     <Fact>
+    Public Sub SimpleCorrespondenceOfTwoFactors()
+        P.Run(Sub()
+                  ' The same table as above, counted from one row per case: the row factor
+                  ' crossed with the column factor gives [[5,1,2],[1,5,2],[2,2,4]].
+                  Dim counts(,) As Integer = {{5, 1, 2}, {1, 5, 2}, {2, 2, 4}}
+                  Dim rows As New List(Of Object())
+                  For i As Integer = 0 To 2
+                      For j As Integer = 0 To 2
+                          For n As Integer = 1 To counts(i, j)
+                              rows.Add(New Object() {"abc"(i).ToString, "xyz"(j).ToString})
+                          Next
+                      Next
+                  Next
+                  Dim book As frmBook = NewBook(rows.ToArray)
+                  ProgramFixture.Answer(Of frmMultivariateSCA)(
+                      Sub(f)
+                          f.exbData.Groups(0).Selected = True
+                          MoveAll(f.lstVariable, f.cmdRow, 1)
+                          MoveAll(f.lstVariable, f.cmdColumn, 1)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateSCA")
+                  Dim text As String = ReportText()
+                  Assert.Contains("    1 | 0.250000 | 0.8000 | 0.8000 |", text)
+                  Assert.Contains("    2 | 0.062500 | 0.2000 | 1.0000 |", text)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrincipalComponentsWithSupplementaryRow()
+        P.Run(Sub()
+                  ' Rows typed 1 make the axes (as in PrincipalComponents: 1.6 and 0.4, along
+                  ' (1,1) and (1,-1)); the row typed 2, (3, 2), standardizes to (1, -1) / sqrt(5),
+                  ' so it is projected at 0 on axis 1 and at sqrt(2/5) on axis 2.
+                  Dim book As frmBook = NewBook({New Object() {1, 2, 1}, New Object() {2, 1, 1}, New Object() {3, 2, 2},
+                                                 New Object() {3, 4, 1}, New Object() {4, 3, 1}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                          MoveAll(f.lstVariable, f.cmdRowType, 1)
+                          f.chkSaveRow.Checked = True
+                          f.chkSaveRowSupp.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Dim text As String = ReportText()
+                  Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
+                  Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
+                  With saved.vspBook.ActiveSheet
+                      ' Main rows first (the first one at -sqrt(1.6) on axis 1), then the
+                      ' supplementary row.
+                      Assert.Equal(5, .RowCount)
+                      Assert.Equal(Math.Sqrt(1.6), Math.Abs(CDbl(.GetValue(0, 0))), 6)
+                      Assert.Equal("3", .RowHeader.Rows(4).Label)
+                      Assert.Equal(0.0, CDbl(.GetValue(4, 0)), 9)
+                      Assert.Equal(Math.Sqrt(0.4), Math.Abs(CDbl(.GetValue(4, 1))), 6)
+                  End With
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MultipleCorrespondence()
+
         P.Run(Sub()
                   ' Two variables coded 1/2 that cross as [[3,1],[1,3]] (phi = 0.5): the indicator
                   ' table has eigenvalues (1 + 0.5) / 2 = 0.75 and (1 - 0.5) / 2 = 0.25, summing to
@@ -210,7 +280,194 @@ Public Class MultivariateChartTests
                   End With
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ChartWizardOpensItsChart()
+        P.Run(Sub()
+                  ' X = 1, 1, 2: the bar chart counts 2 rows at level 1 and 1 at level 2.
+                  Dim book As frmBook = NewBook({New Object() {1, 5}, New Object() {1, 7}, New Object() {2, 9}})
+                  Dim before As Integer = Charts.Count
+                  ' The user picks the X variable; the preview follows (bar chart of counts).
+                  ProgramFixture.Answer(Of frmChartWizard)(
+                      Sub(f)
+                          f.cboXAxis.SelectedIndex = 0
+                          f.cmdFinish.PerformClick()
+                      End Sub)
+                  Click(book, "mnuChartWizard")
+                  Assert.Equal(before + 1, Charts.Count)
+                  Dim chart As frmChart = Charts.Last
+                  Assert.True(chart.Visible)
+                  Assert.Same(chart, VST.fMainForm.ActiveMdiChild)
+                  With chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Assert.Equal(1, .Count)
+                      Assert.Equal({1.0, 2.0}, Enumerable.Range(0, .Item(0).X.Length).Select(Function(i) CDbl(.Item(0).X(i))))
+                      Assert.Equal({2.0, 1.0}, Enumerable.Range(0, .Item(0).X.Length).Select(Function(i) CDbl(.Item(0).Y(i))))
+                  End With
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the chart document (2D .vsc or 3D .vsc3d), closes it with its Close command and opens
+    ''' the file again as the user does (frmMain.Open); the chart strings before and after must be
+    ''' the same. Returns the document opened.
+    ''' </summary>
+    Private Shared Function SaveCloseOpen(Of T As Document)(ByVal chart As T) As T
+        Dim is2D As Boolean = TypeOf chart Is frmChart
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString("N") & If(is2D, ".vsc", ".vsc3d"))
+        Dim chartString As Func(Of Form, String) = Function(f) If(is2D, DirectCast(f, frmChart).chtChart.SaveChartToString, DirectCast(f, frmChart3D).chtChart3D.SaveChartToString)
+        Try
+            Dim saved As String = chartString(chart)
+            Dim tools As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = If(is2D, DirectCast(CObj(chart), frmChart).tlbChildManager, DirectCast(CObj(chart), frmChart3D).tlbChildManager)
+            Assert.Equal(VST.VSTResult.OK, If(is2D, DirectCast(CObj(chart), frmChart).Save(file), DirectCast(CObj(chart), frmChart3D).Save(file)))
+            Assert.Equal(IO.Path.GetFileName(file), chart.Text)
+            Dim e As New ToolClickEventArgs(tools.Tools("mnuFileClose"), Nothing)
+            If is2D Then DirectCast(CObj(chart), frmChart).tlbChildManager_ToolClick(chart, e) Else DirectCast(CObj(chart), frmChart3D).tlbChildManager_ToolClick(chart, e)
+            Assert.True(chart.IsDisposed)
+            Dim opened As T = TryCast(VST.fMainForm.Open(file, False), T)
+            Assert.NotNull(opened)
+            Assert.Equal(IO.Path.GetFileName(file), opened.Text)
+            Assert.Equal(saved, chartString(opened))
+            Return opened
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Answers the print dialog (a form of Mono's own, titled "Print") that the next step opens:
+    ''' OK on the printer it offers.
+    ''' </summary>
+    Private Shared Sub AnswerPrintDialog()
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.Visible AndAlso f.Modal AndAlso f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then
+                                         tmr.Stop()
+                                         tmr.Dispose()
+                                         f.AcceptButton.PerformClick()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Runs a print step and returns the PDF that the print queue (CUPS with its PDF printer, see
+    ''' the README) writes for it into ~/PDF.
+    ''' </summary>
+    Private Shared Function PrintedPdf(ByVal print As Action) As String
+        Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "no printer: cups and printer-driver-cups-pdf, with cupsd started")
+        Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As New HashSet(Of String)(If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {}))
+        print()
+        For i As Integer = 1 To 300
+            If IO.Directory.Exists(folder) Then
+                Dim pdf As String = IO.Directory.GetFiles(folder, "*.pdf").FirstOrDefault(Function(p) Not before.Contains(p))
+                If pdf IsNot Nothing Then Return pdf
+            End If
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub ChartsPrintedAndPreviewed()
+        P.Run(Sub()
+                  ' A 2D and a 3D chart: preview, then print (a printed picture of the chart).
+                  Dim chart2D As frmChart = VST.fMainForm.NewChart("", True)
+                  VST.fMainForm.NewChart3D()
+                  Dim chart3D As frmChart3D = DirectCast(VST.fMainForm.ActiveMdiChild, frmChart3D)
+                  For Each click As Action(Of String) In {Sub(key As String) chart2D.tlbChildManager_ToolClick(chart2D.tlbChildManager, New ToolClickEventArgs(chart2D.tlbChildManager.Tools(key), Nothing)),
+                                                          Sub(key As String) chart3D.tlbChildManager_ToolClick(chart3D.tlbChildManager, New ToolClickEventArgs(chart3D.tlbChildManager.Tools(key), Nothing))}
+                      Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                      Dim previewed As Boolean = False
+                      ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                       previewed = f.Document IsNot Nothing
+                                                                       f.Close()
+                                                                   End Sub)
+                      click("mnuFilePreview")
+                      Assert.True(previewed)
+                      Dim pdf As String = PrintedPdf(Sub()
+                                                         AnswerPrintDialog()
+                                                         click("mnuFilePrint")
+                                                     End Sub)
+                      Assert.NotNull(pdf)
+                      Assert.True(New IO.FileInfo(pdf).Length > 1000)
+                      Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+                  Next
+                  chart2D.Close()
+                  chart3D.Close()
+              End Sub)
+    End Sub
+
+
+    <Fact>
+    Public Sub DataBookPrintedAndPreviewed()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {3, 4}})
+                  Dim click As Action(Of String) = Sub(key) book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  Dim previewed As Boolean
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   previewed = f.Document IsNot Nothing
+                                                                   f.Close()
+                                                               End Sub)
+                  click("mnuFilePreview")
+                  Assert.True(previewed)
+                  Dim pdf As String = PrintedPdf(Sub()
+                                                     AnswerPrintDialog()
+                                                     click("mnuFilePrint")
+                                                 End Sub)
+                  Assert.NotNull(pdf)
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+              End Sub)
+    End Sub
+
+    ''' <summary>A command of the main window's menu, through its own handler.</summary>
+
+    Private Shared Sub MainCommand(ByVal key As String)
+        GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools(key), Nothing)})
+    End Sub
+
+    <Fact>
+    Public Sub NewChartSavedClosedOpenedAgain()
+        P.Run(Sub()
+                  MainCommand("mnuFileNewDataChart")
+                  Dim chart As frmChart = TryCast(VST.fMainForm.ActiveMdiChild, frmChart)
+                  Assert.NotNull(chart)
+                  chart.chtChart.Header.Text = "Round trip"
+                  ' Format > Document: the property pane lists the summary, each series, header,
+                  ' footer, legend and print setting, by name, and shows the first.
+                  chart.tlbChildManager_ToolClick(chart.tlbChildManager, New ToolClickEventArgs(chart.tlbChildManager.Tools("mnuFormatDocument"), Nothing))
+                  With VST.fMainForm.cboProperty
+                      Dim series As C1.Win.C1Chart.ChartDataSeriesCollection = chart.chtChart.ChartGroups(0).ChartData.SeriesList
+                      Dim texts As List(Of String) = .Items.Cast(Of Object).Select(Function(i) .GetItemText(i)).ToList
+                      Assert.Equal(series.Count + 5, texts.Count)
+                      Assert.Contains(series(0).Label & """", texts(1))
+                      Assert.Same(chart.Summary, VST.fMainForm.PropertyGrid.SelectedObject)
+                  End With
+
+                  Dim opened As frmChart = SaveCloseOpen(chart)
+                  Assert.Equal("Round trip", opened.chtChart.Header.Text)
+                  opened.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub New3DChartSavedClosedOpenedAgain()
+        P.Run(Sub()
+                  MainCommand("mnuFileNewDataChart3D")
+                  Dim chart As frmChart3D = TryCast(VST.fMainForm.ActiveMdiChild, frmChart3D)
+                  Assert.NotNull(chart)
+                  SaveCloseOpen(chart).Close()
+
+              End Sub)
+    End Sub
+
 End Class
+
 
 
 
