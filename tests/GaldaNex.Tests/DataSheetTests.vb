@@ -399,4 +399,64 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {6.0, 9.0, 12.0}, ColumnValues(sv, 2))
               End Sub)
     End Sub
+
+    ''' <summary>Closes the message box the next step shows (as its OK would).</summary>
+    Private Shared Sub CloseMessageBox()
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.Visible AndAlso f.GetType.Name.Contains("MessageBox") Then
+                                         tmr.Dispose()
+                                         f.Close()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PasteCopiedBlockAsNewSheet()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.ClearSelection()
+                  sv.AddSelection(1, 0, 2, 2)
+                  Click(book, "mnuEditCopy")
+                  ProgramFixture.Answer(Of frmSheetPaste)(Sub(f)
+                                                              f.txtSheetName.Text = sv.SheetName
+                                                              CloseMessageBox()
+                                                              f.cmdOK.PerformClick()
+                                                              Assert.True(f.Visible)
+                                                              f.txtSheetName.Text = "pasted"
+                                                              f.rdbPasteValues.Checked = True
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                  Click(book, "mnuEditPasteSheet")
+                  Dim pasted As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal("pasted", pasted.SheetName)
+                  Assert.Equal(New Object() {2.0, 3.0}, ColumnValues(pasted, 0))
+                  Assert.Equal(New Object() {5.0, 6.0}, ColumnValues(pasted, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PasteSpecialTakesFirstLineAsLabels()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(0, 1)
+                  Clipboard.SetDataObject(New DataObject(DataFormats.Text, "h" & vbTab & "w" & vbCrLf & "1.5" & vbTab & "60" & vbCrLf & "1.8" & vbTab & "75"), True)
+                  ProgramFixture.Answer(Of frmPasteSpecial)(Sub(f)
+                                                                f.chkIncludeHeader.Checked = True
+                                                                f.rdbPasteValues.Checked = True
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuEditPasteSpecial")
+                  Assert.Equal({"h", "w"}, {sv.Columns(1).Label, sv.Columns(2).Label})
+                  Assert.Equal(New Object() {1.5, 1.8}, ColumnValues(sv, 1))
+                  Assert.Equal(New Object() {60.0, 75.0}, ColumnValues(sv, 2))
+                  Assert.Null(sv.GetValue(0, 0))
+              End Sub)
+    End Sub
 End Class
