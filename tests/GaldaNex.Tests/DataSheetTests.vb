@@ -324,9 +324,13 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
-    ''' <summary>A double-click on a control, as the mouse gives it.</summary>
-    Private Shared Sub DoubleClick(ByVal c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>
+    ''' An event the window system raises on a control (OnDoubleClick: the mouse; OnLeave: the Tab
+    ''' key; OnActivated: the window becoming active, which a bare X server without a window
+    ''' manager never reports).
+    ''' </summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
+        c.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -338,7 +342,7 @@ Public Class DataSheetTests
                                                                ProgramFixture.Answer(Of frmFormula)(Sub(fe)
                                                                                                         Pick(fe.lstVariable, "y")
                                                                                                         fe.txtFormula.Text = ""
-                                                                                                        DoubleClick(fe.lstVariable)
+                                                                                                        Raise(fe.lstVariable, "OnDoubleClick")
                                                                                                         fe.cmdOperatorGreatThan.PerformClick()
                                                                                                         fe.txtFormula.SelectedText = "4"
                                                                                                         fe.cmdOK.PerformClick()
@@ -457,6 +461,31 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {1.5, 1.8}, ColumnValues(sv, 1))
                   Assert.Equal(New Object() {60.0, 75.0}, ColumnValues(sv, 2))
                   Assert.Null(sv.GetValue(0, 0))
+              End Sub)
+    End Sub
+
+
+    <Fact>
+    Public Sub RecodeNumbersIntoEqualRangeBins()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({0.0}, {2.0}, {4.0}, {6.0}, {8.0}, {10.0})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.Columns(0).Label = "x"
+                  sv.Columns(0).CellType = New CellType.NumberCellType
+                  ProgramFixture.Answer(Of frmRecode)(Sub(f)
+                                                          Raise(f, "OnActivated")
+                                                          f.lstVariable.SetItemChecked(0, True)
+                                                          f.lstVariable.SelectedIndex = 0
+                                                          f.exbRecode.SelectedGroup = f.exbRecode.Groups("Num2Cat")
+                                                          f.tabNum2Cat.SelectedTab = f.tbpNum2CatBinning
+                                                          f.txtNum2CatNumberOfBins.Text = "2"
+                                                          Raise(f.txtNum2CatNumberOfBins, "OnLeave")
+                                                          f.rdbNum2CatEqualOnRange.Checked = True
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+                  Click(book, "mnuDataRecode")
+                  Assert.Equal("C_x", sv.Columns(1).Label)
+                  Assert.Equal(New Object() {"[0 ; 5[", "[0 ; 5[", "[0 ; 5[", "[5 ; 10]", "[5 ; 10]", "[5 ; 10]"}, ColumnValues(sv, 1))
               End Sub)
     End Sub
 End Class
