@@ -28,7 +28,8 @@ Public Class DataSheetTests
     ''' <summary>Clicks a command of the book; an error the command records fails the test.</summary>
     Private Shared Sub Click(ByVal book As frmBook, ByVal key As String, Optional ByVal sender As Object = Nothing)
         VST.fMainForm.rtfMessages.Clear()
-        book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+        Dim tool As ToolBase = If(book.tlbChildManager.Tools.Exists(key), book.tlbChildManager.Tools(key), New ButtonTool(key))
+        book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(tool, Nothing))
         If VST.fMainForm.rtfMessages.Text <> "" Then Assert.Fail(VST.fMainForm.rtfMessages.Text)
     End Sub
 
@@ -486,6 +487,28 @@ Public Class DataSheetTests
                   Click(book, "mnuDataRecode")
                   Assert.Equal("C_x", sv.Columns(1).Label)
                   Assert.Equal(New Object() {"[0 ; 5[", "[0 ; 5[", "[0 ; 5[", "[5 ; 10]", "[5 ; 10]", "[5 ; 10]"}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeDataTypeToFactorFromSession()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({"u", "b"}, {"u", "a"}, {"u", "b"})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmDataType)(Sub(f)
+                                                            Assert.Equal(1, f.CurrentColumn.Index)
+                                                            f.cboNewType.SelectedItem = STAT.ColumnType.Factor
+                                                            f.cboColumn.SelectedIndex = 0
+                                                            CloseMessageBox()
+                                                            f.cmdOK.PerformClick()
+                                                            Assert.True(f.Visible)
+                                                            f.cboColumn.SelectedIndex = 1
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+                  Click(book, "mnuDataChangeDataTypeSession", New Variable(sv.Columns(1), New Sheet(sv, book)))
+                  Assert.Null(sv.Columns(0).CellType)
+                  Dim factor As CellType.ComboBoxCellType = Assert.IsType(Of CellType.ComboBoxCellType)(sv.Columns(1).CellType)
+                  Assert.Equal({"a", "b"}, factor.Items.OrderBy(Function(s) s).ToArray())
               End Sub)
     End Sub
 End Class
