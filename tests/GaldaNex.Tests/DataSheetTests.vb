@@ -511,4 +511,106 @@ Public Class DataSheetTests
                   Assert.Equal({"a", "b"}, factor.Items.OrderBy(Function(s) s).ToArray())
               End Sub)
     End Sub
+
+    ''' <summary>A double-click on a header of the book's grid (the first click made that column or row active).</summary>
+    Private Shared Sub HeaderDoubleClick(ByVal book As frmBook, ByVal row As Integer, ByVal column As Integer)
+        Dim sv As SheetView = book.vspBook.ActiveSheet
+        sv.SetActiveCell(Math.Max(row, 0), Math.Max(column, 0))
+        Dim e As New CellClickEventArgs(sv, Math.Max(row, 0), Math.Max(column, 0), 0, 0, MouseButtons.Left, row < 0, column < 0)
+        GetType(frmBook).GetMethod("vspBook_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(book, {book.vspBook, e})
+        Assert.True(e.Cancel)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnPropertiesFromHeaderDoubleClick()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
+                                                                  Raise(f, "OnActivated")
+                                                                  Assert.Equal("y", f.txtColumnText.Text)
+                                                                  f.txtColumnText.Text = "weight"
+                                                                  f.lstCellType.SelectedIndex = 1
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  HeaderDoubleClick(book, -1, 1)
+                  Assert.Equal("weight", sv.Columns(1).Label)
+                  Assert.Equal("weight", sv.ColumnHeader.Cells(sv.ColumnHeader.RowCount - 1, 1).Text)
+                  Assert.IsType(Of CellType.NumberCellType)(sv.Columns(1).CellType)
+                  Assert.Equal("x", sv.Columns(0).Label)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RowPropertiesFromMenuAndHeaderDoubleClick()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(1, 0)
+                  ProgramFixture.Answer(Of frmRowProperty)(Sub(f)
+                                                               Raise(f, "OnActivated")
+                                                               f.txtRowText.Text = "second"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuFormatRowProperty")
+                  Assert.Equal("second", sv.Rows(1).Label)
+                  ProgramFixture.Answer(Of frmRowProperty)(Sub(f)
+                                                               Raise(f, "OnActivated")
+                                                               f.txtRowText.Text = "third"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  HeaderDoubleClick(book, 2, -1)
+                  Assert.Equal({"second", "third"}, {sv.Rows(1).Label, sv.Rows(2).Label})
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BookPropertiesSetEnterActionAndReplaceMode()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim replace As Boolean = book.vspBook.EditModeReplace
+                  ProgramFixture.Answer(Of frmBookProperty)(Sub(f)
+                                                                f.cboEnterAction.SelectedIndex = 3
+                                                                f.chkEditModeReplace.Checked = Not replace
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuFormatDocument")
+                  Assert.Equal(Not replace, book.vspBook.EditModeReplace)
+                  Assert.Same(SpreadActions.MoveToNextRow, book.vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(Keys.Enter, Keys.None)))
+                  Assert.Equal(STAT.EditEnterAction.MoveToNextRow, book.Summary.GetEnterAction())
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GoToMovesActiveCell()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmGoto)(Sub(f)
+                                                        Assert.Equal(2, f.cboColumn.Items.Count)
+                                                        Assert.Equal(3, f.cboRow.Items.Count)
+                                                        f.cboColumn.SelectedIndex = 1
+                                                        f.cboRow.SelectedIndex = 2
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuEditFindGoto")
+                  Assert.Equal({2, 1}, {sv.ActiveRowIndex, sv.ActiveColumnIndex})
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommentIsSignedAndSavedOnClose()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(1, 1)
+                  ProgramFixture.Answer(Of frmComment)(Sub(f)
+                                                           f.txtComment.SelectedText = "checked twice"
+                                                           f.Close()
+                                                       End Sub)
+                  Click(book, "mnuInsertComment")
+                  Assert.Equal(Environment.UserName & ":" & vbCrLf & "checked twice", sv.Cells(1, 1).Note)
+                  Assert.True(String.IsNullOrEmpty(sv.Cells(0, 0).Note))
+              End Sub)
+    End Sub
 End Class
