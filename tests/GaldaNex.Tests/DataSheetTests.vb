@@ -613,4 +613,24 @@ Public Class DataSheetTests
                   Assert.True(String.IsNullOrEmpty(sv.Cells(0, 0).Note))
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SessionDropOfVariableOnSheetNodeCopiesColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim s1 As SheetView = book.vspBook.Sheets(0), s2 As SheetView = book.vspBook.Sheets(1)
+                  s1.Columns(0).Label = "x"
+                  s1.SetValue(0, 0, 1.0) : s1.SetValue(1, 0, 2.0)
+                  s2.Columns(0).Label = "w"
+                  s2.SetValue(0, 0, 9.0)
+                  VST.fMainForm.rtfMessages.Clear()
+                  STAT.GetSheetViewNodeFrom(book, s2).Selected = True
+                  Dim e As New DragEventArgs(New DataObject(New Variable(s1.Columns(0), New Sheet(s1, book))), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
+                  GetType(frmMain).GetMethod("treSession_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.treSession, e})
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+                  Assert.Equal("x", s2.Columns(1).Label)
+                  Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s2, 1))
+                  Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s1, 0))
+              End Sub)
+    End Sub
 End Class
