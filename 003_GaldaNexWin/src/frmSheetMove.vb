@@ -81,7 +81,8 @@ Public Class frmSheetMove
             End If
             frmDest = CType(destSheet.Parent(), frmBook)
         End If
-        STAT.SheetMoveCopy(srcSheet, destSheet, eff, pos, True)
+        ' A refused move (the book's only sheet) ends here, the sheets as they were.
+        If Not STAT.SheetMoveCopy(srcSheet, destSheet, eff, pos, True) Then Exit Sub
         If lstSheet.Items.Count = 0 Then
             ' pos stays AboveNode for a new book, so the incoming sheet lands at index 0 and
             ' pushes the blank placeholder to index 1, which is removed here.

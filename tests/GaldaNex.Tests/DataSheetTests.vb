@@ -633,4 +633,30 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s1, 0))
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub RefusedInputsLeaveSheetUnchanged()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ' A formula the parser rejects: told, and no sheet is made.
+                  ProgramFixture.Answer(Of frmSheetSubset)(Sub(f)
+                                                               f.txtSubset.Text = "y >"
+                                                               CloseMessageBox()
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuDataSheetSubset")
+                  Assert.Equal(1, book.vspBook.Sheets.Count)
+                  Assert.Same(sv, book.vspBook.ActiveSheet)
+                  ' The only sheet of a book is not moved away.
+                  ProgramFixture.Answer(Of frmSheetMove)(Sub(f)
+                                                             f.cboBook.SelectedIndex = f.cboBook.Items.Count - 1
+                                                             CloseMessageBox()
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuDataSheetMove")
+                  Assert.Equal(1, book.vspBook.Sheets.Count)
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(book.vspBook.Sheets(0), 0))
+              End Sub)
+    End Sub
 End Class
