@@ -28,7 +28,8 @@ Public Class DataSheetTests
     ''' <summary>Clicks a command of the book; an error the command records fails the test.</summary>
     Private Shared Sub Click(ByVal book As frmBook, ByVal key As String, Optional ByVal sender As Object = Nothing)
         VST.fMainForm.rtfMessages.Clear()
-        book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+        Dim tool As ToolBase = If(book.tlbChildManager.Tools.Exists(key), book.tlbChildManager.Tools(key), New ButtonTool(key))
+        book.tlbChildManager_ToolClick(If(sender, book.tlbChildManager), New ToolClickEventArgs(tool, Nothing))
         If VST.fMainForm.rtfMessages.Text <> "" Then Assert.Fail(VST.fMainForm.rtfMessages.Text)
     End Sub
 
@@ -324,9 +325,13 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
-    ''' <summary>A double-click on a control, as the mouse gives it.</summary>
-    Private Shared Sub DoubleClick(ByVal c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>
+    ''' An event the window system raises on a control (OnDoubleClick: the mouse; OnLeave: the Tab
+    ''' key; OnActivated: the window becoming active, which a bare X server without a window
+    ''' manager never reports).
+    ''' </summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal onEvent As String)
+        c.GetType.GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     <Fact>
@@ -338,7 +343,7 @@ Public Class DataSheetTests
                                                                ProgramFixture.Answer(Of frmFormula)(Sub(fe)
                                                                                                         Pick(fe.lstVariable, "y")
                                                                                                         fe.txtFormula.Text = ""
-                                                                                                        DoubleClick(fe.lstVariable)
+                                                                                                        Raise(fe.lstVariable, "OnDoubleClick")
                                                                                                         fe.cmdOperatorGreatThan.PerformClick()
                                                                                                         fe.txtFormula.SelectedText = "4"
                                                                                                         fe.cmdOK.PerformClick()
@@ -397,6 +402,261 @@ Public Class DataSheetTests
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal("z", sv.Columns(2).Label)
                   Assert.Equal(New Object() {6.0, 9.0, 12.0}, ColumnValues(sv, 2))
+              End Sub)
+    End Sub
+
+    ''' <summary>Closes the message box the next step shows (as its OK would).</summary>
+    Private Shared Sub CloseMessageBox()
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms
+                                     If f.Visible AndAlso f.GetType.Name.Contains("MessageBox") Then
+                                         tmr.Dispose()
+                                         f.Close()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PasteCopiedBlockAsNewSheet()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.ClearSelection()
+                  sv.AddSelection(1, 0, 2, 2)
+                  Click(book, "mnuEditCopy")
+                  ProgramFixture.Answer(Of frmSheetPaste)(Sub(f)
+                                                              f.txtSheetName.Text = sv.SheetName
+                                                              CloseMessageBox()
+                                                              f.cmdOK.PerformClick()
+                                                              Assert.True(f.Visible)
+                                                              f.txtSheetName.Text = "pasted"
+                                                              f.rdbPasteValues.Checked = True
+                                                              f.cmdOK.PerformClick()
+                                                          End Sub)
+                  Click(book, "mnuEditPasteSheet")
+                  Dim pasted As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal("pasted", pasted.SheetName)
+                  Assert.Equal(New Object() {2.0, 3.0}, ColumnValues(pasted, 0))
+                  Assert.Equal(New Object() {5.0, 6.0}, ColumnValues(pasted, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PasteSpecialTakesFirstLineAsLabels()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(0, 1)
+                  Clipboard.SetDataObject(New DataObject(DataFormats.Text, "h" & vbTab & "w" & vbCrLf & "1.5" & vbTab & "60" & vbCrLf & "1.8" & vbTab & "75"), True)
+                  ProgramFixture.Answer(Of frmPasteSpecial)(Sub(f)
+                                                                f.chkIncludeHeader.Checked = True
+                                                                f.rdbPasteValues.Checked = True
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuEditPasteSpecial")
+                  Assert.Equal({"h", "w"}, {sv.Columns(1).Label, sv.Columns(2).Label})
+                  Assert.Equal(New Object() {1.5, 1.8}, ColumnValues(sv, 1))
+                  Assert.Equal(New Object() {60.0, 75.0}, ColumnValues(sv, 2))
+                  Assert.Null(sv.GetValue(0, 0))
+              End Sub)
+    End Sub
+
+
+    <Fact>
+    Public Sub RecodeNumbersIntoEqualRangeBins()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({0.0}, {2.0}, {4.0}, {6.0}, {8.0}, {10.0})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.Columns(0).Label = "x"
+                  sv.Columns(0).CellType = New CellType.NumberCellType
+                  ProgramFixture.Answer(Of frmRecode)(Sub(f)
+                                                          Raise(f, "OnActivated")
+                                                          f.lstVariable.SetItemChecked(0, True)
+                                                          f.lstVariable.SelectedIndex = 0
+                                                          f.exbRecode.SelectedGroup = f.exbRecode.Groups("Num2Cat")
+                                                          f.tabNum2Cat.SelectedTab = f.tbpNum2CatBinning
+                                                          f.txtNum2CatNumberOfBins.Text = "2"
+                                                          Raise(f.txtNum2CatNumberOfBins, "OnLeave")
+                                                          f.rdbNum2CatEqualOnRange.Checked = True
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+                  Click(book, "mnuDataRecode")
+                  Assert.Equal("C_x", sv.Columns(1).Label)
+                  Assert.Equal(New Object() {"[0 ; 5[", "[0 ; 5[", "[0 ; 5[", "[5 ; 10]", "[5 ; 10]", "[5 ; 10]"}, ColumnValues(sv, 1))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeDataTypeToFactorFromSession()
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({"u", "b"}, {"u", "a"}, {"u", "b"})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmDataType)(Sub(f)
+                                                            Assert.Equal(1, f.CurrentColumn.Index)
+                                                            f.cboNewType.SelectedItem = STAT.ColumnType.Factor
+                                                            f.cboColumn.SelectedIndex = 0
+                                                            CloseMessageBox()
+                                                            f.cmdOK.PerformClick()
+                                                            Assert.True(f.Visible)
+                                                            f.cboColumn.SelectedIndex = 1
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+                  Click(book, "mnuDataChangeDataTypeSession", New Variable(sv.Columns(1), New Sheet(sv, book)))
+                  Assert.Null(sv.Columns(0).CellType)
+                  Dim factor As CellType.ComboBoxCellType = Assert.IsType(Of CellType.ComboBoxCellType)(sv.Columns(1).CellType)
+                  Assert.Equal({"a", "b"}, factor.Items.OrderBy(Function(s) s).ToArray())
+              End Sub)
+    End Sub
+
+    ''' <summary>A double-click on a header of the book's grid (the first click made that column or row active).</summary>
+    Private Shared Sub HeaderDoubleClick(ByVal book As frmBook, ByVal row As Integer, ByVal column As Integer)
+        Dim sv As SheetView = book.vspBook.ActiveSheet
+        sv.SetActiveCell(Math.Max(row, 0), Math.Max(column, 0))
+        Dim e As New CellClickEventArgs(sv, Math.Max(row, 0), Math.Max(column, 0), 0, 0, MouseButtons.Left, row < 0, column < 0)
+        GetType(frmBook).GetMethod("vspBook_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(book, {book.vspBook, e})
+        Assert.True(e.Cancel)
+    End Sub
+
+    <Fact>
+    Public Sub ColumnPropertiesFromHeaderDoubleClick()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
+                                                                  Raise(f, "OnActivated")
+                                                                  Assert.Equal("y", f.txtColumnText.Text)
+                                                                  f.txtColumnText.Text = "weight"
+                                                                  f.lstCellType.SelectedIndex = 1
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  HeaderDoubleClick(book, -1, 1)
+                  Assert.Equal("weight", sv.Columns(1).Label)
+                  Assert.Equal("weight", sv.ColumnHeader.Cells(sv.ColumnHeader.RowCount - 1, 1).Text)
+                  Assert.IsType(Of CellType.NumberCellType)(sv.Columns(1).CellType)
+                  Assert.Equal("x", sv.Columns(0).Label)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RowPropertiesFromMenuAndHeaderDoubleClick()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(1, 0)
+                  ProgramFixture.Answer(Of frmRowProperty)(Sub(f)
+                                                               Raise(f, "OnActivated")
+                                                               f.txtRowText.Text = "second"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuFormatRowProperty")
+                  Assert.Equal("second", sv.Rows(1).Label)
+                  ProgramFixture.Answer(Of frmRowProperty)(Sub(f)
+                                                               Raise(f, "OnActivated")
+                                                               f.txtRowText.Text = "third"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  HeaderDoubleClick(book, 2, -1)
+                  Assert.Equal({"second", "third"}, {sv.Rows(1).Label, sv.Rows(2).Label})
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BookPropertiesSetEnterActionAndReplaceMode()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim replace As Boolean = book.vspBook.EditModeReplace
+                  ProgramFixture.Answer(Of frmBookProperty)(Sub(f)
+                                                                f.cboEnterAction.SelectedIndex = 3
+                                                                f.chkEditModeReplace.Checked = Not replace
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuFormatDocument")
+                  Assert.Equal(Not replace, book.vspBook.EditModeReplace)
+                  Assert.Same(SpreadActions.MoveToNextRow, book.vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(Keys.Enter, Keys.None)))
+                  Assert.Equal(STAT.EditEnterAction.MoveToNextRow, book.Summary.GetEnterAction())
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GoToMovesActiveCell()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmGoto)(Sub(f)
+                                                        Assert.Equal(2, f.cboColumn.Items.Count)
+                                                        Assert.Equal(3, f.cboRow.Items.Count)
+                                                        f.cboColumn.SelectedIndex = 1
+                                                        f.cboRow.SelectedIndex = 2
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuEditFindGoto")
+                  Assert.Equal({2, 1}, {sv.ActiveRowIndex, sv.ActiveColumnIndex})
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CommentIsSignedAndSavedOnClose()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetActiveCell(1, 1)
+                  ProgramFixture.Answer(Of frmComment)(Sub(f)
+                                                           f.txtComment.SelectedText = "checked twice"
+                                                           f.Close()
+                                                       End Sub)
+                  Click(book, "mnuInsertComment")
+                  Assert.Equal(Environment.UserName & ":" & vbCrLf & "checked twice", sv.Cells(1, 1).Note)
+                  Assert.True(String.IsNullOrEmpty(sv.Cells(0, 0).Note))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionDropOfVariableOnSheetNodeCopiesColumn()
+        P.Run(Sub()
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim s1 As SheetView = book.vspBook.Sheets(0), s2 As SheetView = book.vspBook.Sheets(1)
+                  s1.Columns(0).Label = "x"
+                  s1.SetValue(0, 0, 1.0) : s1.SetValue(1, 0, 2.0)
+                  s2.Columns(0).Label = "w"
+                  s2.SetValue(0, 0, 9.0)
+                  VST.fMainForm.rtfMessages.Clear()
+                  STAT.GetSheetViewNodeFrom(book, s2).Selected = True
+                  Dim e As New DragEventArgs(New DataObject(New Variable(s1.Columns(0), New Sheet(s1, book))), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
+                  GetType(frmMain).GetMethod("treSession_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.treSession, e})
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+                  Assert.Equal("x", s2.Columns(1).Label)
+                  Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s2, 1))
+                  Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s1, 0))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RefusedInputsLeaveSheetUnchanged()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  ' A formula the parser rejects: told, and no sheet is made.
+                  ProgramFixture.Answer(Of frmSheetSubset)(Sub(f)
+                                                               f.txtSubset.Text = "y >"
+                                                               CloseMessageBox()
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuDataSheetSubset")
+                  Assert.Equal(1, book.vspBook.Sheets.Count)
+                  Assert.Same(sv, book.vspBook.ActiveSheet)
+                  ' The only sheet of a book is not moved away.
+                  ProgramFixture.Answer(Of frmSheetMove)(Sub(f)
+                                                             f.cboBook.SelectedIndex = f.cboBook.Items.Count - 1
+                                                             CloseMessageBox()
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuDataSheetMove")
+                  Assert.Equal(1, book.vspBook.Sheets.Count)
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(book.vspBook.Sheets(0), 0))
               End Sub)
     End Sub
 End Class
