@@ -146,6 +146,9 @@ Public Class frmReport
                         m_PageSettings = PageSetupDlg.PageSettings
                     End If
                 Case "mnuFilePreview"
+                    pdoc.DocumentName = Me.Text.Replace("*", "")
+                    ppd.Document = pdoc
+                    ppd.ShowDialog()
                 Case "mnuFilePrint"
                     PrintDocument()
                 Case "cbtFormatBold"
@@ -584,7 +587,43 @@ Public Class frmReport
     End Function
 
     Private Function PrintDocument() As Boolean
+        Dim dlg As New PrintDialog()
+        pdoc.DocumentName = Me.Text.Replace("*", "")
+        dlg.Document = pdoc
+        If dlg.ShowDialog = DialogResult.OK Then
+            ' Mono's preview leaves its own print controller on the document: the print sets the
+            ' standard one back.
+            pdoc.PrintController = New System.Drawing.Printing.StandardPrintController()
+            pdoc.Print()
+            Return True
+        End If
     End Function
+
+    ' The report prints as plain text in the report's font, line by line from the page margins'
+    ' top left (lines are not wrapped); m_PrintPos is the first line of the next page.
+    Private m_PrintPos As Integer
+
+    Private Sub pdoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pdoc.BeginPrint
+        m_PrintPos = 0
+    End Sub
+
+    Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdoc.PrintPage
+        Dim strLines() As String = rtfReport.Lines
+        ' Mono's print (not its preview) draws display units as points on the printer's page: they
+        ' are scaled back to hundredths of an inch.
+        If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not pdoc.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        Dim sHeight As Single = rtfReport.Font.GetHeight(100)
+        Dim y As Single = e.MarginBounds.Top
+        Dim fmt As New StringFormat(StringFormatFlags.NoWrap)
+        fmt.SetTabStops(0, New Single() {50})
+        Do While m_PrintPos < strLines.Length
+            e.Graphics.DrawString(strLines(m_PrintPos), rtfReport.Font, Brushes.Black, e.MarginBounds.Left, y, fmt)
+            m_PrintPos += 1
+            y += sHeight
+            If y + sHeight > e.MarginBounds.Bottom Then Exit Do
+        Loop
+        e.HasMorePages = m_PrintPos < strLines.Length
+    End Sub
 
     Private Sub frmReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         With rtfReport

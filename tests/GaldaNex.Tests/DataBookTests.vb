@@ -875,6 +875,55 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub ReportPrintsAllLinesOverPages()
+        If NoPrinter() Then Return
+        Dim pdfs As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As String() = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs), New String() {})
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
+                  AnswerNamed("DialogForm", Sub(f) f.DialogResult = DialogResult.OK)
+                  ClickReport(report, "mnuFilePrint")
+                  Discard(report)
+              End Sub)
+        ' cups-pdf writes each job as a PDF into ~/PDF; other jobs may land there too.
+        Dim printed As String = ""
+        Dim until As Date = Now.AddSeconds(15)
+        Do While Not printed.Contains("Row") AndAlso Now < until
+            Threading.Thread.Sleep(500)
+            For Each pdf As String In If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Except(before), New String() {})
+                Dim pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                printed = pdftotext.StandardOutput.ReadToEnd()
+                If printed.Contains("Row") Then Exit For
+            Next
+        Loop
+        ' 120 lines do not fit one landscape page: a form feed parts the pages, and no line is lost.
+        Assert.Contains(vbFormFeed, printed.TrimEnd())
+        Assert.Equal(Enumerable.Range(1, 120).Select(Function(i) "Row " & i), Text.RegularExpressions.Regex.Matches(printed, "Row\s+\d+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) Text.RegularExpressions.Regex.Replace(m.Value, "\s+", " ")))
+    End Sub
+
+    <Fact>
+    Public Sub ReportPreviewShowsReport()
+        If NoPrinter() Then Return
+        P.Run(Sub()
+                  Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
+                  Dim docName As String = Nothing
+                  Dim lastPage As Integer
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   docName = f.Document.DocumentName
+                                                                   f.PrintPreviewControl.StartPage = 99
+                                                                   lastPage = f.PrintPreviewControl.StartPage
+                                                                   f.Close()
+                                                               End Sub)
+                  ClickReport(report, "mnuFilePreview")
+                  Assert.Equal(report.Text.Replace("*", ""), docName)
+                  ' StartPage stops at the last page: a landscape A4 page holds 6.27 in between its margins,
+                  ' 47 lines of the report's 8.25 pt font, so 120 lines make 3 pages.
+                  Assert.Equal(2, lastPage)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReportZoomDialogAndZoomInOut()
         P.Run(Sub()
                   Dim report As frmReport = NewReport("Mean 12.5")
