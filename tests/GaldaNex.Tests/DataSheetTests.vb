@@ -624,6 +624,8 @@ Public Class DataSheetTests
                   s2.Columns(0).Label = "w"
                   s2.SetValue(0, 0, 9.0)
                   VST.fMainForm.rtfMessages.Clear()
+                  ' A click selects the target node alone.
+                  VST.fMainForm.treSession.SelectedNodes.Clear()
                   STAT.GetSheetViewNodeFrom(book, s2).Selected = True
                   Dim e As New DragEventArgs(New DataObject(New Variable(s1.Columns(0), New Sheet(s1, book))), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
                   GetType(frmMain).GetMethod("treSession_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.treSession, e})
