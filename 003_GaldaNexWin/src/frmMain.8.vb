@@ -513,15 +513,10 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
             ' still open.
             SaveTabbedMdiLayout()
 
-            Dim frm As Form
-            ' A child that sets CancelMDIChildClosing stops the loop, and the remaining children
-            ' stay open.
-            For Each frm In Me.MdiChildren
-                frm.Close()
-                If CancelMDIChildClosing Then
-                    Exit Sub
-                End If
-            Next
+            ' The framework has already raised every child's Closing before this one (so each
+            ' changed document was asked once); e.Cancel tells that a child refused to close.
+            CancelMDIChildClosing = e.Cancel
+            If CancelMDIChildClosing Then Exit Sub
 
             System.Windows.Forms.Application.DoEvents()
             SaveToolbarLayout()
