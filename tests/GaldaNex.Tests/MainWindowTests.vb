@@ -37,6 +37,7 @@ Public Class MainWindowTests
     Private NotInheritable Class MessageAnswer
         Implements IDisposable
         Public Count As Integer
+        Public ReadOnly Texts As New List(Of String)
         Private ReadOnly m_Timer As New System.Windows.Forms.Timer With {.Interval = 50}
         Private ReadOnly m_Seen As New List(Of Form)
 
@@ -46,7 +47,8 @@ Public Class MainWindowTests
                                              If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible AndAlso Not m_Seen.Contains(f) Then
                                                  m_Seen.Add(f)
                                                  Count += 1
-                                                 Dim b As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = result.ToString)
+                                                 Texts.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)))
+                                                 Dim b As Button = If(f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = result.ToString), f.Controls.OfType(Of Button).First)
                                                  b.PerformClick()
                                              End If
                                          Next
@@ -65,11 +67,13 @@ Public Class MainWindowTests
 
     ''' <summary>Closes every document window without asking (a test leaves none changed behind).</summary>
     Private Shared Sub CloseDocuments()
-        For Each f As Form In Main.MdiChildren
-            f.GetType.GetField("ChangeMade")?.SetValue(f, False)
-            f.Close()
-        Next
-        Application.DoEvents()
+        Using answer As New MessageAnswer(DialogResult.Yes)
+            For Each f As Form In Main.MdiChildren
+                f.GetType.GetField("ChangeMade")?.SetValue(f, False)
+                f.Close()
+            Next
+            Application.DoEvents()
+        End Using
     End Sub
 
     <Fact>
@@ -205,6 +209,163 @@ Public Class MainWindowTests
               End Sub)
         Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
         Assert.True(count > 70, count.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' Saves a document under FileName as its Save As does once the save dialog is answered
+    ''' (its own Save with the name picked), answering Yes to the export notice.
+    ''' </summary>
+    Private Shared Sub SaveAs(ByVal doc As Form, ByVal FileName As String)
+        Dim m As MethodInfo = doc.GetType.GetMethod("Save", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Dim args As Object() = m.GetParameters.Select(Function(x) If(x.Position = 0, FileName, x.DefaultValue)).ToArray
+        Using answer As New MessageAnswer(DialogResult.Yes)
+            Dim result As Object = m.Invoke(doc, args)
+            Assert.True("OK" = result.ToString, FileName & ": " & result.ToString & " " & String.Join("|", answer.Texts))
+        End Using
+        Assert.True(File.Exists(FileName), FileName)
+    End Sub
+
+    <Fact>
+    Public Sub OpenEachFileTypeAndRecentFilesList()
+        Dim dir As String = Path.Combine(Path.GetTempPath, "GaldaNex.Tests." & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Try
+            P.Run(Sub()
+                      CloseDocuments()
+                      Dim book As frmBook = Main.NewDataBook(True, 3)
+                      book.vspBook.ActiveSheet.SetValue(0, 0, 2.5)
+                      book.vspBook.ActiveSheet.SetValue(1, 0, 7)
+                      SaveAs(book, Path.Combine(dir, "data.vst"))
+                      ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
+                      SaveAs(book, Path.Combine(dir, "data.xls"))
+                      Dim rpt As frmReport = Main.NewReport(True)
+                      rpt.rtfReport.Text = "Mean = 4.75"
+                      SaveAs(rpt, Path.Combine(dir, "report.vsr"))
+                      rpt.rtfReport.SaveFile(Path.Combine(dir, "report.rtf"), RichTextBoxStreamType.RichText)
+                      File.WriteAllText(Path.Combine(dir, "notes.txt"), "plain notes")
+                      Dim chart As frmChart = Main.NewChart("", True)
+                      SaveAs(chart, Path.Combine(dir, "chart.vsc"))
+                      CloseDocuments()
+
+                      For Each ext As String In New String() {".vst", ".xls"}
+                          Dim b As frmBook = DirectCast(Main.OpenDocument(Path.Combine(dir, "data" & ext)), frmBook)
+                          Assert.Equal(2.5, CDbl(b.vspBook.Sheets(0).GetValue(0, 0)))
+                          Assert.Equal(7.0, CDbl(b.vspBook.Sheets(0).GetValue(1, 0)))
+                      Next
+                      For Each name As String In New String() {"report.vsr", "report.rtf"}
+                          Dim r As frmReport = DirectCast(Main.OpenDocument(Path.Combine(dir, name)), frmReport)
+                          Assert.Contains("Mean = 4.75", r.rtfReport.Text)
+                      Next
+                      Assert.Equal("plain notes", DirectCast(Main.OpenDocument(Path.Combine(dir, "notes.txt")), frmReport).rtfReport.Text.Trim)
+                      Assert.IsType(Of frmChart)(Main.OpenDocument(Path.Combine(dir, "chart.vsc")))
+
+                      ' The recent files list has the last file opened first; it is saved for the
+                      ' next start, and picking an entry opens (here: activates) that file.
+                      Dim mru As ListTool = DirectCast(Main.tlbManager.Tools("mnuFileMRUList"), ListTool)
+                      Assert.Equal(Path.Combine(dir, "chart.vsc"), mru.ListToolItems(0).Key)
+                      Assert.Equal(Path.Combine(dir, "notes.txt"), mru.ListToolItems(1).Key)
+                      STAT.SetOptions()
+                      Using key As RegistryKey = VST.VSTRootKey.OpenSubKey(VST.VSTSectionKey & "\FileMRUList")
+                          Assert.Equal(Path.Combine(dir, "chart.vsc"), key.GetValue("1"))
+                      End Using
+                      Dim n As Integer = Main.MdiChildren.Length
+                      Dim closed As String = CStr(CObj(Main.ActiveMdiChild).FileName)
+                      Click("mnuFileClose")
+                      Assert.Equal(n - 1, Main.MdiChildren.Length)
+                      mru.SelectedItem = mru.ListToolItems.Cast(Of ListToolItem).First(Function(i) i.Key = closed)
+                      Click("mnuFileMRUList")
+                      Assert.Equal(n, Main.MdiChildren.Length)
+                      CloseDocuments()
+                  End Sub)
+        Finally
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MessagesPanesAndToolbarsShownAndHidden()
+        P.Run(Sub()
+                  VST.SetMessage("A message for the pane")
+                  Assert.Contains("A message for the pane", Main.rtfMessages.Text)
+                  For Each pair As String() In {New String() {"mnuViewMessages", "Messages"}, New String() {"mnuViewSessionExplorer", "Session"},
+                                               New String() {"mnuViewProperties", "Property"}, New String() {"mnuViewTaskPane", "TaskPane"},
+                                               New String() {"mnuViewTaskList", "TaskList"}, New String() {"mnuViewCommand", "Commands"}}
+                      Pane(pair(1)).Closed = True
+                      Click(pair(0))
+                      Assert.False(Pane(pair(1)).Closed, pair(1))
+                  Next
+                  For Each pair As String() In {New String() {"mnuViewFormula", "barFormula"}}
+                      Dim tool As StateButtonTool = DirectCast(Main.tlbManager.Tools(pair(0)), StateButtonTool)
+                      tool.Checked = False
+                      Click(pair(0))
+                      Assert.False(Main.tlbManager.Toolbars(pair(1)).Visible)
+                      tool.Checked = True
+                      Click(pair(0))
+                      Assert.True(Main.tlbManager.Toolbars(pair(1)).Visible)
+                  Next
+                  DirectCast(Main.tlbManager.Tools("mnuViewStatusBar"), StateButtonTool).Checked = False
+                  Click("mnuViewStatusBar")
+                  Assert.False(Main.stbMain.Visible)
+                  DirectCast(Main.tlbManager.Tools("mnuViewStatusBar"), StateButtonTool).Checked = True
+                  Click("mnuViewStatusBar")
+                  Assert.True(Main.stbMain.Visible)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutLicenseAndRegisterKeepTheTrial()
+        P.Run(Sub()
+                  Dim seen As New List(Of String)
+                  ProgramFixture.Answer(Of frmAbout)(Sub(f)
+                                                         seen.Add(f.Text)
+                                                         f.Close()
+                                                     End Sub)
+                  Click("mnuHelpAbout")
+                  ProgramFixture.Answer(Of frmLicense)(Sub(f)
+                                                           seen.Add(f.Text)
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                  Click("mnuHelpLicense")
+                  Assert.Equal(2, seen.Count)
+
+                  Dim savedEdition = VST.CurrentEdition
+                  Dim savedLicense As License = VST.CurrentLicense
+                  Try
+                      Dim refused As Integer
+                      ProgramFixture.Answer(Of frmRegister)(Sub(f)
+                                                                f.txtUserName.Text = "Jane Doe"
+                                                                f.txtCompany.Text = "Example Ltd"
+                                                                f.txtCDKey.Text = "ABCD-EFGH-IJKL-MNOP"
+                                                                f.chkSendRegistration.Checked = False
+                                                                Using answer As New MessageAnswer(DialogResult.OK)
+                                                                    f.cmdFinish.PerformClick()
+                                                                    Application.DoEvents()
+                                                                    refused = answer.Count
+                                                                End Using
+                                                                f.cmdCancel.PerformClick()
+                                                                f.Close()
+                                                            End Sub)
+                      Click("mnuHelpRegister")
+                      Assert.True(refused >= 1)
+                      Assert.True(VST.CurrentLicense.IsTrial)
+                      Assert.Equal("", VST.CurrentLicense.Registration.RegCode)
+                  Finally
+                      VST.CurrentEdition = savedEdition
+                      VST.CurrentLicense = savedLicense
+                  End Try
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CheckLatestVersionFailsGracefullyWithoutNetwork()
+        P.Run(Sub()
+                  Using answer As New MessageAnswer(DialogResult.OK)
+                      Click("mnuHelpCheckLatestVersion")
+                      Application.DoEvents()
+                      Assert.True(1 = answer.Count, String.Join("|", answer.Texts))
+                  End Using
+                  Assert.Equal("", Main.stbMain.Panels("cbtStatusMsg").Text)
+              End Sub)
     End Sub
 
 End Class
