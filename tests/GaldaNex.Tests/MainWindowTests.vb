@@ -368,4 +368,54 @@ Public Class MainWindowTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OptionsApplyAndAreKeptAcrossRestart()
+        Dim names As String() = {"FullExMsg", "FormulaOnCell", "CheckOnClickVariable", "CheckOnClickStatistic", "FormattedData",
+                                 "PinFormattedData", "SetDefaultTabStop", "ActivateChangedDocument", "MDIList", "Append2Log",
+                                 "AutoAddColumn", "ChartTipValue", "ChartTipName", "ChartMousePointerCross", "ResetPointChart"}
+        Dim opt = Function(n As String) GetType(VST).GetField("opt" & n)
+        P.Run(Sub()
+                  Dim before As Dictionary(Of String, Object) = names.Concat({"MaxMRUItems", "BadModalities", "VSTStart"}).ToDictionary(Function(n) n, Function(n) opt(n).GetValue(Nothing))
+                  Try
+                      ProgramFixture.Answer(Of frmOptions)(Sub(f)
+                                                               For Each n As String In names
+                                                                   Dim chk As CheckBox = DirectCast(f.GetType.GetProperty("chk" & n, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), CheckBox)
+                                                                   chk.Checked = Not CBool(before(n))
+                                                               Next
+                                                               f.txtMaxMRUItems.Text = "7"
+                                                               f.rdbNonValidLevelBeep.Checked = True
+                                                               f.cboVSTStart.SelectedIndex = 0
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                      Click("mnuToolsOption")
+                      Dim chosen As Object = VST.optVSTStart
+                      For Each n As String In names
+                          Assert.True(CBool(opt(n).GetValue(Nothing)) = Not CBool(before(n)), n)
+                      Next
+                      Assert.Equal(7, VST.optMaxMRUItems)
+                      Assert.Equal(1, VST.optBadModalities)
+
+                      ' A restart: the options saved on exit are read again at the next start.
+                      STAT.SetOptions()
+                      For Each n As String In names
+                          opt(n).SetValue(Nothing, before(n))
+                      Next
+                      VST.optMaxMRUItems = 4
+                      VST.optBadModalities = 0
+                      VST.GetOptions()
+                      For Each n As String In names
+                          Assert.True(CBool(opt(n).GetValue(Nothing)) = Not CBool(before(n)), n & " after restart")
+                      Next
+                      Assert.Equal(7, VST.optMaxMRUItems)
+                      Assert.Equal(1, VST.optBadModalities)
+                      Assert.Equal(chosen, CObj(VST.optVSTStart))
+                  Finally
+                      For Each kv In before
+                          opt(kv.Key).SetValue(Nothing, kv.Value)
+                      Next
+                      STAT.SetOptions()
+                  End Try
+              End Sub)
+    End Sub
+
 End Class
