@@ -418,4 +418,37 @@ Public Class MainWindowTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FormulaBarWritesFormulaIntoActiveCell()
+        P.Run(Sub()
+                  CloseDocuments()
+                  Dim book As frmBook = Main.NewDataBook(True, 3)
+                  book.vspBook.ActiveSheet.SetValue(0, 0, 3)
+                  book.vspBook.ActiveSheet.SetActiveCell(0, 1)
+                  Dim bar As TextBoxTool = DirectCast(Main.tlbManager.Tools("cbtFormulaBar"), TextBoxTool)
+                  bar.Text = "=A1*2"
+                  Dim m As MethodInfo = GetType(frmMain).GetMethod("tlbManager_ToolKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+                  m.Invoke(Main, New Object() {Main.tlbManager, New ToolKeyPressEventArgs(bar, ChrW(13))})
+                  Assert.Equal("A1*2", book.vspBook.ActiveSheet.Cells(0, 1).Formula)
+                  Assert.True(book.ChangeMade)
+                  CloseDocuments()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SessionExplorerListsAndActivatesDocuments()
+        P.Run(Sub()
+                  CloseDocuments()
+                  Dim first As frmBook = Main.NewDataBook(True, 3)
+                  Dim second As frmReport = Main.NewReport(True)
+                  Assert.Contains(Main.treData.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode), Function(n) n.Tag Is first)
+                  Dim tag As FieldInfo = GetType(frmMain).GetField("m_SessionTag", BindingFlags.NonPublic Or BindingFlags.Instance)
+                  ' The session node's context menu acts on the document the node stands for.
+                  tag.SetValue(Main, first)
+                  Click("mnuWindowsActivateSession")
+                  Assert.Same(first, Main.ActiveMdiChild)
+                  CloseDocuments()
+              End Sub)
+    End Sub
+
 End Class
