@@ -447,6 +447,15 @@ Public Class MainWindowTests
                   tag.SetValue(Main, first)
                   Click("mnuWindowsActivateSession")
                   Assert.Same(first, Main.ActiveMdiChild)
+                  ' Close acts on the node's document, here the one not active.
+                  Dim third As frmBook = Main.NewDataBook(True, 3)
+                  tag.SetValue(Main, first)
+                  Using answer As New MessageAnswer(DialogResult.No)
+                      Click("mnuFileCloseSession")
+                      Application.DoEvents()
+                  End Using
+                  Assert.True(first.IsDisposed)
+                  Assert.Same(third, Main.ActiveMdiChild)
                   CloseDocuments()
               End Sub)
     End Sub
