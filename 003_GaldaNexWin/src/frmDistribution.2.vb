@@ -123,13 +123,6 @@ Partial Public Class frmDistribution
         ' while the button state is stale.
         If CurrentLicense.Expired Then Return
 
-        If cboDistribution.SelectedItem Is Nothing Then
-            MsgBox(mainres.GetString("select.one.atleast"), MsgBoxStyle.Critical)
-            tabOptions.SelectedTab = tabOptions.TabPages(0)
-            cboDistribution.Focus()
-            Return
-        End If
-
         If rdbInputVariable.Checked Then
             If cboVariable.SelectedItem Is Nothing Then
                 MsgBox(localres.GetString("variable.requires"), MsgBoxStyle.Critical)
@@ -144,11 +137,6 @@ Partial Public Class frmDistribution
                 cboVariable.Focus()
                 Return
             End If
-        ElseIf Not IsNumeric(txtValue.Text) Then
-            MsgBox(mainres.GetString("value.numeric.false"), MsgBoxStyle.Critical)
-            tabOptions.SelectedTab = tabOptions.TabPages(0)
-            txtValue.Focus()
-            Return
         End If
 
         Try
@@ -157,10 +145,6 @@ Partial Public Class frmDistribution
             Dim Dist As Distribution = CType(cboDistribution.SelectedItem, Distribution)
             Dim Param() As Double = {CVal(txtParam0.Text), CVal(txtParam1.Text), CVal(txtParam2.Text)}
             Dim i As Integer
-            ' The values typed stay with the distribution for the next time the dialog opens.
-            For i = 0 To Dist.ParamCount - 1
-                Dist(i) = Param(i)
-            Next
             Dim nDigitsAfterDecimal As Integer = cboDigitsAfterDecimal.SelectedIndex - 1
             Dim tLeadingDigit As TriState = CType(cboLeadingDigit.SelectedItem, FormatSetting).Constant
             Dim tGroupDigits As TriState = CType(cboGroupDigits.SelectedItem, FormatSetting).Constant
@@ -382,10 +366,6 @@ Partial Public Class frmDistribution
                 lblParam0.Text = .ParamText(0)
                 lblParam1.Text = .ParamText(1)
                 lblParam2.Text = .ParamText(2)
-                ' The values kept with the distribution (its defaults, or those last used).
-                txtParam0.Text = .ParamValue(0).ToString
-                txtParam1.Text = .ParamValue(1).ToString
-                txtParam2.Text = .ParamValue(2).ToString
             End With
         End If
     End Sub
