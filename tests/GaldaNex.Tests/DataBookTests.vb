@@ -28,15 +28,31 @@ Public Class DataBookTests
         tmr.Start()
     End Sub
 
-    ''' <summary>Types fileName into the next file dialog and clicks its Open/Save button.</summary>
-    Private Shared Sub AnswerFile(ByVal fileName As String)
-        AnswerNamed("DialogForm", Sub(f)
-                                      Dim dlg As Object = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                      Dim t As Type = GetType(FileDialog)
-                                      Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                      DirectCast(t.GetField("fileNameComboBox", fl).GetValue(dlg), ComboBox).Text = fileName
-                                      DirectCast(t.GetField("openSaveButton", fl).GetValue(dlg), Button).PerformClick()
-                                  End Sub)
+    ''' <summary>
+    ''' Types fileName into the next file dialog, in the file's folder (Mono's dialog refuses a folder
+    ''' remembered from an earlier run that no longer exists), and clicks its Open/Save button; Mono drops a click on a
+    ''' button not yet selectable, so the click is given again every half second until the dialog closes
+    ''' (not while a message box it raised waits for its answer).
+    ''' </summary>
+    Private Shared Sub AnswerFile(ByVal fileName As String, Optional ByVal proposed As Action(Of String) = Nothing)
+        Dim tmr As New Timer With {.Interval = 50}
+        Dim dlg As Form = Nothing, ticks As Integer
+        AddHandler tmr.Tick, Sub()
+                                 If dlg Is Nothing Then
+                                     dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible)
+                                     If dlg Is Nothing Then Return
+                                 ElseIf Not dlg.Visible Then
+                                     tmr.Stop() : tmr.Dispose() : Return
+                                 End If
+                                 ticks += 1
+                                 If ticks Mod 10 <> 1 OrElse dlg.DialogResult <> DialogResult.None OrElse
+                                    Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = "MessageBoxForm" AndAlso f.Visible) Then Return
+                                 Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                 If ticks = 1 AndAlso proposed IsNot Nothing Then proposed(DirectCast(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(OwnerOf(dlg)), ComboBox).Text)
+                                 GetType(FileDialog).GetMethod("SetFileAndDirectory", fl).Invoke(OwnerOf(dlg), New Object() {fileName})
+                                 DirectCast(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(OwnerOf(dlg)), Button).PerformClick()
+                             End Sub
+        tmr.Start()
     End Sub
 
     ''' <summary>Clicks the button of the next message box whose result is result.</summary>
@@ -761,14 +777,7 @@ Public Class DataBookTests
                   book.vspBook.Sheets(1).SetValue(0, 0, 42)
                   SelectInSession(STAT.GetBookNodeFrom(book), 1)
                   Dim proposed As String = Nothing
-                  AnswerNamed("DialogForm", Sub(f)
-                                                Dim t As Type = GetType(FileDialog)
-                                                Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                                Dim box As ComboBox = DirectCast(t.GetField("fileNameComboBox", fl).GetValue(OwnerOf(f)), ComboBox)
-                                                proposed = box.Text
-                                                box.Text = file
-                                                DirectCast(t.GetField("openSaveButton", fl).GetValue(OwnerOf(f)), Button).PerformClick()
-                                            End Sub)
+                  AnswerFile(file, Sub(text) proposed = text)
                   AnswerMessage(DialogResult.Yes)
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
                   ClickSession("mnuFileExportSession")
