@@ -217,6 +217,7 @@ Namespace FarPoint.Win.Spread
             AddHandler m_Grid.CellFormatting, AddressOf Grid_CellFormatting
             AddHandler m_Grid.CellPainting, AddressOf Grid_CellPainting
             AddHandler m_Grid.MouseDown, AddressOf Grid_MouseDown
+            AddHandler m_Grid.MouseUp, AddressOf Grid_MouseUp
             AddHandler m_Grid.CellMouseEnter, AddressOf Grid_CellMouseEnter
             AddHandler m_Grid.MouseClick, AddressOf Grid_MouseClick
             AddHandler m_Grid.MouseDoubleClick, AddressOf Grid_MouseDoubleClick
@@ -351,7 +352,7 @@ Namespace FarPoint.Win.Spread
                 Else
                     Dim cols As New List(Of DataGridViewColumn)
                     For i = m_Grid.ColumnCount To cc - 1
-                        cols.Add(New DataGridViewTextBoxColumn With {.FillWeight = 1, .SortMode = DataGridViewColumnSortMode.NotSortable})
+                        cols.Add(New DataGridViewTextBoxColumn With {.FillWeight = 1, .SortMode = DataGridViewColumnSortMode.NotSortable, .CellTemplate = New SpreadCell})
                     Next
                     m_Grid.Columns.AddRange(cols.ToArray)
                 End If
@@ -461,11 +462,48 @@ Namespace FarPoint.Win.Spread
             e.CellStyle.Alignment = aligns(row * 3 + col)
         End Sub
 
-        ''' <summary>Row header labels and the note indicator.</summary>
+        ''' <summary>Column header rows (when more than one, or spanned), each header cell drawn across the columns and rows it spans.</summary>
+        Private Function PaintColumnHeader(s As SheetView, e As DataGridViewCellPaintingEventArgs) As Boolean
+            Dim spans = s.ColHdr.Cells.Where(Function(kv) kv.Value.ColumnSpan > 1 OrElse kv.Value.RowSpan > 1).ToList
+            If s.HdrRowCount < 2 AndAlso spans.Count = 0 Then Return False
+            Dim zoom = If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
+            Dim col = e.ColumnIndex, b = e.CellBounds, g = e.Graphics
+            Dim rowTop = Function(n As Integer) b.Top + Enumerable.Range(0, n).Sum(Function(i) CInt(s.ColumnHeader.Rows(i).Height * zoom))
+            Dim colWidth = Function(c As Integer) If(c < m_Grid.ColumnCount AndAlso m_Grid.Columns(c).Visible, m_Grid.Columns(c).Width, 0)
+            Dim oldClip = g.Clip
+            g.SetClip(b)
+            Dim hr = 0
+            Do While hr < s.HdrRowCount
+                Dim r0 = hr, c0 = col, rs = 1, cs = 1
+                For Each kv In spans
+                    Dim kr = Grid.RowOf(kv.Key), kc = Grid.ColOf(kv.Key)
+                    If kr <= hr AndAlso hr < kr + kv.Value.RowSpan AndAlso kc <= col AndAlso col < kc + kv.Value.ColumnSpan Then
+                        r0 = kr : c0 = kc : rs = kv.Value.RowSpan : cs = kv.Value.ColumnSpan : Exit For
+                    End If
+                Next
+                Dim left = b.Left, right = b.Right
+                For c = c0 To col - 1 : left -= colWidth(c) : Next
+                For c = col + 1 To c0 + cs - 1 : right += colWidth(c) : Next
+                Dim top = rowTop(r0), bottom = rowTop(Math.Min(r0 + rs, s.HdrRowCount))
+                Dim rc As New Rectangle(left, top, right - left, bottom - top)
+                g.FillRectangle(SystemBrushes.Control, rc)
+                g.DrawLine(SystemPens.ControlDark, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1)
+                g.DrawLine(SystemPens.ControlDark, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
+                TextRenderer.DrawText(g, s.GetColumnLabel(r0, c0), m_Grid.Font, rc, SystemColors.ControlText,
+                                      TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                hr = Math.Max(hr + 1, r0 + rs)
+            Loop
+            g.Clip = oldClip
+            Return True
+        End Function
+
+        ''' <summary>Column header rows and spans, row header labels and the note indicator.</summary>
         Private Sub Grid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
             Dim s = m_Shown
             If s Is Nothing Then Return
-            If e.ColumnIndex = -1 AndAlso e.RowIndex >= 0 Then
+            If e.RowIndex = -1 AndAlso e.ColumnIndex >= 0 Then
+                e.Handled = PaintColumnHeader(s, e)
+            ElseIf e.ColumnIndex = -1 AndAlso e.RowIndex >= 0 Then
                 e.PaintBackground(e.ClipBounds, False)
                 TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.Font, e.CellBounds, SystemColors.ControlText,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
@@ -508,6 +546,11 @@ Namespace FarPoint.Win.Spread
             Dim s = m_Shown
             Dim r, c As Integer
             If s Is Nothing OrElse e.Button <> MouseButtons.Left OrElse Not Hit(e.X, e.Y, r, c) Then Return
+            If AllowDragDrop AndAlso DragStart(r, c, e.X, e.Y) Then Return
+            Press(r, c)
+        End Sub
+        Private Sub Press(r As Integer, c As Integer)
+            Dim s = m_Shown
             Dim shift = (ModifierKeys And Keys.Shift) = Keys.Shift
             If r < 0 AndAlso c < 0 Then
                 Select1(-1, -1, -1, -1)
@@ -527,7 +570,50 @@ Namespace FarPoint.Win.Spread
         Private Sub SelectTo(r As Integer, c As Integer)
             Select1(Math.Min(m_AnchorRow, r), Math.Min(m_AnchorCol, c), Math.Abs(r - m_AnchorRow) + 1, Math.Abs(c - m_AnchorCol) + 1)
         End Sub
+
+        ' Block drag and drop (AllowDragDrop): the selected block is grabbed by its edge, or whole
+        ' columns/rows by a selected header, and dropped where the mouse is let go (Ctrl held = copy).
+        Private m_Drag As CellRange, m_DragRow, m_DragCol As Integer
+        Private Function DragStart(r As Integer, c As Integer, x As Integer, y As Integer) As Boolean
+            Dim s = m_Shown
+            If s.SelectionList.Count <> 1 Then Return False
+            Dim b = s.SelectionList(0)
+            If (b.Row < 0 AndAlso b.Column < 0) OrElse Not b.Contains(r, c) Then Return False
+            Dim c2 = b.Column + b.ColumnCount - 1, r2 = b.Row + b.RowCount - 1
+            Dim onEdge = (r < 0 AndAlso b.Row < 0) OrElse (c < 0 AndAlso b.Column < 0)
+            If r >= 0 AndAlso c >= 0 Then
+                Dim rc = m_Grid.GetCellDisplayRectangle(c, r, False)
+                onEdge = (b.Column >= 0 AndAlso ((c = b.Column AndAlso x - rc.Left < 4) OrElse (c = c2 AndAlso rc.Right - x <= 4))) OrElse
+                         (b.Row >= 0 AndAlso ((r = b.Row AndAlso y - rc.Top < 4) OrElse (r = r2 AndAlso rc.Bottom - y <= 4)))
+            End If
+            If onEdge Then m_Drag = b : m_DragRow = r : m_DragCol = c : m_Grid.Cursor = Cursors.SizeAll
+            Return onEdge
+        End Function
+        Private Sub Grid_MouseUp(sender As Object, e As MouseEventArgs)
+            Dim b = m_Drag, s = m_Shown
+            If b Is Nothing Then Return
+            m_Drag = Nothing : m_Grid.Cursor = Cursors.Default
+            If m_Grid.IsCurrentCellInEditMode Then m_Grid.CancelEdit() : m_Grid.EndEdit()
+            Dim r, c As Integer
+            If s Is Nothing OrElse Not Hit(e.X, e.Y, r, c) Then Return
+            If r = m_DragRow AndAlso c = m_DragCol Then Press(r, c) : Return
+            ' the block keeps its place under the mouse, inside the sheet
+            Dim toRow = If(b.Row < 0, -1, Math.Max(0, Math.Min(b.Row + Math.Max(r, 0) - Math.Max(m_DragRow, 0), s.RowCount - b.RowCount)))
+            Dim toCol = If(b.Column < 0, -1, Math.Max(0, Math.Min(b.Column + Math.Max(c, 0) - Math.Max(m_DragCol, 0), s.ColumnCount - b.ColumnCount)))
+            If toRow = b.Row AndAlso toCol = b.Column Then Return
+            Dim copy = (ModifierKeys And Keys.Control) = Keys.Control
+            Dim a As New DragDropBlockEventArgs(b.Row, b.Column, If(b.Row < 0, -1, b.Row + b.RowCount - 1), If(b.Column < 0, -1, b.Column + b.ColumnCount - 1),
+                                                toRow, toCol, If(b.Row < 0, -1, toRow + b.RowCount - 1), If(b.Column < 0, -1, toCol + b.ColumnCount - 1),
+                                                If(copy, DragDropEffects.Copy, DragDropEffects.Move))
+            RaiseEvent DragDropBlock(Me, a)
+            If Not a.Cancel Then
+                If copy Then s.CopyRange(b.Row, b.Column, toRow, toCol, b.RowCount, b.ColumnCount, False) Else s.MoveRange(b.Row, b.Column, toRow, toCol, b.RowCount, b.ColumnCount, False)
+            End If
+            Select1(toRow, toCol, b.RowCount, b.ColumnCount)
+        End Sub
+
         Private Sub Grid_CellMouseEnter(sender As Object, e As DataGridViewCellEventArgs)
+            If m_Drag IsNot Nothing Then Return
             If m_Shown Is Nothing OrElse (MouseButtons And MouseButtons.Left) = 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             SelectTo(e.RowIndex, e.ColumnIndex)
         End Sub
@@ -538,6 +624,7 @@ Namespace FarPoint.Win.Spread
             Return New CellClickEventArgs(m_Shown, Math.Max(r, 0), Math.Max(c, 0), e.X, e.Y, e.Button, r < 0, c < 0)
         End Function
         Private Sub Grid_MouseClick(sender As Object, e As MouseEventArgs)
+            If m_Drag IsNot Nothing Then Return
             Dim a = ClickArgs(e)
             If a IsNot Nothing Then RaiseEvent CellClick(Me, a)
         End Sub
@@ -569,6 +656,7 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
             Dim s = m_Shown
             If s Is Nothing Then Return
+            If m_Drag IsNot Nothing Then e.Cancel = True : Return
             If s.Protect AndAlso s.Cells(e.RowIndex, e.ColumnIndex).Locked Then
                 e.Cancel = True
                 RaiseEvent EditError(Me, New EditErrorEventArgs(e.RowIndex, e.ColumnIndex, Spread.EditError.CellLocked))
@@ -582,6 +670,10 @@ Namespace FarPoint.Win.Spread
             Dim r = cur.RowIndex, c = cur.ColumnIndex
             RemoveHandler e.Control.TextChanged, AddressOf Editor_TextChanged
             AddHandler e.Control.TextChanged, AddressOf Editor_TextChanged
+        End Sub
+        Friend Sub ComboDroppedDown(editor As Control)
+            If m_Grid.CurrentCell Is Nothing Then Return
+            RaiseEvent ComboDropDown(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex, editor))
         End Sub
         Private Sub Editor_TextChanged(sender As Object, e As EventArgs)
             If Not m_Editing OrElse m_Grid.CurrentCell Is Nothing Then Return
@@ -723,4 +815,87 @@ Namespace FarPoint.Win.Spread
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
     End Class
+
+    ''' <summary>A grid cell; where the sheet's cell type is a ComboBoxCellType it edits with a drop-down list of its items.</summary>
+    Friend Class SpreadCell
+        Inherits DataGridViewTextBoxCell
+        Private Function Combo() As CellType.ComboBoxCellType
+            Dim g = TryCast(DataGridView, SpreadGrid)
+            If g Is Nothing OrElse g.Owner Is Nothing OrElse g.Owner.ActiveSheet Is Nothing OrElse RowIndex < 0 Then Return Nothing
+            Return TryCast(g.Owner.ActiveSheet.EffectiveType(SheetView.AreaData, RowIndex, ColumnIndex), CellType.ComboBoxCellType)
+        End Function
+        Public Overrides ReadOnly Property EditType As Type
+            Get
+                Return If(Combo() Is Nothing, MyBase.EditType, GetType(SpreadComboEditor))
+            End Get
+        End Property
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, style As DataGridViewCellStyle)
+            ' (the text box cell's own set-up would put its text box in place of the list editor)
+            Dim ed = TryCast(DataGridView.EditingControl, SpreadComboEditor), t = Combo()
+            If ed Is Nothing OrElse t Is Nothing Then MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, style) : Return
+            ed.Items.Clear()
+            If t.Items IsNot Nothing Then ed.Items.AddRange(t.Items)
+            ed.DropDownStyle = If(t.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            ed.MaxDropDownItems = Math.Max(1, t.MaxDrop)
+            ed.Text = If(initialFormattedValue, "").ToString
+            ed.EditingControlValueChanged = False
+        End Sub
+    End Class
+
+    ''' <summary>The drop-down list editor of a combo-box cell; raises the spread's ComboDropDown.</summary>
+    Friend Class SpreadComboEditor
+        Inherits ComboBox
+        Implements IDataGridViewEditingControl
+        Public Property EditingControlDataGridView As DataGridView Implements IDataGridViewEditingControl.EditingControlDataGridView
+        Public Property EditingControlRowIndex As Integer Implements IDataGridViewEditingControl.EditingControlRowIndex
+        Public Property EditingControlValueChanged As Boolean Implements IDataGridViewEditingControl.EditingControlValueChanged
+        Public Property EditingControlFormattedValue As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
+            Get
+                Return Text
+            End Get
+            Set(value As Object)
+                Text = If(value, "").ToString
+            End Set
+        End Property
+        Public ReadOnly Property EditingPanelCursor As Cursor Implements IDataGridViewEditingControl.EditingPanelCursor
+            Get
+                Return Cursors.Default
+            End Get
+        End Property
+        Public ReadOnly Property RepositionEditingControlOnValueChange As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange
+            Get
+                Return False
+            End Get
+        End Property
+        Public Sub ApplyCellStyleToEditingControl(style As DataGridViewCellStyle) Implements IDataGridViewEditingControl.ApplyCellStyleToEditingControl
+            Font = style.Font
+        End Sub
+        Public Function EditingControlWantsInputKey(keyData As Keys, dataGridViewWantsInputKey As Boolean) As Boolean Implements IDataGridViewEditingControl.EditingControlWantsInputKey
+            If DroppedDown OrElse (keyData And Keys.Alt) = Keys.Alt Then Return True
+            Return Not dataGridViewWantsInputKey
+        End Function
+        Public Function GetEditingControlFormattedValue(context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
+            Return Text
+        End Function
+        Public Sub PrepareEditingControlForEdit(selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+            Focus()
+        End Sub
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            EditingControlValueChanged = True
+            If EditingControlDataGridView IsNot Nothing Then EditingControlDataGridView.NotifyCurrentCellDirty(True)
+        End Sub
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            ' Enter and Tab move on as the spread's input maps say, once the list is closed
+            Dim g = TryCast(EditingControlDataGridView, SpreadGrid)
+            If Not DroppedDown AndAlso g IsNot Nothing AndAlso g.Owner IsNot Nothing AndAlso ((keyData And Keys.KeyCode) = Keys.Enter OrElse (keyData And Keys.KeyCode) = Keys.Tab) AndAlso g.Owner.HandleKey(keyData) Then Return True
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            MyBase.OnDropDown(e)
+            Dim g = TryCast(EditingControlDataGridView, SpreadGrid)
+            If g IsNot Nothing AndAlso g.Owner IsNot Nothing Then g.Owner.ComboDroppedDown(Me)
+        End Sub
+    End Class
 End Namespace
+

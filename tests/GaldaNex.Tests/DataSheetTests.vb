@@ -661,4 +661,69 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(book.vspBook.Sheets(0), 0))
               End Sub)
     End Sub
+
+    ''' <summary>Runs xdotool (a user's mouse and keys on the display) while the program's message loop runs.</summary>
+    Private Shared Sub Xdotool(ByVal args As String)
+        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Threading.Thread.Sleep(500)
+    End Sub
+
+    ''' <summary>The screen point at the middle of a cell of the book's grid (row -1 = column header).</summary>
+    Private Shared Function CellOnScreen(ByVal book As frmBook, ByVal row As Integer, ByVal column As Integer) As Drawing.Point
+        Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+        Dim r As Drawing.Rectangle = grid.GetCellDisplayRectangle(column, row, False)
+        Return grid.PointToScreen(New Drawing.Point(r.Left + r.Width \ 2, r.Top + r.Height \ 2))
+    End Function
+
+    <Fact>
+    Public Sub DragOfSelectedColumnWithCtrlCopiesItWithLabelSuffix()
+        Dim book As frmBook = Nothing, fromPt, toPt As Drawing.Point
+        P.Run(Sub()
+                  book = NewXYBook()
+                  ProgramFixture.Answer(Of frmBookProperty)(Sub(f)
+                                                                f.chkAllowDragDrop.Checked = True
+                                                                f.cmdOK.PerformClick()
+                                                            End Sub)
+                  Click(book, "mnuFormatDocument")
+                  book.vspBook.ActiveSheet.ClearSelection()
+                  book.vspBook.ActiveSheet.AddSelection(-1, 0, -1, 1)
+                  fromPt = CellOnScreen(book, -1, 0)
+                  toPt = CellOnScreen(book, -1, 3)
+              End Sub)
+        ' Column x dragged by its header to column D, Ctrl held: a copy.
+        Xdotool(String.Format("mousemove {0} {1} keydown ctrl mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1 keyup ctrl",
+                              fromPt.X, fromPt.Y, (fromPt.X + toPt.X) \ 2, toPt.X, toPt.Y))
+        P.Run(Sub()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal("x~1", sv.Columns(3).Label)
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 3))
+                  Assert.Equal("x", sv.Columns(0).Label)
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FactorLevelPickedFromDropDownListIsKeptAsText()
+        ' Levels "1", "2", "3": typed, "1" would be taken as the index of level "2"; picked from
+        ' the cell's drop-down list it stays level "1".
+        Dim book As frmBook = Nothing, cell As Drawing.Point
+        P.Run(Sub()
+                  book = NewBook({"1"}, {"2"}, {"3"})
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.Columns(0).CellType = New CellType.ComboBoxCellType With {.Items = {"1", "2", "3"}, .Editable = True}
+                  sv.SetActiveCell(1, 0)
+                  cell = CellOnScreen(book, 1, 0)
+              End Sub)
+        Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1", cell.X, cell.Y))
+        Dim arrow, first As Drawing.Point
+        P.Run(Sub()
+                  Dim editor As ComboBox = Assert.IsAssignableFrom(Of ComboBox)(book.vspBook.Controls.OfType(Of DataGridView).First.EditingControl)
+                  arrow = editor.PointToScreen(New Drawing.Point(editor.Width - 8, editor.Height \ 2))
+                  first = editor.PointToScreen(New Drawing.Point(editor.Width \ 2, editor.Height + editor.ItemHeight \ 2 + 2))
+              End Sub)
+        Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.5 mousemove {2} {3} click 1 sleep 0.3 key Return", arrow.X, arrow.Y, first.X, first.Y))
+        P.Run(Sub()
+                  Assert.Equal("1", book.vspBook.ActiveSheet.GetText(1, 0))
+              End Sub)
+    End Sub
 End Class
