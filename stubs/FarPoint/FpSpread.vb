@@ -1,6 +1,7 @@
 ' Stands in for FarPoint.Win.Spread.FpSpread, its sheet collection and its sheet tab strip: a visible,
 ' editable grid control (a virtual-mode DataGridView over the active SheetView plus a tab strip) raising
-' the events the program handles; display options are stored.
+' the events the program handles, with block drag and drop, drop-down lists for combo-box cells and
+' spanned header rows/columns; display options are stored.
 Imports System.ComponentModel
 Imports FarPoint.Win.Spread.Model
 
@@ -381,7 +382,7 @@ Namespace FarPoint.Win.Spread
             For hr = 0 To s.HdrRowCount - 1 : hh += CInt(s.ColumnHeader.Rows(hr).Height * zoom) : Next
             If hh > 0 AndAlso m_Grid.ColumnHeadersHeight <> hh Then m_Grid.ColumnHeadersHeight = hh
             m_Grid.RowHeadersVisible = s.RowHeaderVisible
-            m_Grid.RowHeadersWidth = Math.Max(20, CInt(s.RowHeader.Columns(0).Width * zoom))
+            m_Grid.RowHeadersWidth = Math.Max(20, Enumerable.Range(0, Math.Max(1, s.HdrColCount)).Sum(Function(i) CInt(s.RowHeader.Columns(i).Width * zoom)))
             If s.RowCount > 0 AndAlso s.ColumnCount > 0 Then
                 Dim r = Math.Min(Math.Max(0, s.ActiveRowIndex), s.RowCount - 1), c = Math.Min(Math.Max(0, s.ActiveColumnIndex), s.ColumnCount - 1)
                 If m_Grid.CurrentCell Is Nothing OrElse m_Grid.CurrentCell.RowIndex <> r OrElse m_Grid.CurrentCell.ColumnIndex <> c Then
@@ -462,47 +463,52 @@ Namespace FarPoint.Win.Spread
             e.CellStyle.Alignment = aligns(row * 3 + col)
         End Sub
 
-        ''' <summary>Column header rows (when more than one, or spanned), each header cell drawn across the columns and rows it spans.</summary>
-        Private Function PaintColumnHeader(s As SheetView, e As DataGridViewCellPaintingEventArgs) As Boolean
-            Dim spans = s.ColHdr.Cells.Where(Function(kv) kv.Value.ColumnSpan > 1 OrElse kv.Value.RowSpan > 1).ToList
-            If s.HdrRowCount < 2 AndAlso spans.Count = 0 Then Return False
+        ''' <summary>
+        ''' A header cell when the column header has more than one row (the row header more than one column)
+        ''' or spanned cells: each header cell is drawn across the cells it spans.
+        ''' </summary>
+        Private Function PaintHeader(s As SheetView, e As DataGridViewCellPaintingEventArgs) As Boolean
+            Dim colHdr = e.RowIndex < 0
+            Dim bands = If(colHdr, s.HdrRowCount, s.HdrColCount)
+            Dim spans = If(colHdr, s.ColHdr, s.RowHdr).Cells.Where(Function(kv) kv.Value.ColumnSpan > 1 OrElse kv.Value.RowSpan > 1).ToList
+            If bands < 2 AndAlso spans.Count = 0 Then Return False
             Dim zoom = If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
-            Dim col = e.ColumnIndex, b = e.CellBounds, g = e.Graphics
-            Dim rowTop = Function(n As Integer) b.Top + Enumerable.Range(0, n).Sum(Function(i) CInt(s.ColumnHeader.Rows(i).Height * zoom))
-            Dim colWidth = Function(c As Integer) If(c < m_Grid.ColumnCount AndAlso m_Grid.Columns(c).Visible, m_Grid.Columns(c).Width, 0)
+            Dim at = If(colHdr, e.ColumnIndex, e.RowIndex), b = e.CellBounds, g = e.Graphics
+            ' v runs across the header's own rows (columns), u along the sheet's columns (rows)
+            Dim vStart = Function(n As Integer) If(colHdr, b.Top, b.Left) + Enumerable.Range(0, n).Sum(Function(i) CInt(If(colHdr, s.ColumnHeader.Rows(i).Height, s.RowHeader.Columns(i).Width) * zoom))
+            Dim uSize = Function(i As Integer) If(colHdr, If(i < m_Grid.ColumnCount AndAlso m_Grid.Columns(i).Visible, m_Grid.Columns(i).Width, 0), RowPixels(s, i))
             Dim oldClip = g.Clip
             g.SetClip(b)
-            Dim hr = 0
-            Do While hr < s.HdrRowCount
-                Dim r0 = hr, c0 = col, rs = 1, cs = 1
+            Dim v = 0
+            Do While v < bands
+                Dim v0 = v, u0 = at, vs = 1, us = 1
                 For Each kv In spans
-                    Dim kr = Grid.RowOf(kv.Key), kc = Grid.ColOf(kv.Key)
-                    If kr <= hr AndAlso hr < kr + kv.Value.RowSpan AndAlso kc <= col AndAlso col < kc + kv.Value.ColumnSpan Then
-                        r0 = kr : c0 = kc : rs = kv.Value.RowSpan : cs = kv.Value.ColumnSpan : Exit For
-                    End If
+                    Dim kv0 = If(colHdr, Grid.RowOf(kv.Key), Grid.ColOf(kv.Key)), ku0 = If(colHdr, Grid.ColOf(kv.Key), Grid.RowOf(kv.Key))
+                    Dim kvs = If(colHdr, kv.Value.RowSpan, kv.Value.ColumnSpan), kus = If(colHdr, kv.Value.ColumnSpan, kv.Value.RowSpan)
+                    If kv0 <= v AndAlso v < kv0 + kvs AndAlso ku0 <= at AndAlso at < ku0 + kus Then v0 = kv0 : u0 = ku0 : vs = kvs : us = kus : Exit For
                 Next
-                Dim left = b.Left, right = b.Right
-                For c = c0 To col - 1 : left -= colWidth(c) : Next
-                For c = col + 1 To c0 + cs - 1 : right += colWidth(c) : Next
-                Dim top = rowTop(r0), bottom = rowTop(Math.Min(r0 + rs, s.HdrRowCount))
-                Dim rc As New Rectangle(left, top, right - left, bottom - top)
+                Dim u1 = If(colHdr, b.Left, b.Top), u2 = If(colHdr, b.Right, b.Bottom)
+                For i = u0 To at - 1 : u1 -= uSize(i) : Next
+                For i = at + 1 To u0 + us - 1 : u2 += uSize(i) : Next
+                Dim v1 = vStart(v0), v2 = vStart(Math.Min(v0 + vs, bands))
+                Dim rc = If(colHdr, Rectangle.FromLTRB(u1, v1, u2, v2), Rectangle.FromLTRB(v1, u1, v2, u2))
                 g.FillRectangle(SystemBrushes.Control, rc)
                 g.DrawLine(SystemPens.ControlDark, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1)
                 g.DrawLine(SystemPens.ControlDark, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
-                TextRenderer.DrawText(g, s.GetColumnLabel(r0, c0), m_Grid.Font, rc, SystemColors.ControlText,
+                TextRenderer.DrawText(g, If(colHdr, s.GetColumnLabel(v0, u0), s.GetRowLabel(u0, v0)), m_Grid.Font, rc, SystemColors.ControlText,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
-                hr = Math.Max(hr + 1, r0 + rs)
+                v = Math.Max(v + 1, v0 + vs)
             Loop
             g.Clip = oldClip
             Return True
         End Function
 
-        ''' <summary>Column header rows and spans, row header labels and the note indicator.</summary>
+        ''' <summary>Header rows, columns and spans, row header labels and the note indicator.</summary>
         Private Sub Grid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
             Dim s = m_Shown
             If s Is Nothing Then Return
-            If e.RowIndex = -1 AndAlso e.ColumnIndex >= 0 Then
-                e.Handled = PaintColumnHeader(s, e)
+            If (e.RowIndex = -1) <> (e.ColumnIndex = -1) AndAlso PaintHeader(s, e) Then
+                e.Handled = True
             ElseIf e.ColumnIndex = -1 AndAlso e.RowIndex >= 0 Then
                 e.PaintBackground(e.ClipBounds, False)
                 TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.Font, e.CellBounds, SystemColors.ControlText,
@@ -580,9 +586,12 @@ Namespace FarPoint.Win.Spread
             Dim b = s.SelectionList(0)
             If (b.Row < 0 AndAlso b.Column < 0) OrElse Not b.Contains(r, c) Then Return False
             Dim c2 = b.Column + b.ColumnCount - 1, r2 = b.Row + b.RowCount - 1
-            Dim onEdge = (r < 0 AndAlso b.Row < 0) OrElse (c < 0 AndAlso b.Column < 0)
-            If r >= 0 AndAlso c >= 0 Then
-                Dim rc = m_Grid.GetCellDisplayRectangle(c, r, False)
+            Dim rc = m_Grid.GetCellDisplayRectangle(c, r, False), onEdge As Boolean
+            If r < 0 OrElse c < 0 Then
+                ' a selected header, away from its borders (where the grid resizes)
+                onEdge = ((r < 0 AndAlso b.Row < 0) OrElse (c < 0 AndAlso b.Column < 0)) AndAlso
+                         x - rc.Left > 4 AndAlso rc.Right - x > 4 AndAlso y - rc.Top > 4 AndAlso rc.Bottom - y > 4
+            Else
                 onEdge = (b.Column >= 0 AndAlso ((c = b.Column AndAlso x - rc.Left < 4) OrElse (c = c2 AndAlso rc.Right - x <= 4))) OrElse
                          (b.Row >= 0 AndAlso ((r = b.Row AndAlso y - rc.Top < 4) OrElse (r = r2 AndAlso rc.Bottom - y <= 4)))
             End If
@@ -697,12 +706,15 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_RowHeightInfoNeeded(sender As Object, e As DataGridViewRowHeightInfoNeededEventArgs)
             Dim s = m_Shown
             If s Is Nothing Then Return
-            Dim a = s.Data.GetRow(e.RowIndex)
-            Dim h = If(a Is Nothing OrElse a.Size < 0, SheetView.DefaultRowHeight, a.Size)
-            If a IsNot Nothing AndAlso Not a.Visible Then h = 2
-            e.Height = Math.Max(2, CInt(h * If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)))
+            e.Height = RowPixels(s, e.RowIndex)
             e.MinimumHeight = 2
         End Sub
+        Private Shared Function RowPixels(s As SheetView, r As Integer) As Integer
+            Dim a = s.Data.GetRow(r)
+            Dim h = If(a Is Nothing OrElse a.Size < 0, SheetView.DefaultRowHeight, a.Size)
+            If a IsNot Nothing AndAlso Not a.Visible Then h = 2
+            Return Math.Max(2, CInt(h * If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)))
+        End Function
         Private Sub Grid_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs)
             Dim s = m_Shown
             If s Is Nothing OrElse e.Row.Index < 0 OrElse (MouseButtons And MouseButtons.Left) = 0 Then Return

@@ -691,7 +691,7 @@ Public Class DataSheetTests
                   toPt = CellOnScreen(book, -1, 3)
               End Sub)
         ' Column x dragged by its header to column D, Ctrl held: a copy.
-        Xdotool(String.Format("mousemove {0} {1} keydown ctrl mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1 keyup ctrl",
+        Xdotool(String.Format("mousemove {0} {1} keydown ctrl sleep 0.3 mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1 keyup ctrl",
                               fromPt.X, fromPt.Y, (fromPt.X + toPt.X) \ 2, toPt.X, toPt.Y))
         P.Run(Sub()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
