@@ -1,6 +1,8 @@
 ' Stands in for Infragistics.Win.UltraWinDock (Infragistics NetAdvantage dock manager): panes by key
 ' and by hosted control, docked in groups around the form's client (MDI) area with a caption, a
-' close button and tabs; a pane can be shown as an MDI child; layout saved in its own format.
+' close button, a pin button and tabs; an unpinned group collapses to tabs at its side of the form
+' (UnpinnedTabArea) and slides out while its tab is clicked or hovered; a pane can be shown as an
+' MDI child; layout saved in its own format.
 Imports System.ComponentModel
 Imports System.IO
 
@@ -32,8 +34,11 @@ Namespace Infragistics.Win.UltraWinDock
     Public Class WindowDockingArea
         Inherits Panel
     End Class
+    ''' <summary>The tabs of the unpinned panes of one side (made by the manager; the program's
+    ''' own are only declared).</summary>
     Public Class UnpinnedTabArea
         Inherits Panel
+        Friend Strip As ToolStrip
     End Class
     Public Class AutoHideControl
         Inherits Panel
@@ -56,9 +61,22 @@ Namespace Infragistics.Win.UltraWinDock
     Public MustInherit Class DockablePaneBase
         Inherits Infragistics.Shared.SubObjectBase
         Private m_Closed As Boolean, m_Text As String
+        Friend m_Pinned As Boolean = True
         Friend Area As DockAreaPane
         Public Property Key As String
-        Public Property Pinned As Boolean = True
+        ''' <summary>False: the pane's group is collapsed to tabs at its side (a group is pinned or
+        ''' unpinned as a whole, as with its pin button).</summary>
+        Public Property Pinned As Boolean
+            Get
+                Return m_Pinned
+            End Get
+            Set(value As Boolean)
+                If m_Pinned = value Then Return
+                If Area IsNot Nothing Then Area.SetPinned(value) : Return
+                m_Pinned = value
+                Changed()
+            End Set
+        End Property
         Public Property Closed As Boolean
             Get
                 Return m_Closed
@@ -174,6 +192,9 @@ Namespace Infragistics.Win.UltraWinDock
         Friend Splitter As Splitter
         Private m_Caption As ToolStripLabel, m_Content As Panel, m_Tabs As ToolStrip
         Private m_Selected As DockableControlPane
+        Private m_PinBtn As ToolStripButton
+        Private m_Index As Integer
+        Friend SlidOut As Boolean
         Public ReadOnly Property Panes As New DockablePanesCollection
         Public Property DockedLocation As DockedLocation
         Public Property ChildPaneStyle As ChildPaneStyle
@@ -197,17 +218,51 @@ Namespace Infragistics.Win.UltraWinDock
         End Property
         Friend Sub SelectPane(p As DockableControlPane)
             m_Selected = p
+            If Unpinned Then SlidOut = True
             UpdateView()
         End Sub
+        Friend ReadOnly Property Unpinned As Boolean
+            Get
+                Return Panes.Any(Function(p) Not p.Pinned)
+            End Get
+        End Property
+        ''' <summary>Pins or unpins every pane of the group: unpinned, the group leaves its dock
+        ''' place for tabs at its side of the form.</summary>
+        Friend Sub SetPinned(value As Boolean)
+            If Panel IsNot Nothing AndAlso Not value AndAlso Not Unpinned AndAlso Panel.Parent IsNot Nothing Then
+                m_Index = Panel.Parent.Controls.GetChildIndex(Panel)
+                Size = Panel.Size
+            End If
+            For Each p In Panes
+                p.m_Pinned = value
+            Next
+            m_Pinned = value
+            SlidOut = False
+            UpdateView()
+        End Sub
+        Private Function SideDock() As DockStyle
+            Select Case DockedLocation
+                Case DockedLocation.DockedRight : Return DockStyle.Right
+                Case DockedLocation.DockedTop : Return DockStyle.Top
+                Case DockedLocation.DockedBottom : Return DockStyle.Bottom
+                Case Else : Return DockStyle.Left
+            End Select
+        End Function
+        ''' <summary>A pin drawn upright (pinned) or lying (unpinned).</summary>
+        Private Shared Function PinImage(pinned As Boolean) As Image
+            Dim b As New Bitmap(16, 16)
+            Using g = Graphics.FromImage(b)
+                If pinned Then
+                    g.DrawRectangle(Pens.Black, 5, 1, 5, 7) : g.DrawLine(Pens.Black, 3, 8, 12, 8) : g.DrawLine(Pens.Black, 7, 9, 7, 14)
+                Else
+                    g.DrawRectangle(Pens.Black, 7, 5, 7, 5) : g.DrawLine(Pens.Black, 7, 3, 7, 12) : g.DrawLine(Pens.Black, 1, 7, 6, 7)
+                End If
+            End Using
+            Return b
+        End Function
 
         Friend Sub Build(host As Control)
-            Panel = New Panel With {.Size = Size}
-            Select Case DockedLocation
-                Case DockedLocation.DockedRight : Panel.Dock = DockStyle.Right
-                Case DockedLocation.DockedTop : Panel.Dock = DockStyle.Top
-                Case DockedLocation.DockedBottom : Panel.Dock = DockStyle.Bottom
-                Case Else : Panel.Dock = DockStyle.Left
-            End Select
+            Panel = New Panel With {.Size = Size, .Dock = SideDock()}
             Splitter = New Splitter With {.Dock = Panel.Dock}
             m_Content = New Panel With {.Dock = DockStyle.Fill}
             Dim header As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .CanOverflow = False}
@@ -215,6 +270,9 @@ Namespace Infragistics.Win.UltraWinDock
             Dim closeBtn As New ToolStripButton("x") With {.Alignment = ToolStripItemAlignment.Right}
             AddHandler closeBtn.Click, Sub(s, e) If m_Selected IsNot Nothing Then m_Selected.Closed = True
             header.Items.Add(closeBtn)
+            m_PinBtn = New ToolStripButton With {.Alignment = ToolStripItemAlignment.Right, .DisplayStyle = ToolStripItemDisplayStyle.Image, .Name = "Pin"}
+            AddHandler m_PinBtn.Click, Sub(s, e) SetPinned(Unpinned)
+            header.Items.Add(m_PinBtn)
             header.Items.Add(m_Caption)
             m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .LayoutStyle = ToolStripLayoutStyle.Flow, .CanOverflow = False}
             Panel.Controls.Add(m_Content)
@@ -232,8 +290,23 @@ Namespace Infragistics.Win.UltraWinDock
             Dim open = Panes.Where(Function(p) Not p.Closed AndAlso Not p.IsMdiChild).ToList()
             If m_Selected Is Nothing OrElse Not open.Contains(m_Selected) Then m_Selected = open.FirstOrDefault()
             Dim vis = Not Closed AndAlso open.Count > 0
-            Panel.Visible = vis
-            Splitter.Visible = vis
+            If Unpinned Then
+                If Panel.Dock <> DockStyle.None Then Panel.Dock = DockStyle.None
+                If vis AndAlso SlidOut Then Manager.PlaceSlidOut(Me)
+                Panel.Visible = vis AndAlso SlidOut
+                Splitter.Visible = False
+            Else
+                If Panel.Dock = DockStyle.None Then
+                    Panel.Size = Size
+                    Panel.Dock = SideDock()
+                    Panel.Parent.Controls.SetChildIndex(Panel, m_Index)
+                End If
+                Panel.Visible = vis
+                Splitter.Visible = vis
+            End If
+            Dim res = Resources.Customizer
+            m_PinBtn.Image = PinImage(Not Unpinned)
+            m_PinBtn.ToolTipText = If(res.GetCustomizedString(If(Unpinned, "PaneButtonToolTipPin", "PaneButtonToolTipUnpin")), If(Unpinned, "Pin", "Unpin"))
             For Each p In Panes
                 If p.Control Is Nothing OrElse p.IsMdiChild Then Continue For
                 If p.Control.Parent IsNot m_Content Then
@@ -251,6 +324,7 @@ Namespace Infragistics.Win.UltraWinDock
                 AddHandler b.Click, Sub(s, e) pane.Activate()
                 m_Tabs.Items.Add(b)
             Next
+            Manager.UpdateUnpinnedTabs()
         End Sub
     End Class
 
@@ -375,6 +449,107 @@ Namespace Infragistics.Win.UltraWinDock
             For Each p In ControlPanes
                 If p.IsMdiChild Then p.Changed()
             Next
+        End Sub
+
+        '------------------------------------------------------------ unpinned panes
+        Private ReadOnly m_TabAreas As New Dictionary(Of DockedLocation, UnpinnedTabArea)
+        Private m_HideTimer As Timer
+        ''' <summary>Shows at each side a tab for every open pane of the unpinned groups there.</summary>
+        Friend Sub UpdateUnpinnedTabs()
+            If m_Container Is Nothing Then Return
+            For Each side In {DockedLocation.DockedLeft, DockedLocation.DockedRight, DockedLocation.DockedTop, DockedLocation.DockedBottom}
+                Dim areas = DockAreas.Where(Function(a) a.DockedLocation = side AndAlso a.Panel IsNot Nothing AndAlso a.Unpinned AndAlso Not a.Closed).ToList()
+                Dim ta As UnpinnedTabArea = Nothing
+                If Not m_TabAreas.TryGetValue(side, ta) Then
+                    If areas.Count = 0 Then Continue For
+                    ta = NewTabArea(side)
+                End If
+                Dim vertical = side = DockedLocation.DockedLeft OrElse side = DockedLocation.DockedRight
+                Dim shown = areas.SelectMany(Function(a) a.Panes.Where(Function(x) Not x.Closed AndAlso Not x.IsMdiChild)).ToList()
+                Dim sig = String.Join(vbLf, shown.Select(Function(x) x.Key & vbTab & x.Text))
+                If sig = CStr(ta.Tag) AndAlso ta.Strip.Items.Count = shown.Count Then Continue For
+                ta.Tag = sig
+                ta.Strip.Items.Clear()
+                For Each a In areas
+                    For Each p In a.Panes.Where(Function(x) Not x.Closed AndAlso Not x.IsMdiChild)
+                        Dim pane = p
+                        Dim b As New ToolStripButton(p.Text) With {.ToolTipText = p.Text}
+                        If vertical Then b.Image = VerticalText(p.Text, ta.Strip.Font) : b.DisplayStyle = ToolStripItemDisplayStyle.Image : b.ImageScaling = ToolStripItemImageScaling.None
+                        AddHandler b.Click, Sub(s, e) pane.Activate()
+                        AddHandler b.MouseHover, Sub(s, e)
+                                                     If Not pane.Area.SlidOut Then pane.Area.SelectPane(pane)
+                                                 End Sub
+                        ta.Strip.Items.Add(b)
+                    Next
+                Next
+                ta.Visible = ta.Strip.Items.Count > 0
+            Next
+        End Sub
+        ''' <summary>A side tab's caption, written downwards.</summary>
+        Private Shared Function VerticalText(text As String, font As Font) As Image
+            Dim sz = TextRenderer.MeasureText(text, font)
+            Dim b As New Bitmap(sz.Height + 2, sz.Width + 6)
+            Using g = Graphics.FromImage(b)
+                g.TranslateTransform(sz.Height + 1, 3)
+                g.RotateTransform(90)
+                g.DrawString(text, font, SystemBrushes.ControlText, 0, 0)
+            End Using
+            Return b
+        End Function
+        Private Function NewTabArea(side As DockedLocation) As UnpinnedTabArea
+            Dim vertical = side = DockedLocation.DockedLeft OrElse side = DockedLocation.DockedRight
+            Dim ta As New UnpinnedTabArea With {.Size = New Size(24, 24), .Name = "UnpinnedTabArea" & side.ToString()}
+            ta.Dock = If(side = DockedLocation.DockedRight, DockStyle.Right, If(side = DockedLocation.DockedTop, DockStyle.Top, If(side = DockedLocation.DockedBottom, DockStyle.Bottom, DockStyle.Left)))
+            ta.Strip = New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .CanOverflow = False,
+                .LayoutStyle = If(vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)}
+            ta.Controls.Add(ta.Strip)
+            m_Container.Controls.Add(ta)
+            ' docked outside the pane groups, inside the toolbars and status bars
+            Dim last = 0
+            For Each a In DockAreas
+                If a.Panel Is Nothing OrElse a.Panel.Parent IsNot m_Container Then Continue For
+                last = Math.Max(last, m_Container.Controls.GetChildIndex(a.Panel))
+                last = Math.Max(last, m_Container.Controls.GetChildIndex(a.Splitter))
+            Next
+            m_Container.Controls.SetChildIndex(ta, last + 1)
+            m_TabAreas(side) = ta
+            Return ta
+        End Function
+        ''' <summary>Lays the group's panel over the form next to its tabs and watches for the
+        ''' mouse and focus leaving it.</summary>
+        Friend Sub PlaceSlidOut(a As DockAreaPane)
+            Dim ta As UnpinnedTabArea = Nothing
+            If Not m_TabAreas.TryGetValue(a.DockedLocation, ta) Then ta = NewTabArea(a.DockedLocation)
+            Dim w = a.Size.Width, h = a.Size.Height
+            Select Case a.DockedLocation
+                Case DockedLocation.DockedRight : a.Panel.SetBounds(ta.Left - w, ta.Top, w, ta.Height)
+                Case DockedLocation.DockedTop : a.Panel.SetBounds(ta.Left, ta.Bottom, ta.Width, h)
+                Case DockedLocation.DockedBottom : a.Panel.SetBounds(ta.Left, ta.Top - h, ta.Width, h)
+                Case Else : a.Panel.SetBounds(ta.Right, ta.Top, w, ta.Height)
+            End Select
+            a.Panel.BringToFront()
+            If m_HideTimer Is Nothing Then
+                m_HideTimer = New Timer With {.Interval = 400}
+                AddHandler m_HideTimer.Tick, AddressOf SlideIn
+            End If
+            m_HideTimer.Start()
+        End Sub
+        ''' <summary>Slides back a slid-out group once neither the mouse nor the focus is in it or its tabs.</summary>
+        Private Sub SlideIn(sender As Object, e As EventArgs)
+            Dim any = False
+            For Each a In DockAreas
+                If Not a.SlidOut OrElse a.Panel Is Nothing Then Continue For
+                Dim ta As UnpinnedTabArea = Nothing
+                m_TabAreas.TryGetValue(a.DockedLocation, ta)
+                Dim m = Control.MousePosition
+                If a.Panel.ContainsFocus OrElse a.Panel.RectangleToScreen(a.Panel.ClientRectangle).Contains(m) OrElse (ta IsNot Nothing AndAlso ta.RectangleToScreen(ta.ClientRectangle).Contains(m)) Then
+                    any = True
+                Else
+                    a.SlidOut = False
+                    a.UpdateView()
+                End If
+            Next
+            If Not any Then m_HideTimer.Stop()
         End Sub
 
         Private Const LayoutMagic As String = "GaldaNex.Dock.Layout.1"

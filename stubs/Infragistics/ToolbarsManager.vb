@@ -1,7 +1,8 @@
 ' Stands in for Infragistics.Win.UltraWinToolbars.UltraToolbarsManager and UltraToolbarsDockArea
 ' (Infragistics NetAdvantage toolbars): draws the manager's main menu bar, toolbars and popups with
 ' Windows Forms MenuStrip/ToolStrip/ContextMenuStrip on the form it docks in, merges the toolbars
-' of the active MDI child's manager into the MDI parent's and routes their events to the child.
+' of the active MDI child's manager into the MDI parent's and routes their events to the child;
+' a drop-down that allows tearing away becomes a floating toolbar in a tool window.
 Imports System.ComponentModel
 Imports System.IO
 Imports Infragistics.Win
@@ -60,6 +61,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private m_Menu As MenuStrip
         Private ReadOnly m_MenuItems As New List(Of ToolStripItem)
         Private ReadOnly m_Contexts As New Dictionary(Of String, ContextMenuStrip)
+        Private ReadOnly m_Floats As New Dictionary(Of UltraToolbar, Form)
 
         Public ReadOnly Property Tools As RootToolsCollection
         Public ReadOnly Property Toolbars As UltraToolbarsCollection
@@ -369,9 +371,19 @@ Namespace Infragistics.Win.UltraWinToolbars
                 For Each p In bars
                     Dim tb = p.Key
                     Dim ts As New ToolStrip With {.AllowMerge = False, .CanOverflow = False, .GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .RenderMode = renderer, .Text = tb.Text, .Tag = tb}
-                    Dim pos = If(tb.DockedPosition = DockedPosition.Floating, DockedPosition.Top, tb.DockedPosition)
+                    Dim pos = tb.DockedPosition
                     If pos = DockedPosition.Left OrElse pos = DockedPosition.Right Then ts.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
-                    AddEntries(ts.Items, BuildEntries(p.Value), False)
+                    If TypeOf tb.TearTool Is PopupMenuTool Then
+                        AddEntries(ts.Items, BuildEntries(New List(Of Source) From {New Source(tb.TearManager, CType(tb.TearTool, PopupMenuTool).Tools)}), False)
+                    ElseIf tb.TearTool IsNot Nothing Then
+                        ts.Items.AddRange(tb.TearTool.CreateTearawayItems())
+                    Else
+                        AddEntries(ts.Items, BuildEntries(p.Value), False)
+                    End If
+                    If pos = DockedPosition.Floating Then
+                        ShowFloating(tb, ts)
+                        Continue For
+                    End If
                     If Not perArea.ContainsKey(pos) Then perArea(pos) = New SortedDictionary(Of Integer, List(Of KeyValuePair(Of Integer, ToolStrip)))
                     Dim rowMap = perArea(pos)
                     If Not rowMap.ContainsKey(tb.DockedRow) Then rowMap(tb.DockedRow) = New List(Of KeyValuePair(Of Integer, ToolStrip))
@@ -421,7 +433,64 @@ Namespace Infragistics.Win.UltraWinToolbars
             Finally
                 m_Container.ResumeLayout(True)
             End Try
+            ' the windows of floating toolbars no longer shown go (without counting as closed by the user)
+            For Each kv In m_Floats.ToArray()
+                If Not m_Strips.Exists(Function(x) x.Parent Is kv.Value) Then
+                    m_Floats.Remove(kv.Key)
+                    kv.Value.Tag = Nothing
+                    kv.Value.Dispose()
+                End If
+            Next
             ' context menus already handed out are refilled on their next opening
+        End Sub
+
+        '------------------------------------------------------------ tearing away, floating toolbars
+        ''' <summary>Makes the drop-down of this manager's tool a floating toolbar (kept by this
+        ''' manager, shown by the one its tools are merged into) and raises TearawayToolbarCreated
+        ''' on the manager that shows it.</summary>
+        Friend Sub TearAway(tool As ToolBase, at As Point)
+            Dim shower = If(MergeParent(), Me)
+            Dim key = tool.Key & "_Tearaway"
+            If Toolbars.Exists(key) Then
+                Toolbars(key).FloatingLocation = at
+                Toolbars(key).Visible = True
+                Return
+            End If
+            Dim tb As New UltraToolbar(key) With {.Text = tool.DisplayCaption().Replace("&", ""), .DockedPosition = DockedPosition.Floating,
+                .TearTool = tool, .TearManager = Me, .FloatingLocation = at}
+            Dim e As New TearawayToolbarCreatedEventArgs(tool, tb)
+            If shower.EventManager.IsEnabled(ToolbarEventIds.TearawayToolbarCreated) Then shower.RaiseTearaway(e)
+            tb.DestroyOnClose = e.DestroyOnClose
+            Toolbars.Add(tb)
+        End Sub
+        Private Sub RaiseTearaway(e As TearawayToolbarCreatedEventArgs)
+            RaiseEvent TearawayToolbarCreated(Me, e)
+        End Sub
+        ''' <summary>A floating toolbar in a tool window of the form; the user closing it hides the
+        ''' toolbar, or removes it when DestroyOnClose is set.</summary>
+        Private Sub ShowFloating(tb As UltraToolbar, ts As ToolStrip)
+            Dim f As Form = Nothing
+            If Not m_Floats.TryGetValue(tb, f) OrElse f.IsDisposed Then
+                f = New Form With {.FormBorderStyle = FormBorderStyle.FixedToolWindow, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual,
+                    .Text = tb.Text, .Location = tb.FloatingLocation, .Tag = tb, .MinimizeBox = False, .MaximizeBox = False}
+                Dim fl = f
+                AddHandler f.LocationChanged, Sub(s, e) tb.FloatingLocation = fl.Location
+                AddHandler f.FormClosed, Sub(s, e)
+                                             If fl.Tag Is Nothing Then Return
+                                             fl.Tag = Nothing
+                                             m_Floats.Remove(tb)
+                                             Dim owner = If(tb.Manager, Me)
+                                             If tb.DestroyOnClose Then owner.Toolbars.Remove(tb) Else tb.Visible = False
+                                         End Sub
+                m_Floats(tb) = f
+                f.Owner = TryCast(m_Container, Form)
+            End If
+            FitStrip(ts, False, 0)
+            ts.Location = Point.Empty
+            f.Controls.Add(ts)
+            f.ClientSize = ts.Size
+            m_Strips.Add(ts)
+            If Not f.Visible Then f.Show()
         End Sub
 
         ''' <summary>Sizes a toolbar to its items (the strip's own auto-size misses hosted boxes); a
@@ -577,6 +646,8 @@ Namespace Infragistics.Win.UltraWinToolbars
 
         Private Shared Sub FillDropDown(items As ToolStripItemCollection, en As Entry)
             ClearItems(items)
+            Dim pm = TryCast(en.Root, PopupMenuTool)
+            If pm IsNot Nothing AndAlso pm.AllowTearaway Then items.Add(New TearawayStrip(pm, Function() en.Manager))
             AddEntries(items, BuildEntries(en.Popups), True)
             ' an empty menu still opens (and raises BeforeToolDropdown) with a hidden entry
             If items.Count = 0 Then items.Add(New ToolStripMenuItem() With {.Visible = False})
@@ -725,6 +796,11 @@ Namespace Infragistics.Win.UltraWinToolbars
                     c.Dispose()
                 Next
                 m_Contexts.Clear()
+                For Each f In m_Floats.Values.ToArray()
+                    f.Tag = Nothing
+                    f.Dispose()
+                Next
+                m_Floats.Clear()
                 If parent IsNot Nothing AndAlso parent.m_Child Is Me Then parent.m_Child = Nothing : parent.Invalidate()
                 If m_HookedForm IsNot Nothing Then RemoveHandler m_HookedForm.MdiChildActivate, AddressOf OnMdiChildActivate
             End If

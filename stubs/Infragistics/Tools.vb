@@ -236,6 +236,10 @@ Namespace Infragistics.Win.UltraWinToolbars
             Return b
         End Function
         ''' <summary>A user's click on a view: buttons raise ToolClick.</summary>
+        ''' <summary>The items of this tool's drop-down torn away as a floating toolbar.</summary>
+        Friend Overridable Function CreateTearawayItems() As ToolStripItem()
+            Return New ToolStripItem() {}
+        End Function
         Friend Overridable Sub OnViewClick(view As ToolView)
             view.Manager.RaiseToolClick(Me, Nothing)
         End Sub
@@ -250,6 +254,26 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Manager As UltraToolbarsManager
         Public Tool As ToolBase
         Public Instance As ToolBase
+    End Class
+
+    ''' <summary>The dotted strip at the top of a drop-down that allows tearing away: a click
+    ''' makes the drop-down a floating toolbar (UltraToolbarsManager.TearAway).</summary>
+    Friend Class TearawayStrip
+        Inherits ToolStripMenuItem
+        Public Sub New(tool As ToolBase, manager As Func(Of UltraToolbarsManager))
+            AutoSize = False
+            Size = New Size(120, 8)
+            Name = "Tearaway"
+            AddHandler Click, Sub(s, e)
+                                  Dim m = manager()
+                                  If m IsNot Nothing Then m.TearAway(tool, Cursor.Position)
+                              End Sub
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            Using br As New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Percent50, SystemColors.ControlDark, SystemColors.Control)
+                e.Graphics.FillRectangle(br, 2, 2, Width - 4, Height - 4)
+            End Using
+        End Sub
     End Class
 
     Public Class ButtonTool
@@ -681,6 +705,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 AddHandler it.Click, Sub(s, e) SelectedColor = cc
                 dd.DropDownItems.Add(it)
             Next
+            If AllowTearaway Then dd.DropDownItems.Insert(0, New TearawayStrip(Me, Function() If(TryCast(dd.Tag, ToolView) Is Nothing, Nothing, CType(dd.Tag, ToolView).Manager)))
             Dim more As New ToolStripMenuItem("...")
             AddHandler more.Click, Sub(s, e)
                                        Using d As New ColorDialog With {.Color = m_Color}
@@ -697,6 +722,10 @@ Namespace Infragistics.Win.UltraWinToolbars
                                               If tv IsNot Nothing Then tv.Manager.RaiseAfterToolCloseup(Me)
                                           End Sub
             Return dd
+        End Function
+        ''' <summary>The palette as the buttons of a torn-away toolbar.</summary>
+        Friend Overrides Function CreateTearawayItems() As ToolStripItem()
+            Return s_Palette.Select(Function(c) CType(New ToolStripButton(c.Name, Swatch(c), Sub(s, e) SelectedColor = c) With {.DisplayStyle = ToolStripItemDisplayStyle.Image}, ToolStripItem)).ToArray()
         End Function
         Friend Overrides Sub OnViewClick(view As ToolView)
         End Sub
@@ -949,6 +978,9 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Property DockedPosition As DockedPosition = DockedPosition.Top
         Public Property FloatingSize As Size
         Public Property IsMainMenuBar As Boolean
+        ''' <summary>A torn-away toolbar: the drop-down it shows, its manager, what closing does.</summary>
+        Friend TearTool As ToolBase, TearManager As UltraToolbarsManager, DestroyOnClose As Boolean
+        Friend FloatingLocation As Point
         Public Sub New(key As String)
             Me.Key = key
             Tools = New ToolsCollection(Me)
@@ -1064,10 +1096,13 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Class
     Public Class TearawayToolbarCreatedEventArgs
         Inherits EventArgs
+        ''' <summary>True removes the toolbar from the manager when its window closes (else it is hidden).</summary>
         Public Property DestroyOnClose As Boolean
         Public ReadOnly Property Tool As ToolBase
-        Public Sub New(tool As ToolBase)
+        Public ReadOnly Property Toolbar As UltraToolbar
+        Public Sub New(tool As ToolBase, toolbar As UltraToolbar)
             Me.Tool = tool
+            Me.Toolbar = toolbar
         End Sub
     End Class
 

@@ -479,21 +479,36 @@ Namespace Infragistics.Win.UltraWinTree
             m_View.EndUpdate()
         End Sub
         Private m_DropNode As UltraTreeNode
-        ''' <summary>Shows the drop target the draw filter names (its DropHightLightNode) as a
-        ''' highlighted node; the program invalidates the tree when it changes.</summary>
+        Private m_DropLine As Panel, m_DropPos As String
+        ''' <summary>Shows the drop target the draw filter names (its DropHightLightNode and
+        ''' DropLinePosition): a line above or below the node, or the node highlighted when the drop
+        ''' is on it; the program invalidates the tree when they change.</summary>
         Protected Overrides Sub OnInvalidated(e As InvalidateEventArgs)
             MyBase.OnInvalidated(e)
             If DrawFilter Is Nothing Then Return
-            Dim n As UltraTreeNode = Nothing
+            Dim n As UltraTreeNode = Nothing, pos As String = ""
             Try
                 n = TryCast(DrawFilter.DropHightLightNode, UltraTreeNode)
+                If n IsNot Nothing Then pos = DrawFilter.DropLinePosition.ToString()
             Catch ex As MissingMemberException
                 Return
             End Try
-            If n Is m_DropNode Then Return
-            If m_DropNode IsNot Nothing Then PaintSelection(m_DropNode, m_Selected.Contains(m_DropNode))
+            If n Is m_DropNode AndAlso pos = m_DropPos Then Return
+            m_DropPos = pos
+            If m_DropNode IsNot Nothing AndAlso m_DropNode.View.TreeView IsNot Nothing Then PaintSelection(m_DropNode, m_Selected.Contains(m_DropNode))
             m_DropNode = n
-            If n IsNot Nothing AndAlso n.View IsNot m_View.SelectedNode Then
+            If m_DropLine Is Nothing Then
+                m_DropLine = New Panel With {.BackColor = SystemColors.WindowText, .Visible = False}
+                Controls.Add(m_DropLine)
+            End If
+            m_DropLine.Visible = False
+            If n Is Nothing OrElse n.View.TreeView Is Nothing Then Return
+            If pos = "AboveNode" OrElse pos = "BelowNode" Then
+                Dim b = n.View.Bounds, x = Math.Max(0, b.Left - 4)
+                m_DropLine.SetBounds(x, If(pos = "AboveNode", b.Top, b.Bottom) - 1, ClientSize.Width - x, 2)
+                m_DropLine.Visible = True
+                m_DropLine.BringToFront()
+            ElseIf n.View IsNot m_View.SelectedNode Then
                 n.View.BackColor = SystemColors.Highlight
                 n.View.ForeColor = SystemColors.HighlightText
             End If
