@@ -235,11 +235,11 @@ Namespace Infragistics.Win.UltraWinToolbars
             b.DisplayStyle = If(img Is Nothing, ToolStripItemDisplayStyle.Text, ToolStripItemDisplayStyle.Image)
             Return b
         End Function
-        ''' <summary>A user's click on a view: buttons raise ToolClick.</summary>
         ''' <summary>The items of this tool's drop-down torn away as a floating toolbar.</summary>
         Friend Overridable Function CreateTearawayItems() As ToolStripItem()
             Return New ToolStripItem() {}
         End Function
+        ''' <summary>A user's click on a view: buttons raise ToolClick.</summary>
         Friend Overridable Sub OnViewClick(view As ToolView)
             view.Manager.RaiseToolClick(Me, Nothing)
         End Sub

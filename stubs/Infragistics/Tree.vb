@@ -504,7 +504,7 @@ Namespace Infragistics.Win.UltraWinTree
             m_DropLine.Visible = False
             If n Is Nothing OrElse n.View.TreeView Is Nothing Then Return
             If pos = "AboveNode" OrElse pos = "BelowNode" Then
-                Dim b = n.View.Bounds, x = Math.Max(0, b.Left - 4)
+                Dim b = RectangleToClient(m_View.RectangleToScreen(n.View.Bounds)), x = Math.Max(0, b.Left - 4)
                 m_DropLine.SetBounds(x, If(pos = "AboveNode", b.Top, b.Bottom) - 1, ClientSize.Width - x, 2)
                 m_DropLine.Visible = True
                 m_DropLine.BringToFront()
