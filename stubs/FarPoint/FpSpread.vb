@@ -34,13 +34,13 @@ Namespace FarPoint.Win.Spread
             sheet.SheetName = s
         End Sub
         Public Function Add(sheet As SheetView) As Integer
-            Name(sheet)
+            Name(sheet) : sheet.Spread = m_Owner
             m_List.Add(sheet)
             m_Owner.SheetsChanged()
             Return m_List.Count - 1
         End Function
         Public Sub Insert(index As Integer, sheet As SheetView)
-            Name(sheet)
+            Name(sheet) : sheet.Spread = m_Owner
             m_List.Insert(Math.Max(0, Math.Min(index, m_List.Count)), sheet)
             m_Owner.SheetsChanged()
         End Sub
@@ -394,10 +394,14 @@ Namespace FarPoint.Win.Spread
                     m_InternalMove = False
                 End If
             End If
+            NameTabs()
+            m_Grid.Invalidate()
+        End Sub
+        ''' <summary>Gives each sheet tab its sheet's name (also when a sheet not shown is renamed).</summary>
+        Friend Sub NameTabs()
             For i = 0 To m_Tabs.Items.Count - 1
                 If i < m_Sheets.Count AndAlso m_Tabs.Items(i).Text <> m_Sheets(i).SheetName Then m_Tabs.Items(i).Text = m_Sheets(i).SheetName
             Next
-            m_Grid.Invalidate()
         End Sub
         Private m_InternalMove As Boolean
 #End Region

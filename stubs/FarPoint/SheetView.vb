@@ -56,8 +56,11 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(value As String)
                 m_SheetName = value : NameSet = True : Notify()
+                If Spread IsNot Nothing Then Spread.NameTabs()
             End Set
         End Property
+        ''' <summary>The spread whose Sheets last took this sheet (its tab follows the name).</summary>
+        Friend Spread As FpSpread
 #End Region
 
         Friend Sub RaiseChanged(structural As Boolean)

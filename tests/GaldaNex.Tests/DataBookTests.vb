@@ -916,18 +916,21 @@ Public Class DataBookTests
         P.Run(Sub()
                   Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
                   Dim docName As String = Nothing
-                  Dim lastPage As Integer
+                  Dim pages As Integer
                   ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
                                                                    docName = f.Document.DocumentName
-                                                                   f.PrintPreviewControl.StartPage = 99
-                                                                   lastPage = f.PrintPreviewControl.StartPage
+                                                                   ' The pages the preview shows, laid out again by the report's own handlers.
+                                                                   Dim c As New Drawing.Printing.PreviewPrintController
+                                                                   f.Document.PrintController = c
+                                                                   f.Document.Print()
+                                                                   pages = c.GetPreviewPageInfo().Length
                                                                    f.Close()
                                                                End Sub)
                   ClickReport(report, "mnuFilePreview")
                   Assert.Equal(report.Text.Replace("*", ""), docName)
-                  ' StartPage stops at the last page: a landscape A4 page holds 6.27 in between its margins,
-                  ' 47 lines of the report's 8.25 pt font, so 120 lines make 3 pages.
-                  Assert.Equal(2, lastPage)
+                  ' A landscape A4 page holds 6.27 in between its margins, 47 lines of the report's
+                  ' 8.25 pt font, so 120 lines make 3 pages.
+                  Assert.Equal(3, pages)
                   Discard(report)
               End Sub)
     End Sub
