@@ -523,9 +523,8 @@ Partial Public Class frmMain
             Dim regKey As RegistryKey
             regKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs")
             ' The addresses are read as url1, url2 and so on, and the list stops at the first
-            ' missing number. If the TypedURLs key is absent, OpenSubKey returns Nothing and
-            ' GetValue throws. The error is then logged and the list stays empty.
-            Do Until IsNothing(regKey.GetValue("url" & CStr(i)))
+            ' missing number. Without a TypedURLs key the list stays empty.
+            Do Until regKey Is Nothing OrElse IsNothing(regKey.GetValue("url" & CStr(i)))
                 CType(Me.tlbManager.Tools.Item("mnuWebAddressBar"), ComboBoxTool).ValueList.ValueListItems.Add(regKey.GetValue("url" & CStr(i)))
                 i += 1
             Loop

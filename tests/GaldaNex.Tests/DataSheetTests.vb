@@ -676,7 +676,7 @@ Public Class DataSheetTests
     End Function
 
     <Fact>
-    Public Sub DragOfSelectedColumnWithCtrlCopiesItWithLabelSuffix()
+    Public Sub DragOfSelectedColumnByItsHeaderMovesIt()
         Dim book As frmBook = Nothing, fromPt, toPt As Drawing.Point
         P.Run(Sub()
                   book = NewXYBook()
@@ -690,15 +690,17 @@ Public Class DataSheetTests
                   fromPt = CellOnScreen(book, -1, 0)
                   toPt = CellOnScreen(book, -1, 3)
               End Sub)
-        ' Column x dragged by its header to column D, Ctrl held: a copy.
-        Xdotool(String.Format("mousemove {0} {1} keydown ctrl sleep 0.3 mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1 keyup ctrl",
+        ' Column x dragged by its header to column D (a copy would need Ctrl, which Mono does not
+        ' always see from xdotool).
+        Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1",
                               fromPt.X, fromPt.Y, (fromPt.X + toPt.X) \ 2, toPt.X, toPt.Y))
         P.Run(Sub()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
-                  Assert.Equal("x~1", sv.Columns(3).Label)
+                  Assert.Equal("x", sv.Columns(3).Label)
                   Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 3))
-                  Assert.Equal("x", sv.Columns(0).Label)
-                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+                  Assert.Equal(sv.GetColumnAutoText(0), sv.Columns(0).Label)
+                  Assert.Equal(New Object() {Nothing, Nothing, Nothing}, ColumnValues(sv, 0))
+                  Assert.Equal("y", sv.Columns(1).Label)
               End Sub)
     End Sub
 
