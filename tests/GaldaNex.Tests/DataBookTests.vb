@@ -17,15 +17,7 @@ Public Class DataBookTests
 
     ''' <summary>Answers the next shown form whose class is named typeName (a file dialog, a message box).</summary>
     Private Shared Sub AnswerNamed(ByVal typeName As String, ByVal act As Action(Of Form))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If f.GetType.Name = typeName AndAlso f.Visible Then
-                                         tmr.Stop() : tmr.Dispose() : act(f) : Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
+        ProgramFixture.AnswerForm(Function(f) f.GetType.Name = typeName, act)
     End Sub
 
     ''' <summary>
@@ -337,19 +329,14 @@ Public Class DataBookTests
               End Sub)
         ' Typed as a user does (xdotool), the program's message loop running: a click into cell
         ' A2, then 7 and Enter.
-        Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 7", cell.X, cell.Y))
-        Xdotool("key Return")
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 7", cell.X, cell.Y))
+        ProgramFixture.Xdotool("key Return")
         P.Run(Sub()
                   Assert.Equal(7.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
                   Click(book, "mnuEditUndo")
                   Assert.Equal(4.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
                   Discard(book)
               End Sub)
-    End Sub
-
-    Private Shared Sub Xdotool(ByVal args As String)
-        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
-        Threading.Thread.Sleep(500)
     End Sub
 
     <Fact>

@@ -662,12 +662,6 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
-    ''' <summary>Runs xdotool (a user's mouse and keys on the display) while the program's message loop runs.</summary>
-    Private Shared Sub Xdotool(ByVal args As String)
-        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
-        Threading.Thread.Sleep(500)
-    End Sub
-
     ''' <summary>The screen point at the middle of a cell of the book's grid (row -1 = column header).</summary>
     Private Shared Function CellOnScreen(ByVal book As frmBook, ByVal row As Integer, ByVal column As Integer) As Drawing.Point
         Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
@@ -692,7 +686,7 @@ Public Class DataSheetTests
               End Sub)
         ' Column x dragged by its header to column D (a copy would need Ctrl, which Mono does not
         ' always see from xdotool).
-        Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1",
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mousemove {3} {4} sleep 0.3 mouseup 1",
                               fromPt.X, fromPt.Y, (fromPt.X + toPt.X) \ 2, toPt.X, toPt.Y))
         P.Run(Sub()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
@@ -716,14 +710,14 @@ Public Class DataSheetTests
                   sv.SetActiveCell(1, 0)
                   cell = CellOnScreen(book, 1, 0)
               End Sub)
-        Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1", cell.X, cell.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1", cell.X, cell.Y))
         Dim arrow, first As Drawing.Point
         P.Run(Sub()
                   Dim editor As ComboBox = Assert.IsAssignableFrom(Of ComboBox)(book.vspBook.Controls.OfType(Of DataGridView).First.EditingControl)
                   arrow = editor.PointToScreen(New Drawing.Point(editor.Width - 8, editor.Height \ 2))
                   first = editor.PointToScreen(New Drawing.Point(editor.Width \ 2, editor.Height + editor.ItemHeight \ 2 + 2))
               End Sub)
-        Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.5 mousemove {2} {3} click 1 sleep 0.3 key Return", arrow.X, arrow.Y, first.X, first.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.5 mousemove {2} {3} click 1 sleep 0.3 key Return", arrow.X, arrow.Y, first.X, first.Y))
         P.Run(Sub()
                   Assert.Equal("1", book.vspBook.ActiveSheet.GetText(1, 0))
               End Sub)

@@ -338,18 +338,8 @@ Public Class MultivariateChartTests
     ''' OK on the printer it offers.
     ''' </summary>
     Private Shared Sub AnswerPrintDialog()
-        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If f.Visible AndAlso f.Modal AndAlso f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing Then
-                                         tmr.Stop()
-                                         tmr.Dispose()
-                                         f.AcceptButton.PerformClick()
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
+        ProgramFixture.AnswerForm(Function(f) f.Modal AndAlso f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing,
+                                  Sub(f) f.AcceptButton.PerformClick())
     End Sub
 
     ''' <summary>

@@ -57,18 +57,29 @@ Public Class ProgramFixture
     ''' does to it what the user would.
     ''' </summary>
     Public Shared Sub Answer(Of T As Form)(ByVal act As Action(Of T))
+        AnswerForm(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>As soon as a shown form matches (a dialog of Mono's own too), does to it what the user would.</summary>
+    Public Shared Sub AnswerForm(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
+                                     If f.Visible AndAlso match(f) Then
                                          tmr.Stop()
                                          tmr.Dispose()
-                                         act(DirectCast(f, T))
+                                         act(f)
                                          Exit For
                                      End If
                                  Next
                              End Sub
         tmr.Start()
+    End Sub
+
+    ''' <summary>Runs xdotool (a user's mouse and keys on the display) while the program's message loop runs.</summary>
+    Public Shared Sub Xdotool(ByVal args As String)
+        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Threading.Thread.Sleep(500)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
