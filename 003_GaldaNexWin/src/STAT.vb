@@ -502,6 +502,19 @@ Public Module STAT
         End Select
     End Function
 
+    ''' <summary>
+    ''' Opens a web or mail address with the user's program for it. Mono on Linux never reaches
+    ''' its own xdg-open when Process.Start is given an address, so there the address goes to
+    ''' xdg-open itself, in double quotes (a quote inside the address is written %22).
+    ''' </summary>
+    Public Sub OpenAddress(ByVal Address As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Replace(Address, """", "%22") & """")
+        Else
+            Process.Start(Address)
+        End If
+    End Sub
+
 #End Region
 
 

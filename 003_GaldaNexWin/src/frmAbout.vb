@@ -56,7 +56,7 @@ Friend Class frmAbout
 
     Private Sub lblLinkWebSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblLinkWebSite.LinkClicked
         ' The link text itself is the target, so it must stay a valid address.
-        Process.Start(Me.lblLinkWebSite.Text)
+        OpenAddress(Me.lblLinkWebSite.Text)
     End Sub
 
     Private Sub frmAbout_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested

@@ -43,7 +43,7 @@ Public Class frmEvaluate
     End Sub
 
     Private Sub cmdPurchasing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPurchasing.Click
-        System.Diagnostics.Process.Start("http://www.vendor.example/purchasing.htm")
+        OpenAddress("http://www.vendor.example/purchasing.htm")
     End Sub
 
     Private Sub frm_HelpRequested(ByVal sender As Object, ByVal hlpevent As HelpEventArgs) Handles MyBase.HelpRequested

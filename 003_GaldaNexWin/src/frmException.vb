@@ -72,7 +72,7 @@ Partial Public Class frmException
     Private Sub cmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
         ' Replace the unprintable string \r\n with %0d
         ' Send the message.
-        System.Diagnostics.Process.Start("mailto:support@vendor.example?subject=Error Repport&body=" + Replace(txtException.Text, ControlChars.CrLf, "%0d"))
+        OpenAddress("mailto:support@vendor.example?subject=Error Repport&body=" + Replace(txtException.Text, ControlChars.CrLf, "%0d"))
     End Sub
 
     Private Sub frmException_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed

@@ -159,7 +159,7 @@ Partial Public Class frmMain
                 If MsgBox(MsgTxt, CType(MsgBoxStyle.OKCancel + MsgBoxStyle.Exclamation, MsgBoxStyle)) = MsgBoxResult.Cancel Then
                     Exit Function
                 End If
-                System.Diagnostics.Process.Start("http://www.analysis-vendor.example/download")
+                OpenAddress("http://www.analysis-vendor.example/download")
 
             Else
                 MsgBox(VST.mainres.GetString("application.up-to-date"), CType(MsgBoxStyle.OKOnly + MsgBoxStyle.Information, MsgBoxStyle))

@@ -84,7 +84,7 @@ Partial Public Class frmMain
                         mMessage = mMessage & "Subscribe bug" & "%0d"
                         mMessage = mMessage & GetUserInfo("%0d") & "%0d"
                         mMessage = mMessage & "Comments:" & "%20"
-                        Process.Start("mailto:bug@product.example?subject=Bug%20Report&body=" & mMessage)
+                        OpenAddress("mailto:bug@product.example?subject=Bug%20Report&body=" & mMessage)
                     Case "mnuWindowsActivateSession" 'activate session
                         ' The session target can be a child form, a sheet or a variable. Any other
                         ' value makes Activate do nothing.
@@ -420,22 +420,22 @@ Partial Public Class frmMain
                     Case "mnuHelpNewsletter"
                         Dim mMail As String
                         mMail = "Subscribe%20newsletter"
-                        Process.Start("mailto:news@product.example?subject=" & mMail)
+                        OpenAddress("mailto:news@product.example?subject=" & mMail)
                     Case "mnuHelpFeedback"
                         mMessage = ""
                         mMessage = mMessage & "Subscribe feedback" & "%0d"
                         mMessage = mMessage & "Comments:" & "%20"
-                        Process.Start("mailto:info@product.example?subject=Feedback&body=" & mMessage)
+                        OpenAddress("mailto:info@product.example?subject=Feedback&body=" & mMessage)
                     Case "mnuHelpCheckLatestVersion"
                         CheckLatestVersion()
                     Case "mnuHelpWebPurchasing"
-                        Process.Start("http://www.product.example/purchasing.htm")
+                        OpenAddress("http://www.product.example/purchasing.htm")
                     Case "mnuHelpWebInfos"
-                        Process.Start("http://www.product.example/info.htm")
+                        OpenAddress("http://www.product.example/info.htm")
                     Case "mnuHelpWebSupport"
-                        Process.Start("http://www.product.example/support/")
+                        OpenAddress("http://www.product.example/support/")
                     Case "mnuHelpWebHome"
-                        Process.Start("http://www.product.example/")
+                        OpenAddress("http://www.product.example/")
                     Case "mnuWebTOCPrev"
                         TOCPreviuosNode()
                     Case "mnuWebTOCNext"

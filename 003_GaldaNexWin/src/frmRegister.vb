@@ -148,7 +148,7 @@ Partial Public Class frmRegister
 
     Private Sub cmdPurchasing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPurchasing.Click
 
-        Process.Start("http://www.stats-vendor.example/purchasing.htm")
+        OpenAddress("http://www.stats-vendor.example/purchasing.htm")
 
     End Sub
 

@@ -369,6 +369,35 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub HelpLinksHandTheAddressToTheUsersProgram()
+        ' A stand-in xdg-open first on the PATH writes down each address it is handed.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "galdanex-xdg")
+        Dim written As String = Path.Combine(folder, "addresses.txt")
+        Directory.CreateDirectory(folder)
+        File.Delete(written)
+        File.WriteAllText(Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & written & """" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim savedPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & savedPath)
+        Try
+            P.Run(Sub()
+                      Click("mnuHelpWebHome")
+                      Click("mnuHelpBug")
+                  End Sub)
+            Dim lines As String() = {}
+            For i As Integer = 1 To 50
+                If File.Exists(written) Then lines = File.ReadAllLines(written)
+                If lines.Length = 2 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Contains("http://www.product.example/", lines)
+            Assert.Contains(lines, Function(l) l.StartsWith("mailto:bug@product.example?subject=Bug%20Report&body=Subscribe bug%0d"))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", savedPath)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OptionsApplyAndAreKeptAcrossRestart()
         Dim names As String() = {"FullExMsg", "FormulaOnCell", "CheckOnClickVariable", "CheckOnClickStatistic", "FormattedData",
                                  "PinFormattedData", "SetDefaultTabStop", "ActivateChangedDocument", "MDIList", "Append2Log",
