@@ -398,6 +398,43 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub PropertyPaneRenamesTheSheetAndRefusesATakenName()
+        P.Run(Sub()
+                  CloseDocuments()
+                  Dim book As frmBook = Main.NewDataBook(True, 3)
+                  Main.cboProperty.SelectedIndex = PropertyBookPaneIndex.SheetFormat
+                  ' The grid's row for SheetName, given a value as typing it and Enter does.
+                  Dim rows As New Stack(Of GridItem)({Main.PropertyGrid.SelectedGridItem})
+                  Do While rows.Peek.Parent IsNot Nothing
+                      rows.Push(rows.Pop.Parent)
+                  Loop
+                  Dim row As GridItem = Nothing
+                  Do While row Is Nothing
+                      Dim item As GridItem = rows.Pop
+                      If item.Label = "SheetName" Then row = item
+                      For Each child As GridItem In item.GridItems
+                          rows.Push(child)
+                      Next
+                  Loop
+                  Dim type As Action(Of String) = Sub(text) row.GetType.GetMethod("SetValue", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(row, New Object() {text, Nothing})
+                  type("Mine")
+                  Assert.Equal("Mine", book.vspBook.Sheets(0).SheetName)
+                  Dim node As Infragistics.Win.UltraWinTree.UltraTreeNode = Main.treData.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).First(Function(n) n.Tag Is book)
+                  Assert.Equal("Mine", node.Nodes(0).Text)
+                  Assert.True(book.ChangeMade)
+                  ' A taken name is refused with a message. (Mono's grid hands the new value as
+                  ' OldValue, so the old name is not put back here: README.)
+                  Using answer As New MessageAnswer(DialogResult.OK)
+                      type("Sheet name 2")
+                      Application.DoEvents()
+                      Assert.Equal(1, answer.Count)
+                  End Using
+                  Assert.Equal("Mine", node.Nodes(0).Text)
+                  CloseDocuments()
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OptionsApplyAndAreKeptAcrossRestart()
         Dim names As String() = {"FullExMsg", "FormulaOnCell", "CheckOnClickVariable", "CheckOnClickStatistic", "FormattedData",
                                  "PinFormattedData", "SetDefaultTabStop", "ActivateChangedDocument", "MDIList", "Append2Log",
