@@ -215,7 +215,6 @@ Namespace FarPoint.Win.Spread.CellType
         Public Overrides Function Parse(text As String) As Object
             If String.IsNullOrEmpty(text) Then Return Nothing
             Dim t = text.Trim
-            Dim hasSign = t.Contains(PercentSign)
             t = t.Replace(PercentSign, "").Trim
             If Not String.IsNullOrEmpty(Separator) AndAlso Separator <> DecimalSeparator Then t = t.Replace(Separator, "")
             Dim d As Double

@@ -26,9 +26,6 @@ Namespace FarPoint.Win.Spread
         Public Sub ClipboardPaste()
             ClipboardPaste(ClipboardPasteOptions.All, Clipboard.GetDataObject)
         End Sub
-        Public Sub ClipboardPaste(options As ClipboardPasteOptions)
-            ClipboardPaste(options, Clipboard.GetDataObject)
-        End Sub
         ''' <summary>Pastes text at the active cell (the sheet grows to hold it).</summary>
         Public Sub ClipboardPaste(options As ClipboardPasteOptions, data As IDataObject)
             If data Is Nothing OrElse Not data.GetDataPresent(DataFormats.Text) Then Return
@@ -75,10 +72,8 @@ Namespace FarPoint.Win.Spread
 
     Partial Class FpSpread
         Public ReadOnly Property UndoManager As New UndoManager
-        Public Property AllowUndo As Boolean = True
         ''' <summary>Remembers a cell's content before the grid changes it.</summary>
         Friend Sub RecordEdit(s As SheetView, r As Integer, c As Integer)
-            If Not AllowUndo Then Return
             Dim f = s.GetFormula(r, c)
             Dim v = If(f = "", s.GetValue(r, c), Nothing)
             UndoManager.Record(Sub()

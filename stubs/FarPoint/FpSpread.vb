@@ -615,8 +615,7 @@ Namespace FarPoint.Win.Spread
             Dim toCol = If(b.Column < 0, -1, Math.Max(0, Math.Min(b.Column + Math.Max(c, 0) - Math.Max(m_DragCol, 0), s.ColumnCount - b.ColumnCount)))
             If toRow = b.Row AndAlso toCol = b.Column Then Return
             Dim copy = (ModifierKeys And Keys.Control) = Keys.Control
-            Dim a As New DragDropBlockEventArgs(b.Row, b.Column, If(b.Row < 0, -1, b.Row + b.RowCount - 1), If(b.Column < 0, -1, b.Column + b.ColumnCount - 1),
-                                                toRow, toCol, If(b.Row < 0, -1, toRow + b.RowCount - 1), If(b.Column < 0, -1, toCol + b.ColumnCount - 1),
+            Dim a As New DragDropBlockEventArgs(b.Column, toRow, toCol, If(b.Column < 0, -1, toCol + b.ColumnCount - 1),
                                                 If(copy, DragDropEffects.Copy, DragDropEffects.Move))
             RaiseEvent DragDropBlock(Me, a)
             If Not a.Cancel Then
@@ -680,17 +679,16 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
             Dim cur = m_Grid.CurrentCell
             If cur Is Nothing Then Return
-            Dim r = cur.RowIndex, c = cur.ColumnIndex
             RemoveHandler e.Control.TextChanged, AddressOf Editor_TextChanged
             AddHandler e.Control.TextChanged, AddressOf Editor_TextChanged
         End Sub
-        Friend Sub ComboDroppedDown(editor As Control)
+        Friend Sub ComboDroppedDown()
             If m_Grid.CurrentCell Is Nothing Then Return
-            RaiseEvent ComboDropDown(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex, editor))
+            RaiseEvent ComboDropDown(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex))
         End Sub
         Private Sub Editor_TextChanged(sender As Object, e As EventArgs)
             If Not m_Editing OrElse m_Grid.CurrentCell Is Nothing Then Return
-            RaiseEvent EditChange(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex, TryCast(sender, Control)))
+            RaiseEvent EditChange(Me, New EditorNotifyEventArgs(m_Grid.CurrentCell.RowIndex, m_Grid.CurrentCell.ColumnIndex))
         End Sub
         Private Sub Grid_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
             m_Editing = False
@@ -910,7 +908,7 @@ Namespace FarPoint.Win.Spread
         Protected Overrides Sub OnDropDown(e As EventArgs)
             MyBase.OnDropDown(e)
             Dim g = TryCast(EditingControlDataGridView, SpreadGrid)
-            If g IsNot Nothing AndAlso g.Owner IsNot Nothing Then g.Owner.ComboDroppedDown(Me)
+            If g IsNot Nothing AndAlso g.Owner IsNot Nothing Then g.Owner.ComboDroppedDown()
         End Sub
     End Class
 End Namespace

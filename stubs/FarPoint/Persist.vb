@@ -611,9 +611,6 @@ Namespace FarPoint.Win.Spread
                 Return False
             End Try
         End Function
-        Public Function SaveExcel(fileName As String) As Boolean
-            Return SaveExcel(fileName, IncludeHeaders.None)
-        End Function
 
         ''' <summary>The sheet names of an Excel workbook (empty when it can't be read).</summary>
         Public Shared Function GetExcelSheetNames(fileName As String) As String()

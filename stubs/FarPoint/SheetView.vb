@@ -382,9 +382,6 @@ Namespace FarPoint.Win.Spread
             Loop
             Return s
         End Function
-        Public Function GetRowAutoText(row As Integer) As String
-            Return (row + 1).ToString
-        End Function
         Public Function GetColumnLabel(row As Integer, column As Integer) As String
             Dim v = CellValue(AreaColumnHeader, row, column)
             If v Is Nothing Then Return If(row = HdrRowCount - 1, ColumnLetters(column), "")

@@ -56,11 +56,6 @@ Namespace FarPoint.Win
     ''' <summary>A background picture of a cell type.</summary>
     Public Class Picture
         Public Property Image As Image
-        Public Sub New()
-        End Sub
-        Public Sub New(image As Image)
-            Me.Image = image
-        End Sub
     End Class
 
     Public Enum TextOrientation
@@ -166,9 +161,6 @@ Namespace FarPoint.Win.Spread.Model
     <Serializable>
     Public Class ParseException
         Inherits Exception
-        Public Sub New(message As String)
-            MyBase.New(message)
-        End Sub
         Public Sub New(message As String, inner As Exception)
             MyBase.New(message, inner)
         End Sub
@@ -246,7 +238,6 @@ Namespace FarPoint.Win.Spread
         Always = 0
         CurrentCell = 1
         CurrentColumn = 2
-        CurrentRow = 4
     End Enum
     Public Enum CellHorizontalAlignment
         General = 0
@@ -271,7 +262,6 @@ Namespace FarPoint.Win.Spread
     Public Enum EditError
         CellLocked = 0
         InvalidValue = 1
-        MaxLengthExceeded = 2
     End Enum
     Public Enum GridLineType
         None = 0
@@ -355,7 +345,6 @@ Namespace FarPoint.Win.Spread
         Off = 0
         Fixed = 1
         Floating = 2
-        FixedFocus = 3
         FloatingFocus = 4
     End Enum
 
@@ -527,20 +516,16 @@ Namespace FarPoint.Win.Spread
     End Class
     Public Class DragDropBlockEventArgs
         Inherits EventArgs
-        Public ReadOnly Property RowBegin As Integer
         Public ReadOnly Property ColumnBegin As Integer
-        Public ReadOnly Property RowEnd As Integer
-        Public ReadOnly Property ColumnEnd As Integer
         Public ReadOnly Property DestinationRowBegin As Integer
         Public ReadOnly Property DestinationColumnBegin As Integer
-        Public ReadOnly Property DestinationRowEnd As Integer
         Public ReadOnly Property DestinationColumnEnd As Integer
         Public ReadOnly Property Action As DragDropEffects
         Public Property Cancel As Boolean
-        Public Sub New(rowBegin As Integer, columnBegin As Integer, rowEnd As Integer, columnEnd As Integer, destRowBegin As Integer, destColumnBegin As Integer, destRowEnd As Integer, destColumnEnd As Integer, action As DragDropEffects)
-            Me.RowBegin = rowBegin : Me.ColumnBegin = columnBegin : Me.RowEnd = rowEnd : Me.ColumnEnd = columnEnd
+        Public Sub New(columnBegin As Integer, destRowBegin As Integer, destColumnBegin As Integer, destColumnEnd As Integer, action As DragDropEffects)
+            Me.ColumnBegin = columnBegin
             DestinationRowBegin = destRowBegin : DestinationColumnBegin = destColumnBegin
-            DestinationRowEnd = destRowEnd : DestinationColumnEnd = destColumnEnd : Me.Action = action
+            DestinationColumnEnd = destColumnEnd : Me.Action = action
         End Sub
     End Class
     Public Class EditErrorEventArgs
@@ -556,9 +541,8 @@ Namespace FarPoint.Win.Spread
         Inherits EventArgs
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
-        Public ReadOnly Property EditingControl As Control
-        Public Sub New(row As Integer, column As Integer, editingControl As Control)
-            Me.Row = row : Me.Column = column : Me.EditingControl = editingControl
+        Public Sub New(row As Integer, column As Integer)
+            Me.Row = row : Me.Column = column
         End Sub
     End Class
     Public Class EnterCellEventArgs
