@@ -604,7 +604,7 @@ Namespace FarPoint.Win.Spread
             Dim cmp = Function(a As Object, b As Object) As Integer
                           Dim ra = Rank(a), rb = Rank(b)
                           If ra <> rb Then Return ra.CompareTo(rb)
-                          If ra = 0 Then Return CDbl(a).CompareTo(CDbl(b))
+                          If ra = 0 Then Return CalcEngine.CalcConvert.ToDouble(a).CompareTo(CalcEngine.CalcConvert.ToDouble(b))
                           If ra = 1 Then Return String.Compare(CStr(a), CStr(b), StringComparison.CurrentCultureIgnoreCase)
                           Return 0
                       End Function
