@@ -3,8 +3,6 @@
 ' (STDEVP, QUARTILE, SKEW, KURT, HARMEAN, GEOMEAN, PEARSON, COVAR) are registered with it here.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
-Imports NPOI.HSSF.UserModel
-Imports NPOI.HSSF.Model
 Imports NPOI.SS.Formula
 Imports NPOI.SS.Formula.Eval
 Imports NCellType = NPOI.SS.UserModel.CellType
@@ -19,11 +17,12 @@ Namespace FarPoint.Win.Spread
         Private m_Book As NPOI.XSSF.UserModel.XSSFWorkbook
         Private m_Sheet As NPOI.SS.UserModel.ISheet
         Private m_Eval As NPOI.XSSF.UserModel.XSSFFormulaEvaluator
-        Private Shared ReadOnly s_ParseBook As HSSFWorkbook
+        Private Shared ReadOnly s_ParseBook As NPOI.XSSF.UserModel.XSSFEvaluationWorkbook
 
         Shared Sub New()
-            s_ParseBook = New HSSFWorkbook
-            s_ParseBook.CreateSheet("Sheet1")
+            Dim book As New NPOI.XSSF.UserModel.XSSFWorkbook
+            book.CreateSheet("Sheet1")
+            s_ParseBook = NPOI.XSSF.UserModel.XSSFEvaluationWorkbook.Create(book)
             Register("STDEVP", New StatFunction(AddressOf StdevP))
             Register("QUARTILE", New QuartileFunction)
             Register("SKEW", New StatFunction(AddressOf Skew))
@@ -121,7 +120,7 @@ Namespace FarPoint.Win.Spread
         Public Sub Check(formula As String)
             Try
                 SyncLock s_ParseBook
-                    HSSFFormulaParser.Parse(formula, s_ParseBook, FormulaType.Cell, 0)
+                    FormulaParser.Parse(formula, s_ParseBook, FormulaType.Cell, 0)
                 End SyncLock
             Catch ex As Exception
                 Throw New Model.ParseException(ex.Message, ex)

@@ -489,13 +489,17 @@ Public Class MainWindowTests
         P.Run(Sub()
                   CloseDocuments()
                   Dim book As frmBook = Main.NewDataBook(True, 3)
-                  book.vspBook.ActiveSheet.SetValue(0, 0, 3)
+                  ' Column KO, the 301st: a data book's 500 columns reach past IV, the 256th.
+                  book.vspBook.ActiveSheet.SetValue(0, 300, 3)
                   book.vspBook.ActiveSheet.SetActiveCell(0, 1)
                   Dim bar As TextBoxTool = DirectCast(Main.tlbManager.Tools("cbtFormulaBar"), TextBoxTool)
-                  bar.Text = "=A1*2"
+                  bar.Text = "=KO1*2"
                   Dim m As MethodInfo = GetType(frmMain).GetMethod("tlbManager_ToolKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
-                  m.Invoke(Main, New Object() {Main.tlbManager, New ToolKeyPressEventArgs(bar, ChrW(13))})
-                  Assert.Equal("A1*2", book.vspBook.ActiveSheet.Cells(0, 1).Formula)
+                  Using answer As New MessageAnswer(DialogResult.OK)
+                      m.Invoke(Main, New Object() {Main.tlbManager, New ToolKeyPressEventArgs(bar, ChrW(13))})
+                  End Using
+                  Assert.Equal("KO1*2", book.vspBook.ActiveSheet.Cells(0, 1).Formula)
+                  Assert.Equal(6.0, CDbl(book.vspBook.ActiveSheet.GetValue(0, 1)))
                   Assert.True(book.ChangeMade)
                   CloseDocuments()
               End Sub)
