@@ -13,12 +13,9 @@ Namespace Infragistics.Win.UltraWinDock
         DockedRight = 1
         DockedTop = 2
         DockedBottom = 3
-        Floating = 4
     End Enum
     Public Enum ChildPaneStyle
         TabGroup = 0
-        VerticalSplit = 1
-        HorizontalSplit = 2
     End Enum
 
     Public NotInheritable Class Resources
@@ -116,9 +113,6 @@ Namespace Infragistics.Win.UltraWinDock
         Private m_Form As MdiChildForm
         Friend Manager As UltraDockManager
         Public ReadOnly Property Control As Control
-        Public Sub New(control As Control)
-            Me.New(If(control Is Nothing, Nothing, control.Name), If(control Is Nothing, Nothing, control.Text), control)
-        End Sub
         Public Sub New(key As String, text As String, control As Control)
             Me.Key = key
             Me.Control = control
@@ -200,11 +194,7 @@ Namespace Infragistics.Win.UltraWinDock
         Public Property ChildPaneStyle As ChildPaneStyle
         Public Property Size As Size = New Size(200, 200)
         Public Sub New(location As DockedLocation)
-            Me.New(location, Nothing)
-        End Sub
-        Public Sub New(location As DockedLocation, key As String)
             DockedLocation = location
-            Me.Key = key
             Panes.Owner = Me
         End Sub
         Public Overrides Sub Activate()
@@ -416,16 +406,6 @@ Namespace Infragistics.Win.UltraWinDock
             m_Initializing = False
             BuildAll()
         End Sub
-        ''' <summary>Docks the controls as one group of panes (keys = control names).</summary>
-        Public Function DockControls(controls As Control(), location As DockedLocation, style As ChildPaneStyle) As DockAreaPane
-            Dim a As New DockAreaPane(location) With {.ChildPaneStyle = style}
-            For Each c In controls
-                a.Panes.Add(New DockableControlPane(c))
-            Next
-            DockAreas.Add(a)
-            Return a
-        End Function
-
         Friend Sub Attach(p As DockableControlPane)
             p.Manager = Me
             If Not ControlPanes.List.Contains(p) Then ControlPanes.List.Add(p)

@@ -10,16 +10,11 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     Public Enum UltraExplorerBarStyle
         ExplorerBar = 0
         Listbar = 1
-        Toolbox = 2
-        OutlookNavigationPane = 3
     End Enum
     ''' <summary>6 is used by number in the dialogs' designers (= ControlContainer).</summary>
     Public Enum GroupStyle
         [Default] = 0
         LargeImages = 1
-        LargeImagesWithText = 2
-        SmallImages = 3
-        SmallImagesWithText = 4
         Office2003 = 5
         ControlContainer = 6
     End Enum
@@ -325,7 +320,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Margins As New Margins
         Public Property ShowDefaultContextMenu As Boolean
         Public Property AnimationEnabled As Boolean
-        Public Property ImageListSmall As ImageList
 
         Public Event ItemClick(sender As Object, e As ItemEventArgs)
         Public Event SelectedGroupChanged(sender As Object, e As GroupEventArgs)
@@ -471,7 +465,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                         .LinkBehavior = If(it.Settings.HotTracking = DefaultableBoolean.True, LinkBehavior.HoverUnderline, LinkBehavior.NeverUnderline),
                         .Margin = New Padding(4 + it.Settings.Indent \ 4, 1, 2, 1)}
                     If Not ap.ForeColor.IsEmpty Then l.LinkColor = ap.ForeColor
-                    Dim img = ap.GetImage(ImageListSmall)
+                    Dim img = ap.GetImage(Nothing)
                     If img IsNot Nothing Then l.Image = img : l.ImageAlign = ContentAlignment.MiddleLeft : l.Padding = New Padding(img.Width + 2, 0, 0, 0)
                     AddHandler l.LinkClicked, Sub(s, e) RaiseEvent ItemClick(Me, New ItemEventArgs(item))
                     g.ItemsPanel.Controls.Add(l)

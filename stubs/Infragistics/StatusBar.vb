@@ -10,13 +10,10 @@ Namespace Infragistics.Win.UltraWinStatusBar
         ControlContainer = 2
         CharacterPosition = 3
         CursorPosition = 4
-        [Date] = 5
-        Time = 6
         MDIList = 7
     End Enum
     Public Enum PanelSizingMode
         [Default] = 0
-        Fixed = 1
         Automatic = 2
         Spring = 3
     End Enum
@@ -239,7 +236,6 @@ Namespace Infragistics.Win.UltraWinStatusBar
         Inherits StatusStrip
         Public ReadOnly Property Panels As PanelsCollection
         Public Event PanelDoubleClick(sender As Object, e As PanelClickEventArgs)
-        Public Event PanelClick(sender As Object, e As PanelClickEventArgs)
         Public Sub New()
             Panels = New PanelsCollection(Me)
             SizingGrip = True

@@ -8,13 +8,10 @@ Namespace Infragistics.Win.UltraWinTabControl
     Public Enum UltraTabControlStyle
         [Default] = 0
         Wizard = 1
-        Flat = 2
     End Enum
     Public Enum UltraTabControlAction
         SelectNextTab = 0
         SelectPreviousTab = 1
-        SelectFirstTab = 2
-        SelectLastTab = 3
     End Enum
 
     Public Class ActiveTabChangingEventArgs
@@ -24,20 +21,11 @@ Namespace Infragistics.Win.UltraWinTabControl
             Me.Tab = tab
         End Sub
     End Class
-    Public Class ActiveTabChangedEventArgs
+    Public Class SelectedTabChangedEventArgs
         Inherits EventArgs
         Public ReadOnly Property Tab As UltraTab
         Public Sub New(tab As UltraTab)
             Me.Tab = tab
-        End Sub
-    End Class
-    Public Class SelectedTabChangedEventArgs
-        Inherits EventArgs
-        Public ReadOnly Property Tab As UltraTab
-        Public ReadOnly Property PreviousSelectedTab As UltraTab
-        Public Sub New(tab As UltraTab, previous As UltraTab)
-            Me.Tab = tab
-            PreviousSelectedTab = previous
         End Sub
     End Class
 
@@ -162,8 +150,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public ReadOnly Property SharedControls As New ControlsList
         Public Property SharedControlsPage As UltraTabSharedControlsPage
         Public Event ActiveTabChanging(sender As Object, e As ActiveTabChangingEventArgs)
-        Public Event ActiveTabChanged(sender As Object, e As ActiveTabChangedEventArgs)
-        Public Event SelectedTabChanging(sender As Object, e As ActiveTabChangingEventArgs)
         Public Event SelectedTabChanged(sender As Object, e As SelectedTabChangedEventArgs)
         Public Sub New()
             Tabs.Owner = Me
@@ -236,8 +222,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Dim c As New ActiveTabChangingEventArgs(t)
                 RaiseEvent ActiveTabChanging(Me, c)
                 If c.Cancel Then Return
-                RaiseEvent SelectedTabChanging(Me, c)
-                If c.Cancel Then Return
             End If
             Dim prev = m_Selected
             m_Selected = t
@@ -257,8 +241,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             End If
             RefreshHeaders()
             If raise Then
-                RaiseEvent ActiveTabChanged(Me, New ActiveTabChangedEventArgs(t))
-                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(t, prev))
+                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(t))
             End If
         End Sub
         Public Function PerformAction(action As UltraTabControlAction) As Boolean
@@ -269,8 +252,6 @@ Namespace Infragistics.Win.UltraWinTabControl
             Select Case action
                 Case UltraTabControlAction.SelectNextTab : If i + 1 < vis.Count Then target = vis(i + 1)
                 Case UltraTabControlAction.SelectPreviousTab : If i > 0 Then target = vis(i - 1)
-                Case UltraTabControlAction.SelectFirstTab : target = vis(0)
-                Case UltraTabControlAction.SelectLastTab : target = vis(vis.Count - 1)
             End Select
             If target Is Nothing OrElse target Is m_Selected Then Return False
             SelectedTab = target

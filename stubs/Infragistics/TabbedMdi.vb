@@ -11,7 +11,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
     End Class
     Public Class MdiTabSettings
         Public ReadOnly Property TabAppearance As New Appearance
-        Public Property DisplayFormIcon As DefaultableBoolean
     End Class
 
     ''' <summary>The tab of one MDI child.</summary>

@@ -69,10 +69,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public ReadOnly Property EventManager As New ToolbarsEventManager
         Public Property ShowFullMenusDelay As Integer
         Public Property ImageTransparentColor As Color
-        Public Property ImageListSmall As ImageList
-        Public Property ImageListLarge As ImageList
-        ''' <summary>False keeps an MDI child's toolbars out of the parent's.</summary>
-        Public Property MdiMergeable As Boolean = True
         Private m_Style As ToolbarStyle
 
         Public Event ToolClick(sender As Object, e As ToolClickEventArgs)
@@ -234,7 +230,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         ''' <summary>The MDI parent's manager that shows this (MDI child's) manager's tools.</summary>
         Private Function MergeParent() As UltraToolbarsManager
             Dim f = TryCast(m_Container, Form)
-            If f Is Nothing OrElse f.MdiParent Is Nothing OrElse Not MdiMergeable Then Return Nothing
+            If f Is Nothing OrElse f.MdiParent Is Nothing Then Return Nothing
             Return FindManager(f.MdiParent)
         End Function
 
@@ -250,7 +246,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim act = m_HookedForm.ActiveMdiChild
             If act IsNot Nothing AndAlso (act.IsDisposed OrElse Not act.Visible) Then act = Nothing
             Dim m = If(act Is Nothing, Nothing, FindManager(act))
-            If m IsNot Nothing AndAlso Not m.MdiMergeable Then m = Nothing
             If m Is m_Child Then Return
             m_Child = m
             If m IsNot Nothing Then
@@ -660,7 +655,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If lt.MaxItemsToDisplay > 0 AndAlso n >= lt.MaxItemsToDisplay Then Exit For
                 n += 1
                 Dim cur = li
-                Dim mi As New ToolStripMenuItem(li.Text) With {.ToolTipText = li.Key, .Checked = lt.DisplayCheckmarks AndAlso lt.SelectedItem Is li}
+                Dim mi As New ToolStripMenuItem(li.Text) With {.ToolTipText = li.Key}
                 AddHandler mi.Click, Sub(s, e)
                                          lt.SelectedItem = cur
                                          en.Manager.RaiseToolClick(lt, cur)
@@ -710,13 +705,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             End If
             control.ContextMenuStrip = cms
         End Sub
-        Public Function GetContextMenuUltra(control As Control) As String
-            If control Is Nothing OrElse control.ContextMenuStrip Is Nothing Then Return Nothing
-            For Each kv In m_Contexts
-                If kv.Value Is control.ContextMenuStrip Then Return kv.Key
-            Next
-            Return Nothing
-        End Function
 
         '------------------------------------------------------------ customize, layout
         ''' <summary>A plain dialog that shows and hides the toolbars (captions from Resources.Customizer).</summary>
@@ -747,9 +735,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
 
         Private Const LayoutMagic As String = "GaldaNex.Toolbars.Layout.1"
-        Public Sub SaveAsBinary(stream As Stream)
-            SaveAsBinary(stream, True)
-        End Sub
         ''' <summary>Writes the toolbars' key, visibility and place.</summary>
         Public Sub SaveAsBinary(stream As Stream, saveUserCustomizations As Boolean)
             Dim w As New BinaryWriter(stream)

@@ -22,11 +22,7 @@ Namespace Infragistics.Win.UltraWinToolbars
     ''' <summary>3 is used by number (a combo tool in frmRTFDocument's designer).</summary>
     Public Enum ToolDisplayStyle
         [Default] = 0
-        ImageOnlyOnToolbars = 1
-        TextOnlyAlways = 2
         TextOnlyInMenus = 3
-        ImageAndText = 4
-        DefaultForToolType = 5
     End Enum
     Public Enum StateButtonMenuDisplayStyle
         DisplayCheckmark = 0
@@ -41,7 +37,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         AfterToolDropdown = 4
         BeforeToolDropdown = 5
         BeforeCheckChanged = 6
-        AfterCheckChanged = 7
         ToolKeyPress = 8
         TearawayToolbarCreated = 9
         ToolClick = 17
@@ -49,8 +44,6 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Enum
     Public Enum EventGroups
         AllEvents = 0
-        BeforeEvents = 1
-        AfterEvents = 2
     End Enum
 
     ''' <summary>Turns the manager's events on and off.</summary>
@@ -66,9 +59,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
         Public Function IsEnabled(id As ToolbarEventIds) As Boolean
             Return Not m_AllOff AndAlso Not m_Off.Contains(id)
-        End Function
-        Public Function IsEnabled(group As EventGroups) As Boolean
-            Return Not m_AllOff
         End Function
     End Class
 
@@ -139,7 +129,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Inherits ToolPropsBase
         Public Property IsFirstInGroup As Boolean
         Public Property Width As Integer
-        Public Property Visible As DefaultableBoolean
     End Class
 
     '---------------------------------------------------------------- tools
@@ -198,9 +187,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Function
         Friend Function SmallImage() As Image
             Dim sp = SharedProps
-            Dim m = If(Manager, OwnerManagerHint)
-            Dim img = sp.AppearancesSmall.Appearance.GetImage(If(m Is Nothing, Nothing, m.ImageListSmall))
-            If img Is Nothing Then img = sp.AppearancesLarge.Appearance.GetImage(If(m Is Nothing, Nothing, m.ImageListLarge))
+            Dim img = sp.AppearancesSmall.Appearance.GetImage(Nothing)
+            If img Is Nothing Then img = sp.AppearancesLarge.Appearance.GetImage(Nothing)
             Return img
         End Function
 
@@ -778,7 +766,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private ReadOnly m_Items As New ListToolItemsCollection
         Public Property MaxItemsToDisplay As Integer
         Public Property SelectedItem As ListToolItem
-        Public Property DisplayCheckmarks As Boolean
         Public Sub New(key As String)
             MyBase.New(key)
         End Sub
@@ -878,12 +865,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             If m Is Nothing OrElse Not m.Tools.Exists(key) Then Throw New ArgumentException("No root tool with key " & key)
             Return Add(m.Tools(key))
         End Function
-        Public Function InsertTool(index As Integer, key As String) As ToolBase
-            Dim m = Manager
-            If m Is Nothing OrElse Not m.Tools.Exists(key) Then Throw New ArgumentException("No root tool with key " & key)
-            Insert(index, m.Tools(key))
-            Return m.Tools(key)
-        End Function
         Public Sub Remove(tool As ToolBase)
             m_List.Remove(tool)
             Changed()
@@ -962,7 +943,6 @@ Namespace Infragistics.Win.UltraWinToolbars
     '---------------------------------------------------------------- toolbars
     Public Class ToolbarSettings
         Public Property AllowCustomize As DefaultableBoolean
-        Public Property AllowHiding As DefaultableBoolean
     End Class
 
     ''' <summary>A toolbar (or, with IsMainMenuBar, the menu bar) holding tool instances.</summary>

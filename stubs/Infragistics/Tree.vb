@@ -6,17 +6,14 @@ Imports Infragistics.Win
 Namespace Infragistics.Win.UltraWinTree
 
     Public Enum NodePosition
-        First = 0
         Previous = 1
         [Next] = 2
-        Last = 3
     End Enum
 
     ''' <summary>Per-node (or tree-wide) settings.</summary>
     Public Class Override
         Public ReadOnly Property NodeAppearance As New Appearance
         Public ReadOnly Property ExpandedNodeAppearance As New Appearance
-        Public ReadOnly Property SelectedNodeAppearance As New Appearance
         Public Property LabelEdit As DefaultableBoolean
         Friend Sub CopyTo(o As Override)
             o.LabelEdit = LabelEdit
@@ -240,9 +237,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub BringIntoView()
             View.EnsureVisible()
         End Sub
-        Public Sub ExpandAll()
-            View.ExpandAll()
-        End Sub
         ''' <summary>A copy of the node and its children (not placed in a tree).</summary>
         Public Function Clone() As Object
             Dim n As New UltraTreeNode(Key, Text)
@@ -270,8 +264,6 @@ Namespace Infragistics.Win.UltraWinTree
             View.Remove()
             Dim i As Integer
             Select Case position
-                Case NodePosition.First : i = 0
-                Case NodePosition.Last : i = coll.Count
                 Case NodePosition.Previous : i = target.View.Index
                 Case Else : i = target.View.Index + 1
             End Select
@@ -340,7 +332,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Event AfterLabelEdit(sender As Object, e As NodeEventArgs)
         Public Event BeforeLabelEdit(sender As Object, e As CancelableNodeEventArgs)
         Public Event AfterSelect(sender As Object, e As SelectEventArgs)
-        Public Event AfterActivate(sender As Object, e As NodeEventArgs)
         Public Event SelectionDragStart(sender As Object, e As EventArgs)
 
         Public Sub New()
@@ -437,7 +428,6 @@ Namespace Infragistics.Win.UltraWinTree
                 Finally
                     m_Sync = False
                 End Try
-                If value IsNot Nothing Then RaiseEvent AfterActivate(Me, New NodeEventArgs(value))
             End Set
         End Property
         ''' <summary>Mouse events of the inner TreeView in this control's coordinates.</summary>
@@ -454,24 +444,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Function GetNodeFromPoint(p As Point) As UltraTreeNode
             Return GetNodeFromPoint(p.X, p.Y)
         End Function
-        ''' <summary>The node of this key anywhere in the tree, or Nothing.</summary>
-        Public Function GetNodeByKey(key As String) As UltraTreeNode
-            Dim stack As New Stack(Of TreeNode)(m_View.Nodes.Cast(Of TreeNode)())
-            While stack.Count > 0
-                Dim t = stack.Pop()
-                If CType(t.Tag, UltraTreeNode).Key = key Then Return CType(t.Tag, UltraTreeNode)
-                For Each c As TreeNode In t.Nodes
-                    stack.Push(c)
-                Next
-            End While
-            Return Nothing
-        End Function
-        Public Sub ExpandAll()
-            m_View.ExpandAll()
-        End Sub
-        Public Sub CollapseAll()
-            m_View.CollapseAll()
-        End Sub
         Public Overloads Sub BeginUpdate()
             m_View.BeginUpdate()
         End Sub
@@ -555,7 +527,6 @@ Namespace Infragistics.Win.UltraWinTree
             Dim n = TryCast(e.Node.Tag, UltraTreeNode)
             ClearSelection()
             If n IsNot Nothing Then m_Selected.List.Add(n)
-            If n IsNot Nothing Then RaiseEvent AfterActivate(Me, New NodeEventArgs(n))
             RaiseEvent AfterSelect(Me, New SelectEventArgs(m_Selected))
         End Sub
         Private Sub OnViewBeforeLabelEdit(sender As Object, e As NodeLabelEditEventArgs)

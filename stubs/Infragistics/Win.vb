@@ -27,9 +27,6 @@ Namespace Infragistics.Shared
             If m_Strings.TryGetValue(name, s) Then Return s
             Return Nothing
         End Function
-        Public Sub ResetCustomizedString(name As String)
-            m_Strings.Remove(name)
-        End Sub
     End Class
 End Namespace
 
@@ -41,14 +38,12 @@ Namespace Infragistics.Win
     End Enum
     Public Enum DropDownStyle
         [Default] = 0
-        DropDown = 1
         DropDownList = 2
     End Enum
     Public Enum GradientStyle
         [Default] = 0
         None = 1
         Vertical = 2
-        Horizontal = 3
     End Enum
     Public Enum HAlign
         [Default] = 0
@@ -64,40 +59,19 @@ Namespace Infragistics.Win
     End Enum
     Public Enum TextTrimming
         [Default] = 0
-        None = 1
-        Character = 2
-        Word = 3
         EllipsisCharacter = 4
-        EllipsisWord = 5
-        EllipsisPath = 6
     End Enum
     ''' <summary>The program uses 1 by number (frmNonParamRhoS): 1 = None, 2 = Raised here is not
     ''' assumed; the names the code writes are None and Raised.</summary>
     Public Enum UIElementBorderStyle
         [Default] = 0
         None = 1
-        Solid = 2
-        Inset = 3
         Raised = 4
-        Etched = 5
     End Enum
 
     Public Class FontData
         Public Property Bold As DefaultableBoolean
-        Public Property Italic As DefaultableBoolean
         Public Property Underline As DefaultableBoolean
-        Public Property Name As String
-        ''' <summary>The font built from this data on top of a base font.</summary>
-        Public Function Apply(baseFont As Font) As Font
-            If baseFont Is Nothing Then Return Nothing
-            Dim st As FontStyle = baseFont.Style
-            If Bold = DefaultableBoolean.True Then st = st Or FontStyle.Bold
-            If Italic = DefaultableBoolean.True Then st = st Or FontStyle.Italic
-            If Underline = DefaultableBoolean.True Then st = st Or FontStyle.Underline
-            Dim fam As String = If(String.IsNullOrEmpty(Name), baseFont.FontFamily.Name, Name)
-            If st = baseFont.Style AndAlso fam = baseFont.FontFamily.Name Then Return baseFont
-            Return New Font(fam, baseFont.Size, st)
-        End Function
     End Class
 
     ''' <summary>Colours, image and alignment of an element.</summary>
@@ -113,10 +87,6 @@ Namespace Infragistics.Win
         Public Property BackGradientStyle As GradientStyle
         Public Property TextTrimming As TextTrimming
         Public ReadOnly Property FontData As New FontData
-        Public Sub New()
-        End Sub
-        Public Sub New(key As String)
-        End Sub
         ''' <summary>The image itself: Image as is, an index/key looked up in the list given.</summary>
         Public Function GetImage(list As ImageList) As Image
             If TypeOf Image Is Image Then Return CType(Image, Image)
@@ -132,18 +102,12 @@ Namespace Infragistics.Win
             End Try
             Return Nothing
         End Function
-        ''' <summary>Applies the colours and font to a control or item.</summary>
-        Friend Sub ApplyTo(c As Control)
-            If Not BackColor.IsEmpty Then c.BackColor = BackColor
-            If Not ForeColor.IsEmpty Then c.ForeColor = ForeColor
-        End Sub
     End Class
 
     ''' <summary>Holder of the appearances of one element (AppearancesSmall, GroupSettings...).</summary>
     Public Class AppearancesHolder
         Public Property Appearance As New Appearance
         Public Property HotTrackAppearance As New Appearance
-        Public Property ActiveAppearance As New Appearance
     End Class
 
     Public Class ValueListItem
@@ -164,10 +128,6 @@ Namespace Infragistics.Win
         Public Sub New(dataValue As Object)
             Me.DataValue = dataValue
         End Sub
-        Public Sub New(dataValue As Object, displayText As String)
-            Me.DataValue = dataValue
-            m_Text = displayText
-        End Sub
         Public Overrides Function ToString() As String
             Return DisplayText
         End Function
@@ -183,9 +143,6 @@ Namespace Infragistics.Win
         Public Overloads Function Add(dataValue As Object) As ValueListItem
             If TypeOf dataValue Is ValueListItem Then Return Add(CType(dataValue, ValueListItem))
             Return Add(New ValueListItem(dataValue))
-        End Function
-        Public Overloads Function Add(dataValue As Object, displayText As String) As ValueListItem
-            Return Add(New ValueListItem(dataValue, displayText))
         End Function
         Protected Overrides Sub InsertItem(index As Integer, item As ValueListItem)
             MyBase.InsertItem(index, item)
@@ -220,12 +177,6 @@ Namespace Infragistics.Win
             For i = 0 To ValueListItems.Count - 1
                 Dim d = ValueListItems(i).DisplayText
                 If d IsNot Nothing AndAlso d.StartsWith(text, StringComparison.CurrentCultureIgnoreCase) Then Return i
-            Next
-            Return -1
-        End Function
-        Public Function FindStringExact(text As String) As Integer
-            For i = 0 To ValueListItems.Count - 1
-                If String.Equals(ValueListItems(i).DisplayText, text, StringComparison.CurrentCultureIgnoreCase) Then Return i
             Next
             Return -1
         End Function
