@@ -109,10 +109,6 @@ Namespace Infragistics.Win.Misc
         Private m_Popup As ToolStripDropDown
         Private m_Host As ToolStripControlHost
         Public Property PopupControl As Control
-        Public Event Opening(sender As Object, e As CancelEventArgs)
-        Public Event Closed(sender As Object, e As EventArgs)
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
@@ -124,13 +120,7 @@ Namespace Infragistics.Win.Misc
         ''' <summary>Shows PopupControl at a screen location.</summary>
         Public Sub Show(owner As Control, location As Point)
             If PopupControl Is Nothing Then Return
-            Dim c As New CancelEventArgs
-            RaiseEvent Opening(Me, c)
-            If c.Cancel Then Return
-            If m_Popup Is Nothing Then
-                m_Popup = New ToolStripDropDown With {.Padding = Padding.Empty, .AutoClose = True}
-                AddHandler m_Popup.Closed, Sub(s, e) RaiseEvent Closed(Me, EventArgs.Empty)
-            End If
+            If m_Popup Is Nothing Then m_Popup = New ToolStripDropDown With {.Padding = Padding.Empty, .AutoClose = True}
             If m_Host Is Nothing OrElse m_Host.Control IsNot PopupControl Then
                 m_Popup.Items.Clear()
                 If m_Host IsNot Nothing Then m_Host.Dispose()
@@ -140,9 +130,6 @@ Namespace Infragistics.Win.Misc
                 m_Popup.Items.Add(m_Host)
             End If
             m_Popup.Show(location)
-        End Sub
-        Public Sub Show(owner As Control)
-            Show(owner, Control.MousePosition)
         End Sub
         Public Sub Close()
             If m_Popup IsNot Nothing Then m_Popup.Close()
