@@ -62,8 +62,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         Public Event TabSelected(sender As Object, e As MdiTabEventArgs)
         Public Event StoreTab(sender As Object, e As StoreTabEventArgs)
         Public Event RestoreTab(sender As Object, e As RestoreTabEventArgs)
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub

@@ -752,7 +752,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         ''' <summary>Reads what SaveAsBinary wrote; other data is left unread.</summary>
         Public Sub LoadFromBinary(stream As Stream)
             Dim r As New BinaryReader(stream)
-            Dim start = If(stream.CanSeek, stream.Position, 0)
             Try
                 If r.ReadString() <> LayoutMagic Then Return
                 Dim n = r.ReadInt32()

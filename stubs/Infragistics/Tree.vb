@@ -77,10 +77,8 @@ Namespace Infragistics.Win.UltraWinTree
     Public Class TreeNodesCollection
         Implements IEnumerable
         Private ReadOnly m_View As TreeNodeCollection
-        Private ReadOnly m_Tree As UltraTree
-        Friend Sub New(view As TreeNodeCollection, tree As UltraTree)
+        Friend Sub New(view As TreeNodeCollection)
             m_View = view
-            m_Tree = tree
         End Sub
         Private Function List() As List(Of UltraTreeNode)
             Return m_View.Cast(Of TreeNode)().Select(Function(t) CType(t.Tag, UltraTreeNode)).ToList()
@@ -152,7 +150,7 @@ Namespace Infragistics.Win.UltraWinTree
         Public ReadOnly Property Override As New Override
         Public Sub New()
             View.Tag = Me
-            m_Nodes = New TreeNodesCollection(View.Nodes, Nothing)
+            m_Nodes = New TreeNodesCollection(View.Nodes)
         End Sub
         Public Sub New(key As String, text As String)
             Me.New()
@@ -335,7 +333,7 @@ Namespace Infragistics.Win.UltraWinTree
         Public Event SelectionDragStart(sender As Object, e As EventArgs)
 
         Public Sub New()
-            m_Nodes = New TreeNodesCollection(m_View.Nodes, Me)
+            m_Nodes = New TreeNodesCollection(m_View.Nodes)
             m_Selected.Owner = Me
             m_View.Dock = DockStyle.Fill
             m_View.HideSelection = False
