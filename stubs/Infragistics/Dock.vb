@@ -345,11 +345,6 @@ Namespace Infragistics.Win.UltraWinDock
                 Return List.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As DockableControlPane
-            Get
-                Return List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As DockableControlPane
             Get
                 Dim p = List.Find(Function(x) x.Key = key)

@@ -106,11 +106,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return m_List.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As UltraExplorerBarItem
-            Get
-                Return m_List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As UltraExplorerBarItem
             Get
                 Dim it = m_List.Find(Function(x) x.Key = key)
@@ -118,12 +113,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return it
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return m_List.Exists(Function(x) x.Key = key)
-        End Function
-        Public Function IndexOf(item As UltraExplorerBarItem) As Integer
-            Return m_List.IndexOf(item)
-        End Function
         ''' <summary>Inserts (raising ItemAdding, which may cancel: Nothing is then returned).</summary>
         Public Function Insert(index As Integer, item As UltraExplorerBarItem) As UltraExplorerBarItem
             If Bar IsNot Nothing AndAlso Not Bar.AllowItemAdd(item) Then Return Nothing
@@ -137,12 +126,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Function
         Public Function Add(item As UltraExplorerBarItem) As UltraExplorerBarItem
             Return Insert(m_List.Count, item)
-        End Function
-        Public Function Add(key As String, text As String) As UltraExplorerBarItem
-            Return Insert(m_List.Count, key, text)
-        End Function
-        Public Function Add(key As String) As UltraExplorerBarItem
-            Return Insert(m_List.Count, key, key)
         End Function
         Public Sub AddRange(items As UltraExplorerBarItem())
             For Each it In items
@@ -158,11 +141,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Sub
         Public Sub RemoveAt(index As Integer)
             Remove(m_List(index))
-        End Sub
-        Public Sub Clear()
-            For Each it In m_List.ToArray()
-                Remove(it)
-            Next
         End Sub
         Public Function GetEnumerator() As IEnumerator(Of UltraExplorerBarItem) Implements IEnumerable(Of UltraExplorerBarItem).GetEnumerator
             Return m_List.ToList().GetEnumerator()
@@ -185,10 +163,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Settings As New GroupSettings
         Public Sub New()
             Items = New ItemsCollection(Me)
-        End Sub
-        Public Sub New(key As String)
-            Me.New()
-            Me.Key = key
         End Sub
         Public Property Text As String
             Get
@@ -272,9 +246,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return g
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return m_List.Exists(Function(x) x.Key = key)
-        End Function
         Public Function IndexOf(g As UltraExplorerBarGroup) As Integer
             Return m_List.IndexOf(g)
         End Function
@@ -283,9 +254,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             m_List.Add(group)
             m_Bar.AttachGroup(group)
             Return group
-        End Function
-        Public Function Add(key As String, text As String) As UltraExplorerBarGroup
-            Return Add(New UltraExplorerBarGroup(key) With {.Text = text})
         End Function
         Public Sub AddRange(groups As UltraExplorerBarGroup())
             For Each g In groups

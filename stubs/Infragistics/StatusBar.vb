@@ -73,10 +73,6 @@ Namespace Infragistics.Win.UltraWinStatusBar
         Public Sub New()
             ProgressBarInfo.Owner = Me
         End Sub
-        Public Sub New(key As String)
-            Me.New()
-            Me.Key = key
-        End Sub
         Public Property Text As String
             Get
                 Return m_Text
@@ -180,16 +176,6 @@ Namespace Infragistics.Win.UltraWinStatusBar
         Friend Sub New(bar As UltraStatusBar)
             m_Bar = bar
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As UltraStatusPanel
-            Get
-                Return m_List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As UltraStatusPanel
             Get
                 Dim p = m_List.Find(Function(x) x.Key = key)
@@ -197,31 +183,16 @@ Namespace Infragistics.Win.UltraWinStatusBar
                 Return p
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return m_List.Exists(Function(x) x.Key = key)
-        End Function
         Public Function Add(panel As UltraStatusPanel) As UltraStatusPanel
             m_List.Add(panel)
             panel.Bar = m_Bar
             m_Bar.RebuildItems()
             Return panel
         End Function
-        Public Function Add(key As String) As UltraStatusPanel
-            Return Add(New UltraStatusPanel(key))
-        End Function
-        Public Function Add(key As String, style As PanelStyle) As UltraStatusPanel
-            Dim p As New UltraStatusPanel(key)
-            p.Style = style
-            Return Add(p)
-        End Function
         Public Sub AddRange(panels As UltraStatusPanel())
             For Each p In panels
                 Add(p)
             Next
-        End Sub
-        Public Sub Remove(panel As UltraStatusPanel)
-            m_List.Remove(panel)
-            m_Bar.RebuildItems()
         End Sub
         Public Function GetEnumerator() As IEnumerator(Of UltraStatusPanel) Implements IEnumerable(Of UltraStatusPanel).GetEnumerator
             Return m_List.ToList().GetEnumerator()

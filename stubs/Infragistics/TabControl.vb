@@ -57,11 +57,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property Visible As Boolean = True
         Public Property Enabled As Boolean = True
         Public ReadOnly Property ExcludedSharedControls As New ControlsList
-        Public Sub New()
-        End Sub
-        Public Sub New(key As String)
-            Me.Key = key
-        End Sub
         Public Property Text As String
             Get
                 Return m_Text
@@ -106,22 +101,6 @@ Namespace Infragistics.Win.UltraWinTabControl
     Public Class UltraTabsCollection
         Inherits System.Collections.ObjectModel.Collection(Of UltraTab)
         Friend Owner As UltraTabControl
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraTab
-            Get
-                For Each t In Me
-                    If t.Key = key Then Return t
-                Next
-                Throw New ArgumentException("No tab with key " & key)
-            End Get
-        End Property
-        Public Function Exists(key As String) As Boolean
-            Return Me.Any(Function(t) t.Key = key)
-        End Function
-        Public Overloads Function Add(key As String, text As String) As UltraTab
-            Dim t As New UltraTab(key) With {.Text = text, .TabPage = New UltraTabPageControl}
-            Add(t)
-            Return t
-        End Function
         Public Sub AddRange(tabs As UltraTab())
             For Each t In tabs
                 Add(t)

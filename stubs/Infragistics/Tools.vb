@@ -296,9 +296,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Protected Overrides Function GetKeyForItem(item As OptionSet) As String
             Return item.Key
         End Function
-        Public Function Exists(key As String) As Boolean
-            Return Contains(key)
-        End Function
     End Class
 
     ''' <summary>A two-state button; setting Checked raises ToolClick (event id 17).</summary>
@@ -751,13 +748,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Function Exists(key As String) As Boolean
             Return IndexOf(key) >= 0
         End Function
-        Default Public Overloads ReadOnly Property Item(key As String) As ListToolItem
-            Get
-                Dim i = IndexOf(key)
-                If i < 0 Then Throw New ArgumentException("No item with key " & key)
-                Return Me(i)
-            End Get
-        End Property
     End Class
 
     ''' <summary>A list of items shown inline in a menu; clicking one raises ToolClick with it.</summary>
@@ -825,24 +815,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Attach(m)
             If OwnerToolbar IsNot Nothing Then m.Invalidate()
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return m_List(index)
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(key As String) As ToolBase
-            Get
-                For Each t In m_List
-                    If t.Key = key Then Return t
-                Next
-                Throw New ArgumentException("No tool with key " & key)
-            End Get
-        End Property
         Public Function Exists(key As String) As Boolean
             Return m_List.Exists(Function(t) t.Key = key)
         End Function
@@ -855,24 +827,12 @@ Namespace Infragistics.Win.UltraWinToolbars
             Changed()
             Return tool
         End Function
-        Public Sub Insert(index As Integer, tool As ToolBase)
-            m_List.Insert(index, tool)
-            Changed()
-        End Sub
         ''' <summary>Adds an instance of the manager's root tool with this key.</summary>
         Public Function AddTool(key As String) As ToolBase
             Dim m = Manager
             If m Is Nothing OrElse Not m.Tools.Exists(key) Then Throw New ArgumentException("No root tool with key " & key)
             Return Add(m.Tools(key))
         End Function
-        Public Sub Remove(tool As ToolBase)
-            m_List.Remove(tool)
-            Changed()
-        End Sub
-        Public Sub RemoveAt(index As Integer)
-            m_List.RemoveAt(index)
-            Changed()
-        End Sub
         Public Sub Clear()
             m_List.Clear()
             Changed()
@@ -894,21 +854,11 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Sub New(m As UltraToolbarsManager)
             m_Manager = m
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As ToolBase
             Get
                 Dim t As ToolBase = Nothing
                 If key IsNot Nothing AndAlso m_ByKey.TryGetValue(key, t) Then Return t
                 Throw New ArgumentException("No tool with key " & key)
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return m_List(index)
             End Get
         End Property
         Public Function Exists(key As String) As Boolean
@@ -928,9 +878,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             For Each t In tools
                 Add(t)
             Next
-        End Sub
-        Public Sub Remove(tool As ToolBase)
-            If m_List.Remove(tool) Then m_ByKey.Remove(tool.Key) : tool.Manager = Nothing : m_Manager.Invalidate()
         End Sub
         Public Function GetEnumerator() As IEnumerator(Of ToolBase) Implements IEnumerable(Of ToolBase).GetEnumerator
             Return m_List.ToList().GetEnumerator()
@@ -992,11 +939,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return m_List.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As UltraToolbar
-            Get
-                Return m_List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As UltraToolbar
             Get
                 For Each t In m_List
@@ -1014,9 +956,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             toolbar.Tools.Attach(m_Manager)
             m_Manager.Invalidate()
             Return toolbar
-        End Function
-        Public Function Add(key As String) As UltraToolbar
-            Return Add(New UltraToolbar(key))
         End Function
         Public Sub AddRange(toolbars As UltraToolbar())
             For Each t In toolbars
