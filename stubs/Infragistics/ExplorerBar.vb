@@ -357,9 +357,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             Next
             Return Nothing
         End Function
-        Public Function GroupFromPoint(p As Point) As UltraExplorerBarGroup
-            Return GroupFromPoint(p.X, p.Y)
-        End Function
 
         Friend Function AllowGroupAdd(g As UltraExplorerBarGroup) As Boolean
             If m_Initializing Then Return True

@@ -101,20 +101,11 @@ Namespace Infragistics.Win.UltraWinTree
                 Throw New ArgumentException("No node with key " & key)
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return List().Exists(Function(n) n.Key = key)
-        End Function
         Public Function Add(node As UltraTreeNode) As UltraTreeNode
             node.Detach()
             m_View.Add(node.View)
             node.ApplyAppearance()
             Return node
-        End Function
-        Public Function Add(key As String, text As String) As UltraTreeNode
-            Return Add(New UltraTreeNode(key, text))
-        End Function
-        Public Function Add(key As String) As UltraTreeNode
-            Return Add(New UltraTreeNode(key, key))
         End Function
         Public Sub Insert(index As Integer, node As UltraTreeNode)
             node.Detach()
@@ -123,9 +114,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Sub
         Public Sub Remove(node As UltraTreeNode)
             If node IsNot Nothing AndAlso m_View.Contains(node.View) Then node.Remove()
-        End Sub
-        Public Sub RemoveAt(index As Integer)
-            Item(index).Remove()
         End Sub
         Public Sub Clear()
             For Each n In List()
