@@ -10,16 +10,11 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     Public Enum UltraExplorerBarStyle
         ExplorerBar = 0
         Listbar = 1
-        Toolbox = 2
-        OutlookNavigationPane = 3
     End Enum
     ''' <summary>6 is used by number in the dialogs' designers (= ControlContainer).</summary>
     Public Enum GroupStyle
         [Default] = 0
         LargeImages = 1
-        LargeImagesWithText = 2
-        SmallImages = 3
-        SmallImagesWithText = 4
         Office2003 = 5
         ControlContainer = 6
     End Enum
@@ -111,11 +106,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return m_List.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As UltraExplorerBarItem
-            Get
-                Return m_List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As UltraExplorerBarItem
             Get
                 Dim it = m_List.Find(Function(x) x.Key = key)
@@ -123,12 +113,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return it
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return m_List.Exists(Function(x) x.Key = key)
-        End Function
-        Public Function IndexOf(item As UltraExplorerBarItem) As Integer
-            Return m_List.IndexOf(item)
-        End Function
         ''' <summary>Inserts (raising ItemAdding, which may cancel: Nothing is then returned).</summary>
         Public Function Insert(index As Integer, item As UltraExplorerBarItem) As UltraExplorerBarItem
             If Bar IsNot Nothing AndAlso Not Bar.AllowItemAdd(item) Then Return Nothing
@@ -142,12 +126,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Function
         Public Function Add(item As UltraExplorerBarItem) As UltraExplorerBarItem
             Return Insert(m_List.Count, item)
-        End Function
-        Public Function Add(key As String, text As String) As UltraExplorerBarItem
-            Return Insert(m_List.Count, key, text)
-        End Function
-        Public Function Add(key As String) As UltraExplorerBarItem
-            Return Insert(m_List.Count, key, key)
         End Function
         Public Sub AddRange(items As UltraExplorerBarItem())
             For Each it In items
@@ -163,11 +141,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Sub
         Public Sub RemoveAt(index As Integer)
             Remove(m_List(index))
-        End Sub
-        Public Sub Clear()
-            For Each it In m_List.ToArray()
-                Remove(it)
-            Next
         End Sub
         Public Function GetEnumerator() As IEnumerator(Of UltraExplorerBarItem) Implements IEnumerable(Of UltraExplorerBarItem).GetEnumerator
             Return m_List.ToList().GetEnumerator()
@@ -190,10 +163,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Settings As New GroupSettings
         Public Sub New()
             Items = New ItemsCollection(Me)
-        End Sub
-        Public Sub New(key As String)
-            Me.New()
-            Me.Key = key
         End Sub
         Public Property Text As String
             Get
@@ -277,9 +246,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 Return g
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return m_List.Exists(Function(x) x.Key = key)
-        End Function
         Public Function IndexOf(g As UltraExplorerBarGroup) As Integer
             Return m_List.IndexOf(g)
         End Function
@@ -288,9 +254,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             m_List.Add(group)
             m_Bar.AttachGroup(group)
             Return group
-        End Function
-        Public Function Add(key As String, text As String) As UltraExplorerBarGroup
-            Return Add(New UltraExplorerBarGroup(key) With {.Text = text})
         End Function
         Public Sub AddRange(groups As UltraExplorerBarGroup())
             For Each g In groups
@@ -325,7 +288,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Margins As New Margins
         Public Property ShowDefaultContextMenu As Boolean
         Public Property AnimationEnabled As Boolean
-        Public Property ImageListSmall As ImageList
 
         Public Event ItemClick(sender As Object, e As ItemEventArgs)
         Public Event SelectedGroupChanged(sender As Object, e As GroupEventArgs)
@@ -394,9 +356,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                 If c IsNot Nothing AndAlso c.Visible AndAlso c.Bounds.Contains(p) Then Return g
             Next
             Return Nothing
-        End Function
-        Public Function GroupFromPoint(p As Point) As UltraExplorerBarGroup
-            Return GroupFromPoint(p.X, p.Y)
         End Function
 
         Friend Function AllowGroupAdd(g As UltraExplorerBarGroup) As Boolean
@@ -471,7 +430,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
                         .LinkBehavior = If(it.Settings.HotTracking = DefaultableBoolean.True, LinkBehavior.HoverUnderline, LinkBehavior.NeverUnderline),
                         .Margin = New Padding(4 + it.Settings.Indent \ 4, 1, 2, 1)}
                     If Not ap.ForeColor.IsEmpty Then l.LinkColor = ap.ForeColor
-                    Dim img = ap.GetImage(ImageListSmall)
+                    Dim img = ap.GetImage(Nothing)
                     If img IsNot Nothing Then l.Image = img : l.ImageAlign = ContentAlignment.MiddleLeft : l.Padding = New Padding(img.Width + 2, 0, 0, 0)
                     AddHandler l.LinkClicked, Sub(s, e) RaiseEvent ItemClick(Me, New ItemEventArgs(item))
                     g.ItemsPanel.Controls.Add(l)

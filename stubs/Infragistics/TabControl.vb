@@ -8,13 +8,10 @@ Namespace Infragistics.Win.UltraWinTabControl
     Public Enum UltraTabControlStyle
         [Default] = 0
         Wizard = 1
-        Flat = 2
     End Enum
     Public Enum UltraTabControlAction
         SelectNextTab = 0
         SelectPreviousTab = 1
-        SelectFirstTab = 2
-        SelectLastTab = 3
     End Enum
 
     Public Class ActiveTabChangingEventArgs
@@ -24,20 +21,11 @@ Namespace Infragistics.Win.UltraWinTabControl
             Me.Tab = tab
         End Sub
     End Class
-    Public Class ActiveTabChangedEventArgs
+    Public Class SelectedTabChangedEventArgs
         Inherits EventArgs
         Public ReadOnly Property Tab As UltraTab
         Public Sub New(tab As UltraTab)
             Me.Tab = tab
-        End Sub
-    End Class
-    Public Class SelectedTabChangedEventArgs
-        Inherits EventArgs
-        Public ReadOnly Property Tab As UltraTab
-        Public ReadOnly Property PreviousSelectedTab As UltraTab
-        Public Sub New(tab As UltraTab, previous As UltraTab)
-            Me.Tab = tab
-            PreviousSelectedTab = previous
         End Sub
     End Class
 
@@ -69,11 +57,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property Visible As Boolean = True
         Public Property Enabled As Boolean = True
         Public ReadOnly Property ExcludedSharedControls As New ControlsList
-        Public Sub New()
-        End Sub
-        Public Sub New(key As String)
-            Me.Key = key
-        End Sub
         Public Property Text As String
             Get
                 Return m_Text
@@ -118,22 +101,6 @@ Namespace Infragistics.Win.UltraWinTabControl
     Public Class UltraTabsCollection
         Inherits System.Collections.ObjectModel.Collection(Of UltraTab)
         Friend Owner As UltraTabControl
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraTab
-            Get
-                For Each t In Me
-                    If t.Key = key Then Return t
-                Next
-                Throw New ArgumentException("No tab with key " & key)
-            End Get
-        End Property
-        Public Function Exists(key As String) As Boolean
-            Return Me.Any(Function(t) t.Key = key)
-        End Function
-        Public Overloads Function Add(key As String, text As String) As UltraTab
-            Dim t As New UltraTab(key) With {.Text = text, .TabPage = New UltraTabPageControl}
-            Add(t)
-            Return t
-        End Function
         Public Sub AddRange(tabs As UltraTab())
             For Each t In tabs
                 Add(t)
@@ -162,8 +129,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public ReadOnly Property SharedControls As New ControlsList
         Public Property SharedControlsPage As UltraTabSharedControlsPage
         Public Event ActiveTabChanging(sender As Object, e As ActiveTabChangingEventArgs)
-        Public Event ActiveTabChanged(sender As Object, e As ActiveTabChangedEventArgs)
-        Public Event SelectedTabChanging(sender As Object, e As ActiveTabChangingEventArgs)
         Public Event SelectedTabChanged(sender As Object, e As SelectedTabChangedEventArgs)
         Public Sub New()
             Tabs.Owner = Me
@@ -236,8 +201,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Dim c As New ActiveTabChangingEventArgs(t)
                 RaiseEvent ActiveTabChanging(Me, c)
                 If c.Cancel Then Return
-                RaiseEvent SelectedTabChanging(Me, c)
-                If c.Cancel Then Return
             End If
             Dim prev = m_Selected
             m_Selected = t
@@ -257,8 +220,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             End If
             RefreshHeaders()
             If raise Then
-                RaiseEvent ActiveTabChanged(Me, New ActiveTabChangedEventArgs(t))
-                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(t, prev))
+                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(t))
             End If
         End Sub
         Public Function PerformAction(action As UltraTabControlAction) As Boolean
@@ -269,8 +231,6 @@ Namespace Infragistics.Win.UltraWinTabControl
             Select Case action
                 Case UltraTabControlAction.SelectNextTab : If i + 1 < vis.Count Then target = vis(i + 1)
                 Case UltraTabControlAction.SelectPreviousTab : If i > 0 Then target = vis(i - 1)
-                Case UltraTabControlAction.SelectFirstTab : target = vis(0)
-                Case UltraTabControlAction.SelectLastTab : target = vis(vis.Count - 1)
             End Select
             If target Is Nothing OrElse target Is m_Selected Then Return False
             SelectedTab = target

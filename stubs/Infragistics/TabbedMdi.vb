@@ -11,7 +11,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
     End Class
     Public Class MdiTabSettings
         Public ReadOnly Property TabAppearance As New Appearance
-        Public Property DisplayFormIcon As DefaultableBoolean
     End Class
 
     ''' <summary>The tab of one MDI child.</summary>
@@ -63,8 +62,6 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         Public Event TabSelected(sender As Object, e As MdiTabEventArgs)
         Public Event StoreTab(sender As Object, e As StoreTabEventArgs)
         Public Event RestoreTab(sender As Object, e As RestoreTabEventArgs)
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub

@@ -22,11 +22,7 @@ Namespace Infragistics.Win.UltraWinToolbars
     ''' <summary>3 is used by number (a combo tool in frmRTFDocument's designer).</summary>
     Public Enum ToolDisplayStyle
         [Default] = 0
-        ImageOnlyOnToolbars = 1
-        TextOnlyAlways = 2
         TextOnlyInMenus = 3
-        ImageAndText = 4
-        DefaultForToolType = 5
     End Enum
     Public Enum StateButtonMenuDisplayStyle
         DisplayCheckmark = 0
@@ -41,7 +37,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         AfterToolDropdown = 4
         BeforeToolDropdown = 5
         BeforeCheckChanged = 6
-        AfterCheckChanged = 7
         ToolKeyPress = 8
         TearawayToolbarCreated = 9
         ToolClick = 17
@@ -49,8 +44,6 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Enum
     Public Enum EventGroups
         AllEvents = 0
-        BeforeEvents = 1
-        AfterEvents = 2
     End Enum
 
     ''' <summary>Turns the manager's events on and off.</summary>
@@ -66,9 +59,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
         Public Function IsEnabled(id As ToolbarEventIds) As Boolean
             Return Not m_AllOff AndAlso Not m_Off.Contains(id)
-        End Function
-        Public Function IsEnabled(group As EventGroups) As Boolean
-            Return Not m_AllOff
         End Function
     End Class
 
@@ -139,7 +129,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Inherits ToolPropsBase
         Public Property IsFirstInGroup As Boolean
         Public Property Width As Integer
-        Public Property Visible As DefaultableBoolean
     End Class
 
     '---------------------------------------------------------------- tools
@@ -198,9 +187,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Function
         Friend Function SmallImage() As Image
             Dim sp = SharedProps
-            Dim m = If(Manager, OwnerManagerHint)
-            Dim img = sp.AppearancesSmall.Appearance.GetImage(If(m Is Nothing, Nothing, m.ImageListSmall))
-            If img Is Nothing Then img = sp.AppearancesLarge.Appearance.GetImage(If(m Is Nothing, Nothing, m.ImageListLarge))
+            Dim img = sp.AppearancesSmall.Appearance.GetImage(Nothing)
+            If img Is Nothing Then img = sp.AppearancesLarge.Appearance.GetImage(Nothing)
             Return img
         End Function
 
@@ -307,9 +295,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Inherits System.Collections.ObjectModel.KeyedCollection(Of String, OptionSet)
         Protected Overrides Function GetKeyForItem(item As OptionSet) As String
             Return item.Key
-        End Function
-        Public Function Exists(key As String) As Boolean
-            Return Contains(key)
         End Function
     End Class
 
@@ -763,13 +748,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Function Exists(key As String) As Boolean
             Return IndexOf(key) >= 0
         End Function
-        Default Public Overloads ReadOnly Property Item(key As String) As ListToolItem
-            Get
-                Dim i = IndexOf(key)
-                If i < 0 Then Throw New ArgumentException("No item with key " & key)
-                Return Me(i)
-            End Get
-        End Property
     End Class
 
     ''' <summary>A list of items shown inline in a menu; clicking one raises ToolClick with it.</summary>
@@ -778,7 +756,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private ReadOnly m_Items As New ListToolItemsCollection
         Public Property MaxItemsToDisplay As Integer
         Public Property SelectedItem As ListToolItem
-        Public Property DisplayCheckmarks As Boolean
         Public Sub New(key As String)
             MyBase.New(key)
         End Sub
@@ -838,24 +815,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Attach(m)
             If OwnerToolbar IsNot Nothing Then m.Invalidate()
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return m_List(index)
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(key As String) As ToolBase
-            Get
-                For Each t In m_List
-                    If t.Key = key Then Return t
-                Next
-                Throw New ArgumentException("No tool with key " & key)
-            End Get
-        End Property
         Public Function Exists(key As String) As Boolean
             Return m_List.Exists(Function(t) t.Key = key)
         End Function
@@ -868,30 +827,12 @@ Namespace Infragistics.Win.UltraWinToolbars
             Changed()
             Return tool
         End Function
-        Public Sub Insert(index As Integer, tool As ToolBase)
-            m_List.Insert(index, tool)
-            Changed()
-        End Sub
         ''' <summary>Adds an instance of the manager's root tool with this key.</summary>
         Public Function AddTool(key As String) As ToolBase
             Dim m = Manager
             If m Is Nothing OrElse Not m.Tools.Exists(key) Then Throw New ArgumentException("No root tool with key " & key)
             Return Add(m.Tools(key))
         End Function
-        Public Function InsertTool(index As Integer, key As String) As ToolBase
-            Dim m = Manager
-            If m Is Nothing OrElse Not m.Tools.Exists(key) Then Throw New ArgumentException("No root tool with key " & key)
-            Insert(index, m.Tools(key))
-            Return m.Tools(key)
-        End Function
-        Public Sub Remove(tool As ToolBase)
-            m_List.Remove(tool)
-            Changed()
-        End Sub
-        Public Sub RemoveAt(index As Integer)
-            m_List.RemoveAt(index)
-            Changed()
-        End Sub
         Public Sub Clear()
             m_List.Clear()
             Changed()
@@ -913,21 +854,11 @@ Namespace Infragistics.Win.UltraWinToolbars
         Friend Sub New(m As UltraToolbarsManager)
             m_Manager = m
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As ToolBase
             Get
                 Dim t As ToolBase = Nothing
                 If key IsNot Nothing AndAlso m_ByKey.TryGetValue(key, t) Then Return t
                 Throw New ArgumentException("No tool with key " & key)
-            End Get
-        End Property
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return m_List(index)
             End Get
         End Property
         Public Function Exists(key As String) As Boolean
@@ -948,9 +879,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Add(t)
             Next
         End Sub
-        Public Sub Remove(tool As ToolBase)
-            If m_List.Remove(tool) Then m_ByKey.Remove(tool.Key) : tool.Manager = Nothing : m_Manager.Invalidate()
-        End Sub
         Public Function GetEnumerator() As IEnumerator(Of ToolBase) Implements IEnumerable(Of ToolBase).GetEnumerator
             Return m_List.ToList().GetEnumerator()
         End Function
@@ -962,7 +890,6 @@ Namespace Infragistics.Win.UltraWinToolbars
     '---------------------------------------------------------------- toolbars
     Public Class ToolbarSettings
         Public Property AllowCustomize As DefaultableBoolean
-        Public Property AllowHiding As DefaultableBoolean
     End Class
 
     ''' <summary>A toolbar (or, with IsMainMenuBar, the menu bar) holding tool instances.</summary>
@@ -1012,11 +939,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return m_List.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As UltraToolbar
-            Get
-                Return m_List(index)
-            End Get
-        End Property
         Default Public ReadOnly Property Item(key As String) As UltraToolbar
             Get
                 For Each t In m_List
@@ -1034,9 +956,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             toolbar.Tools.Attach(m_Manager)
             m_Manager.Invalidate()
             Return toolbar
-        End Function
-        Public Function Add(key As String) As UltraToolbar
-            Return Add(New UltraToolbar(key))
         End Function
         Public Sub AddRange(toolbars As UltraToolbar())
             For Each t In toolbars

@@ -6,17 +6,14 @@ Imports Infragistics.Win
 Namespace Infragistics.Win.UltraWinTree
 
     Public Enum NodePosition
-        First = 0
         Previous = 1
         [Next] = 2
-        Last = 3
     End Enum
 
     ''' <summary>Per-node (or tree-wide) settings.</summary>
     Public Class Override
         Public ReadOnly Property NodeAppearance As New Appearance
         Public ReadOnly Property ExpandedNodeAppearance As New Appearance
-        Public ReadOnly Property SelectedNodeAppearance As New Appearance
         Public Property LabelEdit As DefaultableBoolean
         Friend Sub CopyTo(o As Override)
             o.LabelEdit = LabelEdit
@@ -80,10 +77,8 @@ Namespace Infragistics.Win.UltraWinTree
     Public Class TreeNodesCollection
         Implements IEnumerable
         Private ReadOnly m_View As TreeNodeCollection
-        Private ReadOnly m_Tree As UltraTree
-        Friend Sub New(view As TreeNodeCollection, tree As UltraTree)
+        Friend Sub New(view As TreeNodeCollection)
             m_View = view
-            m_Tree = tree
         End Sub
         Private Function List() As List(Of UltraTreeNode)
             Return m_View.Cast(Of TreeNode)().Select(Function(t) CType(t.Tag, UltraTreeNode)).ToList()
@@ -106,20 +101,11 @@ Namespace Infragistics.Win.UltraWinTree
                 Throw New ArgumentException("No node with key " & key)
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return List().Exists(Function(n) n.Key = key)
-        End Function
         Public Function Add(node As UltraTreeNode) As UltraTreeNode
             node.Detach()
             m_View.Add(node.View)
             node.ApplyAppearance()
             Return node
-        End Function
-        Public Function Add(key As String, text As String) As UltraTreeNode
-            Return Add(New UltraTreeNode(key, text))
-        End Function
-        Public Function Add(key As String) As UltraTreeNode
-            Return Add(New UltraTreeNode(key, key))
         End Function
         Public Sub Insert(index As Integer, node As UltraTreeNode)
             node.Detach()
@@ -128,9 +114,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Sub
         Public Sub Remove(node As UltraTreeNode)
             If node IsNot Nothing AndAlso m_View.Contains(node.View) Then node.Remove()
-        End Sub
-        Public Sub RemoveAt(index As Integer)
-            Item(index).Remove()
         End Sub
         Public Sub Clear()
             For Each n In List()
@@ -155,7 +138,7 @@ Namespace Infragistics.Win.UltraWinTree
         Public ReadOnly Property Override As New Override
         Public Sub New()
             View.Tag = Me
-            m_Nodes = New TreeNodesCollection(View.Nodes, Nothing)
+            m_Nodes = New TreeNodesCollection(View.Nodes)
         End Sub
         Public Sub New(key As String, text As String)
             Me.New()
@@ -240,9 +223,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub BringIntoView()
             View.EnsureVisible()
         End Sub
-        Public Sub ExpandAll()
-            View.ExpandAll()
-        End Sub
         ''' <summary>A copy of the node and its children (not placed in a tree).</summary>
         Public Function Clone() As Object
             Dim n As New UltraTreeNode(Key, Text)
@@ -270,8 +250,6 @@ Namespace Infragistics.Win.UltraWinTree
             View.Remove()
             Dim i As Integer
             Select Case position
-                Case NodePosition.First : i = 0
-                Case NodePosition.Last : i = coll.Count
                 Case NodePosition.Previous : i = target.View.Index
                 Case Else : i = target.View.Index + 1
             End Select
@@ -340,11 +318,10 @@ Namespace Infragistics.Win.UltraWinTree
         Public Event AfterLabelEdit(sender As Object, e As NodeEventArgs)
         Public Event BeforeLabelEdit(sender As Object, e As CancelableNodeEventArgs)
         Public Event AfterSelect(sender As Object, e As SelectEventArgs)
-        Public Event AfterActivate(sender As Object, e As NodeEventArgs)
         Public Event SelectionDragStart(sender As Object, e As EventArgs)
 
         Public Sub New()
-            m_Nodes = New TreeNodesCollection(m_View.Nodes, Me)
+            m_Nodes = New TreeNodesCollection(m_View.Nodes)
             m_Selected.Owner = Me
             m_View.Dock = DockStyle.Fill
             m_View.HideSelection = False
@@ -437,7 +414,6 @@ Namespace Infragistics.Win.UltraWinTree
                 Finally
                     m_Sync = False
                 End Try
-                If value IsNot Nothing Then RaiseEvent AfterActivate(Me, New NodeEventArgs(value))
             End Set
         End Property
         ''' <summary>Mouse events of the inner TreeView in this control's coordinates.</summary>
@@ -454,24 +430,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Function GetNodeFromPoint(p As Point) As UltraTreeNode
             Return GetNodeFromPoint(p.X, p.Y)
         End Function
-        ''' <summary>The node of this key anywhere in the tree, or Nothing.</summary>
-        Public Function GetNodeByKey(key As String) As UltraTreeNode
-            Dim stack As New Stack(Of TreeNode)(m_View.Nodes.Cast(Of TreeNode)())
-            While stack.Count > 0
-                Dim t = stack.Pop()
-                If CType(t.Tag, UltraTreeNode).Key = key Then Return CType(t.Tag, UltraTreeNode)
-                For Each c As TreeNode In t.Nodes
-                    stack.Push(c)
-                Next
-            End While
-            Return Nothing
-        End Function
-        Public Sub ExpandAll()
-            m_View.ExpandAll()
-        End Sub
-        Public Sub CollapseAll()
-            m_View.CollapseAll()
-        End Sub
         Public Overloads Sub BeginUpdate()
             m_View.BeginUpdate()
         End Sub
@@ -555,7 +513,6 @@ Namespace Infragistics.Win.UltraWinTree
             Dim n = TryCast(e.Node.Tag, UltraTreeNode)
             ClearSelection()
             If n IsNot Nothing Then m_Selected.List.Add(n)
-            If n IsNot Nothing Then RaiseEvent AfterActivate(Me, New NodeEventArgs(n))
             RaiseEvent AfterSelect(Me, New SelectEventArgs(m_Selected))
         End Sub
         Private Sub OnViewBeforeLabelEdit(sender As Object, e As NodeLabelEditEventArgs)
