@@ -73,8 +73,6 @@ Namespace C1.Win.C1Chart
 
     Public Enum PrintScaleEnum
         None = 0
-        ScaleToFit = 1
-        Stretch = 2
         Zoom = 3
     End Enum
 

@@ -21,15 +21,12 @@ Namespace ADODB
     Public Class Connection
         Private m_Connection As OdbcConnection
 
-        Public Property ConnectionString() As String = ""
-
-        Public Sub Open(Optional ByVal ConnectionString As String = "", Optional ByVal UserID As String = "", Optional ByVal Password As String = "", Optional ByVal Options As Integer = -1)
-            If ConnectionString <> "" Then Me.ConnectionString = ConnectionString
+        Public Sub Open(ByVal ConnectionString As String)
             ' Without a Provider the string is an ODBC one already; with one, it is read by ADO's
             ' quoting rules and its keys are put into ODBC's.
-            Dim odbc As New DbConnectionStringBuilder(True) With {.ConnectionString = Me.ConnectionString}
+            Dim odbc As New DbConnectionStringBuilder(True) With {.ConnectionString = ConnectionString}
             If odbc.ContainsKey("Provider") Then
-                Dim ado As New DbConnectionStringBuilder With {.ConnectionString = Me.ConnectionString}
+                Dim ado As New DbConnectionStringBuilder With {.ConnectionString = ConnectionString}
                 odbc.Clear()
                 For Each key As String In ado.Keys
                     Dim value As String = CStr(ado(key))
@@ -51,14 +48,12 @@ Namespace ADODB
                     End Select
                 Next
             End If
-            If UserID <> "" Then odbc("UID") = UserID
-            If Password <> "" Then odbc("PWD") = Password
             Close()
             m_Connection = New OdbcConnection(odbc.ConnectionString)
             m_Connection.Open()
         End Sub
 
-        Public Function OpenSchema(ByVal Schema As SchemaEnum, Optional ByVal Restrictions As Object = Nothing, Optional ByVal SchemaID As Object = Nothing) As Recordset
+        Public Function OpenSchema(ByVal Schema As SchemaEnum) As Recordset
             If m_Connection Is Nothing Then Throw New InvalidOperationException("The connection is closed.")
             If Schema <> SchemaEnum.adSchemaTables Then Throw New NotSupportedException("Schema " & Schema.ToString())
             Dim names As String() = {"TABLE_CATALOG", "TABLE_SCHEMA", "TABLE_NAME", "TABLE_TYPE"}
@@ -134,12 +129,6 @@ Namespace ADODB
         Public ReadOnly Property EOF() As Boolean
             Get
                 Return m_Rows Is Nothing OrElse m_Position >= m_Rows.Count
-            End Get
-        End Property
-
-        Public ReadOnly Property RecordCount() As Integer
-            Get
-                Return m_Rows.Count
             End Get
         End Property
 

@@ -4,7 +4,7 @@
 ' StatusTextChange, NavigateComplete2 and TitleChange for each navigation, and shows the address
 ' and, for a local file, its text (an HTML page's <title> becomes the title and its tags are
 ' stripped). Remote pages (http, ms-help) are not fetched: their title is the address.
-' GoHome and GoSearch go to HomePage and SearchPage ("about:blank" unless set).
+' GoHome and GoSearch go to "about:blank".
 Imports System.IO
 Imports System.Text.RegularExpressions
 
@@ -59,18 +59,6 @@ Namespace AxSHDocVw
         End Sub
 
         <System.ComponentModel.Browsable(False)> Public Property OcxState() As AxHost.State
-        Public Property HomePage() As String = "about:blank"
-        Public Property SearchPage() As String = "about:blank"
-
-        ''' <summary>The address shown now ("" before the first navigation).</summary>
-        Public ReadOnly Property LocationURL() As String
-            Get
-                Return If(m_Position < 0, "", m_History(m_Position))
-            End Get
-        End Property
-
-        ''' <summary>The title of the page shown now.</summary>
-        Public ReadOnly Property LocationName() As String = ""
 
         Public Sub Navigate(ByVal URL As String, Optional ByRef Flags As Object = Nothing, Optional ByRef TargetFrameName As Object = Nothing, Optional ByRef PostData As Object = Nothing, Optional ByRef Headers As Object = Nothing)
             ' A new address drops the forward part of the history.
@@ -80,15 +68,11 @@ Namespace AxSHDocVw
             ShowPage(URL)
         End Sub
 
-        ''' <summary>An address, or a special folder (Environment.SpecialFolder, e.g. History, Favorites).</summary>
-        Public Sub Navigate2(ByRef URL As Object, Optional ByRef Flags As Object = Nothing, Optional ByRef TargetFrameName As Object = Nothing, Optional ByRef PostData As Object = Nothing, Optional ByRef Headers As Object = Nothing)
-            If TypeOf URL Is Environment.SpecialFolder OrElse TypeOf URL Is Integer Then
-                Dim folder As Environment.SpecialFolder = CType(URL, Environment.SpecialFolder)
-                Dim path As String = Environment.GetFolderPath(folder)
-                Navigate(If(path = "", "shell:" & folder.ToString(), New Uri(path).AbsoluteUri))
-            Else
-                Navigate(CStr(URL))
-            End If
+        ''' <summary>A special folder (Environment.SpecialFolder, e.g. History, Favorites).</summary>
+        Public Sub Navigate2(ByRef URL As Object)
+            Dim folder As Environment.SpecialFolder = CType(URL, Environment.SpecialFolder)
+            Dim path As String = Environment.GetFolderPath(folder)
+            Navigate(If(path = "", "shell:" & folder.ToString(), New Uri(path).AbsoluteUri))
         End Sub
 
         Public Sub GoBack()
@@ -104,11 +88,11 @@ Namespace AxSHDocVw
         End Sub
 
         Public Sub GoHome()
-            Navigate(HomePage)
+            Navigate("about:blank")
         End Sub
 
         Public Sub GoSearch()
-            Navigate(SearchPage)
+            Navigate("about:blank")
         End Sub
 
         Public Sub [Stop]()
@@ -149,7 +133,6 @@ Namespace AxSHDocVw
             End Try
             m_Address.Text = URL
             m_Page.Text = text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
-            _LocationName = title
             RaiseEvent NavigateComplete2(Me, New DWebBrowserEvents2_NavigateComplete2Event(Me, URL))
             RaiseEvent TitleChange(Me, New DWebBrowserEvents2_TitleChangeEvent(title))
             RaiseEvent StatusTextChange(Me, New DWebBrowserEvents2_StatusTextChangeEvent(""))

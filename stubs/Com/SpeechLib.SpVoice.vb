@@ -1,19 +1,17 @@
 ' Stands in for SpeechLib.SpVoice, the text-to-speech voice of the Microsoft Speech API 5 (SAPI)
 ' COM library. There is no sound here: Speak "speaks" the text silently, sentence by sentence,
 ' raising Sentence at the start of each sentence and EndStream when the text is done, at about
-' the pace of speech (70 ms a character). With SVSFlagsAsync the call returns at once and the
-' events come from a Windows Forms timer on the caller's thread (Pause and Resume hold and go on);
-' without it the events are raised before Speak returns. Each Speak call is a stream, numbered
-' from 1; StreamPosition is the character position reached in the text.
+' the pace of speech (70 ms a character). The call returns at once (the program always passes
+' SVSFlagsAsync) and the events come from a Windows Forms timer on the caller's thread (Pause and
+' Resume hold and go on). Each Speak call is a stream, numbered from 1; StreamPosition is the
+' character position reached in the text.
 Imports System.Text.RegularExpressions
 
 Namespace SpeechLib
 
     <Flags()> _
     Public Enum SpeechVoiceSpeakFlags
-        SVSFDefault = 0
         SVSFlagsAsync = 1
-        SVSFPurgeBeforeSpeak = 2
     End Enum
 
     Public Delegate Sub _ISpeechVoiceEvents_SentenceEventHandler(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal CharacterPosition As Integer, ByVal Length As Integer)
@@ -52,24 +50,17 @@ Namespace SpeechLib
         End Property
 
         ''' <summary>Speaks Text; returns its stream number.</summary>
-        Public Function Speak(ByVal Text As String, Optional ByVal Flags As SpeechVoiceSpeakFlags = SpeechVoiceSpeakFlags.SVSFDefault) As Integer
-            If (Flags And SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak) <> 0 Then m_Queue.Clear()
+        Public Function Speak(ByVal Text As String, ByVal Flags As SpeechVoiceSpeakFlags) As Integer
             m_LastStream += 1
             For Each m As Match In Regex.Matches(If(Text, ""), "[^.!?\s][^.!?\r\n]*[.!?]*")
                 m_Queue.Enqueue(New Part With {.Stream = m_LastStream, .Position = m.Index, .Length = m.Length})
             Next
             m_Queue.Enqueue(New Part With {.Stream = m_LastStream, .Position = If(Text, "").Length, .Length = -1})
-            If (Flags And SpeechVoiceSpeakFlags.SVSFlagsAsync) <> 0 Then
-                If m_Timer Is Nothing Then
-                    m_Timer = New Timer With {.Interval = 1}
-                    AddHandler m_Timer.Tick, AddressOf SpeakNext
-                End If
-                If Not m_Paused Then m_Timer.Start()
-            Else
-                While m_Queue.Count > 0
-                    SpeakNext(Nothing, EventArgs.Empty)
-                End While
+            If m_Timer Is Nothing Then
+                m_Timer = New Timer With {.Interval = 1}
+                AddHandler m_Timer.Tick, AddressOf SpeakNext
             End If
+            If Not m_Paused Then m_Timer.Start()
             Return m_LastStream
         End Function
 

@@ -10,8 +10,6 @@ Namespace VsHelp
         Public ReadOnly Property Filter() As String = ""
         ''' <summary>The topic asked for last (DisplayTopicFromURL).</summary>
         Public ReadOnly Property Topic() As String = ""
-        ''' <summary>The topic the table of contents was synchronised to last.</summary>
-        Public ReadOnly Property SyncedTopic() As String = ""
         ''' <summary>The pane opened last: Contents, Index, Search, IndexResults or SearchResults.</summary>
         Public ReadOnly Property Pane() As String = ""
 
@@ -25,7 +23,6 @@ Namespace VsHelp
         End Sub
 
         Public Sub SyncContents(ByVal pszURL As String)
-            _SyncedTopic = pszURL
         End Sub
 
         Public Sub Contents()
