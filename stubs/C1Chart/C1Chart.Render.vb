@@ -447,7 +447,6 @@ Namespace C1.Win.C1Chart
             Dim lh As Single = f.GetHeight(g)
             Dim xw As Single = LabelWidth(g, f, xTicks)
             Dim yw As Single = LabelWidth(g, f, yTicks)
-            Dim catAxis As Axis = ax, valAxis As Axis = ay
             Dim leftW As Single = 6, bottomH As Single = 6, rightW As Single = 12, topH As Single = lh / 2 + 4
             Dim vertical As Axis = If(m_Inv, ax, ay), horizontal As Axis = If(m_Inv, ay, ax)
             If vertical.Visible Then leftW += If(m_Inv, xw, yw) + 8 + If(String.IsNullOrEmpty(vertical.Text), 0, lh + 4)
