@@ -246,17 +246,16 @@ Namespace FarPoint.Win.Spread.CellType
         Public Overrides Function Format(value As Object) As String
             Dim d As Double
             If TypeOf value Is String OrElse Not ToNumber(value, d) Then Return FormatGeneral(value)
-            Dim s = NumberText(Math.Abs(d), DecimalPlaces, ShowSeparator, DecimalSeparator, Separator)
-            If ShowCurrencySymbol Then
-                Select Case PositiveFormat
-                    Case CurrencyPositiveFormat.CurrencySymbolBefore : s = CurrencySymbol & s
-                    Case CurrencyPositiveFormat.CurrencySymbolBeforeWithSpace : s = CurrencySymbol & " " & s
-                    Case CurrencyPositiveFormat.CurrencySymbolAfter : s = s & CurrencySymbol
-                    Case Else : s = s & " " & CurrencySymbol
-                End Select
-            End If
-            If d >= 0 Then Return s
-            Return If(NegativeFormat = CurrencyNegativeFormat.Parentheses, "(" & s & ")", "-" & s)
+            ' UseRegional keeps the culture's patterns; the other formats are .NET's currency patterns
+            ' in the same order (symbol before, after, before and after with a space; -$n, $-n, $n-, ($n)).
+            Dim nfi = DirectCast(CultureInfo.CurrentCulture.NumberFormat.Clone, NumberFormatInfo)
+            nfi.CurrencySymbol = If(ShowCurrencySymbol, CurrencySymbol, "")
+            If Not String.IsNullOrEmpty(DecimalSeparator) Then nfi.CurrencyDecimalSeparator = DecimalSeparator
+            nfi.CurrencyGroupSeparator = If(ShowSeparator, Separator, "")
+            nfi.CurrencyDecimalDigits = Math.Max(0, Math.Min(15, DecimalPlaces))
+            If PositiveFormat <> CurrencyPositiveFormat.UseRegional Then nfi.CurrencyPositivePattern = PositiveFormat - 1
+            If NegativeFormat <> CurrencyNegativeFormat.UseRegional Then nfi.CurrencyNegativePattern = {1, 2, 3, 0}(NegativeFormat - 1)
+            Return d.ToString("C", nfi).Trim
         End Function
         Public Overrides Function Parse(text As String) As Object
             If String.IsNullOrEmpty(text) Then Return Nothing
@@ -266,7 +265,7 @@ Namespace FarPoint.Win.Spread.CellType
             If Not String.IsNullOrEmpty(CurrencySymbol) Then t = t.Replace(CurrencySymbol, "")
             If Not String.IsNullOrEmpty(Separator) AndAlso Separator <> DecimalSeparator Then t = t.Replace(Separator, "")
             Dim d As Double
-            If Double.TryParse(t.Trim, NumberStyles.Float, CultureInfo.CurrentCulture, d) Then Return If(neg, -d, d)
+            If Double.TryParse(t.Trim, NumberStyles.Float Or NumberStyles.AllowTrailingSign, CultureInfo.CurrentCulture, d) Then Return If(neg, -d, d)
             Return ParseGeneral(text)
         End Function
     End Class

@@ -526,17 +526,25 @@ Public Class DataSheetTests
         P.Run(Sub()
                   Dim book As frmBook = NewXYBook()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
+                  sv.SetValue(0, 1, -2.5)
                   ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
                                                                   Raise(f, "OnActivated")
                                                                   Assert.Equal("y", f.txtColumnText.Text)
                                                                   f.txtColumnText.Text = "weight"
-                                                                  f.lstCellType.SelectedIndex = 1
+                                                                  f.lstCellType.SelectedIndex = 2
+                                                                  ' Currency, symbol before, sign after: as the user picks them in the grid.
+                                                                  With DirectCast(f.PropertyGrid.SelectedObject, CellTypeCurrency)
+                                                                      .CurrencySymbol = "$"
+                                                                      .PositiveFormat = CellType.CurrencyPositiveFormat.CurrencySymbolBefore
+                                                                      .NegativeFormat = CellType.CurrencyNegativeFormat.SymbolBeforeSignAfter
+                                                                  End With
                                                                   f.cmdOK.PerformClick()
                                                               End Sub)
                   HeaderDoubleClick(book, -1, 1)
                   Assert.Equal("weight", sv.Columns(1).Label)
                   Assert.Equal("weight", sv.ColumnHeader.Cells(sv.ColumnHeader.RowCount - 1, 1).Text)
-                  Assert.IsType(Of CellType.NumberCellType)(sv.Columns(1).CellType)
+                  Assert.IsType(Of CellType.CurrencyCellType)(sv.Columns(1).CellType)
+                  Assert.Equal({"$2.50-", "$5.00"}, {sv.GetText(0, 1), sv.GetText(1, 1)})
                   Assert.Equal("x", sv.Columns(0).Label)
               End Sub)
     End Sub
