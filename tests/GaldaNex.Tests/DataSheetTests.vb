@@ -42,7 +42,7 @@ Public Class DataSheetTests
     <Fact>
     Public Sub SortOrdersRowsByKeyColumn()
         P.Run(Sub()
-                  Dim book As frmBook = NewBook({3.0, "c"}, {1.0, "a"}, {2.0, "b"})
+                  Dim book As frmBook = NewBook({#3/1/2020#, "c"}, {#1/1/2020#, "a"}, {#2/1/2020#, "b"})
                   ProgramFixture.Answer(Of frmSort)(Sub(f)
                                                         f.lstVariable.ClearSelected()
                                                         f.lstVariable.SelectedIndex = 1
@@ -53,7 +53,7 @@ Public Class DataSheetTests
                                                     End Sub)
                   Click(book, "mnuDataSort")
                   Dim sv As SheetView = book.vspBook.ActiveSheet
-                  Assert.Equal(New Object() {3.0, 2.0, 1.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {#3/1/2020#, #2/1/2020#, #1/1/2020#}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {"c", "b", "a"}, ColumnValues(sv, 1))
               End Sub)
     End Sub
