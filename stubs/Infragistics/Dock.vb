@@ -230,8 +230,8 @@ Namespace Infragistics.Win.UltraWinDock
             SlidOut = False
             UpdateView()
         End Sub
-        Private Function SideDock() As DockStyle
-            Select Case DockedLocation
+        Friend Shared Function SideDock(location As DockedLocation) As DockStyle
+            Select Case location
                 Case DockedLocation.DockedRight : Return DockStyle.Right
                 Case DockedLocation.DockedTop : Return DockStyle.Top
                 Case DockedLocation.DockedBottom : Return DockStyle.Bottom
@@ -252,7 +252,7 @@ Namespace Infragistics.Win.UltraWinDock
         End Function
 
         Friend Sub Build(host As Control)
-            Panel = New Panel With {.Size = Size, .Dock = SideDock()}
+            Panel = New Panel With {.Size = Size, .Dock = SideDock(DockedLocation)}
             Splitter = New Splitter With {.Dock = Panel.Dock}
             m_Content = New Panel With {.Dock = DockStyle.Fill}
             Dim header As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .CanOverflow = False}
@@ -288,7 +288,7 @@ Namespace Infragistics.Win.UltraWinDock
             Else
                 If Panel.Dock = DockStyle.None Then
                     Panel.Size = Size
-                    Panel.Dock = SideDock()
+                    Panel.Dock = SideDock(DockedLocation)
                     Panel.Parent.Controls.SetChildIndex(Panel, m_Index)
                 End If
                 Panel.Visible = vis
@@ -474,7 +474,7 @@ Namespace Infragistics.Win.UltraWinDock
         Private Function NewTabArea(side As DockedLocation) As UnpinnedTabArea
             Dim vertical = side = DockedLocation.DockedLeft OrElse side = DockedLocation.DockedRight
             Dim ta As New UnpinnedTabArea With {.Size = New Size(24, 24), .Name = "UnpinnedTabArea" & side.ToString()}
-            ta.Dock = If(side = DockedLocation.DockedRight, DockStyle.Right, If(side = DockedLocation.DockedTop, DockStyle.Top, If(side = DockedLocation.DockedBottom, DockStyle.Bottom, DockStyle.Left)))
+            ta.Dock = DockAreaPane.SideDock(side)
             ta.Strip = New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .CanOverflow = False,
                 .LayoutStyle = If(vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)}
             ta.Controls.Add(ta.Strip)
