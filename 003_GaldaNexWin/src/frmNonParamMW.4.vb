@@ -1068,9 +1068,9 @@ Partial Public Class frmNonParamMW
                             dblProb = CType(objMath.NormalCDF(-Math.Abs(dblAs), 0, 1), Double)
                             dblProb = 2 * dblProb
                             ' True sends the report to the branch that rejects the
-                            ' alternative. In the two-sided case p is compared with α/2 and 1
-                            ' - α/2; the one-sided cases compare p with α.
-                            bolHypothesis = (dblProb > dblLevel / 2 And dblProb < 1 - dblLevel / 2)
+                            ' alternative. p is two-tailed, so it is compared with α as in
+                            ' the one-sided cases.
+                            bolHypothesis = (dblProb > dblLevel)
                             strR &= " <> "
                             strConclusion = mainres.GetString("test.mean.different")
 

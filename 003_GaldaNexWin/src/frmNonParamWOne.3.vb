@@ -396,10 +396,8 @@ Partial Public Class frmNonParamWOne
                                 ' 0.025 = 0.05.
                                 d_p = CDbl(mathprob.NormalCDF(-Math.Abs(a), 0, 1))
                                 d_p = 2 * d_p
-                                ' For the two-sided case b_conclusion needs p strictly between
-                                ' lambda / 2 and 1 - lambda / 2. With lambda = 0.05 that is 0.025
-                                ' < p < 0.975.
-                                b_conclusion = (d_p > d_lambda / 2 And d_p < 1 - d_lambda / 2)
+                                ' p is already two-tailed, so it is compared with lambda itself.
+                                b_conclusion = (d_p > d_lambda)
                                 s_alternativehypothesis &= " <> "
                                 s_conclusion = mainres.GetString("test.mean.different")
                             Case STAT.AlternativeHypothesis.RightSided

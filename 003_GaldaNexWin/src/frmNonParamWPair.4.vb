@@ -624,7 +624,7 @@ Partial Public Class frmNonParamWPair
 						dP = 2 * dP
 						' bCI decides which conclusion text is written. True selects the ".reject"
 						' string below.
-						bCI = dP > dLevel / 2 And dP < 1 - dLevel / 2
+						bCI = dP > dLevel
 						sMu &= " <> "
 						sError = mainres.GetString("test.mean.different")
 					Case AlternativeHypothesis.RightSided

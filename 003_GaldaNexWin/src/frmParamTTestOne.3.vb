@@ -377,7 +377,7 @@ Partial Public Class frmParamTTestOne
 
 				Select Case xDaTe.Hypothesis
 					Case STAT.AlternativeHypothesis.TwoSided
-						bIsReject = iHyp > dSig / 2 And iHyp < 1 - dSig / 2
+						bIsReject = iHyp > dSig
 					Case STAT.AlternativeHypothesis.RightSided
 						bIsReject = iHyp > dSig
 					Case STAT.AlternativeHypothesis.LeftSided

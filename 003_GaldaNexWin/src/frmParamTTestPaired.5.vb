@@ -544,10 +544,9 @@ Partial Public Class frmParamTTestPaired
                 End Select
 
                 Select Case HypothesisType
-                    ' Two-sided: Reject is true when P lies strictly inside (Level/2, 1 -
-                    ' Level/2), e.g. (0.025, 0.975) for Level 0.05. One-sided: Reject is true
-                    ' when P exceeds Level.
-                    Case STAT.AlternativeHypothesis.TwoSided : Reject = P_Value > Level / 2.0# And P_Value < 1 - Level / 2.0#
+                    ' Reject is true when P exceeds Level; two-sided P is already the
+                    ' two-tailed area.
+                    Case STAT.AlternativeHypothesis.TwoSided : Reject = P_Value > Level
                     Case Else : Reject = P_Value > Level
                 End Select
 

@@ -589,10 +589,9 @@ Partial Public Class frmParamTTestTwo
                     ' test for convergence between p-value and alpha risk
                     Select Case hypothesis
                         Case AlternativeHypothesis.TwoSided
-                            ' In the two-sided case PassValue is True only when p lies
-                            ' strictly between level/2 and 1 - level/2. Example: level 0.05
-                            ' needs 0.025 < p < 0.975. A one-sided test only needs p > level.
-                            PassValue = p > (level / 2) And p < (1 - (level / 2))
+                            ' p is the two-tailed area, so like a one-sided test PassValue
+                            ' only needs p > level.
+                            PassValue = p > level
                         Case Else
                             PassValue = p > level
                     End Select
@@ -673,7 +672,7 @@ Partial Public Class frmParamTTestTwo
                     ' test for convergence between p-value and alpha risk
                     Select Case hypothesis
                         Case AlternativeHypothesis.TwoSided
-                            PassValue = p > (level / 2) And p < (1 - (level / 2))
+                            PassValue = p > level
                         Case Else
                             PassValue = p > level
                     End Select
