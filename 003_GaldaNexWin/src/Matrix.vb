@@ -290,12 +290,12 @@ Module Matrix
                     Do While Vector(i) = Vector(i - 1)
                         Ties(c - 1) += 1
                         i += 1
-                        If i > In_k - 1 Then Exit Do
+                        If i > In_k Then Exit Do
                     Loop
 
                 End If
 
-            Loop Until i = In_k - 1
+            Loop Until i >= In_k
 
             ' With no ties c stays 0, and an upper bound of -1 gives an empty array.
             ReDim Preserve Ties(c - 1)

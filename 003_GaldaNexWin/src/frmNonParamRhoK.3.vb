@@ -422,6 +422,8 @@ Partial Public Class frmNonParamRhoK
                     Dim nSize As Double = sSampleSize * (sSampleSize - 1)
                     nSize *= sSampleSize - 2
                     nTXY = nTXY / 2
+                    e3 = 4 * nTXandTY * nTXY
+                    e5 = xTie.Sum(Function(t) CDbl(t) * (t - 1) * (t - 2)) * yTie.Sum(Function(u) CDbl(u) * (u - 1) * (u - 2))
                     ' This is tau_b, S over the geometric mean of the untied pair counts in X and
                     ' Y. If every X or every Y is equal, the factor is 0 and Double division
                     ' yields Infinity or NaN rather than an exception.
