@@ -312,7 +312,7 @@ TheEnd:
 					Next i2
 					cr += vbCrLf
 					For i1 = 0 To ni - 1
-						cr += rNames(i1)
+						cr += rNames(i1 + 1)
 						For i2 = 0 To nj - 1
 							cr += vbTab & FormatNumber(MatV(i2)(i1), , TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
 						Next i2

@@ -293,6 +293,10 @@ Partial Public Class frmMultivariateCR
                     If Not listcl.Contains(LA(k - ni)) AndAlso LA(k - ni) < start Then listcl.Add(LA(k - ni))
                     If Not listcl.Contains(LB(k - ni)) AndAlso LB(k - ni) < start Then listcl.Add(LB(k - ni))
                 Next
+                ' A cluster that is a single row is no merge node: its row is numbered here.
+                For Each k In listcl
+                    If k <= ni Then idcluster(k) = listcl.IndexOf(k) + 1
+                Next
             End If
 
             'Classification
