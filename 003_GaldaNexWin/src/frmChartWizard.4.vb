@@ -498,7 +498,7 @@ Partial Public Class frmChartWizard
 
                     ReDim dMean(2)
                     ' Arrays are sized for the worst case and trimmed to iPt afterwards.
-                    ' dMean(0) holds X, dMean(1) holds Y, and dMean(2) holds the bubble size.
+                    ' dMean(0) holds Y, dMean(1) holds X, and dMean(2) holds the bubble size.
                     ReDim dMean(0)(ss.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1)
                     ReDim dMean(1)(ss.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1)
                     ReDim dMean(2)(ss.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1)
@@ -507,8 +507,8 @@ Partial Public Class frmChartWizard
                         ' Only rows with numeric X and Y become points. A non-numeric bubble
                         ' size throws, and the outer handler reports it.
                         If IsNumeric(ss.GetValue(j, iX)) AndAlso IsNumeric(ss.GetValue(j, iG)) Then
-                            dMean(0)(iPt) = CDbl(ss.GetValue(j, iX))
-                            dMean(1)(iPt) = CDbl(ss.GetValue(j, iG))
+                            dMean(0)(iPt) = CDbl(ss.GetValue(j, iG))
+                            dMean(1)(iPt) = CDbl(ss.GetValue(j, iX))
                             If iY1 <> -1 Then dMean(2)(iPt) = CDbl(ss.GetValue(j, iY1))
                             iPt += 1
                         End If
