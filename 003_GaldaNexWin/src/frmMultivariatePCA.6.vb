@@ -568,7 +568,7 @@ Partial Public Class frmMultivariatePCA
 
     ''' <summary>
     ''' Fills the chart with the factor map named by typemap: "a x b" (as SetBiplotAxis writes it)
-    ''' plots axis a across and axis b up; an entry ending in a number k, like the default
+    ''' plots axis a across and axis b up; an entry ending in a number k, like
     ''' "Biplot 1", is the plane k x k+1. Main rows, main columns, supplementary rows and
     ''' supplementary columns are drawn as ResolvePlot chose, in the order of the label list. A
     ''' group whose labels are shown gets one series per point, named after the point, so the

@@ -274,7 +274,7 @@ Partial Public Class frmMultivariateSCA
 
     ''' <summary>
     ''' Fills the chart with the factor map named by typemap: "a x b" (as STAT.SetBiplotAxis writes
-    ''' it) plots axis a across and axis b up; an entry ending in a number k, like the default
+    ''' it) plots axis a across and axis b up; an entry ending in a number k, like
     ''' "Biplot 1", is the plane k x k+1. Main rows, main columns, supplementary rows and
     ''' supplementary columns are drawn as ResolvePlotSym chose for this plot, in the order of the
     ''' label list. Points are in principal coordinates, except the columns of the asymmetric row
