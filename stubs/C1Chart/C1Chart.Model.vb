@@ -949,7 +949,7 @@ Namespace C1.Win.C1Chart
             End Get
         End Property
 
-        ''' <summary>The points as PointF (X, Y); a missing X is the point's position 1, 2, ...</summary>
+        ''' <summary>The points as PointF (X, Y); a point missing from X is a hole (X NaN), drawn nowhere.</summary>
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public ReadOnly Property PointData() As ChartDataArray
             Get
@@ -963,7 +963,7 @@ Namespace C1.Win.C1Chart
 
         Friend Function XAt(ByVal i As Integer) As Double
             If i < X.Length Then Return X.Value(i)
-            Return i + 1
+            Return Double.NaN
         End Function
     End Class
 
