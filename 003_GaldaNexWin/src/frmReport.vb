@@ -267,13 +267,15 @@ Public Class frmReport
                     Cursor.Current = Cursors.Default
                 Case "mnuEditOutDown"
                     ' When a marker is selected, move past it so that Find returns the next
-                    ' marker. If none follows, Find returns -1 and the selection stays as it was.
+                    ' marker, which is then selected (Mono's Find does not select it). If none
+                    ' follows, Find returns -1 and the selection stays as it was.
                     If rtfReport.SelectedText = "¤" Then
                         With rtfReport
                             .SelectionStart = .SelectionStart + 1
                         End With
                     End If
-                    rtfReport.Find("¤", rtfReport.SelectionStart, RichTextBoxFinds.None)
+                    Dim pos As Integer = rtfReport.Find("¤", rtfReport.SelectionStart, RichTextBoxFinds.None)
+                    If pos <> -1 Then rtfReport.Select(pos, 1)
                 Case "mnuEditOutUp"
                     If rtfReport.SelectionStart = 0 Then Exit Sub
                     ' When a marker is already selected, step back one character so the search
