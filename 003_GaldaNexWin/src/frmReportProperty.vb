@@ -25,6 +25,7 @@ Public Class frmReportProperty
             If rdbWrapNo.Checked = True Then
                 .rtfReport.WordWrap = False
                 .rtfReport.RightMargin = 0
+                .WordWrap = MarginWordWrap.NoWrap
             Else
                 .rtfReport.WordWrap = True
                 .WordWrap = MarginWordWrap.WrapToWindow
