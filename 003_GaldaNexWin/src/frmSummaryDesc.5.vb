@@ -85,7 +85,7 @@ Partial Public Class frmSummaryDesc
         ' Two-sided gives 2 tails. Left- and right-sided both give 1.
         Dim Tails As Integer = CInt(IIf(m_Tails = AlternativeHypothesis.TwoSided, 2, 1))
         Dim t As Double, Critical As Double
-        Dim i As Integer, n As Integer
+        Dim i As Integer, n As Integer, p As Integer, q As Integer
         Dim Variance As Double, Average As Double
         Dim Sum As Double
         Dim se As Double
@@ -103,28 +103,33 @@ Partial Public Class frmSummaryDesc
           .SelectedText = "¤" & vbCrLf
           If VST.optLogVSTHeader Then .SelectedText = SetLogHeader() & vbCrLf
           ' A font set on the selection applies only to text inserted after it, hence the
-          ' Bold/Regular pairs around each label.
+          ' Bold/Regular pairs around each label. Mono applies such a font only on an empty line
+          ' (in mid-line the text goes on in the font before it), so the heading takes its line
+          ' break in bold and each value after a label is made regular once written.
           .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
-          .SelectedText = ">>>>>>>>>>>>>>>>  " & Me.Text.ToUpper & "  <<<<<<<<<<<<<<<<"
+          .SelectedText = ">>>>>>>>>>>>>>>>  " & Me.Text.ToUpper & "  <<<<<<<<<<<<<<<<" & vbCrLf
           .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
-          .SelectedText = vbCrLf & vbCrLf
+          .SelectedText = vbCrLf
 
           .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
           If txtTitle.Text <> "" Then
             .SelectedText = VST.mainres.GetString("dialog.title")
-            .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+            .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : p = .SelectionStart
             .SelectedText = txtTitle.Text & vbCrLf
+            q = .SelectionStart : .Select(p, q - p) : .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : .Select(q, 0)
           End If
 
           .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
           .SelectedText = VST.mainres.GetString("dialog.databook")
-          .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+          .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : p = .SelectionStart
           .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).FileName & vbCrLf
+          q = .SelectionStart : .Select(p, q - p) : .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : .Select(q, 0)
 
           .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
           .SelectedText = VST.mainres.GetString("dialog.activesheet")
-          .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+          .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : p = .SelectionStart
           .SelectedText = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.SheetName & vbCrLf
+          q = .SelectionStart : .Select(p, q - p) : .SelectionFont = New Font(.SelectionFont, FontStyle.Regular) : .Select(q, 0)
 
           .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
           .SelectedText = VST.mainres.GetString("dialog.variable.selected") & vbCrLf
