@@ -942,6 +942,72 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub ReportNextAndPreviousOutput()
+        P.Run(Sub()
+                  ' Three outputs, each opening with its marker ¤ (at 0, 8 and 16): next output selects
+                  ' the following marker, previous output the one before.
+                  Dim report As frmReport = NewReport("¤Mean 1" & vbLf & "¤Mean 2" & vbLf & "¤Mean 3")
+                  report.rtfReport.Select(0, 0)
+                  Dim at As New List(Of String)
+                  For Each key As String In {"mnuEditOutDown", "mnuEditOutDown", "mnuEditOutDown", "mnuEditOutUp"}
+                      ClickReport(report, key)
+                      at.Add(report.rtfReport.SelectionStart & report.rtfReport.SelectedText)
+                  Next
+                  Assert.Equal({"0¤", "8¤", "16¤", "8¤"}, at)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportPropertiesKeepNoWrap()
+        P.Run(Sub()
+                  ' Wrap to window, then no wrap: the dialog opened again shows no wrap.
+                  Dim report As frmReport = NewReport("Mean 12.5")
+                  Dim shown As New List(Of Boolean)
+                  For Each toWindow As Boolean In {True, False, False}
+                      ProgramFixture.Answer(Of frmReportProperty)(Sub(f)
+                                                                      shown.Add(f.rdbWrapToWindow.Checked)
+                                                                      If toWindow Then f.rdbWrapToWindow.Checked = True Else f.rdbWrapNo.Checked = True
+                                                                      f.cmdOK.PerformClick()
+                                                                  End Sub)
+                      ClickReport(report, "mnuFormatDocument")
+                  Next
+                  Assert.Equal({False, True, False}, shown)
+                  Assert.False(report.rtfReport.WordWrap)
+                  Discard(report)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportSecondOutputBoldOnlyWhereMeant()
+        P.Run(Sub()
+                  ' Summary statistics twice into one report: in the second output the heading and the
+                  ' label "Data book" are bold, the book's name after it and the statistics are not.
+                  Dim book As frmBook = NewBook()
+                  Dim report As frmReport = Nothing
+                  For run As Integer = 1 To 2
+                      ProgramFixture.Answer(Of frmSummaryDesc)(Sub(f)
+                                                                  f.ActiveControl = f.lstVariable
+                                                                  f.lstVariable.SetSelected(0, True)
+                                                                  f.cmdInsertData.PerformClick()
+                                                                  f.cboWindow.SelectedIndex = If(report Is Nothing, f.cboWindow.Items.Count - 1, f.cboWindow.Items.Cast(Of XData).ToList.FindIndex(Function(x) x.Data Is report))
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                      Click(book, "mnuStatSummaryDesc")
+                      report = DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)
+                      book.Activate()
+                  Next
+                  Dim bold As Func(Of String, Boolean) = Function(part)
+                                                            report.rtfReport.Select(report.rtfReport.Text.LastIndexOf(part), part.Length)
+                                                            Return report.rtfReport.SelectionFont.Bold
+                                                        End Function
+                  Assert.Equal({True, True, False, False}, {bold("<<<<<<<<<<<<<<<<"), bold(VST.mainres.GetString("dialog.databook")), bold(book.FileName), bold("Mean")})
+                  Discard(report)
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReportPropertiesShowFile()
         Dim file As String = TempFile(".vsr")
         P.Run(Sub()

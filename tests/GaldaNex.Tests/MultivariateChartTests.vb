@@ -89,7 +89,7 @@ Public Class MultivariateChartTests
                   Next
                   ' The plot is a chart document like any other: saved, closed, opened again.
                   Dim opened As frmChart = SaveCloseOpen(chart)
-                  Assert.Equal("Biplot 1", opened.Summary.Title)
+                  Assert.Equal("1 x 2", opened.Summary.Title)
                   opened.Close()
                   ' The column coordinates in a new book: each variable at sqrt(0.8) on axis 1.
 
@@ -257,25 +257,26 @@ Public Class MultivariateChartTests
     <Fact>
     Public Sub ClusterRows()
         P.Run(Sub()
-                  ' Two tight pairs far apart: cut in two clusters, rows 1-2 and rows 3-4.
-                  Dim book As frmBook = NewBook({New Object() {1, 1}, New Object() {2, 1}, New Object() {10, 10}, New Object() {11, 10}})
+                  ' Three rows close together and one far: cut in two clusters, rows 1-3 and row 4 alone.
+                  Dim rows()() As Object = {New Object() {1, 1}, New Object() {2, 1}, New Object() {1, 2}, New Object() {20, 20}}
+                  Dim book As frmBook = NewBook(rows)
                   ProgramFixture.Answer(Of frmMultivariateCR)(
                       Sub(f)
                           MoveAll(f.lstVariable, f.cmdData)
                           f.rdbMeasureEuclid.Checked = True
+                          f.chkOutTable.Checked = True
                           f.chkSaveCluster.Checked = True
                           f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
                           f.cmdOK.PerformClick()
                       End Sub)
                   Click(book, "mnuStatMultivariateCR")
-                  Console.WriteLine(ReportText())
+                  ' The data table gives each row under its own label.
+                  Assert.Contains(String.Join(vbLf, rows.Select(Function(r, i) (i + 1) & vbTab & FormatNumber(r(0)) & vbTab & FormatNumber(r(1)))), ReportText())
                   ' The membership column goes next to the data of the active sheet.
                   With book.vspBook.ActiveSheet
-                      Console.WriteLine(.Columns(2).Label)
                       Dim id() As Integer = Enumerable.Range(0, 4).Select(Function(i) CInt(.GetValue(i, 2))).ToArray
                       Assert.Equal(id(0), id(1))
-                      Assert.Equal(id(2), id(3))
-                      Assert.NotEqual(id(0), id(2))
+                      Assert.Equal(id(0), id(2))
                       Assert.Equal({1, 2}, id.Distinct.OrderBy(Function(i) i).ToArray)
                   End With
               End Sub)
@@ -456,8 +457,79 @@ Public Class MultivariateChartTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BiplotPairSetAgainMakesOneChart()
+        P.Run(Sub()
+                  ' The user sets the pair 1 x 2, the plane the list offers already: PCA, SCA and MCA each
+                  ' show one chart of it, not two.
+                  Dim setPair As Action(Of ComboBox, Button) = Sub(cbo, cmd)
+                                                                  cbo.Text = "1x2"
+                                                                  Press(cmd)
+                                                              End Sub
+                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {3, 4}, New Object() {4, 3}})
+                  Dim before As Integer = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          f.chkPlotRow.Checked = True
+                          setPair(f.cboBiplot, f.cmdBiplotSet)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Assert.EndsWith(": 1 x 2", Assert.Single(Charts.Skip(before)).chtChart.Header.Text)
+                  book = NewBook({New Object() {5, 1, 2}, New Object() {1, 5, 2}, New Object() {2, 2, 4}})
+                  before = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariateSCA)(
+                      Sub(f)
+                          f.exbData.Groups(1).Selected = True
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          Press(f.ddbPlotSym)
+                          setPair(f.cboBiplot, f.cmdBiplotSet)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateSCA")
+                  Assert.Single(Charts.Skip(before))
+                  book = NewBook({New Object() {1, 1}, New Object() {1, 1}, New Object() {1, 2}, New Object() {2, 1}, New Object() {2, 2}, New Object() {2, 2}})
+                  before = Charts.Count
+                  ProgramFixture.Answer(Of frmMultivariateMCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          f.chkPlotColumn.Checked = True
+                          setPair(f.cboBiplot, f.cmdBiplotSet)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateMCA")
+                  Assert.Single(Charts.Skip(before))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChartWizardScatterOfCAgainstA()
+        P.Run(Sub()
+                  ' Scatter, X = A (1, 2, 3), Y = C (10, 20, 40): the points lie at x = 1, 2, 3 on the axis
+                  ' titled A and at y = 10, 20, 40.
+                  Dim book As frmBook = NewBook({New Object() {1, 5, 10}, New Object() {2, 6, 20}, New Object() {3, 7, 40}})
+                  Dim xTitle As String = Nothing
+                  ProgramFixture.Answer(Of frmChartWizard)(
+                      Sub(f)
+                          f.lvwChartType.Items.Cast(Of ListViewItem).First(Function(i) i.ImageIndex = 1).Selected = True
+                          f.cmdNext.PerformClick()
+                          f.cboXAxisXY.SelectedIndex = 0
+                          f.cboYAxisXY.SelectedIndex = 2
+                          xTitle = DirectCast(f.cboXAxisXY.SelectedItem, Variable).ColumnLabel
+                          f.cmdFinish.PerformClick()
+                      End Sub)
+                  Click(book, "mnuChartWizard")
+                  Dim chart As C1.Win.C1Chart.C1Chart = Charts.Last.chtChart
+                  Assert.Equal(xTitle, chart.ChartArea.AxisX.Text)
+                  With chart.ChartGroups(0).ChartData.SeriesList(0)
+                      Assert.Equal({1.0, 2, 3}, Enumerable.Range(0, .X.Length).Select(Function(i) CDbl(.X(i))))
+                      Assert.Equal({10.0, 20, 40}, Enumerable.Range(0, .Y.Length).Select(Function(i) CDbl(.Y(i))))
+                  End With
+              End Sub)
+    End Sub
+
 End Class
-
-
-
-

@@ -89,29 +89,32 @@ Public Class StatNonParamTests
     <Fact>
     Public Sub WilcoxonOneSample()
         P.Run(Sub()
-                  ' Against 10: |d| 2 2 3 4 1 3 5 6 1 3, ranks with ties 3.5 3.5 6 8 1.5 6 9 10 1.5 6; W+ = 44, W- = 11.
+                  ' Against 9.5: |d| 2.5 1.5 3.5 4.5 1.5 2.5 5.5 6.5 0.5 3.5, ranks with ties 4.5 2.5 6.5 8 2.5 4.5 9 10 1 6.5;
+                  ' W+ = 47, W- = 8 (d = -1.5, -2.5, -0.5).
                   Dim book As frmBook = NewBook({12, 8, 13, 14, 11, 7, 15, 16, 9, 13})
                   ProgramFixture.Answer(Of frmNonParamWOne)(Sub(f)
                                                                f.cboDigitsAfterDecimal.SelectedIndex = 7
                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
                                                                Take(f.lstVariable, f.cmdInsertData)
-                                                               f.txtMean.Text = "10"
+                                                               f.txtMean.Text = "9.5"
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamWOne")
-                  ' The report gives the signed rank sum W+ - W- = 33 and z = 33 / sqrt(sum of squared ranks = 382).
-                  Assert.Equal(10.0, Value(text, "Value expected"))
-                  Assert.Equal(33.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
-                  Assert.Equal(0.091329, Value(text, "P value"), 5)
+                  ' The report gives the signed rank sum W+ - W- = 39 and z = 39 / sqrt(sum of squared ranks = 383.5);
+                  ' the two-sided p 0.0464 is below 5%: the alternative is accepted.
+                  Assert.Equal(9.5, Value(text, "Value expected"))
+                  Assert.Equal(39.0, Value(text, "Rank sum"), 5)
+                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "Statistic z"), 5)
+                  Assert.Equal(0.046425, Value(text, "P value"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
     End Sub
 
     <Fact>
     Public Sub WilcoxonPaired()
         P.Run(Sub()
-                  ' Same differences as the one-sample case: W+ = 44, W- = 11.
-                  Dim book As frmBook = NewBook({12, 8, 13, 14, 11, 7, 15, 16, 9, 13}, {10, 10, 10, 10, 10, 10, 10, 10, 10, 10})
+                  ' Same differences as the one-sample case: W+ = 47, W- = 8, p 0.0464.
+                  Dim book As frmBook = NewBook({12, 8, 13, 14, 11, 7, 15, 16, 9, 13}, Enumerable.Repeat(9.5, 10).ToArray)
                   ProgramFixture.Answer(Of frmNonParamWPair)(Sub(f)
                                                                 f.cboDigitsAfterDecimal.SelectedIndex = 7
                                                                 f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
@@ -120,17 +123,18 @@ Public Class StatNonParamTests
                                                                 f.cmdOK.PerformClick()
                                                             End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamWPair")
-                  Assert.Equal(2.5, Value(text, "Median difference"), 5)
-                  Assert.Equal(33.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
+                  Assert.Equal(3.0, Value(text, "Median difference"), 5)
+                  Assert.Equal(39.0, Value(text, "Rank sum"), 5)
+                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "Statistic z"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
     End Sub
 
     <Fact>
     Public Sub MannWhitney()
         P.Run(Sub()
-                  ' Ranks 1 2.5 4 6 | 2.5 5 7 8 9: R1 = 13.5, U1 = 13.5 - 10 = 3.5, U2 = 16.5.
-                  Dim book As frmBook = NewBook({1, 3, 5, 7}, {3, 6, 8, 9, 10})
+                  ' Ranks 1 3 3 5 | 3 6 7 8 9: R1 = 12, U1 = 12 - 10 = 2, U2 = 18.
+                  Dim book As frmBook = NewBook({1, 3, 3, 5}, {3, 6, 8, 9, 10})
                   ProgramFixture.Answer(Of frmNonParamMW)(Sub(f)
                                                              f.cboDigitsAfterDecimal.SelectedIndex = 7
                                                              f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
@@ -139,10 +143,12 @@ Public Class StatNonParamTests
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamMW")
-                  ' z with the ties correction: var = 20 / 12 * (10 - 6 / 72), z = (3.5 - 10) / sqrt(var).
-                  Assert.Equal(3.5, Value(text, "Statistic u"), 5)
-                  Assert.Equal(13.5, Value(text, "Statistic w"), 5)
-                  Assert.Equal(-6.5 / Math.Sqrt(20 / 12 * (10 - 6 / 72)), Value(text, "Statistic z"), 5)
+                  ' z with the ties correction: var = 20 / 12 * (10 - 24 / 72), z = (2 - 10) / sqrt(var) = -1.9931,
+                  ' two-sided p 0.0463 below 5%: the alternative is accepted.
+                  Assert.Equal(2.0, Value(text, "Statistic u"), 5)
+                  Assert.Equal(12.0, Value(text, "Statistic w"), 5)
+                  Assert.Equal(-8 / Math.Sqrt(20 / 12 * (10 - 24 / 72)), Value(text, "Statistic z"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
     End Sub
 
@@ -249,6 +255,21 @@ Public Class StatNonParamTests
                   Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "Statistic t"), 5)
                   Assert.Equal(0.141645, Value(text, "P value"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
+
+                  ' With ties (corrected, the default), three X tied up to the second-to-last value: X and Y
+                  ' ties 2 and 3 each. S = 10, tau_b = 10 / 17; Var(S) = (798 - 84 - 84) / 18 + 8 * 8 / 84
+                  ' + 6 * 6 / 1890.
+                  book = NewBook({1, 1, 2, 3, 3, 3, 4}, {2, 1, 1, 3, 4, 3, 3})
+                  ProgramFixture.Answer(Of frmNonParamRhoK)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               Take(f.lstVariable, f.cmdInsertVariable1)
+                                                               Take(f.lstVariable, f.cmdInsertVariable2)
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  text = Click(book, "mnuStatNonParamRhoK")
+                  Assert.Equal(10 / 17, Value(text, "Statistic tau"), 0.000001)
+                  Assert.Equal(Math.Sqrt(35 + 64 / 84 + 36 / 1890), Value(text, "Standard error"), 0.000001)
               End Sub)
     End Sub
     <Fact>

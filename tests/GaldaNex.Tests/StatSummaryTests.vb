@@ -180,6 +180,40 @@ Public Class StatSummaryTests
     End Sub
 
     <Fact>
+    Public Sub MeansByGroupBoxPlot()
+        ' Three groups: one box each and nothing more. The series hold two Y values past their X
+        ' points, which the chart leaves out as holes: the chart is drawn as if they were not there.
+        Dim shown As List(Of Form) = Nothing
+        RunJob(Of frmSummaryMean)("mnuStatSummaryMean", {"Y", "G"}, {New Object() {2, 4, 4, 4, 5, 5, 7, 9, 6, 8, 8, 10}, New Object() {1, 1, 1, 1, 2, 2, 2, 2, 3, 3, 3, 3}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "Y")
+                Pick(f.lstVariable, f.cmdInsertLayer1, "G")
+                f.chkBoxplot.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        P.Run(Sub()
+                  Dim chart As C1.Win.C1Chart.C1Chart = Assert.Single(shown.OfType(Of frmChart)).chtChart
+                  Dim picture As Func(Of Byte()) = Function()
+                                                       Using bmp As New Bitmap(chart.Width, chart.Height), png As New IO.MemoryStream
+                                                           chart.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                                                           bmp.Save(png, Imaging.ImageFormat.Png)
+                                                           Return png.ToArray
+                                                       End Using
+                                                   End Function
+                  Dim drawn() As Byte = picture()
+                  For g As Integer = 0 To 1
+                      For Each s As C1.Win.C1Chart.ChartDataSeries In chart.ChartGroups(g).ChartData.SeriesList
+                          Assert.Equal(3, s.X.Length)
+                          For Each a As C1.Win.C1Chart.ChartDataArray In {s.Y, s.Y1, s.Y2, s.Y3}
+                              a.CopyDataIn(Enumerable.Range(0, Math.Min(3, a.Length)).Select(Function(i) CDbl(a(i))).ToArray)
+                          Next
+                      Next
+                  Next
+                  Assert.Equal(drawn, picture())
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CrossTabulation()
         ' M: Y Y Y N, F: Y N N N; every expected count 2, Pearson χ² = 4·(1²/2) = 2 on 1 df, p =
         ' erfc(1) = 0.15730; G² = 2(6 ln 1.5 − 2 ln 2) = 2.09299, p 0.14798.
@@ -212,24 +246,25 @@ Public Class StatSummaryTests
 
     <Fact>
     Public Sub OneSampleTTest()
-        ' H0 mu = 4: t = (5 - 4)/(2.1381/√8) = 1.3229 on 7 df, two-sided p = 0.2275; t(0.975; 7) =
-        ' 2.3646 (table), 95% CI 5 ± 1.7875.
+        ' H0 mu = 3: t = (5 - 3)/(2.1381/√8) = 2.6458 on 7 df, two-sided p = 0.0331; t(0.975; 7) =
+        ' 2.3646 (table), 95% CI 5 ± 1.7875 leaves 3 out: the alternative is accepted at 5%.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertData, "X")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
-                f.txtMean.Text = "4"
+                f.txtMean.Text = "3"
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
-        Assert.Equal(4, Value(rpt, "Value expected"))
+        Assert.Equal(3, Value(rpt, "Value expected"))
         Assert.Equal(7, Value(rpt, "Degrees of freedom"))
-        Assert.Equal(1.3229, Value(rpt, "Statistic t"))
-        Assert.Equal(0.2275, Value(rpt, "P value"))
+        Assert.Equal(2.6458, Value(rpt, "Statistic t"))
+        Assert.InRange(Value(rpt, "P value"), 0.025, 0.05)
         Assert.Equal(2.3646, Value(rpt, "Critical t"))
         Assert.Equal(3.2125, Value(rpt, "Lower 95%Confidence interval"))
         Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
+        Assert.Contains(VST.mainres.GetString("test.conclusion.accept"), rpt)
     End Sub
 
     ''' <summary>
@@ -259,7 +294,7 @@ Public Class StatSummaryTests
     Public Sub TwoSampleTTest()
         ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
         ' = 1.0801, t = -2.7775 on 6 df, two-sided p = 0.0321; t(0.975; 6) = 2.4469 (table), 95% CI
-        ' -3 ± 2.6430.
+        ' -3 ± 2.6430 leaves 0 out: the alternative is accepted at 5%.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
@@ -279,13 +314,15 @@ Public Class StatSummaryTests
         Assert.Equal(0.0321, Value(rpt, "P value"))
         Assert.Equal(2.4469, Value(rpt, "Critical t"))
         Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Contains(VST.mainres.GetString("test.conclusion.accept"), rpt)
         Assert.Single(shown.OfType(Of frmChart))
     End Sub
 
     <Fact>
     Public Sub PairedTTest()
         ' Differences 2 1 0 2 3: mean 1.6, s² 1.3, se = √(1.3/5) = 0.5099, t = 3.1379 on 4 df,
-        ' two-sided p = 0.0349; t(0.975; 4) = 2.7764 (table), 95% CI 1.6 ± 1.4157.
+        ' two-sided p = 0.0349; t(0.975; 4) = 2.7764 (table), 95% CI 1.6 ± 1.4157 leaves 0 out: the
+        ' alternative is accepted at 5%.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmParamTTestPaired)("mnuStatTTestPaired", {"A", "B"}, {New Object() {10, 12, 9, 11, 13}, New Object() {8, 11, 9, 9, 10}},
             Sub(f)
@@ -298,6 +335,7 @@ Public Class StatSummaryTests
         Assert.Equal({1.6, 0.5099, 4}, {Value(rpt, "Mean difference"), Value(rpt, "Standard error"), Value(rpt, "Degrees of freedom")})
         Assert.Equal({3.1379, 0.0349, 2.7764}, {Value(rpt, "Statistic t"), Value(rpt, "P value"), Value(rpt, "Critical t")})
         Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Contains(VST.mainres.GetString("test.hypothesis.alternative.accept"), rpt)
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
     End Sub
