@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 ' Data book command dispatcher: tlbChildManager_ToolClick (menus, toolbars, context menus, and the
 ' "…Session" keys and Go To forwarded by frmMain), written after frmReport.vb's handler, with the
-' helpers it needs (dialog protocol of notes/jobs.md 1.6, selection bounds, quick statistics) and
+' helpers it needs (the dialogs' caller protocol, selection bounds, quick statistics) and
 ' storedPageSettings read by frmPageSetup.
 
 Imports Infragistics.Win.UltraWinToolbars
@@ -428,7 +428,7 @@ Partial Public Class frmBook
     End Sub
 
     ''' <summary>
-    ''' Caller protocol of a sheet or statistics dialog (notes/jobs.md 1.6): DialogBoxCheck when the
+    ''' Caller protocol of a sheet or statistics dialog: DialogBoxCheck when the
     ''' command needs data (Cancel stops it), the dialog made by Create (fields set there), modal;
     ''' on OK each form of its ChartList is shown and its Report shown and activated.
     ''' </summary>

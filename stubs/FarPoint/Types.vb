@@ -1,6 +1,6 @@
 ' Stands in for the FarPoint Spread for Windows Forms library's small types: the enums, borders, pictures,
 ' calc-engine errors and helpers, selection ranges and parse errors that the program names. Written from
-' the program's callers (shared/notes/farpoint.md).
+' the program's callers.
 Imports System.Drawing.Drawing2D
 
 Namespace FarPoint.Excel
