@@ -2,7 +2,7 @@ Imports GaldaNex.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports FarPoint.Win.Spread
 
-''' <summary>The data book's own commands (issue 10), each through tlbChildManager_ToolClick.</summary>
+''' <summary>The data book's own commands, each through tlbChildManager_ToolClick.</summary>
 <Collection("Program")>
 Public Class DataBookTests
     Private ReadOnly P As ProgramFixture
