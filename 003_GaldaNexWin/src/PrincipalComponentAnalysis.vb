@@ -461,9 +461,13 @@ Public Class PrincipalComponentAnalysis
             Next
         End If
 
-        ' Only the first NJP rows and columns are passed. ACPFactor then reads dCJJ column by
-        ' column as the eigenvectors matching dVal.
-        Call Matrix.Jacobi(dCJJ, dVal, NJP, 0.0000001)
+        ' Only the active NJP rows and columns are passed. Matrix.Jacobi counts from 0 and this
+        ' engine from 1, so they go through a copy moved down by one and come back moved up.
+        ' ACPFactor then reads dCJJ column by column as the eigenvectors matching dVal.
+        Dim dV(NJP - 1, NJP - 1), dE(NJP - 1) As Double
+        For i = 1 To NJP : For j = 1 To NJP : dV(i - 1, j - 1) = dCJJ(i, j) : Next : Next
+        Call Matrix.Jacobi(dV, dE, NJP, 0.0000001)
+        For i = 1 To NJP : dVal(i) = dE(i - 1) : For j = 1 To NJP : dCJJ(i, j) = dV(i - 1, j - 1) : Next : Next
 
         ACPCal = True
 

@@ -12,6 +12,111 @@ Partial Public Class frmMultivariateACP
         Me.Close()
     End Sub
 	
+    Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        Dim i, j As Integer
+        Dim dData(,) As Double
+        Dim vFac(,) As Object
+        Dim sFile As String
+        Dim oACP As New PrincipalComponentAnalysis
+        Dim txtTemp As New System.Windows.Forms.RichTextBox
+        
+        ' An expired licence leaves the dialog open and computes nothing.
+        If VstResources.CurrentLicense.Expired = True Then Exit Sub
+        Try
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
+            
+            ' The active rows and columns are the first ones of the sheet, the supplementary ones
+            ' follow them. The engine reads everything from index 1.
+            With CType(VstResources.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
+                Param.RowCount = .GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+                Param.ColumnCount = .GetLastNonEmptyColumn(NonEmptyItemFlag.Data) + 1
+                Param.SupplementaryRowCount = Param.RowCount - CInt(txtIPal.Text)
+                Param.SupplementaryColumnCount = Param.ColumnCount - CInt(txtJPal.Text)
+                ReDim dData(Param.RowCount, Param.ColumnCount)
+                ReDim Param.RowIden(Param.RowCount)
+                ReDim Param.ColIden(Param.ColumnCount)
+                For i = 1 To Param.RowCount
+                    Param.RowIden(i) = .GetRowLabel(i - 1, 0)
+                    For j = 1 To Param.ColumnCount
+                        dData(i, j) = STAT.CVal(.GetValue(i - 1, j - 1))
+                    Next j
+                Next i
+                For j = 1 To Param.ColumnCount
+                    Param.ColIden(j) = .GetColumnLabel(0, j - 1)
+                Next j
+            End With
+            
+            ' With no factor to choose (an empty sheet) CInt throws, and the Catch reports it.
+            Param.FactorCount = CInt(cboFactor.Text)
+            Param.Cent = chkCentered.Checked
+            Param.Norm = chkNormalized.Checked
+            Param.Vect = chkVector.Checked
+            Param.Coor = chkCoor.Checked
+            Param.IPrint = PrincipalComponentAnalysis.SelectPoint.Null
+            If chkIPal.Checked Then Param.IPrint = Param.IPrint Or PrincipalComponentAnalysis.SelectPoint.Active
+            If chkISup.Checked Then Param.IPrint = Param.IPrint Or PrincipalComponentAnalysis.SelectPoint.Supplementary
+            Param.JPrint = PrincipalComponentAnalysis.SelectPoint.Null
+            If chkJPal.Checked Then Param.JPrint = Param.JPrint Or PrincipalComponentAnalysis.SelectPoint.Active
+            If chkJSup.Checked Then Param.JPrint = Param.JPrint Or PrincipalComponentAnalysis.SelectPoint.Supplementary
+            Param.RowPlotSelection = IPlot
+            Param.JPlot = JPlot
+            
+            ' The engine writes its report to a file; a failure leaves the dialog without output.
+            sFile = System.IO.Path.GetTempFileName()
+            If oACP.Compute(dData, Param, sFile, vFac) = False Then
+                VstResources.SetMessage(oACP.RoutineException)
+                Exit Try
+            End If
+            
+            With txtTemp
+                .SelectedText = "¤" & vbNewLine
+                If VstResources.optLogVSTHeader = True Then .SelectedText = STAT.SetLogHeader & vbNewLine
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                .SelectedText = ">>>>>>>>>>>>>>>>  " & Me.Text.ToUpper & "  <<<<<<<<<<<<<<<<"
+                .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                .SelectedText = vbNewLine & vbNewLine
+                If txtTitle.Text <> "" Then
+                    .SelectionFont = New Font(.SelectionFont, FontStyle.Bold)
+                    .SelectedText = VstResources.mainres.GetString("dialog.title")
+                    .SelectionFont = New Font(.SelectionFont, FontStyle.Regular)
+                    .SelectedText = txtTitle.Text & vbNewLine
+                End If
+                .SelectedText = System.IO.File.ReadAllText(sFile) & vbNewLine
+            End With
+            System.IO.File.Delete(sFile)
+            msTitle = txtTitle.Text
+            
+            ' An item whose Data is Nothing stands for a new report.
+            Me.Report = CType(CType(Me.cboWindow.SelectedItem, XData).Data, frmReport)
+            If Me.Report Is Nothing Then Me.Report = VstResources.fMainForm.NewReport(False)
+            
+            With Me.Report
+                If VstResources.optReportRTF = True Then
+                    txtTemp.SelectionStart = 0
+                    txtTemp.SelectionLength = Len(txtTemp.Rtf)
+                    txtTemp.SelectionIndent = CShort(567 * .LeftMargin / 10)
+                    txtTemp.SelectionRightIndent = CShort(567 * .LeftMargin / 10)
+                    .rtfReport.SelectionStart = .rtfReport.TextLength
+                    .rtfReport.SelectedRtf = txtTemp.Rtf
+                Else
+                    .rtfReport.SelectionStart = .rtfReport.TextLength
+                    .rtfReport.SelectedText = txtTemp.Text
+                End If
+                .ChangeMade = True
+            End With
+            If VstResources.optNotificationNewReport = True Then VstResources.PlaySound(VstResources.gsNotificationNewReport, 1, 3)
+            
+            Completed = True
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            VstResources.SetMessage(ex)
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Finally
+            ' The dialog closes whether the analysis ran or failed.
+            Me.Close()
+        End Try
+    End Sub
+	
     Private Sub frmACP_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
@@ -20,11 +125,11 @@ Partial Public Class frmMultivariateACP
         Dim i, j As Integer
         Try
             
-            ' Adding 1 turns the last non-empty column index into a column count.
-            vsbIPal.Maximum = CType(VstResources.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.GetLastNonEmptyColumn(NonEmptyItemFlag.Data) + 1
+            ' Adding 1 turns the last non-empty row index into a row count (the active individuals).
+            vsbIPal.Maximum = CType(VstResources.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
             txtIPal.Text = vsbIPal.Maximum.ToString()
             
-            ' The J limit also comes from the column count.
+            ' The J limit comes from the column count.
             vsbJPal.Maximum = CType(VstResources.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.GetLastNonEmptyColumn(NonEmptyItemFlag.Data) + 1
             txtJPal.Text = vsbJPal.Maximum.ToString()
             

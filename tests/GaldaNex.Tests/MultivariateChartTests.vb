@@ -105,6 +105,43 @@ Public Class MultivariateChartTests
     End Sub
 
     <Fact>
+    Public Sub OlderPrincipalComponentDialog()
+        P.Run(Sub()
+                  ' x = 5 + a, y = 10 + 3a + 4b, z = 2 + c, with a = (1,-1,1,-1,0,0),
+                  ' b = (1,1,-1,-1,0,0), c = (0,0,0,0,1,-1) centred and orthogonal: r(x, y) =
+                  ' 3 * 4 / (2 * 10) = 0.6 and z is uncorrelated, so the correlation matrix has
+                  ' eigenvalues 1.6, 1 and 0.4 (53.333 %, 33.333 %, 13.333 %).
+                  NewBook({New Object() {6, 17, 2}, New Object() {4, 11, 2}, New Object() {6, 9, 2},
+                           New Object() {4, 3, 2}, New Object() {5, 10, 3}, New Object() {5, 10, 1}})
+                  ' No menu opens this dialog: it is shown as its caller would, over the active book.
+                  Dim dlg As New frmMultivariateACP
+                  ProgramFixture.Answer(Of frmMultivariateACP)(
+                      Sub(f)
+                          Assert.Equal("6", f.txtIPal.Text)
+                          f.cboFactor.SelectedIndex = 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Assert.Equal(DialogResult.OK, dlg.ShowDialog())
+                  Dim text As String = dlg.Report.rtfReport.Text
+                  dlg.Report.Show()
+                  dlg.Dispose()
+                  Assert.StartsWith("¤", text)
+                  Assert.Contains("    1 |   1.60000 |   53.333 |  53.333 |", text)
+                  Assert.Contains("    2 |   1.00000 |   33.333 |  86.667 |", text)
+                  Assert.Contains("    3 |   0.40000 |   13.333 | 100.000 |", text)
+                  ' An empty sheet: the failure goes to the messages, the dialog closes.
+                  NewBook({})
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  dlg = New frmMultivariateACP
+                  ProgramFixture.Answer(Of frmMultivariateACP)(Sub(f) f.cmdOK.PerformClick())
+                  Assert.Equal(DialogResult.Cancel, dlg.ShowDialog())
+                  dlg.Dispose()
+                  Assert.NotEqual("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SimpleCorrespondence()
         P.Run(Sub()
                   ' Table [[5,1,2],[1,5,2],[2,2,4]], all margins 8, n = 24: chi2 = 7.5, total
