@@ -596,7 +596,7 @@ Public Class CorrespondenceAnalysis
                     sPrint = sPrint & Chr(12)
                     sPrint = sPrint & "Variable".PadLeft(nPrec) & " |"
                     For iAxis = 0 To nAxis - 1
-                        sPrint = sPrint & VstResources.mainres.GetString("str109") & Format(iAxis, "@@ ") & "|" ' Output value
+                        sPrint = sPrint & VstResources.mainres.GetString("str109") & String.Format("{0,2} ", iAxis) & "|" ' Output value
                     Next iAxis
                     sPrint = sPrint & vbNewLine
                     sPrint = sPrint & New String("—"c, nPrec) & "-*" & sTempBuffer & vbNewLine

@@ -125,24 +125,24 @@ Public Class PrincipalComponentAnalysis
             s1 = "      NI      NJ      NF     NIS     NJS    Vect    Coor    Norm    Cent  IPrint  JPrint   IPlot   JPlot" & vbNewLine
 
 
-            ' Each "@" placeholder right-aligns the value in 8 characters, matching the width of
+            ' Each value is right-aligned in 8 characters, matching the width of
             ' each header field.
-            s1 = s1 & Format(vParam.RowCount, "@@@@@@@@")
-            s1 = s1 & Format(vParam.ColumnCount, "@@@@@@@@")
-            s1 = s1 & Format(vParam.FactorCount, "@@@@@@@@")
-            s1 = s1 & Format(vParam.SupplementaryRowCount, "@@@@@@@@")
-            s1 = s1 & Format(vParam.SupplementaryColumnCount, "@@@@@@@@")
+            s1 = s1 & String.Format("{0,8}", vParam.RowCount)
+            s1 = s1 & String.Format("{0,8}", vParam.ColumnCount)
+            s1 = s1 & String.Format("{0,8}", vParam.FactorCount)
+            s1 = s1 & String.Format("{0,8}", vParam.SupplementaryRowCount)
+            s1 = s1 & String.Format("{0,8}", vParam.SupplementaryColumnCount)
             ' True converts to -1 in Visual Basic, so negating prints 1 for True and 0 for False.
-            s1 = s1 & Format(-vParam.Vect, "@@@@@@@@")
-            s1 = s1 & Format(-vParam.Coor, "@@@@@@@@")
-            s1 = s1 & Format(-vParam.Norm, "@@@@@@@@")
-            s1 = s1 & Format(-vParam.Cent, "@@@@@@@@")
+            s1 = s1 & String.Format("{0,8}", -vParam.Vect)
+            s1 = s1 & String.Format("{0,8}", -vParam.Coor)
+            s1 = s1 & String.Format("{0,8}", -vParam.Norm)
+            s1 = s1 & String.Format("{0,8}", -vParam.Cent)
 
             ' Prints each selection as its flag value, 0 to 3.
-            s1 = s1 & Format(Math.Abs(CShort(vParam.IPrint)), "@@@@@@@@")
-            s1 = s1 & Format(Math.Abs(CShort(vParam.JPrint)), "@@@@@@@@")
-            s1 = s1 & Format(Math.Abs(CShort(vParam.RowPlotSelection)), "@@@@@@@@")
-            s1 = s1 & Format(Math.Abs(CShort(vParam.JPlot)), "@@@@@@@@") & vbNewLine & vbNewLine
+            s1 = s1 & String.Format("{0,8}", Math.Abs(CShort(vParam.IPrint)))
+            s1 = s1 & String.Format("{0,8}", Math.Abs(CShort(vParam.JPrint)))
+            s1 = s1 & String.Format("{0,8}", Math.Abs(CShort(vParam.RowPlotSelection)))
+            s1 = s1 & String.Format("{0,8}", Math.Abs(CShort(vParam.JPlot))) & vbNewLine & vbNewLine
 
             'Initialize the counter
             i = 0
@@ -150,7 +150,7 @@ Public Class PrincipalComponentAnalysis
             'Output the variable labels
             For j = 1 To iNJP
                 i += 1
-                s1 = s1 & Format(Trim(vParam.ColIden(j)), "@@@@@@@@@") & "(" & Format(j, "@@@") & ")"
+                s1 = s1 & String.Format("{0,9}", Trim(vParam.ColIden(j))) & "(" & String.Format("{0,3}", j) & ")"
 
                 ' Starts a new line after every ten labels.
                 If i = 10 Then
@@ -344,7 +344,7 @@ Public Class PrincipalComponentAnalysis
                 Next
             Next
 
-            dCOOR = dCJJ
+            dCOOR = dCJJ.Clone
 
             ' Supplementary rows use the active rows' means and deviations and only the active
             ' columns. Cells where a supplementary row meets a supplementary column therefore stay
@@ -388,7 +388,7 @@ Public Class PrincipalComponentAnalysis
                 Next
             Next
 
-            dCOOR = dCJJ
+            dCOOR = dCJJ.Clone
 
             For i = NIS + 1 To NI
                 For j = 1 To NJP
@@ -426,7 +426,7 @@ Public Class PrincipalComponentAnalysis
                 Next
             Next
 
-            dCOOR = dCJJ
+            dCOOR = dCJJ.Clone
 
             For i = NIS + 1 To NI
                 For j = 1 To NJP
@@ -452,7 +452,7 @@ Public Class PrincipalComponentAnalysis
                 Next
             Next
 
-            dCOOR = dCJJ
+            dCOOR = dCJJ.Clone
 
             For i = NIS + 1 To NI
                 For j = 1 To NJP
@@ -562,7 +562,7 @@ Public Class PrincipalComponentAnalysis
 
         For i = 1 To NF
             LIN = LIN & "————————————————*"
-            PL = PL & Format(i, "@@@@@@") & "#F COR CTR|"
+            PL = PL & String.Format("{0,6}", i) & "#F COR CTR|"
         Next
 
         LIN = LIN & vbNewLine
@@ -628,18 +628,18 @@ Public Class PrincipalComponentAnalysis
                             CTRA(j) = CTRA(j) + CTR(j)
                         Next
 
-                        STR = STR & Format(i, "@@@@@") & "|"
-                        STR = STR & Format(Param.RowIden(i), "@@@@") & "|"
+                        STR = STR & String.Format("{0,5}", i) & "|"
+                        STR = STR & String.Format("{0,4}", Param.RowIden(i)) & "|"
                         ' Int(1000 * x + 0.5) rounds to the nearest thousandth. Since Int rounds
                         ' down, 0.4567 prints 457 and -0.4567 prints -457.
-                        STR = STR & Format(Int(1000 * dTemp + 0.5), "@@@@")
-                        STR = STR & Format(1, "@@@@@")
-                        STR = STR & Format(Int(1000 * SS1 / dTotalSS + 0.5), "@@@@") & "|"
+                        STR = STR & String.Format("{0,4}", Int(1000 * dTemp + 0.5))
+                        STR = STR & String.Format("{0,5}", 1)
+                        STR = STR & String.Format("{0,4}", Int(1000 * SS1 / dTotalSS + 0.5)) & "|"
 
                         For j = 1 To NF
-                            STR = STR & Format(Int(1000 * dIFactor(i, j) + 0.5), "@@@@@@@@")
-                            STR = STR & Format(Int(1000 * COR(j) + 0.5), "@@@@")
-                            STR = STR & Format(Int(1000 * CTR(j) + 0.5), "@@@@") & "|"
+                            STR = STR & String.Format("{0,8}", Int(1000 * dIFactor(i, j) + 0.5))
+                            STR = STR & String.Format("{0,4}", Int(1000 * COR(j) + 0.5))
+                            STR = STR & String.Format("{0,4}", Int(1000 * CTR(j) + 0.5)) & "|"
                         Next
 
                         STR = STR & vbNewLine
@@ -657,11 +657,11 @@ Public Class PrincipalComponentAnalysis
                     Next
 
                     STR = STR & LIN & "     |        |"
-                    STR = STR & Format(m, "@@@@@@@@")
-                    STR = STR & Format(Int(1000 * dTotalCOR / dTotalSS + 0.5), "@@@@@") & "|"
+                    STR = STR & String.Format("{0,8}", m)
+                    STR = STR & String.Format("{0,5}", Int(1000 * dTotalCOR / dTotalSS + 0.5)) & "|"
 
                     For j = 1 To NF
-                        STR = STR & Format(Int(1000 * CTRA(j) + 0.5), "@@@@@@@@@@@@@@@@") & "|"
+                        STR = STR & String.Format("{0,16}", Int(1000 * CTRA(j) + 0.5)) & "|"
                         ' Reset here so the supplementary block's totals do not include the active
                         ' rows' contributions.
                         CTRA(j) = 0
@@ -724,18 +724,18 @@ Public Class PrincipalComponentAnalysis
                             CTRA(j) = CTRA(j) + CTR(j)
                         Next
 
-                        STR = STR & Format(i, "@@@@@") & "|"
-                        STR = STR & Format(Param.ColIden(i), "@@@@") & "|"
-                        STR = STR & Format(Int(1000 * dTemp + 0.5), "@@@@")
-                        STR = STR & Format(1, "@@@@@")
+                        STR = STR & String.Format("{0,5}", i) & "|"
+                        STR = STR & String.Format("{0,4}", Param.ColIden(i)) & "|"
+                        STR = STR & String.Format("{0,4}", Int(1000 * dTemp + 0.5))
+                        STR = STR & String.Format("{0,5}", 1)
                         ' Uses the same row-based dTotalSS, so row and column shares are measured
                         ' against one total.
-                        STR = STR & Format(Int(1000 * SS1 / dTotalSS + 0.5), "@@@@") & "|"
+                        STR = STR & String.Format("{0,4}", Int(1000 * SS1 / dTotalSS + 0.5)) & "|"
 
                         For j = 1 To NF
-                            STR = STR & Format(Int(1000 * dJFactor(i, j) + 0.5), "@@@@@@@@")
-                            STR = STR & Format(Int(1000 * COR(j) + 0.5), "@@@@")
-                            STR = STR & Format(Int(1000 * CTR(j) + 0.5), "@@@@") & "|"
+                            STR = STR & String.Format("{0,8}", Int(1000 * dJFactor(i, j) + 0.5))
+                            STR = STR & String.Format("{0,4}", Int(1000 * COR(j) + 0.5))
+                            STR = STR & String.Format("{0,4}", Int(1000 * CTR(j) + 0.5)) & "|"
                         Next
 
                         STR = STR & vbNewLine
@@ -751,11 +751,11 @@ Public Class PrincipalComponentAnalysis
                     Next
 
                     STR = STR & LIN & "     |        |"
-                    STR = STR & Format(m, "@@@@@@@@")
-                    STR = STR & Format(Int(1000 * dTotalCOR / dTotalSS + 0.5), "@@@@@") & "|"
+                    STR = STR & String.Format("{0,8}", m)
+                    STR = STR & String.Format("{0,5}", Int(1000 * dTotalCOR / dTotalSS + 0.5)) & "|"
 
                     For j = 1 To NF
-                        STR = STR & Format(Int(1000 * CTRA(j) + 0.5), "@@@@@@@@@@@@@@@@") & "|"
+                        STR = STR & String.Format("{0,16}", Int(1000 * CTRA(j) + 0.5)) & "|"
                         CTRA(j) = 0
                     Next
 

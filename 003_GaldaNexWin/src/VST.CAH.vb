@@ -116,14 +116,14 @@ Public Class HierarchicalClustering
         m_IdVal = FreeFile()
         FileOpen(m_IdVal, sFic3, OpenMode.Random, , , 4)
         Tmp = Tmp & "      NI      NJ   HISTO   CLASS    TREE  METRIC    LINK     CUT" & vbCrLf
-        Tmp = Tmp & Format(Param.RowCount, "@@@@@@@@")
-        Tmp = Tmp & Format(Param.ColumnCount, "@@@@@@@@")
-        Tmp = Tmp & Format(Math.Abs(CInt(Param.BHisto)), "@@@@@@@@")
-        Tmp = Tmp & Format(Math.Abs(CInt(Param.BClass)), "@@@@@@@@")
-        Tmp = Tmp & Format(Math.Abs(CInt(Param.BTree)), "@@@@@@@@")
-        Tmp = Tmp & Format(Param.Metric, "@@@@@@@@")
-        Tmp = Tmp & Format(Param.Linkage, "@@@@@@@@")
-        Tmp = Tmp & Format(Param.CutPoint, "@@@@@@@@") & vbCrLf & vbCrLf
+        Tmp = Tmp & String.Format("{0,8}", Param.RowCount)
+        Tmp = Tmp & String.Format("{0,8}", Param.ColumnCount)
+        Tmp = Tmp & String.Format("{0,8}", Math.Abs(CInt(Param.BHisto)))
+        Tmp = Tmp & String.Format("{0,8}", Math.Abs(CInt(Param.BClass)))
+        Tmp = Tmp & String.Format("{0,8}", Math.Abs(CInt(Param.BTree)))
+        Tmp = Tmp & String.Format("{0,8}", Param.Metric)
+        Tmp = Tmp & String.Format("{0,8}", Param.Linkage)
+        Tmp = Tmp & String.Format("{0,8}", Param.CutPoint) & vbCrLf & vbCrLf
         ' Each step sets CAHError and returns False on failure, and the remaining steps are
         ' skipped. The order is required: the distances feed the merges, and the merges feed the
         ' report.
@@ -572,12 +572,12 @@ Erreur_de_fichier:
                 ' stored as 21 stars, with a '|' after every 16.
                 l = V2 * 85 / 100
                 LGN = LGN + "|"
-                LGN = LGN + Format(k, "@@@@@@ ") + "| " + _
-                Format(Int(1000.0! * V1), "@@@@@@@@@ ") + "| " + _
-                Format(LA(k - NTotalHisto), "@@@@@ ") + "| " + _
-                Format(LB(k - NTotalHisto), "@@@@@ ") + "| " + _
-                Format(Format(V2, "##0.00"), "@@@@@@ ") + "|" + _
-                Format(Format(V3, "##0.00"), "@@@@@@@ ") + "|"
+                LGN = LGN + String.Format("{0,6} ", k) + "| " + _
+                String.Format("{0,9} ", Int(1000.0! * V1)) + "| " + _
+                String.Format("{0,5} ", LA(k - NTotalHisto)) + "| " + _
+                String.Format("{0,5} ", LB(k - NTotalHisto)) + "| " + _
+                String.Format("{0,6} ", Format(V2, "##0.00")) + "|" + _
+                String.Format("{0,7} ", Format(V3, "##0.00")) + "|"
                 k1 = 0
                 For j = 1 To l
                     LGN = LGN + "*"
@@ -649,7 +649,7 @@ Boucle:     If NFL(j) <= NTotalHisto Then
                 IFLIN(l) = i
                 ' S300 is filled from the end, so after the root pass S300(1) holds the last
                 ' listed row.
-                S300(NTotalHisto - l + 1) = Format(Trim(Param.RowIden(i)), "@@@@@@@@@")
+                S300(NTotalHisto - l + 1) = String.Format("{0,9}", Trim(Param.RowIden(i)))
                 j = j - 1
             Else
                 loff1 = j + 1
@@ -662,10 +662,10 @@ Boucle:     If NFL(j) <= NTotalHisto Then
 
 
             If Param.BClass = True Then
-                LGC = LGC + "|" & Format(k, "@@@@@@") + _
-                "|" & Format(Int(1000.0! * V1), "@@@@@@@@") + " |" & _
-                Format(LA(k - NTotalHisto), "@@@@@@") + " |" & Format(LB(k - NTotalHisto), _
-                "@@@@@@") & " |" & Format(loff2, "@@@@@@") + " | "
+                LGC = LGC + "|" & String.Format("{0,6}", k) + _
+                "|" & String.Format("{0,8}", Int(1000.0! * V1)) + " |" & _
+                String.Format("{0,6}", LA(k - NTotalHisto)) + " |" & String.Format("{0,6}", _
+                LB(k - NTotalHisto)) & " |" & String.Format("{0,6}", loff2) + " | "
                 j = 0
                 For i = 1 To l
                 LGC = LGC + KIDEN(i) & " "

@@ -224,7 +224,7 @@ Public Class _STAT
                     sCadena = sCadena & ControlChars.FormFeed
                     sCadena = sCadena & " Variable |"
                     For j = 1 To ninmax
-                        sCadena = sCadena & VstResources.mainres.GetString("str109") & Format(j, "@@ ") & "|"
+                        sCadena = sCadena & VstResources.mainres.GetString("str109") & String.Format("{0,2} ", j) & "|"
                     Next j
                     sCadena = sCadena & ControlChars.NewLine
                     sCadena = sCadena & New String("—"c, 10) & "*" & FC & ControlChars.NewLine
