@@ -302,9 +302,9 @@ Partial Public Class frmSummaryDesc
               Catch Ex As Exception
                 ' A formula error such as a division by zero is shown as the engine's error text.
                 If TypeOf Cell.Value Is FarPoint.CalcEngine.CalcError Then
-                  TableString = TableString & Stat.Text & Cell.Value.ToString & vbCrLf
+                  TableString = TableString & Stat.Text & vbTab & Cell.Value.ToString & vbCrLf
                 Else
-                  TableString = TableString & Stat.Text & "**ERROR**" & vbCrLf
+                  TableString = TableString & Stat.Text & vbTab & "**ERROR**" & vbCrLf
                 End If
               End Try
             Next Stat
