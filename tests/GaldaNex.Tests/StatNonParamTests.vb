@@ -80,8 +80,8 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamSign")
-                  Assert.Equal(6.0, Value(text, "Diff", 0))
-                  Assert.Equal(1.0, Value(text, "Diff", 1))
+                  Assert.Equal(6.0, Value(text, "Differences > 0"))
+                  Assert.Equal(1.0, Value(text, "Differences < 0"))
                   Assert.Equal(0.125, Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -100,9 +100,9 @@ Public Class StatNonParamTests
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamWOne")
                   ' The report gives the signed rank sum W+ - W- = 33 and z = 33 / sqrt(sum of squared ranks = 382).
-                  Assert.Equal(10.0, Value(text, "Value expected"))
+                  Assert.Equal(10.0, Value(text, "Expected value"))
                   Assert.Equal(33.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
+                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "z statistic"), 5)
                   Assert.Equal(0.091329, Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -122,7 +122,7 @@ Public Class StatNonParamTests
                   Dim text As String = Click(book, "mnuStatNonParamWPair")
                   Assert.Equal(2.5, Value(text, "Median difference"), 5)
                   Assert.Equal(33.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "Statistic z"), 5)
+                  Assert.Equal(33 / Math.Sqrt(382), Value(text, "z statistic"), 5)
               End Sub)
     End Sub
 
@@ -140,9 +140,9 @@ Public Class StatNonParamTests
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamMW")
                   ' z with the ties correction: var = 20 / 12 * (10 - 6 / 72), z = (3.5 - 10) / sqrt(var).
-                  Assert.Equal(3.5, Value(text, "Statistic u"), 5)
-                  Assert.Equal(13.5, Value(text, "Statistic w"), 5)
-                  Assert.Equal(-6.5 / Math.Sqrt(20 / 12 * (10 - 6 / 72)), Value(text, "Statistic z"), 5)
+                  Assert.Equal(3.5, Value(text, "U statistic"), 5)
+                  Assert.Equal(13.5, Value(text, "W statistic"), 5)
+                  Assert.Equal(-6.5 / Math.Sqrt(20 / 12 * (10 - 6 / 72)), Value(text, "z statistic"), 5)
               End Sub)
     End Sub
 
@@ -160,7 +160,7 @@ Public Class StatNonParamTests
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
-                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+                  Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
                   Assert.Equal(Math.Exp(-3.6), Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -189,7 +189,7 @@ Public Class StatNonParamTests
                   Assert.Equal(0.06, Value(text, "Max diff -"), 5)
                   Assert.Equal(0.34, Value(text, "D statistic"), 5)
                   ' The exact two-sided 5% critical value for n = 4.
-                  Assert.Equal(0.624, Value(text, "Critical"), 5)
+                  Assert.Equal(0.624, Value(text, "Critical value"), 5)
               End Sub)
     End Sub
 
@@ -207,7 +207,7 @@ Public Class StatNonParamTests
                                                             End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKSInd")
                   Assert.Equal(0.5, Value(text, "D statistic"), 5)
-                  Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical"), 4)
+                  Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical value"), 4)
               End Sub)
     End Sub
 
@@ -224,8 +224,8 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoS")
-                  Assert.Equal(0.8, Value(text, "Statistic rho"), 5)
-                  Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "Statistic t"), 5)
+                  Assert.Equal(0.8, Value(text, "Spearman's rho"), 5)
+                  Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "t statistic"), 5)
                   Assert.Equal(0.104088, Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -244,9 +244,9 @@ Public Class StatNonParamTests
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoK")
                   ' z = S / sqrt(n(n - 1)(2n + 5) / 18) = 6 / sqrt(50 / 3); p = 0.1416 keeps the null hypothesis.
-                  Assert.Equal(6.0, Value(text, "Statistic k"))
-                  Assert.Equal(0.6, Value(text, "Statistic tau"), 5)
-                  Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "Statistic t"), 5)
+                  Assert.Equal(6.0, Value(text, "K statistic"))
+                  Assert.Equal(0.6, Value(text, "Kendall's tau"), 5)
+                  Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "t statistic"), 5)
                   Assert.Equal(0.141645, Value(text, "P value"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
               End Sub)
@@ -265,7 +265,7 @@ Public Class StatNonParamTests
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
-                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+                  Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
               End Sub)
     End Sub
 
@@ -295,7 +295,7 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoS")
-                  Assert.Equal(1 - 6 * 62 / 210, Value(text, "Statistic rho"), 5)
+                  Assert.Equal(1 - 6 * 62 / 210, Value(text, "Spearman's rho"), 5)
                   Assert.InRange(Value(text, "P value"), 0.025, 0.05)
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is rejected", text)
               End Sub)

@@ -198,8 +198,9 @@ Public Class StatSummaryTests
                 f.cmdOK.PerformClick()
             End Sub, shown)
         Assert.Equal({3, 1, 4}, {Value(rpt, "M"), Value(rpt, "M", 1), Value(rpt, "M", 2)})
-        Assert.Equal({2, 1, 0.1573}, {Value(rpt, "Test Pearson"), Value(rpt, "Test Pearson", 1), Value(rpt, "Test Pearson", 2)})
-        Assert.Equal({2.09299, 1, 0.14798}, {Value(rpt, "Test likelihood ratio"), Value(rpt, "Test likelihood ratio", 1), Value(rpt, "Test likelihood ratio", 2)})
+        Assert.Equal({2, 1, 0.1573}, {Value(rpt, "Pearson chi-square"), Value(rpt, "Pearson chi-square", 1), Value(rpt, "Pearson chi-square", 2)})
+        Assert.Equal({2.09299, 1, 0.14798}, {Value(rpt, "Likelihood ratio chi-square"), Value(rpt, "Likelihood ratio chi-square", 1), Value(rpt, "Likelihood ratio chi-square", 2)})
+        Assert.Contains("Warning: 4 cells have an expected count below 5 (100% of the cells)", rpt)
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.0, 1}, {CDbl(bars.Y(0)), CDbl(bars.Y(1))})
         ' The counts saved on a sheet of a new book.
@@ -223,13 +224,13 @@ Public Class StatSummaryTests
                 f.chkErrorBar.Checked = True
                 f.cmdOK.PerformClick()
             End Sub, shown)
-        Assert.Equal(4, Value(rpt, "Value expected"))
+        Assert.Equal(4, Value(rpt, "Expected value"))
         Assert.Equal(7, Value(rpt, "Degrees of freedom"))
-        Assert.Equal(1.3229, Value(rpt, "Statistic t"))
+        Assert.Equal(1.3229, Value(rpt, "t statistic"))
         Assert.Equal(0.2275, Value(rpt, "P value"))
         Assert.Equal(2.3646, Value(rpt, "Critical t"))
-        Assert.Equal(3.2125, Value(rpt, "Lower 95%Confidence interval"))
-        Assert.Equal(6.7875, Value(rpt, "Upper 95%Confidence interval"))
+        Assert.Equal(3.2125, Value(rpt, "Lower 95% confidence interval"))
+        Assert.Equal(6.7875, Value(rpt, "Upper 95% confidence interval"))
     End Sub
 
     ''' <summary>
@@ -251,8 +252,8 @@ Public Class StatSummaryTests
             End Sub)
         Assert.Equal(PValue, Value(rpt, "P value"))
         Assert.Equal(1.8946, Value(rpt, "Critical t"))
-        Assert.Equal(Limit, Value(rpt, Bound & " 95%Confidence interval"))
-        Assert.Contains(If(Greater, "Upper", "Lower") & " 95%Confidence interval" & vbTab & "NA", rpt)
+        Assert.Equal(Limit, Value(rpt, Bound & " 95% confidence interval"))
+        Assert.Contains(If(Greater, "Upper", "Lower") & " 95% confidence interval" & vbTab & "NA", rpt)
     End Sub
 
     <Fact>
@@ -272,13 +273,13 @@ Public Class StatSummaryTests
                 f.cmdOK.PerformClick()
             End Sub, shown)
         Assert.Equal({3.5, 6.5}, {Value(rpt, "Mean"), Value(rpt, "Mean", 1)})
-        Assert.Equal(-3, Value(rpt, "Difference mean"))
+        Assert.Equal(-3, Value(rpt, "Difference of means"))
         Assert.Equal(1.0801, Value(rpt, "Standard deviation"))
         Assert.Equal(6, Value(rpt, "Degrees of freedom"))
-        Assert.Equal(-2.7775, Value(rpt, "Statistic t"))
+        Assert.Equal(-2.7775, Value(rpt, "t statistic"))
         Assert.Equal(0.0321, Value(rpt, "P value"))
         Assert.Equal(2.4469, Value(rpt, "Critical t"))
-        Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95% confidence interval"), Value(rpt, "Upper 95% confidence interval")})
         Assert.Single(shown.OfType(Of frmChart))
     End Sub
 
@@ -296,8 +297,8 @@ Public Class StatSummaryTests
                 f.cmdOK.PerformClick()
             End Sub, shown)
         Assert.Equal({1.6, 0.5099, 4}, {Value(rpt, "Mean difference"), Value(rpt, "Standard error"), Value(rpt, "Degrees of freedom")})
-        Assert.Equal({3.1379, 0.0349, 2.7764}, {Value(rpt, "Statistic t"), Value(rpt, "P value"), Value(rpt, "Critical t")})
-        Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95%Confidence interval"), Value(rpt, "Upper 95%Confidence interval")})
+        Assert.Equal({3.1379, 0.0349, 2.7764}, {Value(rpt, "t statistic"), Value(rpt, "P value"), Value(rpt, "Critical t")})
+        Assert.Equal({0.1843, 3.0157}, {Value(rpt, "Lower 95% confidence interval"), Value(rpt, "Upper 95% confidence interval")})
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({0.1843, 3.0157}, {Math.Round(CDbl(bar.Y(0)), 4), Math.Round(CDbl(bar.Y1(0)), 4)})
     End Sub
@@ -324,10 +325,10 @@ Public Class StatSummaryTests
             End Sub, shown)
         ' Group 1: 3.5 ± t(0.975; 3)·0.5 = 3.5 ± 3.1824·0.5.
         Assert.Contains("1" & vbTab & "4" & vbTab & "3.5000" & vbTab & "1.0000" & vbTab & "0.5000" & vbTab & "2.0000" & vbTab & "4.0000" & vbTab & "1.9088" & vbTab & "5.0912", rpt)
-        Assert.Equal({2, 42, 21, 8.5909, 0.0082}, Enumerable.Range(0, 5).Select(Function(i) Value(rpt, "Group between groups", i)).ToArray)
-        Assert.Equal({9, 22, 2.4444}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Group within groups", i)).ToArray)
+        Assert.Equal({2, 42, 21, 8.5909, 0.0082}, Enumerable.Range(0, 5).Select(Function(i) Value(rpt, "Between groups", i)).ToArray)
+        Assert.Equal({9, 22, 2.4444}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Within groups", i)).ToArray)
         Assert.Equal({11, 64}, {Value(rpt, "Total"), Value(rpt, "Total", 1)})
-        Assert.Equal("4.2565*", rpt.Split(CChar(vbLf)).First(Function(l) l.StartsWith("Group between groups")).Split(CChar(vbTab))(6).Trim)
+        Assert.Equal("4.2565*", rpt.Split(CChar(vbLf)).First(Function(l) l.StartsWith("Between groups")).Split(CChar(vbTab))(6).Trim)
         Assert.Equal({2, 9, 0.7778}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Levene", i)).ToArray)
         Assert.Contains("1" & vbTab & "2" & vbTab & "-3.0000" & vbTab & "1.1055" & vbTab & "3.8376" & vbTab & "-5.5009" & vbTab & "-0.4991", rpt)
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
@@ -347,10 +348,10 @@ Public Class StatSummaryTests
                 f.chkEqualVariance.Checked = False
                 f.cmdOK.PerformClick()
             End Sub)
-        Assert.Equal({1.0801, 4.5231, -2.7775}, {Value(rpt, "Standard deviation"), Value(rpt, "Degrees of freedom"), Value(rpt, "Statistic t")})
+        Assert.Equal({1.0801, 4.5231, -2.7775}, {Value(rpt, "Standard deviation"), Value(rpt, "Degrees of freedom"), Value(rpt, "t statistic")})
         Assert.Equal(0.0436, Value(rpt, "P value"), 0.0005)
-        Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95%Confidence interval"), 0.02)
-        Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95%Confidence interval"), 0.02)
+        Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95% confidence interval"), 0.02)
+        Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95% confidence interval"), 0.02)
     End Sub
 
     <Fact>
@@ -369,8 +370,40 @@ Public Class StatSummaryTests
                 f.chkScheffe.Checked = True
                 f.cmdOK.PerformClick()
             End Sub)
-        Assert.Equal(8.5909, Value(rpt, "Group between groups", 3))
+        Assert.Equal(8.5909, Value(rpt, "Between groups", 3))
         Dim rows() As String = rpt.Split(CChar(vbLf)).Where(Function(l) l.StartsWith("A" & vbTab & "B")).ToArray
         Assert.Equal({"-6.2429", "-6.2314", "-6.2256"}, rows.Select(Function(l) l.Split(CChar(vbTab))(5)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub ReportLabelsStandApartFromTheirValues()
+        ' The header labels end with ": ", and a statistic the engine cannot give (the mode of
+        ' values that never repeat) keeps its tab before the error text.
+        Dim rpt As String = RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {New Object() {1, 2, 3}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.txtTitle.Text = "Heights"
+                Check(f.lstStatistic, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.MODE)
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Matches("\nTitle: Heights\r?\nData book: \S.*\r?\nActive sheet: \S", rpt)
+        Assert.Contains("Mode" & vbTab & "#N/A", rpt)
+    End Sub
+
+    <Fact>
+    Public Sub TTestConclusionReadsInWords()
+        ' H0 mu = 3 against mu > 3: t = 2/0.7559 = 2.6458 on 7 df, p = 0.0166 < 0.05, so the
+        ' alternative is accepted and the two comment lines follow.
+        Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertData, "X")
+                f.txtMean.Text = "3"
+                f.rdbHypRightSided.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Contains("Null hypothesis: mu `X´ = 3", rpt)
+        Assert.Contains("Conclusion" & vbTab & "The alternative hypothesis is accepted" & vbLf &
+                        vbTab & "Greater mean: the mean of X differs from the expected value at the 5% significance level" & vbLf &
+                        vbTab & "Test of mu `X´ = 3  vs  mu X > 3 significant at alpha = 0.05", rpt)
     End Sub
 End Class
