@@ -51,8 +51,8 @@ Public Class Summary
                     Case "Title" : m_Title = xn.InnerText
                     ' CDate parses with the current culture. A failure jumps to Catch and returns
                     ' Abort, and fields read before it keep their new values.
-                    Case "Created" : m_Created = CDate(xn.InnerText)
-                    Case "Modified" : m_Modified = CDate(xn.InnerText)
+                    Case "DateCreated" : m_Created = CDate(xn.InnerText)
+                    Case "DateModifed" : m_Modified = CDate(xn.InnerText)
                     ' EnterAction is stored as its integer value.
                     Case "EnterAction" : m_EnterAction = CType(CInt(xn.InnerText), EditEnterAction)
                 End Select

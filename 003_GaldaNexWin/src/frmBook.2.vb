@@ -116,6 +116,7 @@ Partial Public Class frmBook
                     If Not Book.vspBook.Save(FileName, False) Then Return VSTResult.Abort
 
                     'call append sub for summary
+                    If update Then Book.Summary.Modified = System.DateTime.Now
                     If Not Book.Summary.SaveFile(FileName) Then Return VSTResult.Abort
 
                     For Each s As SheetView In Book.vspBook.Sheets
