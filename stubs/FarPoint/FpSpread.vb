@@ -421,6 +421,9 @@ Namespace FarPoint.Win.Spread
             Dim s = m_Shown
             If s Is Nothing Then Return
             Dim text = If(e.Value Is Nothing, "", e.Value.ToString)
+            ' An edit left as it began changes nothing (Mono pushes the editor's text back all the same).
+            Dim f = s.GetFormula(e.RowIndex, e.ColumnIndex)
+            If text = If(f <> "", "=" & f, s.GetText(e.RowIndex, e.ColumnIndex)) Then Return
             RecordEdit(s, e.RowIndex, e.ColumnIndex)
             Try
                 If text.StartsWith("=") AndAlso AllowUserFormulas Then
