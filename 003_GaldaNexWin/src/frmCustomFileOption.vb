@@ -89,6 +89,9 @@ Public Class frmCustomFileOption : Inherits System.Windows.Forms.Form
         End If
         'remove the tab page that is not needed
         If mShowSheetTab Then
+            ' The sheet page is selected first: Mono leaves the page that takes the removed
+            ' selected page's place hidden.
+            tabOptions.SelectedTab = tbpSheet
             tabOptions.TabPages.Remove(tbpOption)
         Else
             tabOptions.TabPages.Remove(tbpSheet)
