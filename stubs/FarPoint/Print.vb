@@ -43,6 +43,14 @@ Namespace FarPoint.Win.Spread
             m_Sheet = 0 : m_Row = 0 : m_Col = 0 : m_Page = 0
             MyBase.OnBeginPrint(e)
         End Sub
+        Protected Overrides Sub OnQueryPageSettings(e As QueryPageSettingsEventArgs)
+            ' Mono's preview draws each page on the paper as it stands: a landscape page is previewed on the paper turned.
+            If PrintController.IsPreview AndAlso e.PageSettings.Landscape Then
+                e.PageSettings.PaperSize = New PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+                e.PageSettings.Landscape = False
+            End If
+            MyBase.OnQueryPageSettings(e)
+        End Sub
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
             Dim s = m_Sheets(m_Sheet)
