@@ -104,6 +104,9 @@ Public Class DataBookTests
                       .SetValue(0, 2, "abc")
                   End With
                   book.Summary.Title = "Heights"
+                  ' A book begun earlier: its creation date is kept, its modified date is the save's.
+                  book.Summary.Created = #1/2/2020 3:04:05 AM# : book.Summary.Modified = book.Summary.Created
+                  Dim saving As Date = Now.AddSeconds(-1)
                   AnswerFile(file)
                   Click(book, "mnuFileSaveAs")
                   Assert.True(IO.File.Exists(file))
@@ -119,6 +122,8 @@ Public Class DataBookTests
                   End With
                   Assert.Equal(3, again.vspBook.Sheets.Count)
                   Assert.Equal("Heights", again.Summary.Title)
+                  Assert.Equal(#1/2/2020 3:04:05 AM#, again.Summary.Created)
+                  Assert.True(again.Summary.Modified >= saving, again.Summary.Modified.ToString)
                   again.vspBook.ActiveSheet.SetValue(5, 5, 1)
                   Click(again, "mnuFileSave")
                   again.Close()
@@ -141,8 +146,14 @@ Public Class DataBookTests
                   Assert.True(IO.File.Exists(file))
                   Assert.NotEqual(file, book.FileName)
                   AnswerFile(file)
-                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
+                  Dim listed As String = Nothing
+                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f)
+                                                                    ' The sheet list is shown (its page visible), one line a sheet.
+                                                                    listed = f.lstSheet.Visible & ":" & f.lstSheet.Items.Count
+                                                                    f.cmdOK.PerformClick()
+                                                                End Sub)
                   Click(book, "mnuFileImport")
+                  Assert.Equal("True:3", listed)
                   Assert.Equal(4, book.vspBook.Sheets.Count)
                   With book.vspBook.ActiveSheet
                       Assert.Equal(9.0, CDbl(.GetValue(2, 0)))
@@ -236,6 +247,17 @@ Public Class DataBookTests
                   Click(book, "mnuFilePageSetup")
                   Assert.True(book.storedPageSettings.Landscape)
                   Assert.Equal(PrintOrientation.Landscape, book.vspBook.ActiveSheet.PrintInfo.Orientation)
+                  ' The preview's pages, drawn again as the preview draws them, lie landscape too.
+                  Dim page As Size
+                  ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
+                                                                   Dim c As New Drawing.Printing.PreviewPrintController
+                                                                   f.Document.PrintController = c
+                                                                   f.Document.Print()
+                                                                   page = c.GetPreviewPageInfo()(0).PhysicalSize
+                                                                   f.Close()
+                                                               End Sub)
+                  Click(book, "mnuFilePreview")
+                  Assert.True(page.Width > page.Height, page.ToString)
                   Discard(book)
               End Sub)
     End Sub
@@ -283,8 +305,20 @@ Public Class DataBookTests
 
     <Fact>
     Public Sub CloseAsksToSaveWhenChanged()
+        Dim file As String = TempFile(".vst")
+        Dim book As frmBook = Nothing, cell As Drawing.Point
         P.Run(Sub()
-                  Dim book As frmBook = NewBook()
+                  book = NewBook()
+                  AnswerFile(file)
+                  Click(book, "mnuFileSaveAs")
+                  cell = book.vspBook.PointToScreen(New Drawing.Point(60, 42))
+              End Sub)
+        ' Ctrl+S typed in the grid of the saved book (a cell clicked first), then a click on another
+        ' cell: nothing was changed, so the book is not marked.
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+s", cell.X, cell.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1", cell.X, cell.Y + 40))
+        P.Run(Sub()
+                  Assert.False(book.ChangeMade, book.Text)
                   book.SetChange(True)
                   AnswerMessage(DialogResult.Cancel)
                   Click(book, "mnuFileClose")
@@ -293,6 +327,7 @@ Public Class DataBookTests
                   Click(book, "mnuFileClose")
                   Assert.True(book.IsDisposed)
               End Sub)
+        IO.File.Delete(file)
     End Sub
 
     ' ---- Edit

@@ -126,6 +126,8 @@ Public Class MainWindowTests
                   Dim book As frmBook = Main.NewDataBook(True, 3)
                   book.vspBook.ActiveSheet.SetValue(0, 0, 1)
                   book.SetChange(True, book)
+                  ' A new report never typed in is not asked about.
+                  Main.NewReport(True)
                   Using answer As New MessageAnswer(DialogResult.Cancel)
                       Click("mnuFileExit")
                       Application.DoEvents()
