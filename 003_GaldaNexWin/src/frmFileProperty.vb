@@ -96,14 +96,17 @@ Public Class frmFileProperty
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        With Summary
-            .Author = Me.txtAuthor.Text
-            .Category = Me.txtCategory.Text
-            .Comment = Me.txtComment.Text
-            .Keyword = Me.txtKeyword.Text
-            .Subject = Me.txtSubject.Text
-            .Title = Me.txtTitle.Text
-        End With
+        ' A report's dialog has no summary page and is given no Summary (as in Load).
+        If Part <> VST.DocumentPart.Report Then
+            With Summary
+                .Author = Me.txtAuthor.Text
+                .Category = Me.txtCategory.Text
+                .Comment = Me.txtComment.Text
+                .Keyword = Me.txtKeyword.Text
+                .Subject = Me.txtSubject.Text
+                .Title = Me.txtTitle.Text
+            End With
+        End If
         ' Summary is written only on OK. Cancel closes without touching it.
         Me.DialogResult = DialogResult.OK
     End Sub

@@ -983,13 +983,16 @@ Public Class DataBookTests
                   Dim report As frmReport = NewReport("Mean 12.5")
                   AnswerFile(file)
                   ClickReport(report, "mnuFileSaveAs")
-                  Dim shown As String = Nothing
+                  Dim shown As String = Nothing, ok As Boolean
                   ProgramFixture.Answer(Of frmFileProperty)(Sub(f)
                                                                 shown = f.txtFile.Text & "|" & f.txtLocation.Text
                                                                 f.cmdOK.PerformClick()
+                                                                ok = f.DialogResult = DialogResult.OK
                                                             End Sub)
                   ClickReport(report, "mnuFileProperties")
                   Assert.Equal(IO.Path.GetFileName(file) & "|" & IO.Path.GetDirectoryName(file), shown)
+                  ' OK is taken (a report's dialog has no summary to write).
+                  Assert.True(ok)
                   Discard(report)
               End Sub)
         IO.File.Delete(file)
