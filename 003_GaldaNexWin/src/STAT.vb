@@ -2266,6 +2266,8 @@ Public Module STAT
                 For i = 1 To RowCount - LastItem
                     .Rows(toRowIndex).Add()
                 Next
+                ' Source rows at or below the target were pushed down by the inserted rows.
+                If fromSheetView Is toSheetView AndAlso fromRowIndex >= toRowIndex Then fromRowIndex += RowCount - LastItem : fromRowIndex2 += RowCount - LastItem
             End If
 
             If fromSheetView Is toSheetView Then
