@@ -202,11 +202,15 @@ Partial Public Class frmRowMoveCopy
             '  -------------------------------------Transpose row to Column
             Case DataEffects.Transpose
                 i = toclm
+                ' Every source row is read before any is written, since the target may be the
+                ' source sheet itself.
+                Dim rowcopies(fromEndIndex - fromStartIndex) As String
+                For k = 0 To fromEndIndex - fromStartIndex : rowcopies(k) = fromSheetView.GetClipValue(fromStartIndex + k, -1, 1, -1) : Next
                 For k = 0 To fromEndIndex - fromStartIndex
                     If AllFrom Then
                         rowcopy = fromSheetView.ColumnHeader.GetClipValue(0, -1, 1, -1)
                     Else
-                        rowcopy = fromSheetView.GetClipValue(fromStartIndex + k, -1, 1, -1)
+                        rowcopy = rowcopies(k)
                     End If
                     ' The source row comes back tab-separated. Turning the tabs into line breaks
                     ' writes it down one column.
