@@ -234,10 +234,10 @@ Public Class frmColumnMoveCopy
 
 
             ' Going backwards makes repeated inserts at the same row come out in selection order,
-            ' with the first selected column on top.
+            ' with the first selected column on top; rows appended at the end are taken forwards.
             For I = lstFromColumn.SelectedItems.Count - 1 To 0 Step -1
 
-                v1 = CType(lstFromColumn.SelectedItems(I), Variable)
+                v1 = CType(lstFromColumn.SelectedItems(If(bEnd, lstFromColumn.SelectedItems.Count - 1 - I, I)), Variable)
                 cCol = v1.Column
                 If v1 Is m_fromRowHeader Then
                     sText = fromSheetView.RowHeader.GetClipValue(-1, 0, -1, 1)
@@ -445,8 +445,10 @@ Public Class frmColumnMoveCopy
                             If dropEffect = DragDropEffects.Move Then cCol.Remove()
                         ElseIf vTarget Is m_toEnd Then
                             If .ColumnCount = .NonEmptyColumnCount Then .ColumnCount += 1
-                            row = .NonEmptyColumnCount
-                            STAT.ColumnMoveCopy(v1, New Variable(.Columns(row), srcSheet), dropEffect, True)
+                            ' Taken backwards, each column goes in before those already placed at
+                            ' the end, so they keep the selection order.
+                            row = .NonEmptyColumnCount - lSelect.Count
+                            STAT.ColumnMoveCopy(v1, New Variable(.Columns(row), srcSheet), dropEffect, lSelect.Count = 0)
                         Else
                             row = m_toColumn.Index
                             ' A failed ColumnMoveCopy ends the function with False; columns
