@@ -108,13 +108,14 @@ Public Class frmSheetSplit
                     ' sheet's name is unique in the book.
                     SheetDeleteDuplicatedName(m_toBook, sheets(i).SheetName)
                     ' Position grows with i so the new sheets keep the order of names, clamped to
-                    ' 0..Count-1. Example: index 1, i 2, five sheets gives position 3.
-                    m_toBook.vspBook.Sheets.Insert(Math.Max(Math.Min(index + i, m_toBook.vspBook.Sheets.Count - 1), 0), sheets(i))
+                    ' 0..Count (Count appends). Example: index 1, i 2, five sheets gives position 3.
+                    m_toBook.vspBook.Sheets.Insert(Math.Max(Math.Min(index + i, m_toBook.vspBook.Sheets.Count), 0), sheets(i))
                 Next
                 m_toBook.vspBook.ActiveSheet = sheets(0)
                 m_toBook.Show()
                 m_toBook.Activate()
                 m_toBook.SetChange(True, m_toBook)
+                VST.AddSheetTreeNodes(STAT.GetBookNodeFrom(m_toBook))
                 UpdateRightPane(Nothing)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As Exception
