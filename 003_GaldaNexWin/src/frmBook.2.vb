@@ -102,11 +102,10 @@ Partial Public Class frmBook
                     If DuplicatePrompt AndAlso FileIsOpen(FileName) Then Return VSTResult.DuplicatedName
 
                     'keep tag
-                    Dim i As Integer
                     ' Each Tag holds a Summary object and is swapped for its string form while the
                     ' grid writes the file. The originals are kept in lNames in sheet order. The
-                    ' restore loop below matches them to sheets by index, so sheets must not be
-                    ' added, removed or reordered between the two loops.
+                    ' restore loop in Finally matches them to sheets by index, so sheets must not be
+                    ' added, removed or reordered meanwhile.
                     For Each s As FarPoint.Win.Spread.SheetView In Book.vspBook.Sheets
                         lNames.Add(s.Tag)
                         s.Tag = CType(s.Tag, Summary).ToString
@@ -117,11 +116,6 @@ Partial Public Class frmBook
 
                     'call append sub for summary
                     If Not Book.Summary.SaveFile(FileName) Then Return VSTResult.Abort
-
-                    For Each s As SheetView In Book.vspBook.Sheets
-                        s.Tag = lNames(i)
-                        i += 1
-                    Next
                 Case ".xls"
                     Cursor.Current = Cursors.WaitCursor
                     ' The text options dialog is reused for Excel. Delimiter and end-of-line
@@ -182,8 +176,11 @@ Partial Public Class frmBook
             SetMessage(ex)
             Return VSTResult.Abort
         Finally
-            ' Finally also runs after every early Return inside Try, so the cursor and status bar
-            ' are reset on cancel, abort and limit failures too.
+            ' Finally also runs after every early Return inside Try, so the tags, the cursor and
+            ' the status bar are restored on cancel, abort, limit failures and errors too.
+            For i As Integer = 0 To lNames.Count - 1
+                Book.vspBook.Sheets(i).Tag = lNames(i)
+            Next
             Cursor.Current = Cursors.Default
             SetStatusBarMsg("")
         End Try

@@ -178,12 +178,14 @@ Public Class frmSheetMerge
 				End If
 			End With
 			
+			temp.Tag = New Summary(True)
 			book.vspBook.Sheets.Insert(idx, temp)
 			book.vspBook.ActiveSheet = temp
 			book.Activate()
 			book.Show()
 			book.SetChange(True, book)
 			
+			VST.AddSheetTreeNodes(STAT.GetBookNodeFrom(book))
 			UpdateRightPane(Nothing)
 			
 			Me.DialogResult = DialogResult.OK

@@ -141,12 +141,14 @@ Public Class frmSheetSubset
 
             ' A free name prevents a clash with existing sheet names.
             newView.SheetName = STAT.SheetGetFreeName(m_toBook.vspBook.Sheets)
+            newView.Tag = New Summary(True)
             m_toBook.vspBook.Sheets.Insert(toSheetIndex, newView)
 
             m_toBook.vspBook.ActiveSheet = newView
             m_toBook.Activate()
             m_toBook.Show()
             m_toBook.SetChange(True, m_toBook)
+            VST.AddSheetTreeNodes(STAT.GetBookNodeFrom(m_toBook))
             STAT.UpdateRightPane(Nothing)
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
