@@ -671,8 +671,11 @@ Partial Public Class frmFormula
         Me.txtFormula.Focus()
         ' The list allows extended multi-selection, but SelectedItem gives only the first selected
         ' variable, so one label is inserted per double-click. SelectedText replaces any text
-        ' selected in the formula box.
-        Me.txtFormula.SelectedText = CType(Me.lstVariable.SelectedItem, Variable).ColumnLabel
+        ' selected in the formula box. A column still named by its letter goes in as its first-row
+        ' reference (A1), the form FormulaIsValid leaves as it is for such columns.
+        With CType(Me.lstVariable.SelectedItem, Variable)
+            Me.txtFormula.SelectedText = If(.ColumnLabel.ToLower = Me.SheetView.GetColumnAutoText(.ColumnIndex).ToLower, Me.SheetView.GetColumnAutoText(.ColumnIndex) & "1", .ColumnLabel)
+        End With
 
     End Sub
     '---------------------------------------------------------------------
