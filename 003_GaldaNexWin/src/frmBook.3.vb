@@ -234,10 +234,11 @@ Partial Public Class frmBook
             vspBook.SuspendLayout()
 
             With vspBook.ActiveSheet
-                ' The grid grows by one row. Down moves to the new last row in the same column.
-                ' Other keys move only from the last column, wrapping to column 0 of the new row.
+                ' The grid grows by one row. Down, and Enter set to move to the next row, move to
+                ' the new last row in the same column. Other keys move only from the last column,
+                ' wrapping to column 0 of the new row.
                 .RowCount = .RowCount + 1
-                If e.KeyCode = Keys.Down Then
+                If e.KeyCode = Keys.Down OrElse (e.KeyCode = Keys.Enter AndAlso Summary.GetEnterAction() = EditEnterAction.MoveToNextRow) Then
                     .SetActiveCell(.RowCount - 1, .ActiveColumnIndex)
                 Else
                     If .ActiveColumnIndex = .ColumnCount - 1 Then .SetActiveCell(.RowCount - 1, 0)
