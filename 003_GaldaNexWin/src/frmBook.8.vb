@@ -187,6 +187,9 @@ Partial Public Class frmBook
                     Cursor.Current = Cursors.WaitCursor
                     Dim fGoto As New frmGoto
                     If fGoto.ShowDialog() = DialogResult.OK Then
+                        ' The cell gone to becomes the selection the grid highlights.
+                        vspBook.ActiveSheet.ClearSelection()
+                        vspBook.ActiveSheet.AddSelection(vspBook.ActiveSheet.ActiveRowIndex, vspBook.ActiveSheet.ActiveColumnIndex, 1, 1)
                         vspBook.ShowActiveCell(FP.VerticalPosition.Center, FP.HorizontalPosition.Center)
                         UpdateTextFormula(vspBook.ActiveSheet, False)
                         VST.fMainForm.UpdateSheetCellPosition(Me)

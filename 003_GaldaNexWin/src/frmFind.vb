@@ -103,7 +103,11 @@ Public Class frmFind
             Dim c As Integer = If(FindOption.ColumnDirection, i \ rows, i Mod cols)
             If CellMatches(sv.Cells(r, c).Text, s) Then
                 sv.SetActiveCell(r, c)
+                ' The found cell becomes the highlighted selection and the name box shows it.
+                sv.ClearSelection()
+                sv.AddSelection(r, c, 1, 1)
                 CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ShowActiveCell(FarPoint.Win.Spread.VerticalPosition.Center, FarPoint.Win.Spread.HorizontalPosition.Center)
+                CType(VST.fMainForm.ActiveMdiChild, frmBook).UpdateTextFormula(sv, False)
                 Return True
             End If
         Next

@@ -32,7 +32,9 @@ Public Class frmGoto
                 End If
 
                 If cboRow.SelectedIndex = -1 Then
-                    .ActiveRowIndex = CInt(Val(cboRow.Text))
+                    ' A typed row is a row number as the list and the row headers show it (1-based);
+                    ' text with no number gives the first row.
+                    .ActiveRowIndex = Math.Max(CInt(Val(cboRow.Text)) - 1, 0)
                 Else
                     .ActiveRowIndex = cboRow.SelectedIndex
                 End If
