@@ -263,6 +263,8 @@ Partial Public Class frmMain
                             CType(newNode, SubObjectBase).Tag = New Sheet(fbk.vspBook.Sheets(newNode.Index), fbk)
                             newNode.Text = fbk.vspBook.Sheets(newNode.Index).SheetName
                             newNode.Key = NewParentNode.Parent.Key & newNode.Text
+                            ' The target sheet was replaced, so its node goes too.
+                            NewParentNode.Remove()
                         Else
                             newNode = OldNode
                             newNode.Reposition(NewParentNode, NodePosition.Next)
