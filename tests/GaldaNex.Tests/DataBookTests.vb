@@ -26,7 +26,7 @@ Public Class DataBookTests
     ''' button not yet selectable, so the click is given again every half second until the dialog closes
     ''' (not while a message box it raised waits for its answer).
     ''' </summary>
-    Private Shared Sub AnswerFile(ByVal fileName As String, Optional ByVal proposed As Action(Of String) = Nothing)
+    Friend Shared Sub AnswerFile(ByVal fileName As String, Optional ByVal proposed As Action(Of String) = Nothing)
         Dim tmr As New Timer With {.Interval = 50}
         Dim dlg As Form = Nothing, ticks As Integer
         AddHandler tmr.Tick, Sub()
@@ -391,6 +391,9 @@ Public Class DataBookTests
                   Click(book, "mnuEditFindNext")
                   Assert.Equal(4, book.vspBook.ActiveSheet.ActiveRowIndex)
                   Assert.Equal(1, book.vspBook.ActiveSheet.ActiveColumnIndex)
+                  ' The highlight and the name box follow the cell found.
+                  Assert.True(book.vspBook.ActiveSheet.IsSelected(4, 1) AndAlso Not book.vspBook.ActiveSheet.IsSelected(1, 0))
+                  Assert.Equal("B5", VST.fMainForm.tlbManager.Tools("cbtFormulaCellRef").SharedProps.Caption)
                   ProgramFixture.Answer(Of frmFind)(Sub(f)
                                                         f.cboFind.Text = "4"
                                                         f.cboReplace.Text = "8"

@@ -1,6 +1,7 @@
 Imports GaldaNex.Win
 Imports FarPoint.Win.Spread
 Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinTree
 
 ''' <summary>
 ''' The data book's Data-menu and sheet jobs, each through its menu command and dialog as a user
@@ -80,14 +81,17 @@ Public Class DataSheetTests
         P.Run(Sub()
                   Dim book As frmBook = NewXYBook()
                   ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
-                                                                  Pick(f.lstFromColumn, "y")
+                                                                  Pick(f.lstFromColumn, "x", "y")
                                                                   f.cmdOK.PerformClick()
                                                               End Sub)
                   Click(book, "mnuDataColumnCopy")
                   Dim sv As SheetView = book.vspBook.ActiveSheet
-                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 2))
+                  ' The copies keep the order of the columns picked.
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 2))
+                  Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 3))
                   Assert.Equal(New Object() {4.0, 5.0, 6.0}, ColumnValues(sv, 1))
-                  Assert.StartsWith("y", sv.Columns(2).Label)
+                  Assert.StartsWith("x", sv.Columns(2).Label)
+                  Assert.StartsWith("y", sv.Columns(3).Label)
               End Sub)
     End Sub
 
@@ -143,11 +147,11 @@ Public Class DataSheetTests
                   Dim target As frmBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
                   Assert.NotSame(book, target)
                   Dim sv As SheetView = target.vspBook.ActiveSheet
+                  Assert.Equal({"x", "y"}, {sv.Rows(0).Label, sv.Rows(1).Label})
                   For r As Integer = 0 To 1
-                      Dim first As Double = If(sv.Rows(r).Label = "x", 1.0, 4.0)
+                      Dim first As Double = If(r = 0, 1.0, 4.0)
                       Assert.Equal({first, first + 1, first + 2}, {CDbl(sv.GetValue(r, 0)), CDbl(sv.GetValue(r, 1)), CDbl(sv.GetValue(r, 2))})
                   Next
-                  Assert.NotEqual(sv.Rows(0).Label, sv.Rows(1).Label)
               End Sub)
     End Sub
 
@@ -189,12 +193,13 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
-    ''' <summary>Runs a Rows command of the data menu on the rows typed (destination: end of the sheet).</summary>
-    Private Shared Sub RowCommand(ByVal book As frmBook, ByVal key As String, ByVal rows As String, Optional ByVal newBook As Boolean = False)
+    ''' <summary>Runs a Rows command of the data menu on the rows typed (destination: toRow, Overwrite off; blank: end of the sheet).</summary>
+    Private Shared Sub RowCommand(ByVal book As frmBook, ByVal key As String, ByVal rows As String, Optional ByVal newBook As Boolean = False, Optional ByVal toRow As String = "")
         ProgramFixture.Answer(Of frmRowMoveCopy)(Sub(f)
                                                      If newBook Then f.cboToDataBook.SelectedIndex = f.cboToDataBook.Items.Count - 1
                                                      f.txtfromRow.Text = rows
-                                                     f.txttoRow.Text = ""
+                                                     f.txttoRow.Text = toRow
+                                                     f.chkOverwrite.Checked = False
                                                      f.txttoColumn.Text = ""
                                                      f.cmdOK.PerformClick()
                                                  End Sub)
@@ -219,11 +224,17 @@ Public Class DataSheetTests
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   RowCommand(book, "mnuDataRowMove", "1")
                   Assert.Equal(New Object() {2.0, 3.0, 1.0}, ColumnValues(sv, 0))
+                  ' Row 3 moved to row 1, then row 3 copied to row 1, inserted above it.
+                  RowCommand(book, "mnuDataRowMove", "3", toRow:="1")
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+                  RowCommand(book, "mnuDataRowCopy", "3", toRow:="1")
+                  Assert.Equal(New Object() {3.0, 1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {6.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 1))
                   RowCommand(book, "mnuDataRowClear", "1")
-                  Assert.Equal(New Object() {Nothing, 3.0, 1.0}, ColumnValues(sv, 0))
-                  Assert.Equal(New Object() {Nothing, 6.0, 4.0}, ColumnValues(sv, 1))
+                  Assert.Equal(New Object() {Nothing, 1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {Nothing, 4.0, 5.0, 6.0}, ColumnValues(sv, 1))
                   RowCommand(book, "mnuDataRowDelete", "2")
-                  Assert.Equal(New Object() {Nothing, 1.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {Nothing, 2.0, 3.0}, ColumnValues(sv, 0))
               End Sub)
     End Sub
 
@@ -237,6 +248,12 @@ Public Class DataSheetTests
                   Dim sv As SheetView = target.vspBook.ActiveSheet
                   Assert.Equal(New Object() {2.0, 5.0}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 1))
+                  ' Into the source sheet itself: row 2 is read as it was, not with row 1's copy.
+                  RowCommand(book, "mnuDataRowTranspose", "1:2")
+                  Dim src As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal({"1", "2"}, {src.Columns(2).Label, src.Columns(3).Label})
+                  Assert.Equal(New Object() {1.0, 4.0, Nothing}, ColumnValues(src, 2))
+                  Assert.Equal(New Object() {2.0, 5.0, Nothing}, ColumnValues(src, 3))
               End Sub)
     End Sub
 
@@ -270,6 +287,7 @@ Public Class DataSheetTests
 
     <Fact>
     Public Sub SheetMergeByRowsAndByColumns()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "merge" & Guid.NewGuid.ToString("N").Substring(0, 8) & ".vst")
         P.Run(Sub()
                   Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
                   Dim s1 As SheetView = book.vspBook.Sheets(0), s2 As SheetView = book.vspBook.Sheets(1)
@@ -301,7 +319,14 @@ Public Class DataSheetTests
                   Assert.Equal({"a.1", "b.1", "b.2", "c.2"}, Enumerable.Range(0, 4).Select(Function(c) m.Columns(c).Label).ToArray())
                   Assert.Equal(New Object() {1.0, 2.0, 5.0, 6.0}, Enumerable.Range(0, 4).Select(Function(c) m.GetValue(0, c)).ToArray())
                   Assert.Equal(New Object() {3.0, 4.0, Nothing, Nothing}, Enumerable.Range(0, 4).Select(Function(c) m.GetValue(1, c)).ToArray())
+                  ' The merged sheets are in the session tree and the book saves.
+                  Assert.NotNull(STAT.GetSheetViewNodeFrom(book, m))
+                  DataBookTests.AnswerFile(file)
+                  Click(book, "mnuFileSaveAs")
+                  Assert.True(IO.File.Exists(file))
+                  book.Close()
               End Sub)
+        IO.File.Delete(file)
     End Sub
 
     <Fact>
@@ -316,6 +341,9 @@ Public Class DataSheetTests
                                                               f.cmdOK.PerformClick()
                                                           End Sub)
                   Click(book, "mnuDataSheetSplit")
+                  ' After the source sheet, in the order of the groups, each with its session node.
+                  Assert.Equal({sv.SheetName, sv.SheetName & ".a", sv.SheetName & ".b"}, book.vspBook.Sheets.Cast(Of SheetView).Select(Function(s) s.SheetName).ToArray())
+                  Assert.Equal(3, STAT.GetBookNodeFrom(book).Nodes.Count)
                   Dim sa As SheetView = book.vspBook.Sheets.Cast(Of SheetView).Single(Function(s) s.SheetName = sv.SheetName & ".a")
                   Dim sb As SheetView = book.vspBook.Sheets.Cast(Of SheetView).Single(Function(s) s.SheetName = sv.SheetName & ".b")
                   Assert.Equal(New Object() {1.0, 3.0}, ColumnValues(sa, 0))
@@ -356,6 +384,7 @@ Public Class DataSheetTests
                   Click(book, "mnuDataSheetSubset")
                   Assert.Equal(sheets + 1, book.vspBook.Sheets.Count)
                   Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Assert.NotNull(STAT.GetSheetViewNodeFrom(book, sv))
                   Assert.Equal({"x", "y"}, {sv.Columns(0).Label, sv.Columns(1).Label})
                   Assert.Equal(New Object() {2.0, 3.0}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {5.0, 6.0}, ColumnValues(sv, 1))
@@ -402,6 +431,19 @@ Public Class DataSheetTests
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal("z", sv.Columns(2).Label)
                   Assert.Equal(New Object() {6.0, 9.0, 12.0}, ColumnValues(sv, 2))
+                  ' Unlabelled columns, the formula made with the editor: A, "*", B.
+                  Dim plain As frmBook = NewBook({2.0, 3.0}, {4.0, 5.0})
+                  ProgramFixture.Answer(Of frmFormula)(Sub(f)
+                                                           f.txtFormula.Text = ""
+                                                           Pick(f.lstVariable, "A")
+                                                           Raise(f.lstVariable, "OnDoubleClick")
+                                                           f.cmdOperatorMultiply.PerformClick()
+                                                           Pick(f.lstVariable, "B")
+                                                           Raise(f.lstVariable, "OnDoubleClick")
+                                                           f.cmdOK.PerformClick()
+                                                       End Sub)
+                  Click(plain, "mnuDataFormula")
+                  Assert.Equal(New Object() {6.0, 20.0}, ColumnValues(plain.vspBook.ActiveSheet, 2))
               End Sub)
     End Sub
 
@@ -574,8 +616,9 @@ Public Class DataSheetTests
 
     <Fact>
     Public Sub BookPropertiesSetEnterActionAndReplaceMode()
+        Dim book As frmBook = Nothing, cell As Drawing.Point
         P.Run(Sub()
-                  Dim book As frmBook = NewXYBook()
+                  book = NewXYBook()
                   Dim replace As Boolean = book.vspBook.EditModeReplace
                   ProgramFixture.Answer(Of frmBookProperty)(Sub(f)
                                                                 f.cboEnterAction.SelectedIndex = 3
@@ -586,6 +629,21 @@ Public Class DataSheetTests
                   Assert.Equal(Not replace, book.vspBook.EditModeReplace)
                   Assert.Same(SpreadActions.MoveToNextRow, book.vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(Keys.Enter, Keys.None)))
                   Assert.Equal(STAT.EditEnterAction.MoveToNextRow, book.Summary.GetEnterAction())
+                  book.vspBook.ActiveSheet.RowCount = 3
+                  book.vspBook.ActiveSheet.SetValue(2, 0, Nothing)
+                  ' The keys go to the book again once its dialog has closed.
+                  VST.fMainForm.Activate()
+                  book.vspBook.Focus()
+                  Application.DoEvents()
+                  cell = CellOnScreen(book, 2, 0)
+              End Sub)
+        ' Typed in the last row, 40 and Enter add a row and move into it, so 50 goes below 40.
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 40", cell.X, cell.Y))
+        ProgramFixture.Xdotool("key Return")
+        ProgramFixture.Xdotool("type 50")
+        ProgramFixture.Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal(New Object() {1.0, 2.0, 40.0, 50.0}, ColumnValues(book.vspBook.ActiveSheet, 0))
               End Sub)
     End Sub
 
@@ -603,6 +661,16 @@ Public Class DataSheetTests
                                                     End Sub)
                   Click(book, "mnuEditFindGoto")
                   Assert.Equal({2, 1}, {sv.ActiveRowIndex, sv.ActiveColumnIndex})
+                  ' A typed row number is the row of that number; the highlight and the name box follow.
+                  ProgramFixture.Answer(Of frmGoto)(Sub(f)
+                                                        f.cboRow.SelectedIndex = -1
+                                                        f.cboRow.Text = "5"
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book, "mnuEditFindGoto")
+                  Assert.Equal({4, 1}, {sv.ActiveRowIndex, sv.ActiveColumnIndex})
+                  Assert.True(sv.IsSelected(4, 1) AndAlso Not sv.IsSelected(2, 1))
+                  Assert.Equal("B5", VST.fMainForm.tlbManager.Tools("cbtFormulaCellRef").SharedProps.Caption)
               End Sub)
     End Sub
 
@@ -625,7 +693,7 @@ Public Class DataSheetTests
     <Fact>
     Public Sub SessionDropOfVariableOnSheetNodeCopiesColumn()
         P.Run(Sub()
-                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 3)
                   Dim s1 As SheetView = book.vspBook.Sheets(0), s2 As SheetView = book.vspBook.Sheets(1)
                   s1.Columns(0).Label = "x"
                   s1.SetValue(0, 0, 1.0) : s1.SetValue(1, 0, 2.0)
@@ -641,6 +709,23 @@ Public Class DataSheetTests
                   Assert.Equal("x", s2.Columns(1).Label)
                   Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s2, 1))
                   Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(s1, 0))
+                  ' The first sheet, from the list of the selected book, copied onto the third sheet's
+                  ' node: the copy takes its place in the book and in the tree.
+                  Dim bookNode As UltraTreeNode = STAT.GetBookNodeFrom(book)
+                  VST.fMainForm.treData.Expanded = True
+                  bookNode.Expanded = True
+                  VST.fMainForm.treSession.SelectedNodes.Clear()
+                  bookNode.Selected = True
+                  Application.DoEvents()
+                  Dim target As UltraTreeNode = bookNode.Nodes(2)
+                  Dim filter As Object = GetType(frmMain).GetProperty("treSession_DropHightLight_DrawFilter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(VST.fMainForm)
+                  DirectCast(filter, UltraTree_DropHightLight_DrawFilter_Class).SetDropHighlightNode(target, New Drawing.Point(target.Bounds.Left + 5, target.Bounds.Top + target.Bounds.Height \ 2))
+                  e = New DragEventArgs(New DataObject(New Sheet(s1, book)), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
+                  GetType(frmMain).GetMethod("treSession_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, {VST.fMainForm.treSession, e})
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+                  Assert.Equal(3, book.vspBook.Sheets.Count)
+                  Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(book.vspBook.Sheets(2), 0))
+                  Assert.Equal(book.vspBook.Sheets.Cast(Of SheetView).Select(Function(s) s.SheetName).ToArray(), bookNode.Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text).ToArray())
               End Sub)
     End Sub
 
