@@ -9,4 +9,13 @@ Public Class frmSplash
         lblVersion.Text = "Version " & Application.ProductVersion
     End Sub
 
+    ''' <summary>
+    ''' Under Mono a refresh paints the form alone; its labels, windows of their own, are painted
+    ''' only by the message loop, which has not run yet while the program starts.
+    ''' </summary>
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        Application.DoEvents()
+    End Sub
+
 End Class
