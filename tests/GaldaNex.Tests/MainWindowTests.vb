@@ -425,7 +425,7 @@ Public Class MainWindowTests
                   ' A taken name is refused with a message. (Mono's grid hands the new value as
                   ' OldValue, so the old name is not put back here: README.)
                   Using answer As New MessageAnswer(DialogResult.OK)
-                      type("Sheet name 2")
+                      type(book.vspBook.Sheets(1).SheetName)
                       Application.DoEvents()
                       Assert.Equal(1, answer.Count)
                   End Using
