@@ -212,6 +212,40 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
+    ''' What a new user reads: no form shows a designer placeholder ("Group box 2", "Label 1"), the
+    ''' evaluation notice says what the evaluation is, and the session tree's roots and a new
+    ''' book's sheets have names.
+    ''' </summary>
+    <Fact>
+    Public Sub CaptionsReadAsTheProgramsOwnWords()
+        Dim placeholders As New List(Of String)
+        P.Run(Sub()
+                  CloseDocuments()
+                  For Each t As Type In GetType(frmMain).Assembly.GetTypes
+                      If Not GetType(Form).IsAssignableFrom(t) OrElse t.IsAbstract OrElse t Is GetType(frmMain) OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+                      If t Is GetType(frmColumnProperty) OrElse t Is GetType(frmRecode) Then Continue For
+                      Using f As Form = DirectCast(Activator.CreateInstance(t), Form)
+                          Dim controls As New Stack(Of Control)({f})
+                          Do While controls.Count > 0
+                              Dim c As Control = controls.Pop
+                              If Text.RegularExpressions.Regex.IsMatch(c.Text, "^(Group box|Label) \d+$") Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
+                              For Each child As Control In c.Controls
+                                  controls.Push(child)
+                              Next
+                          Loop
+                      End Using
+                  Next
+                  Using notice As New frmEvaluate
+                      Assert.Contains("30 days", notice.lblEvaluate.Text)
+                  End Using
+                  Assert.Equal({"Data books", "Charts", "Reports"}, {Main.treData.Text, Main.treGraph.Text, Main.treReport.Text})
+                  Assert.Equal("Sheet2", Main.NewDataBook(True, 3).vspBook.Sheets(1).SheetName)
+                  CloseDocuments()
+              End Sub)
+        Assert.True(placeholders.Count = 0, String.Join(Environment.NewLine, placeholders))
+    End Sub
+
+    ''' <summary>
     ''' Saves a document under FileName as its Save As does once the save dialog is answered
     ''' (its own Save with the name picked), answering Yes to the export notice.
     ''' </summary>
