@@ -80,8 +80,8 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamSign")
-                  Assert.Equal(6.0, Value(text, "Diff", 0))
-                  Assert.Equal(1.0, Value(text, "Diff", 1))
+                  Assert.Equal(6.0, Value(text, "Differences > 0"))
+                  Assert.Equal(1.0, Value(text, "Differences < 0"))
                   Assert.Equal(0.125, Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -102,9 +102,9 @@ Public Class StatNonParamTests
                   Dim text As String = Click(book, "mnuStatNonParamWOne")
                   ' The report gives the signed rank sum W+ - W- = 39 and z = 39 / sqrt(sum of squared ranks = 383.5);
                   ' the two-sided p 0.0464 is below 5%: the alternative is accepted.
-                  Assert.Equal(9.5, Value(text, "Value expected"))
+                  Assert.Equal(9.5, Value(text, "Expected value"))
                   Assert.Equal(39.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "Statistic z"), 5)
+                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "z statistic"), 5)
                   Assert.Equal(0.046425, Value(text, "P value"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
@@ -125,7 +125,7 @@ Public Class StatNonParamTests
                   Dim text As String = Click(book, "mnuStatNonParamWPair")
                   Assert.Equal(3.0, Value(text, "Median difference"), 5)
                   Assert.Equal(39.0, Value(text, "Rank sum"), 5)
-                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "Statistic z"), 5)
+                  Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "z statistic"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
     End Sub
@@ -145,9 +145,9 @@ Public Class StatNonParamTests
                   Dim text As String = Click(book, "mnuStatNonParamMW")
                   ' z with the ties correction: var = 20 / 12 * (10 - 24 / 72), z = (2 - 10) / sqrt(var) = -1.9931,
                   ' two-sided p 0.0463 below 5%: the alternative is accepted.
-                  Assert.Equal(2.0, Value(text, "Statistic u"), 5)
-                  Assert.Equal(12.0, Value(text, "Statistic w"), 5)
-                  Assert.Equal(-8 / Math.Sqrt(20 / 12 * (10 - 24 / 72)), Value(text, "Statistic z"), 5)
+                  Assert.Equal(2.0, Value(text, "U statistic"), 5)
+                  Assert.Equal(12.0, Value(text, "W statistic"), 5)
+                  Assert.Equal(-8 / Math.Sqrt(20 / 12 * (10 - 24 / 72)), Value(text, "z statistic"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
               End Sub)
     End Sub
@@ -166,7 +166,7 @@ Public Class StatNonParamTests
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
-                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+                  Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
                   Assert.Equal(Math.Exp(-3.6), Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -195,7 +195,7 @@ Public Class StatNonParamTests
                   Assert.Equal(0.06, Value(text, "Max diff -"), 5)
                   Assert.Equal(0.34, Value(text, "D statistic"), 5)
                   ' The exact two-sided 5% critical value for n = 4.
-                  Assert.Equal(0.624, Value(text, "Critical"), 5)
+                  Assert.Equal(0.624, Value(text, "Critical value"), 5)
               End Sub)
     End Sub
 
@@ -213,7 +213,7 @@ Public Class StatNonParamTests
                                                             End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKSInd")
                   Assert.Equal(0.5, Value(text, "D statistic"), 5)
-                  Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical"), 4)
+                  Assert.Equal(1.36 * Math.Sqrt(8 / 16), Value(text, "Critical value"), 4)
               End Sub)
     End Sub
 
@@ -230,8 +230,8 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoS")
-                  Assert.Equal(0.8, Value(text, "Statistic rho"), 5)
-                  Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "Statistic t"), 5)
+                  Assert.Equal(0.8, Value(text, "Spearman's rho"), 5)
+                  Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "t statistic"), 5)
                   Assert.Equal(0.104088, Value(text, "P value"), 5)
               End Sub)
     End Sub
@@ -250,9 +250,9 @@ Public Class StatNonParamTests
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoK")
                   ' z = S / sqrt(n(n - 1)(2n + 5) / 18) = 6 / sqrt(50 / 3); p = 0.1416 keeps the null hypothesis.
-                  Assert.Equal(6.0, Value(text, "Statistic k"))
-                  Assert.Equal(0.6, Value(text, "Statistic tau"), 5)
-                  Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "Statistic t"), 5)
+                  Assert.Equal(6.0, Value(text, "K statistic"))
+                  Assert.Equal(0.6, Value(text, "Kendall's tau"), 5)
+                  Assert.Equal(6 / Math.Sqrt(50 / 3), Value(text, "t statistic"), 5)
                   Assert.Equal(0.141645, Value(text, "P value"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
 
@@ -268,7 +268,7 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   text = Click(book, "mnuStatNonParamRhoK")
-                  Assert.Equal(10 / 17, Value(text, "Statistic tau"), 0.000001)
+                  Assert.Equal(10 / 17, Value(text, "Kendall's tau"), 0.000001)
                   Assert.Equal(Math.Sqrt(35 + 64 / 84 + 36 / 1890), Value(text, "Standard error"), 0.000001)
               End Sub)
     End Sub
@@ -286,7 +286,7 @@ Public Class StatNonParamTests
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
-                  Assert.Equal(7.2, Value(text, "Kw"), 5)
+                  Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
               End Sub)
     End Sub
 
@@ -316,7 +316,7 @@ Public Class StatNonParamTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamRhoS")
-                  Assert.Equal(1 - 6 * 62 / 210, Value(text, "Statistic rho"), 5)
+                  Assert.Equal(1 - 6 * 62 / 210, Value(text, "Spearman's rho"), 5)
                   Assert.InRange(Value(text, "P value"), 0.025, 0.05)
                   Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is rejected", text)
               End Sub)
