@@ -377,7 +377,8 @@ Public Class StatSummaryTests
     Public Sub TwoSampleTTestUnequalVariances()
         ' Welch, two columns: se = √(1/4 + (11/3)/4) = 1.0801, df = 1.1667²/((1/4)²/3 + (11/12)²/3) =
         ' 4.5231, t = -2.7775; exact two-sided p 0.0436 and t(0.975; 4.5231) = 2.6543, which the
-        ' program's own approximations (4-decimal tail area, Cornish-Fisher inverse) come near.
+        ' program's own approximations (4-decimal tail area, Cornish-Fisher inverse) come near; p
+        ' below 5%: the alternative is accepted.
         Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"A", "B"}, {New Object() {2, 4, 4, 4}, New Object() {5, 5, 7, 9}},
             Sub(f)
                 Pick(f.lstVariable, f.cmdInsertVariable1, "A")
@@ -390,6 +391,7 @@ Public Class StatSummaryTests
         Assert.Equal(0.0436, Value(rpt, "P value"), 0.0005)
         Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95% confidence interval"), 0.02)
         Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95% confidence interval"), 0.02)
+        Assert.Contains(VST.mainres.GetString("test.conclusion.accept"), rpt)
     End Sub
 
     <Fact>
