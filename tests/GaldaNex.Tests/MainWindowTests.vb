@@ -214,7 +214,8 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>
-    ''' What a new user reads: no form shows a designer placeholder ("Group box 2", "Label 1"), the
+    ''' What a new user reads: no form shows a designer placeholder ("Group box 2", "Label 1") or a caption
+    ''' made from its control's name ("Hyp left sided", "Chart type 2"), the
     ''' evaluation notice says what the evaluation is, and the session tree's roots and a new
     ''' book's sheets have names.
     ''' </summary>
@@ -230,13 +231,16 @@ Public Class MainWindowTests
                           Dim controls As New Stack(Of Control)({f})
                           Do While controls.Count > 0
                               Dim c As Control = controls.Pop
-                              If Text.RegularExpressions.Regex.IsMatch(c.Text, "^(Group box|Label) \d+$") Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
+                              If Text.RegularExpressions.Regex.IsMatch(c.Text, "^((Group box|Label) \d+|Hyp (left|right|two) sided|Type (inv )?[CP]DF|Stat (cramer|phi)|Print [ij] (main|supp)|[IJ] (pal|sup)|Format (num|tab)|Tab (clear|set)|Save res (jack|student)|Gpb view|Zoom custoom|Operator \w+|Out histo)$") Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
                               For Each child As Control In c.Controls
                                   controls.Push(child)
                               Next
                           Loop
                       End Using
                   Next
+                  Using wizard As New frmChartWizard
+                      Assert.Equal("XY (scatter)", wizard.lvwChartType.Items(1).Text)
+                  End Using
                   Using notice As New frmEvaluate
                       Assert.Contains("30 days", notice.lblEvaluate.Text)
                   End Using
