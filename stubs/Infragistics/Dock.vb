@@ -143,7 +143,14 @@ Namespace Infragistics.Win.UltraWinDock
             End If
             If Control.Parent IsNot m_Form Then Control.Parent = m_Form
             m_Form.Text = Text
-            If Closed Then m_Form.Hide() Else m_Form.Show()
+            If Not Closed Then
+                m_Form.Show()
+            ElseIf m_Form.Visible Then
+                m_Form.Hide()
+                ' Mono raises no MdiChildActivate for a hidden child (its tab would stay, and it would be
+                ' activated again): the window now first is activated
+                If host.ActiveMdiChild IsNot Nothing Then host.ActiveMdiChild.Activate()
+            End If
         End Sub
         Public Overrides Sub Activate()
             Closed = False

@@ -49,11 +49,22 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         End Sub
     End Class
 
+    ''' <summary>Draws the tab captions with DrawString: Mono's TextRenderer drops the underscores
+    ''' of file names.</summary>
+    Friend Class TabRenderer
+        Inherits ToolStripProfessionalRenderer
+        Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
+            Using br As New SolidBrush(e.TextColor), f As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
+                e.Graphics.DrawString(e.Text, e.TextFont, br, e.TextRectangle, f)
+            End Using
+        End Sub
+    End Class
+
     Public Class UltraTabbedMdiManager
         Inherits Component
         Private m_Parent As Form
         Private m_Enabled As Boolean = True
-        Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .ShowItemToolTips = True}
+        Private ReadOnly m_Strip As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .AllowMerge = False, .ShowItemToolTips = True, .Renderer = New TabRenderer}
         Private ReadOnly m_Tabs As New Dictionary(Of Form, MdiTab)
         Public ReadOnly Property TabGroupSettings As New MdiTabGroupSettings
         Public ReadOnly Property TabSettings As New MdiTabSettings
@@ -120,6 +131,7 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         End Sub
         Private Sub Refresh()
             If m_Parent Is Nothing OrElse m_Parent.IsDisposed Then Return
+            m_Strip.OverflowButton.HideDropDown() ' a pick in the overflow list is done with it
             m_Strip.Items.Clear()
             m_Strip.Visible = m_Enabled AndAlso m_Parent.MdiChildren.Length > 0
             If Not m_Enabled Then Return

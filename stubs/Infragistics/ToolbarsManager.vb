@@ -98,6 +98,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Private Class ShortcutFilter
             Implements IMessageFilter
             Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                If m.Msg = &H205 Then DeferContextMenu(m.HWnd) : Return False
                 If m.Msg <> &H100 AndAlso m.Msg <> &H104 Then Return False
                 Dim keyData = CType(CInt(m.WParam.ToInt64() And &HFFFF), Keys) Or Control.ModifierKeys
                 If (keyData And Keys.KeyCode) = Keys.None OrElse (keyData And (Keys.Control Or Keys.Alt)) = Keys.None AndAlso (keyData And Keys.KeyCode) < Keys.F1 AndAlso (keyData And Keys.KeyCode) <> Keys.Delete AndAlso (keyData And Keys.KeyCode) <> Keys.Insert Then Return False
@@ -111,6 +112,22 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return False
             End Function
         End Class
+        Private Shared s_RightUp As Boolean
+        ''' <summary>Mono opens a control's context menu before raising its MouseUp, where the program
+        ''' picks some menus: during a right button's release no menu of ours opens; once the release
+        ''' is handled, the one the control (or its parent) then has is shown.</summary>
+        Private Shared Sub DeferContextMenu(hwnd As IntPtr)
+            Dim c = Control.FromChildHandle(hwnd), at = Cursor.Position
+            If c Is Nothing Then Return
+            s_RightUp = True
+            c.BeginInvoke(New MethodInvoker(Sub()
+                                                s_RightUp = False
+                                                While c IsNot Nothing AndAlso c.ContextMenuStrip Is Nothing
+                                                    c = c.Parent
+                                                End While
+                                                If c IsNot Nothing AndAlso Not c.IsDisposed AndAlso TypeOf c.ContextMenuStrip.Tag Is UltraToolbarsManager Then c.ContextMenuStrip.Show(c, c.PointToClient(at))
+                                            End Sub))
+        End Sub
         Friend Function RunShortcut(keyData As Keys) As Boolean
             If m_Disposed OrElse m_Container Is Nothing OrElse Not m_Container.Visible Then Return False
             Dim sources As New List(Of UltraToolbarsManager)
@@ -688,10 +705,10 @@ Namespace Infragistics.Win.UltraWinToolbars
             If String.IsNullOrEmpty(popupMenuKey) Then control.ContextMenuStrip = Nothing : Return
             Dim cms As ContextMenuStrip = Nothing
             If Not m_Contexts.TryGetValue(popupMenuKey, cms) Then
-                cms = New ContextMenuStrip()
+                cms = New ContextMenuStrip() With {.Tag = Me}
                 Dim key = popupMenuKey
                 AddHandler cms.Opening, Sub(s, e)
-                                            If Not Tools.Exists(key) Then e.Cancel = True : Return
+                                            If s_RightUp OrElse Not Tools.Exists(key) Then e.Cancel = True : Return
                                             Dim p = CType(Tools(key), PopupMenuTool)
                                             If RaiseBeforeToolDropdown(p) Then e.Cancel = True : Return
                                             Dim en As New Entry With {.Manager = Me, .Root = p, .Instance = p}

@@ -404,8 +404,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                 SetText(If(value, ""), Nothing)
             End Set
         End Property
-        ''' <summary>New text from code (source Nothing) or typed in a view.</summary>
-        Friend Overridable Sub SetText(value As String, source As ToolStripItem)
+        ''' <summary>New text from code (source Nothing) or typed in a view; raise False keeps
+        ''' ToolValueChanged for later.</summary>
+        Friend Overridable Sub SetText(value As String, source As ToolStripItem, Optional raise As Boolean = True)
             If value = m_Text Then Return
             m_Text = value
             OnTextSet()
@@ -417,7 +418,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             Finally
                 Syncing = False
             End Try
-            If Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
+            If raise AndAlso Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
         End Sub
         Friend Overridable Sub OnTextSet()
         End Sub
@@ -468,7 +469,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             End If
         End Sub
         Friend Overrides Function CreateItem(inMenu As Boolean) As ToolStripItem
-            Dim t As New ToolStripTextBox()
+            Dim t As New TextBoxView()
             GC.SuppressFinalize(t) ' Mono's host finalizer would dispose the box off the UI thread
             t.AutoSize = False
             t.Size = New Size(150, t.Height)
@@ -494,6 +495,20 @@ Namespace Infragistics.Win.UltraWinToolbars
                                     End Sub
         End Sub
         Friend Overrides Sub OnViewClick(view As ToolView)
+        End Sub
+    End Class
+
+    ''' <summary>The text box of a TextBoxTool: Mono's host only centres its box in the item and the
+    ''' box's own resizing (a new parent's font) shrinks it to nothing, so the box keeps the item's width.</summary>
+    Friend Class TextBoxView
+        Inherits ToolStripTextBox
+        Protected Overrides Sub OnBoundsChanged()
+            TextBox.Width = Width
+            MyBase.OnBoundsChanged()
+        End Sub
+        Protected Overrides Sub OnHostedControlResize(e As EventArgs)
+            MyBase.OnHostedControlResize(e)
+            If TextBox.Width <> Width Then TextBox.Width = Width
         End Sub
     End Class
 
@@ -599,10 +614,15 @@ Namespace Infragistics.Win.UltraWinToolbars
             AddHandler c.SelectedIndexChanged, Sub(s, e)
                                                    If Syncing OrElse c.SelectedIndex < 0 Then Return
                                                    m_Index = c.SelectedIndex
-                                                   SetText(CStr(c.Items(c.SelectedIndex)), c)
+                                                   SetText(CStr(c.Items(c.SelectedIndex)), c, False)
+                                                   If Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
                                                End Sub
-            AddHandler c.TextChanged, Sub(s, e) If Not Syncing Then SetText(c.Text, c)
-            AddHandler c.KeyPress, Sub(s, e) HandleKeyPress(c, e)
+            ' typed text is the tool's value once committed: a pick above, or Enter the program leaves unhandled
+            AddHandler c.TextChanged, Sub(s, e) If Not Syncing Then SetText(c.Text, c, False)
+            AddHandler c.KeyPress, Sub(s, e)
+                                       HandleKeyPress(c, e)
+                                       If e.KeyChar = ChrW(13) AndAlso Not e.Handled AndAlso Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
+                                   End Sub
             AddHandler c.DropDown, Sub(s, e)
                                        Dim tv = TryCast(c.Tag, ToolView)
                                        If tv IsNot Nothing Then tv.Manager.RaiseBeforeToolDropdown(Me)

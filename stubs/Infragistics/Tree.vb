@@ -408,6 +408,8 @@ Namespace Infragistics.Win.UltraWinTree
                 Return If(m_View.SelectedNode Is Nothing, Nothing, CType(m_View.SelectedNode.Tag, UltraTreeNode))
             End Get
             Set(value As UltraTreeNode)
+                ' activating a node selects it, as a click on it does
+                If value IsNot Nothing Then SetSelected(value, True) : Return
                 m_Sync = True
                 Try
                     m_View.SelectedNode = If(value Is Nothing, Nothing, value.View)
@@ -496,12 +498,13 @@ Namespace Infragistics.Win.UltraWinTree
         End Sub
         Friend Sub SetSelected(n As UltraTreeNode, value As Boolean)
             If value Then
-                If Not m_Selected.List.Contains(n) Then m_Selected.List.Add(n)
-                If m_Selected.List.Count = 1 Then
-                    m_Sync = True
-                    m_View.SelectedNode = n.View
-                    m_Sync = False
-                End If
+                ' the node becomes the selection (one node at a time); no event when it already is
+                If m_Selected.List.Count = 1 AndAlso m_Selected.List(0) Is n AndAlso m_View.SelectedNode Is n.View Then Return
+                ClearSelection()
+                m_Selected.List.Add(n)
+                m_Sync = True
+                m_View.SelectedNode = n.View
+                m_Sync = False
                 PaintSelection(n, True)
             Else
                 Forget(n)

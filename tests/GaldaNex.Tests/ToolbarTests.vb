@@ -117,4 +117,155 @@ Public Class ToolbarTests
         Assert.NotNull(state)
         Return state
     End Function
+
+    ''' <summary>Runs a handler of the main window as its control's event does.</summary>
+    Private Shared Sub Raise(ByVal handler As String, ByVal sender As Object, ByVal e As EventArgs)
+        GetType(frmMain).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {sender, e})
+    End Sub
+
+    ''' <summary>Screen point inside a session tree node.</summary>
+    Private Shared Function OnNode(ByVal node As UltraTreeNode) As Point
+        Return VST.fMainForm.treSession.PointToScreen(New Point(node.Bounds.X + 8, node.Bounds.Y + node.Bounds.Height \ 2))
+    End Function
+
+    ''' <summary>Dark pixels of a tool strip as it paints itself.</summary>
+    Private Shared Function Ink(ByVal strip As ToolStrip) As Integer
+        Dim n As Integer
+        Using bmp As New Bitmap(strip.Width, strip.Height), g As Graphics = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            GetType(ToolStrip).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(strip, New Object() {New PaintEventArgs(g, New Rectangle(Point.Empty, strip.Size))})
+            For x As Integer = 0 To bmp.Width - 1
+                For y As Integer = 0 To bmp.Height - 1
+                    If bmp.GetPixel(x, y).GetBrightness < 0.5 Then n += 1
+                Next
+            Next
+        End Using
+        Return n
+    End Function
+
+    Private Shared Function Listed() As String()
+        Return VST.fMainForm.lvwSession.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
+    End Function
+
+    ''' <summary>View > Formula Bar: its text box is as wide as its 500 px field. Web toolbar: an
+    ''' address typed in the address box goes nowhere until Enter, which opens it once.</summary>
+    <Fact>
+    Public Sub FormulaBoxIsItsFieldsWidthAndTypedAddressOpensOnEnter()
+        Dim main As frmMain = Nothing, book As frmBook = Nothing, address As Point, visits As New List(Of String)
+        P.Run(Sub()
+                  main = VST.fMainForm
+                  book = main.NewDataBook(True, 1)
+                  CType(main.tlbManager.Tools("mnuViewFormula"), StateButtonTool).Checked = True
+                  main.tlbManager.Toolbars("barWeb").Visible = True
+                  CType(main.tlbManager.Tools("mnuWebAddressBar"), ComboBoxTool).Text = ""
+                  Application.DoEvents()
+                  Dim formula As ToolStripTextBox = Strips(main).SelectMany(Function(t) t.Items.OfType(Of ToolStripTextBox)()).Single(Function(i) i.Width = 500)
+                  Assert.Equal(500, formula.TextBox.Width)
+                  Dim box As ToolStripComboBox = Strips(main).SelectMany(Function(t) t.Items.OfType(Of ToolStripComboBox)()).Single(Function(i) i.ToolTipText = "Address")
+                  address = box.Owner.PointToScreen(New Point(box.Bounds.X + 20, box.Bounds.Y + box.Height \ 2))
+                  AddHandler main.brwWebBrowser.NavigateComplete2, Sub(s, e) visits.Add(CStr(e.uRL))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type a/b", address.X, address.Y))
+        P.Run(Sub() Assert.Empty(visits))
+        ProgramFixture.Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal({"a/b"}, visits)
+                  main.tlbManager.Toolbars("barWeb").Visible = False
+                  CType(main.tlbManager.Tools("mnuViewFormula"), StateButtonTool).Checked = False
+                  main.dockManager.ControlPanes("Web").Closed = True
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Session explorer: a click on a node's [+] or a right click on a node makes it the one
+    ''' selected node and lists its content; a variable dragged from the list onto another sheet's
+    ''' node lands in that sheet; a right click on a listed variable opens its menu, Delete usable.</summary>
+    <Fact>
+    Public Sub SessionNodeClickSelectsItAloneAndVariableMenuKeepsDelete()
+        Dim main As frmMain = Nothing, book As frmBook = Nothing, item As Point
+        P.Run(Sub()
+                  main = VST.fMainForm
+                  book = main.NewDataBook(True, 3)
+                  Dim sv As FarPoint.Win.Spread.SheetView = book.vspBook.Sheets(0)
+                  sv.SetValue(0, 0, 5) : sv.Columns(0).Label = "x"
+                  sv.SetValue(0, 1, 6) : sv.Columns(1).Label = "y"
+                  main.treData.Expanded = True
+                  Dim bookNode As UltraTreeNode = STAT.GetBookNodeFrom(book)
+                  Dim sheet1 As UltraTreeNode = STAT.GetSheetViewNodeFrom(book, sv), sheet2 As UltraTreeNode = STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(1))
+                  Dim p As Point = main.treSession.PointToClient(OnNode(bookNode))
+                  Raise("treSession_MouseDown", main.treSession, New MouseEventArgs(MouseButtons.Left, 1, p.X - 20, p.Y, 0))
+                  Assert.Equal(book.vspBook.Sheets.Cast(Of FarPoint.Win.Spread.SheetView).Select(Function(x) x.SheetName).ToArray, Listed())
+                  bookNode.Expanded = True
+                  p = main.treSession.PointToClient(OnNode(sheet1))
+                  Raise("treSession_MouseDown", main.treSession, New MouseEventArgs(MouseButtons.Right, 1, p.X, p.Y, 0))
+                  Assert.Equal({sheet1}, main.treSession.SelectedNodes.Cast(Of UltraTreeNode))
+                  Assert.Equal({"x", "y"}, Listed())
+                  Dim at As Point = OnNode(sheet2)
+                  Dim drag As New DragEventArgs(New DataObject(main.lvwSession.Items(0).Tag), 1, at.X, at.Y, DragDropEffects.All, DragDropEffects.None)
+                  Raise("treSession_DragOver", main.treSession, drag)
+                  Raise("treSession_DragDrop", main.treSession, drag)
+                  Assert.Equal("x", book.vspBook.Sheets(1).Columns(0).Label)
+                  Assert.Equal(5.0, CDbl(book.vspBook.Sheets(1).GetValue(0, 0)))
+                  Assert.Equal({"x"}, Listed())
+                  Dim b As Rectangle = main.lvwSession.Items(0).Bounds
+                  item = main.lvwSession.PointToScreen(New Point(b.X + 8, b.Y + b.Height \ 2))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 3", item.X, item.Y))
+        P.Run(Sub()
+                  Dim menu As ContextMenuStrip = main.lvwSession.ContextMenuStrip
+                  Assert.True(menu.Visible)
+                  Assert.True(menu.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "&Delete").Enabled)
+                  menu.Close()
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Tabbed documents: the Web window closed leaves the tabs and gives the book back; the
+    ''' Windows menu lists the open documents; a document picked from the tabs' overflow list is
+    ''' activated and the list closes.</summary>
+    <Fact>
+    Public Sub ClosedWebWindowLeavesTabsAndDocumentsAreListed()
+        P.Run(Sub()
+                  Dim main As frmMain = VST.fMainForm
+                  Dim books As New List(Of frmBook)
+                  books.Add(main.NewDataBook(True, 1))
+                  Dim click As Reflection.MethodInfo = GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                  click.Invoke(main, New Object() {main.tlbManager, New ToolClickEventArgs(main.tlbManager.Tools("mnuWebHome"), Nothing)})
+                  Application.DoEvents()
+                  Dim web As Form = main.MdiChildren.First(Function(f) TypeOf f Is MdiChildForm AndAlso f.Visible)
+                  Dim tabs As ToolStrip = main.Controls.OfType(Of ToolStrip)().Single(Function(t) Not TypeOf t Is StatusStrip AndAlso t.Items.OfType(Of ToolStripButton).Any(Function(b) b.Text = books(0).Text))
+                  Assert.Contains(web.Text, tabs.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+                  web.Close()
+                  Application.DoEvents()
+                  Assert.DoesNotContain(web.Text, tabs.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+                  Assert.Same(books(0), main.ActiveMdiChild)
+                  Assert.Equal(FormWindowState.Maximized, books(0).WindowState)
+                  For i As Integer = 1 To 10
+                      books.Add(main.NewDataBook(True, 1))
+                  Next
+                  Dim windows As ToolStripMenuItem = main.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = "Windows")
+                  windows.ShowDropDown()
+                  Application.DoEvents()
+                  Dim listed As String() = windows.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray
+                  windows.HideDropDown()
+                  Assert.All(books, Sub(b) Assert.Contains(listed, Function(t) t.EndsWith(b.Text)))
+                  books(0).Text = "py__scores.xls"
+                  Dim underscored As Integer = Ink(tabs)
+                  books(0).Text = "pyscores.xls"
+                  Assert.True(underscored - Ink(tabs) >= 8)
+                  Dim hidden As ToolStripItem = tabs.Items.Cast(Of ToolStripItem).First(Function(i) i.IsOnOverflow)
+                  Dim picked As String = hidden.Text
+                  tabs.OverflowButton.ShowDropDown()
+                  hidden.PerformClick()
+                  Application.DoEvents()
+                  Assert.Equal(picked, main.ActiveMdiChild.Text)
+                  Assert.False(tabs.OverflowButton.DropDown.Visible)
+                  For Each b As frmBook In books
+                      b.SetChange(False)
+                      b.Close()
+                  Next
+              End Sub)
+    End Sub
 End Class
