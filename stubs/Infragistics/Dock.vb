@@ -147,8 +147,8 @@ Namespace Infragistics.Win.UltraWinDock
                 m_Form.Show()
             ElseIf m_Form.Visible Then
                 m_Form.Hide()
-                ' Mono raises no MdiChildActivate for a hidden child (its tab would stay, and it would be
-                ' activated again): the window now first is activated
+                ' Mono raises no MdiChildActivate when a child hides (its tab stayed, and it came back
+                ' after each message box): the child now active is activated
                 If host.ActiveMdiChild IsNot Nothing Then host.ActiveMdiChild.Activate()
             End If
         End Sub
