@@ -146,9 +146,10 @@ Namespace Infragistics.Win.UltraWinDock
             If Not Closed Then
                 m_Form.Show()
             ElseIf m_Form.Visible Then
-                m_Form.Hide()
-                ' Mono raises no MdiChildActivate when a child hides (its tab stayed, and it came back
-                ' after each message box): the child now active is activated
+                ' Mono shows a hidden MDI child again when another closes or a message box ends (its
+                ' tab stayed): the window goes, its control kept for the next one
+                Control.Parent = Nothing
+                m_Form.Dispose()
                 If host.ActiveMdiChild IsNot Nothing Then host.ActiveMdiChild.Activate()
             End If
         End Sub
