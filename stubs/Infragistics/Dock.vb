@@ -143,7 +143,15 @@ Namespace Infragistics.Win.UltraWinDock
             End If
             If Control.Parent IsNot m_Form Then Control.Parent = m_Form
             m_Form.Text = Text
-            If Closed Then m_Form.Hide() Else m_Form.Show()
+            If Not Closed Then
+                m_Form.Show()
+            ElseIf m_Form.Visible Then
+                ' Mono shows a hidden MDI child again when another closes or a message box ends (its
+                ' tab stayed): the window goes, its control kept for the next one
+                Control.Parent = Nothing
+                m_Form.Dispose()
+                If host.ActiveMdiChild IsNot Nothing Then host.ActiveMdiChild.Activate()
+            End If
         End Sub
         Public Overrides Sub Activate()
             Closed = False
