@@ -50,6 +50,8 @@ Namespace Infragistics.Win.Misc
             End If
             Dim ia = Align(a.ImageHAlign, a.ImageVAlign)
             If MyBase.ImageAlign <> ia Then MyBase.ImageAlign = ia
+            ' The image goes before the text, not over it.
+            If TextImageRelation <> TextImageRelation.ImageBeforeText Then TextImageRelation = TextImageRelation.ImageBeforeText
             If a.TextHAlign <> HAlign.Default Then
                 Dim ta = Align(a.TextHAlign, a.TextVAlign)
                 If TextAlign <> ta Then TextAlign = ta

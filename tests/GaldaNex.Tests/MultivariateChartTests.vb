@@ -154,7 +154,11 @@ Public Class MultivariateChartTests
                       Sub(f)
                           f.exbData.Groups(1).Selected = True
                           MoveAll(f.lstVariable, f.cmdVariableMain)
+                          ' A toggle shows its state: the pressed button's box gets its tick.
+                          Dim tick As Func(Of Single) = Function() DirectCast(f.ilsSTAT.Images(CInt(f.ddbPlotSym.Appearance.Image)), Bitmap).GetPixel(7, 10).GetBrightness
+                          Dim off As Single = tick()
                           Press(f.ddbPlotSym)
+                          Assert.True(tick() < off - 0.5, "Plot sym shows no state")
                           Press(f.ddbSavePrincipalCoord)
                           f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
                           f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
