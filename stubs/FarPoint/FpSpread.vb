@@ -359,6 +359,7 @@ Namespace FarPoint.Win.Spread
                 End If
             End If
             If m_Grid.RowCount <> s.RowCount Then m_Grid.RowCount = s.RowCount
+            If m_Grid.RowCount > 0 Then m_Grid.UpdateRowHeightInfo(0, True)
             Dim zoom = If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
             Dim cols2 = s.Columns
             For i = 0 To cc - 1
@@ -448,7 +449,7 @@ Namespace FarPoint.Win.Spread
             End If
             e.CellStyle.BackColor = back : e.CellStyle.ForeColor = fore
             e.CellStyle.SelectionBackColor = back : e.CellStyle.SelectionForeColor = fore
-            Dim f = cell.Font
+            Dim f = If(cell.Font, m_Grid.Font)
             If f IsNot Nothing Then
                 If s.ZoomFactor <> 1 AndAlso s.ZoomFactor > 0 Then f = New Font(f.FontFamily, f.Size * s.ZoomFactor, f.Style)
                 e.CellStyle.Font = f
@@ -465,6 +466,14 @@ Namespace FarPoint.Win.Spread
                           DataGridViewContentAlignment.MiddleLeft, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.MiddleRight,
                           DataGridViewContentAlignment.BottomLeft, DataGridViewContentAlignment.BottomCenter, DataGridViewContentAlignment.BottomRight}
             e.CellStyle.Alignment = aligns(row * 3 + col)
+            ' a General number wider than its column keeps its exponent, with fewer digits
+            Dim n = s.GetValue(e.RowIndex, e.ColumnIndex)
+            If TypeOf n Is Double AndAlso CStr(e.Value) = CellType.BaseCellType.FormatGeneral(n) Then
+                For digits = 14 To 1 Step -1
+                    If TextRenderer.MeasureText(CStr(e.Value), e.CellStyle.Font).Width <= m_Grid.Columns(e.ColumnIndex).Width - 4 Then Exit For
+                    e.Value = CDbl(n).ToString("G" & digits, Globalization.CultureInfo.CurrentCulture)
+                Next
+            End If
         End Sub
 
         ''' <summary>
@@ -518,14 +527,22 @@ Namespace FarPoint.Win.Spread
                 TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.Font, e.CellBounds, SystemColors.ControlText,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
                 e.Handled = True
-            ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso CellNoteIndicatorVisible Then
-                Dim d = s.Data.GetCell(e.RowIndex, e.ColumnIndex)
-                If d IsNot Nothing AndAlso Not String.IsNullOrEmpty(d.Note) Then
-                    e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
-                    Dim b = e.CellBounds
-                    e.Graphics.FillPolygon(Brushes.Red, {New Point(b.Right - 6, b.Top), New Point(b.Right - 1, b.Top), New Point(b.Right - 1, b.Top + 5)})
-                    e.Handled = True
+            ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                Dim d = s.Data.GetCell(e.RowIndex, e.ColumnIndex), b = e.CellBounds
+                Dim note = CellNoteIndicatorVisible AndAlso d IsNot Nothing AndAlso Not String.IsNullOrEmpty(d.Note)
+                ' the grid leaves out text taller than its row: it is drawn here, clipped to the cell
+                Dim tall = e.CellStyle.Font.Height > b.Height - 2
+                If Not note AndAlso Not tall Then Return
+                e.Paint(e.ClipBounds, If(tall, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground, DataGridViewPaintParts.All))
+                If tall Then
+                    Dim a = CInt(e.CellStyle.Alignment), g = e.Graphics.Clip
+                    e.Graphics.SetClip(b, Drawing2D.CombineMode.Intersect)
+                    TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), e.CellStyle.Font, New Rectangle(b.X + 1, b.Y, b.Width - 2, b.Height), e.CellStyle.ForeColor,
+                                          If((a And &H111) <> 0, TextFormatFlags.Left, If((a And &H222) <> 0, TextFormatFlags.HorizontalCenter, TextFormatFlags.Right)) Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
+                    e.Graphics.Clip = g
                 End If
+                If note Then e.Graphics.FillPolygon(Brushes.Red, {New Point(b.Right - 6, b.Top), New Point(b.Right - 1, b.Top), New Point(b.Right - 1, b.Top + 5)})
+                e.Handled = True
             End If
         End Sub
 
