@@ -349,6 +349,7 @@ Namespace FarPoint.Win.Spread
             Dim cc = s.ColumnCount
             If m_Grid.ColumnCount <> cc Then
                 If m_Grid.ColumnCount > cc Then
+                    m_Grid.LeaveHoverCell()
                     Do While m_Grid.Columns.Count > cc : m_Grid.Columns.RemoveAt(m_Grid.Columns.Count - 1) : Loop
                 Else
                     Dim cols As New List(Of DataGridViewColumn)
@@ -835,6 +836,10 @@ Namespace FarPoint.Win.Spread
         Friend Owner As FpSpread
         Public Sub New()
             DoubleBuffered = True
+        End Sub
+        ''' <summary>Mono keeps the cell under the mouse when its column is removed (and throws on the next mouse move): it is left first.</summary>
+        Friend Sub LeaveHoverCell()
+            OnMouseLeave(EventArgs.Empty)
         End Sub
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
             If Owner IsNot Nothing AndAlso Owner.HandleKey(keyData) Then Return True

@@ -763,6 +763,38 @@ Public Class DataSheetTests
     End Function
 
     <Fact>
+    Public Sub ScoresSheetOfPrincipalComponentsReplacesScrolledGrid()
+        ' The grid scrolled to column J, the cell A13 current and the mouse over column K: the
+        ' scores sheet the analysis adds to the book (a column per axis) becomes the one shown,
+        ' and the mouse moves on over it.
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook(Enumerable.Range(1, 14).Select(Function(i) New Object() {i, (i * 7) Mod 5, (i * i) Mod 11}).ToArray)
+                  Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+                  Dim mouseMove = Sub(x As Integer, y As Integer) GetType(DataGridView).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.None, 0, x, y, 0)})
+                  book.vspBook.ActiveSheet.SetActiveCell(12, 0)
+                  Application.DoEvents()
+                  grid.FirstDisplayedScrollingColumnIndex = 9
+                  Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(10, 2, False)
+                  mouseMove(cell.X + 5, cell.Y + 5)
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(Sub(f)
+                                                                   For i As Integer = 0 To f.lstVariable.Items.Count - 1 : f.lstVariable.SetSelected(i, True) : Next
+                                                                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cmdVariableMain, {EventArgs.Empty})
+                                                                   f.chkSaveRow.Checked = True
+                                                                   f.cboStorage.SelectedItem = f.cboStorage.Items.Cast(Of XData).First(Function(x) x.Data Is book)
+                                                                   f.cmdOK.PerformClick()
+                                                               End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  mouseMove(cell.X + 45, cell.Y + 5)
+                  Dim scores As SheetView = book.vspBook.ActiveSheet
+                  Assert.Equal(book.vspBook.Sheets.Count - 1, book.vspBook.ActiveSheetIndex)
+                  Assert.Equal(14, scores.RowCount)
+                  Assert.Equal(scores.ColumnCount, grid.ColumnCount)
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DragOfSelectedColumnByItsHeaderMovesIt()
         Dim book As frmBook = Nothing, fromPt, toPt As Drawing.Point
         P.Run(Sub()
