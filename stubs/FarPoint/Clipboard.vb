@@ -115,10 +115,10 @@ Namespace FarPoint.Win.Spread
                                    s.Calc.Invalidate() : s.RaiseChanged(False)
                                End Sub)
         End Sub
-        ''' <summary>Ctrl+C, Ctrl+X and Ctrl+V take the selection through the clipboard, as the Edit commands do; Delete clears it.</summary>
+        ''' <summary>Ctrl+C, Ctrl+X and Ctrl+V (with AutoClipboard) take the selection through the clipboard, as the Edit commands do; Delete clears it.</summary>
         Friend Function ClipKey(keyData As Keys) As Boolean
             Dim s = m_Shown
-            If s Is Nothing Then Return False
+            If s Is Nothing OrElse (Not AutoClipboard AndAlso keyData <> Keys.Delete) Then Return False
             Select Case keyData
                 Case Keys.Control Or Keys.C : s.ClipboardCopy() : Return True
                 Case Keys.Control Or Keys.X : s.ClipboardCut()

@@ -375,6 +375,45 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub GridKeysPasteSpecialAndUndoOfPaste()
+        ' Keys reaching the grid: Ctrl+C copies the block A1:A3, Ctrl+V pastes it at D1, Delete
+        ' clears B1:B3; Undo takes back the clear, then the paste.
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+                  Dim key = Sub(k As Keys) GetType(DataGridView).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New Message, k})
+                  With book.vspBook.ActiveSheet
+                      .AddSelection(0, 0, 3, 1) : key(Keys.Control Or Keys.C)
+                      .ClearSelection() : .SetActiveCell(0, 3) : key(Keys.Control Or Keys.V)
+                      .AddSelection(0, 1, 3, 1) : key(Keys.Delete)
+                      Assert.Equal({2.0, 4.0, 9.0, 0.0, 0.0}, {.GetValue(0, 3), .GetValue(1, 3), .GetValue(2, 3), .GetValue(1, 1), .GetValue(3, 3)}.Select(Function(v) CDbl(v)))
+                      Assert.True(book.ChangeMade)
+                      Click(book, "mnuEditUndo")
+                      Assert.Equal(3.0, CDbl(.GetValue(1, 1)))
+                      Click(book, "mnuEditUndo")
+                      Assert.Null(.GetValue(2, 3))
+                      ' Paste special: the formats of A1:A3 (A1 yellow) over B1:B3, whose values stay;
+                      ' then links to A1:A3 from E1, which follow A3 when it changes.
+                      .Cells(0, 0).BackColor = Drawing.Color.Yellow
+                      .ClearSelection() : .AddSelection(0, 0, 3, 1)
+                      Click(book, "mnuEditCopy")
+                      For Each at As Integer In {1, 4}
+                          .ClearSelection() : .SetActiveCell(0, at)
+                          ProgramFixture.Answer(Of frmPasteSpecial)(Sub(f)
+                                                                        f.rdbPasteFormats.Checked = (at = 1) : f.rdbPasteAsLink.Checked = (at = 4)
+                                                                        f.cmdOK.PerformClick()
+                                                                    End Sub)
+                          Click(book, "mnuEditPasteSpecial")
+                      Next
+                      Assert.Equal({Drawing.Color.Yellow.ToArgb, 1}, {.Cells(0, 1).BackColor.ToArgb, CInt(.GetValue(0, 1))})
+                      .SetValue(2, 0, 10)
+                      Assert.Equal({"A3", "10"}, {.GetFormula(2, 4), .GetText(2, 4)})
+                  End With
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesSelectedColumnOrRowEraseClears()
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
