@@ -36,7 +36,16 @@ Namespace FarPoint.Win.Spread
 #Region "Plain settings"
         Public Property Tag As Object
         Public Property Protect As Boolean
-        Public Property ZoomFactor As Single = 1
+        Private m_Zoom As Single = 1
+        ''' <summary>The grid shows the sheet at this scale as soon as it is set.</summary>
+        Public Property ZoomFactor As Single
+            Get
+                Return m_Zoom
+            End Get
+            Set(value As Single)
+                m_Zoom = value : Notify()
+            End Set
+        End Property
         Public Property AutoCalculation As Boolean = True
         Public Property Iteration As Boolean
         Public Property MaximumChange As Double = 0.001

@@ -615,6 +615,33 @@ Public Class DataSheetTests
     End Sub
 
     <Fact>
+    Public Sub RowHeightZoomAndNarrowExponentAsShownInGrid()
+        P.Run(Sub()
+                  Dim book As frmBook = NewXYBook()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+                  sv.SetValue(0, 2, 2.64954724826794E-13)
+                  sv.SetActiveCell(1, 0)
+                  ProgramFixture.Answer(Of frmRowProperty)(Sub(f)
+                                                               Raise(f, "OnActivated")
+                                                               CallByName(f.PropertyGridFormat.SelectedObject, "Height", CallType.Let, 30)
+                                                               f.txtRowText.Text = "tall"
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Click(book, "mnuFormatRowProperty")
+                  Application.DoEvents()
+                  Assert.Equal({20, 30, 30}, {grid.Rows(0).Height, grid.Rows(1).Height, CInt(sv.Rows(1).Height)})
+                  ' A General number too wide for its column keeps its exponent, with fewer digits.
+                  Assert.EndsWith("E-13", CStr(grid(2, 0).FormattedValue))
+                  book.UpdateZoomText(1.5F)
+                  Application.DoEvents()
+                  Assert.Equal({30, 45}, {grid.Rows(0).Height, grid.Rows(1).Height})
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BookPropertiesSetEnterActionAndReplaceMode()
         Dim book As frmBook = Nothing, cell As Drawing.Point
         P.Run(Sub()
