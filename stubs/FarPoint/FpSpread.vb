@@ -534,8 +534,8 @@ Namespace FarPoint.Win.Spread
             ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 Dim d = s.Data.GetCell(e.RowIndex, e.ColumnIndex), b = e.CellBounds
                 Dim note = CellNoteIndicatorVisible AndAlso d IsNot Nothing AndAlso Not String.IsNullOrEmpty(d.Note)
-                ' the grid leaves out text taller than its row: it is drawn here, clipped to the cell
-                Dim tall = e.CellStyle.Font.Height > b.Height - 2
+                ' the grid leaves out text taller than its row less border and margin (4 px): it is drawn here, clipped to the cell
+                Dim tall = e.CellStyle.Font.Height >= b.Height - 4
                 If Not note AndAlso Not tall Then Return
                 e.Paint(e.ClipBounds, If(tall, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground, DataGridViewPaintParts.All))
                 If tall Then
