@@ -465,6 +465,8 @@ Namespace Infragistics.Win.UltraWinToolbars
             If SharedProps.Width > 0 OrElse (TryCast(v.Tag, ToolView) IsNot Nothing AndAlso CType(v.Tag, ToolView).Instance.InstanceProps.Width > 0) Then
                 Dim w = CType(v.Tag, ToolView).Instance.InstanceProps.Width
                 If w <= 0 Then w = SharedProps.Width
+                ' Mono's font is wider than the one the width was set for: a combo still shows its text.
+                If TypeOf v Is ToolStripComboBox Then w = Math.Max(w, TextRenderer.MeasureText(m_Text, v.Font).Width + 28)
                 v.Size = New Size(w, v.Height)
             End If
         End Sub

@@ -66,7 +66,7 @@ Public Class MainWindowTests
     End Function
 
     ''' <summary>Closes every document window without asking (a test leaves none changed behind).</summary>
-    Private Shared Sub CloseDocuments()
+    Friend Shared Sub CloseDocuments()
         Using answer As New MessageAnswer(DialogResult.Yes)
             For Each f As Form In Main.MdiChildren
                 f.GetType.GetField("ChangeMade")?.SetValue(f, False)

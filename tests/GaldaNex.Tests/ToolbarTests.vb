@@ -185,6 +185,7 @@ Public Class ToolbarTests
     Public Sub SessionNodeClickSelectsItAloneAndVariableMenuKeepsDelete()
         Dim main As frmMain = Nothing, book As frmBook = Nothing, item As Point
         P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
                   main = VST.fMainForm
                   book = main.NewDataBook(True, 3)
                   Dim sv As FarPoint.Win.Spread.SheetView = book.vspBook.Sheets(0)
@@ -228,6 +229,7 @@ Public Class ToolbarTests
     <Fact>
     Public Sub ClosedWebWindowLeavesTabsAndDocumentsAreListed()
         P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
                   Dim main As frmMain = VST.fMainForm
                   Dim books As New List(Of frmBook)
                   books.Add(main.NewDataBook(True, 1))
@@ -242,6 +244,10 @@ Public Class ToolbarTests
                   Assert.DoesNotContain(web.Text, tabs.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
                   Assert.Same(books(0), main.ActiveMdiChild)
                   Assert.Equal(FormWindowState.Maximized, books(0).WindowState)
+                  books(0).Text = "py__scores.xls"
+                  Dim underscored As Integer = Ink(tabs)
+                  books(0).Text = "pyscores.xls"
+                  Assert.True(underscored - Ink(tabs) >= 8)
                   For i As Integer = 1 To 10
                       books.Add(main.NewDataBook(True, 1))
                   Next
@@ -251,10 +257,6 @@ Public Class ToolbarTests
                   Dim listed As String() = windows.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray
                   windows.HideDropDown()
                   Assert.All(books, Sub(b) Assert.Contains(listed, Function(t) t.EndsWith(b.Text)))
-                  books(0).Text = "py__scores.xls"
-                  Dim underscored As Integer = Ink(tabs)
-                  books(0).Text = "pyscores.xls"
-                  Assert.True(underscored - Ink(tabs) >= 8)
                   Dim hidden As ToolStripItem = tabs.Items.Cast(Of ToolStripItem).First(Function(i) i.IsOnOverflow)
                   Dim picked As String = hidden.Text
                   tabs.OverflowButton.ShowDropDown()
