@@ -240,14 +240,15 @@ Public Class StatNonParamTests
     Public Sub KendallTau()
         P.Run(Sub()
                   ' 8 concordant, 2 discordant pairs of 10: tau = 0.6.
+                  Dim answer As Action(Of frmNonParamRhoK) = Sub(f)
+                                                                 f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                 f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                 Take(f.lstVariable, f.cmdInsertVariable1)
+                                                                 Take(f.lstVariable, f.cmdInsertVariable2)
+                                                                 f.cmdOK.PerformClick()
+                                                             End Sub
                   Dim book As frmBook = NewBook({1, 2, 3, 4, 5}, {2, 1, 4, 3, 5})
-                  ProgramFixture.Answer(Of frmNonParamRhoK)(Sub(f)
-                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
-                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
-                                                               Take(f.lstVariable, f.cmdInsertVariable1)
-                                                               Take(f.lstVariable, f.cmdInsertVariable2)
-                                                               f.cmdOK.PerformClick()
-                                                           End Sub)
+                  ProgramFixture.Answer(answer)
                   Dim text As String = Click(book, "mnuStatNonParamRhoK")
                   ' z = S / sqrt(n(n - 1)(2n + 5) / 18) = 6 / sqrt(50 / 3); p = 0.1416 keeps the null hypothesis.
                   Assert.Equal(6.0, Value(text, "K statistic"))
@@ -260,13 +261,7 @@ Public Class StatNonParamTests
                   ' ties 2 and 3 each. S = 10, tau_b = 10 / 17; Var(S) = (798 - 84 - 84) / 18 + 8 * 8 / 84
                   ' + 6 * 6 / 1890.
                   book = NewBook({1, 1, 2, 3, 3, 3, 4}, {2, 1, 1, 3, 4, 3, 3})
-                  ProgramFixture.Answer(Of frmNonParamRhoK)(Sub(f)
-                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
-                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
-                                                               Take(f.lstVariable, f.cmdInsertVariable1)
-                                                               Take(f.lstVariable, f.cmdInsertVariable2)
-                                                               f.cmdOK.PerformClick()
-                                                           End Sub)
+                  ProgramFixture.Answer(answer)
                   text = Click(book, "mnuStatNonParamRhoK")
                   Assert.Equal(10 / 17, Value(text, "Kendall's tau"), 0.000001)
                   Assert.Equal(Math.Sqrt(35 + 64 / 84 + 36 / 1890), Value(text, "Standard error"), 0.000001)
