@@ -2637,6 +2637,11 @@ Public Module STAT
             ' the list is sorted once at the end rather than on every Add.
             .lvwSession.ListViewItemSorter = Nothing
             .lvwSession.Items.Clear()
+            ' Mono's list keeps the item last pressed until the button's release reaches it; a drag or
+            ' a dialog opened by the press takes that release, and a press beside the items of the
+            ' refilled list would reuse the removed item. The list forgets it as a release would.
+            Dim itemArea As Object = GetType(ListView).GetField("item_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(.lvwSession)
+            itemArea?.GetType().GetMethod("ResetMouseState", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(itemArea, Nothing)
 
             If Node Is Nothing Then
                 If .treSession.ActiveNode Is Nothing Then

@@ -180,7 +180,8 @@ Public Class ToolbarTests
 
     ''' <summary>Session explorer: a click on a node's [+] or a right click on a node makes it the one
     ''' selected node and lists its content; a variable dragged from the list onto another sheet's
-    ''' node lands in that sheet; a right click on a listed variable opens its menu, Delete usable.</summary>
+    ''' node lands in that sheet; a right click on the listed variable selected opens its menu,
+    ''' Delete usable.</summary>
     <Fact>
     Public Sub SessionNodeClickSelectsItAloneAndVariableMenuKeepsDelete()
         Dim main As frmMain = Nothing, book As frmBook = Nothing, item As Point
@@ -212,12 +213,40 @@ Public Class ToolbarTests
                   Dim b As Rectangle = main.lvwSession.Items(0).Bounds
                   item = main.lvwSession.PointToScreen(New Point(b.X + 8, b.Y + b.Height \ 2))
               End Sub)
-        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 3", item.X, item.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1 click 3", item.X, item.Y))
         P.Run(Sub()
                   Dim menu As ContextMenuStrip = main.lvwSession.ContextMenuStrip
                   Assert.True(menu.Visible)
                   Assert.True(menu.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "&Delete").Enabled)
                   menu.Close()
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Session list: a sheet dragged with the mouse onto another sheet takes its place and
+    ''' the list is refilled; a press below the items afterwards raises no error.</summary>
+    <Fact>
+    Public Sub SheetDraggedInListThenPressBelowItems()
+        Dim book As frmBook = Nothing, first As Point, last As Point, below As Point
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  book = VST.fMainForm.NewDataBook(True, 3)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetBookNodeFrom(book).Selected = True
+                  Application.DoEvents()
+                  Dim lvw As ListView = VST.fMainForm.lvwSession
+                  first = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Y + 5))
+                  last = lvw.PointToScreen(New Point(20, lvw.Items(2).Bounds.Y + 5))
+                  below = lvw.PointToScreen(New Point(20, lvw.Items(2).Bounds.Bottom + 60))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.5 mouseup 1", first.X, first.Y, first.Y + 8, last.Y))
+        P.Run(Sub() Assert.Equal({"Sheet2", "Sheet1"}, Listed()))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1", below.X, below.Y))
+        P.Run(Sub()
+                  Dim shown As List(Of frmException) = Application.OpenForms.OfType(Of frmException)().ToList
+                  shown.ForEach(Sub(f) f.cmdContinue.PerformClick())
+                  Assert.Empty(shown)
                   book.SetChange(False)
                   book.Close()
               End Sub)
