@@ -2618,6 +2618,16 @@ Public Module STAT
     End Function
 
     ''' <summary>
+    ''' Mono's list keeps the item last pressed, and a box selection begun, until the button's
+    ''' release reaches it; a drag or a dialog opened by the press takes that release. The list's
+    ''' item area is reset as the release would have reset it (.NET's list has no such part).
+    ''' </summary>
+    Friend Sub ResetListMouse(ByVal List As ListView)
+        Dim itemArea As Object = GetType(ListView).GetField("item_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(List)
+        itemArea?.GetType().GetMethod("ResetMouseState", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(itemArea, Nothing)
+    End Sub
+
+    ''' <summary>
     ''' Rebuilds the right-hand list for a tree node, or for the active node when none is given. A
     ''' sheet node lists its columns, a book node its sheets, the data node its books, the graph and
     ''' report nodes their open windows. Does nothing while the pane is hidden.
@@ -2637,11 +2647,8 @@ Public Module STAT
             ' the list is sorted once at the end rather than on every Add.
             .lvwSession.ListViewItemSorter = Nothing
             .lvwSession.Items.Clear()
-            ' Mono's list keeps the item last pressed until the button's release reaches it; a drag or
-            ' a dialog opened by the press takes that release, and a press beside the items of the
-            ' refilled list would reuse the removed item. The list forgets it as a release would.
-            Dim itemArea As Object = GetType(ListView).GetField("item_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(.lvwSession)
-            itemArea?.GetType().GetMethod("ResetMouseState", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(itemArea, Nothing)
+            ' A press beside the items of the refilled list would otherwise reuse a removed item.
+            ResetListMouse(.lvwSession)
 
             If Node Is Nothing Then
                 If .treSession.ActiveNode Is Nothing Then

@@ -88,6 +88,7 @@ Partial Public Class frmMain
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             If Not m_SessionTag Is Nothing Then
                 lvwSession.DoDragDrop(m_SessionTag, DragDropEffects.All)
+                STAT.ResetListMouse(lvwSession)
             End If
         End If
     End Sub
