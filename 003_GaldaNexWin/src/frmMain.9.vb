@@ -94,14 +94,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lvwSession_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwSession.MouseDown
-        ' A double click is detected here through the click count. It is routed through the
-        ' toolbar handler as if the matching menu tool had been clicked. Any Form tag is tested
-        ' before Sheet.
         ' Under Mono a press on the list doesn't always give it the focus back from a document (the
         ' focus gives the list its tools), and the list starts an edit on any press of a selected
         ' item: a right press opens its menu, and the release gives the edit back.
         lvwSession.Focus()
         If e.Button = MouseButtons.Right Then lvwSession.LabelEdit = False
+        ' A double click is detected here through the click count. It is routed through the
+        ' toolbar handler as if the matching menu tool had been clicked. Any Form tag is tested
+        ' before Sheet.
         If e.Clicks = 2 Then
             Dim arg As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs
             If TypeOf m_SessionTag Is Form Then
