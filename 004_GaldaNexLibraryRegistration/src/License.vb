@@ -86,13 +86,10 @@ Public Class License
     End Function
 
     ''' <summary>
-    ''' Every key is refused: no valid key exists. The exception's Comment tells the user why.
+    ''' Every key is refused (False): no valid key exists, so nothing is registered or stored.
     ''' </summary>
     Public Function Activate(ByVal userName As String, ByVal companyName As String, ByVal cdKey As String) As Boolean
-        Throw New RegistrationException( _
-            "Registration key refused for " & ProductName & " " & EditionTitle & ".", _
-            "This copy of " & ProductName & " accepts no registration key, so the key was not registered." & _
-            ControlChars.CrLf & "It runs as an evaluation limited to " & EvaluationDays.ToString & " days.")
+        Return False
     End Function
 
     Public Property IsTrial() As Boolean

@@ -25,7 +25,7 @@ Public Class MainWindowTests
     End Property
 
     ''' <summary>A click on the main window's tool Key (menu item or toolbar button).</summary>
-    Private Shared Sub Click(ByVal Key As String)
+    Friend Shared Sub Click(ByVal Key As String)
         Dim m As MethodInfo = GetType(frmMain).GetMethod("tlbManager_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance)
         m.Invoke(Main, New Object() {Main.tlbManager, New ToolClickEventArgs(Main.tlbManager.Tools(Key), Nothing)})
     End Sub
@@ -34,7 +34,7 @@ Public Class MainWindowTests
     ''' While it lives, answers every message box (MsgBox) with the button of the given result and
     ''' counts them.
     ''' </summary>
-    Private NotInheritable Class MessageAnswer
+    Friend NotInheritable Class MessageAnswer
         Implements IDisposable
         Public Count As Integer
         Public ReadOnly Texts As New List(Of String)

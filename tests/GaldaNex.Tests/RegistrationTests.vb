@@ -1,5 +1,6 @@
 Imports Microsoft.Win32
 Imports Xunit
+Imports GaldaNex.Win
 Imports GaldaNex.Library.Registration
 Imports GaldaNex.Library.Registration.CODE
 
@@ -59,9 +60,7 @@ Public Class RegistrationTests
     Public Sub KeyIsRefusedAndLicenseStaysTrial()
         Dim lic As License = StartLicense(VSTEdition.Entreprise)
 
-        Dim ex As RegistrationException = Assert.Throws(Of RegistrationException)( _
-            Function() lic.Activate("Jane Doe", "Example Ltd", "ABCD-EFGH-IJKL-MNOP"))
-        Assert.False(String.IsNullOrEmpty(ex.Comment))
+        Assert.False(lic.Activate("Jane Doe", "Example Ltd", "ABCD-EFGH-IJKL-MNOP"))
 
         Assert.True(lic.IsTrial)
         Assert.Equal("", lic.Registration.RegCode)
@@ -70,12 +69,6 @@ Public Class RegistrationTests
         Dim nextStart As License = StartLicense(VSTEdition.Entreprise)
         Assert.True(nextStart.IsTrial)
         Assert.Equal("", nextStart.Registration.UserName)
-
-        ' The other licences frmRegister tries after a refusal refuse the key too.
-        Assert.Throws(Of RegistrationException)( _
-            Function() StartLicense(VSTEdition.Pro).Activate("Jane Doe", "Example Ltd", "ABCD-EFGH-IJKL-MNOP"))
-        Assert.Throws(Of RegistrationException)( _
-            Function() New License(VSTRelease.BuyNow, VSTEdition.Standard).Activate("Jane Doe", "Example Ltd", "ABCD-EFGH-IJKL-MNOP"))
     End Sub
 
     <Fact>
@@ -88,10 +81,69 @@ Public Class RegistrationTests
         End Using
 
         Assert.True(StartLicense(VSTEdition.Entreprise).Expired)
-        ' A trial made now for another edition (as LicenseCheck does for Suite, frmRegister for
-        ' Pro and Advanced) does not start the evaluation again.
+        ' A trial made now for another edition (as LicenseCheck does for Suite) does not start
+        ' the evaluation again.
         Assert.True(StartLicense(VSTEdition.Suite).Expired)
         Assert.True(StartLicense(VSTEdition.Advanced).Expired)
+    End Sub
+
+End Class
+
+''' <summary>Help > Register in the running program, its licence key (License.KeyPath) the fixture's.</summary>
+<Collection("Program")>
+Public Class RegisterDialogTests
+    Private ReadOnly P As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        P = fixture
+    End Sub
+
+    <Fact>
+    Public Sub RefusedKeyKeepsExpiredLicenseAndEdition()
+        P.Run(Sub()
+                  Dim savedEdition As VSTEdition = VST.CurrentEdition
+                  Dim savedLicense As License = VST.CurrentLicense
+                  Dim saved As Object
+                  Using root As RegistryKey = Registry.CurrentUser.OpenSubKey(License.KeyPath, True)
+                      saved = root.GetValue("Evaluation")
+                      root.SetValue("Evaluation", Date.UtcNow.AddDays(-(License.EvaluationDays + 1)).ToString("o", Globalization.CultureInfo.InvariantCulture))
+                  End Using
+                  ' The editions whose licence is stored.
+                  Dim stored = Function()
+                                   Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(License.KeyPath & "\" & VST.CurrentRelease.ToString)
+                                       Return String.Join(",", key.GetSubKeyNames)
+                                   End Using
+                               End Function
+                  Try
+                      Dim expired As New License(VST.CurrentRelease, VST.CurrentEdition)
+                      Assert.True(expired.Load)
+                      VST.CurrentLicense = expired
+                      Dim before As String = stored()
+                      Dim texts As List(Of String) = Nothing
+                      ProgramFixture.Answer(Of frmRegister)(Sub(f)
+                                                                f.txtCDKey.Text = "ABCD-EFGH-IJKL-MNOP"
+                                                                f.chkSendRegistration.Checked = False
+                                                                Using answer As New MainWindowTests.MessageAnswer(DialogResult.OK)
+                                                                    f.cmdFinish.PerformClick()
+                                                                    Application.DoEvents()
+                                                                    texts = answer.Texts
+                                                                End Using
+                                                                f.Close()
+                                                            End Sub)
+                      MainWindowTests.Click("mnuHelpRegister")
+                      Assert.Equal(New String() {VST.mainres.GetString("license.invalid")}, texts)
+                      Assert.Same(expired, VST.CurrentLicense)
+                      Assert.True(VST.CurrentLicense.Expired)
+                      Assert.Equal(savedEdition, VST.CurrentEdition)
+                      Assert.Equal(before, stored())
+                  Finally
+                      Using root As RegistryKey = Registry.CurrentUser.OpenSubKey(License.KeyPath, True)
+                          root.SetValue("Evaluation", saved)
+                      End Using
+                      VST.CurrentEdition = savedEdition
+                      VST.CurrentLicense = savedLicense
+                  End Try
+              End Sub)
     End Sub
 
 End Class
