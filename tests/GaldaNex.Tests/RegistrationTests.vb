@@ -7,9 +7,10 @@ Imports GaldaNex.Library.Registration.CODE
 ''' <summary>
 ''' The licence check of the registration library. Every test keeps its licences in a throwaway
 ''' key under HKEY_CURRENT_USER\Software\GaldaNex.Tests (License.KeyPath) and deletes it after, so
-''' the user's own licence and settings are never touched.
+''' the user's own licence and settings are never touched. License.KeyPath is shared with the running
+''' program, so these tests run in its collection, never beside its tests.
 ''' </summary>
-<Collection("Registry licence")>
+<Collection("Program")>
 Public Class RegistrationTests
     Implements IDisposable
 
