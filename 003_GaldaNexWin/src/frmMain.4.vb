@@ -279,10 +279,12 @@ Partial Public Class frmMain
         Dim item As ListToolItem
 
         ' This copies the earlier entries back by key and text, so the recent-file list survives a
-        ' culture switch.
-        For Each item In items
-            lst.ListToolItems.Add(item.Key, item.Text)
-        Next
+        ' culture switch. A reload that kept the tool kept its entries too.
+        If lst.ListToolItems IsNot items Then
+            For Each item In items
+                lst.ListToolItems.Add(item.Key, item.Text)
+            Next
+        End If
 
     End Function
 

@@ -81,7 +81,7 @@ Partial Public Class frmMain
                         mMessage = ""
                         ' The mail body is URL-encoded: "%0d" breaks a line and "%20" is a space.
                         ' GetUserInfo gets the same line break as its separator.
-                        mMessage = mMessage & "Subscribe bug" & "%0d"
+                        mMessage = mMessage & "GaldaNex%20bug%20report" & "%0d"
                         mMessage = mMessage & GetUserInfo("%0d") & "%0d"
                         mMessage = mMessage & "Comments:" & "%20"
                         OpenAddress("mailto:bug@product.example?subject=Bug%20Report&body=" & mMessage)
@@ -423,7 +423,7 @@ Partial Public Class frmMain
                         OpenAddress("mailto:news@product.example?subject=" & mMail)
                     Case "mnuHelpFeedback"
                         mMessage = ""
-                        mMessage = mMessage & "Subscribe feedback" & "%0d"
+                        mMessage = mMessage & "GaldaNex%20feedback" & "%0d"
                         mMessage = mMessage & "Comments:" & "%20"
                         OpenAddress("mailto:info@product.example?subject=Feedback&body=" & mMessage)
                     Case "mnuHelpCheckLatestVersion"

@@ -335,6 +335,8 @@ Partial Public Class frmParamTTestTwo
 
                     s1(0) = cboSample1.SelectedItem.ToString
                     s1(1) = cboSample2.SelectedItem.ToString
+                    ' The factor names the box plot's groups: "Box plot of y by g".
+                    s2 = CType(lstFactor.Items(0), Variable).ColumnLabel
 
                     For k = 0 To svBook.GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
                         myObject = svBook.GetValue(k, i)

@@ -37,6 +37,8 @@ Partial Public Class frmParamTTestTwo
     Friend WithEvents chkIrrelevant As System.Windows.Forms.CheckBox
     Friend WithEvents cboSample1 As System.Windows.Forms.ComboBox
     Friend WithEvents cboSample2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSample1 As System.Windows.Forms.Label
+    Friend WithEvents lblSample2 As System.Windows.Forms.Label
     Friend WithEvents tbpReport As System.Windows.Forms.TabPage
     Friend WithEvents exbReport As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
     Friend WithEvents grpTitle As System.Windows.Forms.GroupBox

@@ -266,12 +266,15 @@ Public Class DataBookTests
     Public Sub FilePropertiesEditSummary()
         P.Run(Sub()
                   Dim book As frmBook = NewBook()
+                  Dim title As String = Nothing
                   ProgramFixture.Answer(Of frmFileProperty)(Sub(f)
+                                                                title = f.Text
                                                                 f.txtTitle.Text = "Survey"
                                                                 f.txtAuthor.Text = "Ann"
                                                                 f.cmdOK.PerformClick()
                                                             End Sub)
                   Click(book, "mnuFileProperties")
+                  Assert.Equal(IO.Path.GetFileName(book.FileName) & " Properties", title)
                   Assert.Equal("Survey", book.Summary.Title)
                   Assert.Equal("Ann", book.Summary.Author)
                   Discard(book)

@@ -447,6 +447,61 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Dialogs as they open read in order, their controls inside their frames: the two-sample t test
+    ''' by factor has sample 1 first, each box beside its caption; Rank's Column caption stands beside
+    ''' the column box; Zoom lists 25% to 200% downwards; the Formula dialog's operator buttons are of
+    ''' one size.
+    ''' </summary>
+    <Fact>
+    Public Sub DialogLayoutsReadInOrder()
+        Dim faults As New List(Of String)
+        Dim beside = Sub(caption As Control, box As Control)
+                         If caption.Right > box.Left OrElse Math.Abs(caption.Top - box.Top) >= box.Height Then faults.Add(caption.Text & " not beside " & box.Name)
+                     End Sub
+        Dim inside = Sub(frame As Control)
+                         For Each c As Control In frame.Controls
+                             If Not frame.ClientRectangle.Contains(c.Bounds) Then faults.Add(c.Name & " outside " & frame.Name)
+                         Next
+                     End Sub
+        Dim samples As String() = Nothing, zooms As String() = Nothing, sizes As Integer
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({2.0, 1.0}, {4.0, 2.0})
+                  ProgramFixture.Answer(Of frmParamTTestTwo)(Sub(f)
+                                                                 samples = {f.lblSample1.Text, f.lblSample2.Text, CStr(f.cboSample1.Top < f.cboSample2.Top)}
+                                                                 beside(f.lblSample1, f.cboSample1)
+                                                                 beside(f.lblSample2, f.cboSample2)
+                                                                 inside(f.grpFactor)
+                                                                 f.Close()
+                                                             End Sub)
+                  Click(book, "mnuStatTTestTwo")
+                  ProgramFixture.Answer(Of frmSheetRank)(Sub(f)
+                                                             beside(f.lblColumn, f.cboFromColumn)
+                                                             inside(f.grpSource)
+                                                             inside(f)
+                                                             f.Close()
+                                                         End Sub)
+                  Click(book, "mnuDataRank")
+                  ProgramFixture.Answer(Of frmZoom)(Sub(f)
+                                                        zooms = f.grpZoom.Controls.OfType(Of RadioButton).Where(Function(o) o.Text.EndsWith("%")).OrderBy(Function(o) o.Top).Select(Function(o) o.Text).ToArray
+                                                        inside(f.grpZoom)
+                                                        inside(f)
+                                                        f.Close()
+                                                    End Sub)
+                  Click(book, "mnuViewZoom")
+                  ProgramFixture.Answer(Of frmFormula)(Sub(f)
+                                                           sizes = f.Controls.OfType(Of Button).Where(Function(b) b.Name.StartsWith("cmdOperator")).Select(Function(b) b.Size).Distinct.Count
+                                                           inside(f)
+                                                           f.Close()
+                                                       End Sub)
+                  Click(book, "mnuDataFormula")
+              End Sub)
+        Assert.Equal({"Sample 1", "Sample 2", "True"}, samples)
+        Assert.Equal({"25%", "50%", "75%", "100%", "125%", "150%", "200%"}, zooms)
+        Assert.Equal(1, sizes)
+        Assert.True(faults.Count = 0, String.Join(Environment.NewLine, faults))
+    End Sub
+
     ''' <summary>Closes the message box the next step shows (as its OK would).</summary>
     Private Shared Sub CloseMessageBox()
         Dim tmr As New Timer With {.Interval = 50}

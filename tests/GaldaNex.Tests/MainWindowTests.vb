@@ -215,13 +215,17 @@ Public Class MainWindowTests
 
     ''' <summary>
     ''' What a new user reads: no form shows a designer placeholder ("Group box 2", "Label 1") or a caption
-    ''' made from its control's name ("Hyp left sided", "Chart type 2"), the
+    ''' made from its control's name ("Hyp left sided", "Chart type 2") or a title made from its class
+    ''' name ("Summary desc", "Non param rho k"), nor the main window a session list header or pane
+    ''' title made from its key ("Clh author text", "Dock session"), the
     ''' evaluation notice says what the evaluation is, and the session tree's roots and a new
     ''' book's sheets have names.
     ''' </summary>
     <Fact>
     Public Sub CaptionsReadAsTheProgramsOwnWords()
         Dim placeholders As New List(Of String)
+        Dim keyEcho As String = "^((Group box|Label) \d+|Hyp (left|right|two) sided|Type (inv )?[CP]DF|Stat (cramer|phi)|Print [ij] (main|supp)|[IJ] (pal|sup)|Format (num|tab)|Tab (clear|set)|Save res (jack|student)|Gpb view|Zoom custoom|Operator \w+|Out histo|" &
+            "(Summary|Param t test|Non param|Contingency|Regression|Chi 2|Cluster) [a-z].*|Sheet (merge|move|paste|rank|split|subset|transpose)|Multivariate [A-Z]+|\w+ property|Data base( table)?|Clh \w+ text|Dock [\w ]+)$"
         P.Run(Sub()
                   CloseDocuments()
                   For Each t As Type In GetType(frmMain).Assembly.GetTypes
@@ -231,12 +235,19 @@ Public Class MainWindowTests
                           Dim controls As New Stack(Of Control)({f})
                           Do While controls.Count > 0
                               Dim c As Control = controls.Pop
-                              If Text.RegularExpressions.Regex.IsMatch(c.Text, "^((Group box|Label) \d+|Hyp (left|right|two) sided|Type (inv )?[CP]DF|Stat (cramer|phi)|Print [ij] (main|supp)|[IJ] (pal|sup)|Format (num|tab)|Tab (clear|set)|Save res (jack|student)|Gpb view|Zoom custoom|Operator \w+|Out histo)$") Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
+                              If Text.RegularExpressions.Regex.IsMatch(c.Text, keyEcho) Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
                               For Each child As Control In c.Controls
                                   controls.Push(child)
                               Next
                           Loop
                       End Using
+                  Next
+                  ' The main window takes its texts from its resources when the language changes in Options.
+                  Main.UpdateCulture()
+                  For Each header As String In {Main.clhName.Text, Main.clhIndex.Text, Main.clhType.Text, Main.clhSize.Text, Main.clhCreated.Text, Main.clhModified.Text,
+                                                Main.clhTitle.Text, Main.clhSubject.Text, Main.clhAuthor.Text, Main.clhCategory.Text, Main.clhKeyword.Text, Main.clhComment.Text}.Concat(
+                                                Main.dockManager.ControlPanes.Select(Function(pane) pane.Text))
+                      If Text.RegularExpressions.Regex.IsMatch(header, keyEcho) Then placeholders.Add("frmMain: " & header)
                   Next
                   Using wizard As New frmChartWizard
                       Assert.Equal("XY (scatter)", wizard.lvwChartType.Items(1).Text)
@@ -315,6 +326,12 @@ Public Class MainWindowTests
                       mru.SelectedItem = mru.ListToolItems.Cast(Of ListToolItem).First(Function(i) i.Key = closed)
                       Click("mnuFileMRUList")
                       Assert.Equal(n, Main.MdiChildren.Length)
+                      ' A file of a type the program does not know is refused in a sentence.
+                      File.WriteAllText(Path.Combine(dir, "notes.abc"), "?")
+                      Using answer As New MessageAnswer(DialogResult.OK)
+                          Assert.Null(Main.OpenDocument(Path.Combine(dir, "notes.abc")))
+                          Assert.Equal({"This file type is not supported."}, answer.Texts)
+                      End Using
                       CloseDocuments()
                   End Sub)
         Finally
@@ -423,15 +440,17 @@ Public Class MainWindowTests
             P.Run(Sub()
                       Click("mnuHelpWebHome")
                       Click("mnuHelpBug")
+                      Click("mnuHelpFeedback")
                   End Sub)
             Dim lines As String() = {}
             For i As Integer = 1 To 50
                 If File.Exists(written) Then lines = File.ReadAllLines(written)
-                If lines.Length = 2 Then Exit For
+                If lines.Length = 3 Then Exit For
                 Threading.Thread.Sleep(100)
             Next
             Assert.Contains("http://www.product.example/", lines)
-            Assert.Contains(lines, Function(l) l.StartsWith("mailto:bug@product.example?subject=Bug%20Report&body=Subscribe bug%0d"))
+            Assert.Contains(lines, Function(l) l.StartsWith("mailto:bug@product.example?subject=Bug%20Report&body=GaldaNex%20bug%20report%0d"))
+            Assert.Contains("mailto:info@product.example?subject=Feedback&body=GaldaNex%20feedback%0dComments:%20", lines)
         Finally
             Environment.SetEnvironmentVariable("PATH", savedPath)
         End Try
@@ -480,6 +499,7 @@ Public Class MainWindowTests
                                  "PinFormattedData", "SetDefaultTabStop", "ActivateChangedDocument", "MDIList", "Append2Log",
                                  "AutoAddColumn", "ChartTipValue", "ChartTipName", "ChartMousePointerCross", "ResetPointChart"}
         Dim opt = Function(n As String) GetType(VST).GetField("opt" & n)
+        Dim events As String() = Nothing
         P.Run(Sub()
                   Dim before As Dictionary(Of String, Object) = names.Concat({"MaxMRUItems", "BadModalities", "VSTStart"}).ToDictionary(Function(n) n, Function(n) opt(n).GetValue(Nothing))
                   Try
@@ -491,9 +511,11 @@ Public Class MainWindowTests
                                                                f.txtMaxMRUItems.Text = "7"
                                                                f.rdbNonValidLevelBeep.Checked = True
                                                                f.cboVSTStart.SelectedIndex = 0
+                                                               events = f.lstEvent.Items.Cast(Of Object).Select(Function(i) f.lstEvent.GetItemText(i)).ToArray
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                       Click("mnuToolsOption")
+                      Assert.Equal({"New message", "Value not a factor level", "Factor level added", "New row", "Locked cell", "New report", "Reading aloud: new row", "Page break reached"}, events)
                       Dim chosen As Object = VST.optVSTStart
                       For Each n As String In names
                           Assert.True(CBool(opt(n).GetValue(Nothing)) = Not CBool(before(n)), n)

@@ -90,9 +90,16 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub DescriptiveStatistics()
         ' 2,4,4,4,5,5,7,9: n 8, mean 5, s² = 32/7 = 4.5714, s = 2.1381; 95% CI 5 ± t(7) s/√8.
-        Dim shown As List(Of Form) = Nothing
+        ' OK with no variable picked first says so in a sentence.
+        Dim shown As List(Of Form) = Nothing, said As String = Nothing
         Dim rpt As String = RunJob(Of frmSummaryDesc)("mnuStatSummaryDesc", {"X"}, {Data},
             Sub(f)
+                ProgramFixture.AnswerForm(Function(m) m.GetType.Name = "MessageBoxForm",
+                                          Sub(m)
+                                              said = CStr(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
+                                              m.Controls.OfType(Of Button).First.PerformClick()
+                                          End Sub)
+                f.cmdOK.PerformClick()
                 Pick(f.lstVariable, f.cmdInsertData, "X")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
                 Check(f.lstStatistic, STAT.CommonStatistic.N, STAT.CommonStatistic.MEAN, STAT.CommonStatistic.STDDEV, STAT.CommonStatistic.VAR, STAT.CommonStatistic.MEDIAN)
@@ -104,6 +111,9 @@ Public Class StatSummaryTests
         Assert.Equal(2.1381, Value(rpt, "Standard deviation"))
         Assert.Equal(4.5714, Value(rpt, "Variance"))
         Assert.Equal(4.5, Value(rpt, "Median"))
+        Assert.Equal("Select at least one variable or sheet.", said)
+        ' The report is headed by the command's name as the Statistics menu gives it.
+        Assert.Contains(">>>>>>>>>>>>>>>>  DESCRIPTIVE STATISTICS  <<<<<<<<<<<<<<<<", rpt)
         ' The error bar is the 95% interval: t(0.975; 7) = 2.364624 (table) gives 5 ± 1.78749.
         Dim bar As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal(5 - 1.78749, CDbl(bar.Y(0)), 4)
@@ -296,7 +306,7 @@ Public Class StatSummaryTests
         ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
         ' = 1.0801, t = -2.7775 on 6 df, two-sided p = 0.0321; t(0.975; 6) = 2.4469 (table), 95% CI
         ' -3 ± 2.6430 leaves 0 out: the alternative is accepted at 5%.
-        Dim shown As List(Of Form) = Nothing
+        Dim shown As List(Of Form) = Nothing, orientations As String() = Nothing
         Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
                 f.exbData.Groups("egpFactor").Selected = True
@@ -305,6 +315,8 @@ Public Class StatSummaryTests
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
                 f.chkEqualVariance.Checked = True
                 f.chkErrorBar.Checked = True
+                f.chkBoxplot.Checked = True
+                orientations = f.cboOrientation.Items.Cast(Of Object).Select(Function(i) f.cboOrientation.GetItemText(i)).ToArray
                 f.cmdOK.PerformClick()
             End Sub, shown)
         Assert.Equal({3.5, 6.5}, {Value(rpt, "Mean"), Value(rpt, "Mean", 1)})
@@ -316,7 +328,10 @@ Public Class StatSummaryTests
         Assert.Equal(2.4469, Value(rpt, "Critical t"))
         Assert.Equal({-5.643, -0.357}, {Value(rpt, "Lower 95% confidence interval"), Value(rpt, "Upper 95% confidence interval")})
         Assert.Contains(VST.mainres.GetString("test.conclusion.accept"), rpt)
-        Assert.Single(shown.OfType(Of frmChart))
+        ' The charts' texts read as words joined to the names: box plot title and axis, error bars'
+        ' title (none) and axis.
+        Assert.Equal({"Box plot of Y by G|Y", "|95% confidence interval of Y"}, shown.OfType(Of frmChart).Select(Function(c) c.chtChart.Header.Text & "|" & c.chtChart.ChartArea.AxisY.Text).OrderBy(Function(t) t, StringComparer.Ordinal))
+        Assert.Equal({"Vertical", "Horizontal"}, orientations)
     End Sub
 
     <Fact>
