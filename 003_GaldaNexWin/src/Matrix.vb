@@ -465,7 +465,8 @@ Module Matrix
         ' scale.
         Tolerance = EPSILON * Critere / Norm
         ' MaxIte is the number of column pairs, 6 for N = 4. Any rotation resets Ite, so the loop
-        ' ends only after that many consecutive pairs need none.
+        ' ends only after that many consecutive pairs need none; with N = 1 there is no pair and
+        ' one pass ends it.
         MaxIte = CInt(N * (N - 1) / 2)
         Ite = MaxIte
         Do
@@ -515,7 +516,7 @@ Module Matrix
                     End If
                 Next
             Next
-        Loop
+        Loop Until Ite <= 0
 
         ' Each EValues(j) is column j's length after rotation.
         For j = 0 To N - 1

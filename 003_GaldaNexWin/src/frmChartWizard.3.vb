@@ -453,7 +453,9 @@ Partial Public Class frmChartWizard
                 .Items(I).Text = " "
             Next
             ' This selection raises lvwChartSubType_SelectedIndexChanged, which redraws the
-            ' preview for the new type.
+            ' preview for the new type. The first slot is unselected first, so the event is
+            ' raised also when it was selected for the previous type.
+            .Items(0).Selected = False
             .Items(0).Selected = True
         End With
     End Sub

@@ -558,31 +558,35 @@ Partial Public Class frmNonParamSign
                     ' In exact mode the reported statistic is the count of positive differences.
                     strTempReport &= VST.mainres.GetString("test.stat.z") & vbTab & lngDelta1PlusDelta2 & vbCrLf
                     ' Exact mode uses Binomial(n, 0.5), with n counting only nonzero differences.
-                    ' The CDF is taken at n - max(plus, minus), which by the symmetry of p = 0.5 is
-                    ' the smaller tail, as in the normal approximation below. Example: n 10, plus 8
-                    ' gives CDF(2) = 56/1024, about 0.0547.
+                    ' Two-sided takes the CDF at n - max(plus, minus), which by the symmetry of
+                    ' p = 0.5 is the smaller tail (doubled below). Example: n 10, plus 8 gives
+                    ' CDF(2) = 56/1024, about 0.0547. Left-sided is P(X <= plus) and right-sided
+                    ' P(X >= plus), which by the same symmetry is the CDF at minus.
                     dblPValue = CDbl(cMath.BinomialCDF(lngActual - Math.Max(lngDelta1MinusDelta2, lngDelta1PlusDelta2), lngActual, 0.5))
+                    If alttail = AlternativeHypothesis.LeftSided Then dblPValue = CDbl(cMath.BinomialCDF(lngDelta1PlusDelta2, lngActual, 0.5))
+                    If alttail = AlternativeHypothesis.RightSided Then dblPValue = CDbl(cMath.BinomialCDF(lngDelta1MinusDelta2, lngActual, 0.5))
                     strTempReport &= "Distribution" & vbTab & VST.mainres.GetString("test.exact") & vbCrLf
                 Else
                     ' Normal approximation with ties dropped: z = -(max(plus, minus) - c - n/2) /
                     ' sqrt(n/4), where n = plus + minus and c is 0.5 with continuity correction,
                     ' else 0. Example: plus 12, minus 4, no correction gives n 16, z = -(12 - 8) /
-                    ' 2 = -2. The sign is forced negative, so the lower tail below holds the
-                    ' smaller tail area. With n = 0 the divisor is zero, and Double division
-                    ' yields NaN or infinity rather than an exception.
+                    ' 2 = -2, then signed as plus - minus: +2. As in the Wilcoxon tests, right-sided
+                    ' takes the upper tail of z, left-sided the lower, two-sided the smaller
+                    ' (doubled below). With n = 0 the divisor is zero, and Double division yields
+                    ' NaN or infinity rather than an exception.
                     dblValue1 = -(Math.Max(lngDelta1MinusDelta2, lngDelta1PlusDelta2) - CDbl(IIf(chkContinuity.Checked, 0.5, 0)) - 0.5 * (lngDelta1PlusDelta2 + lngDelta1MinusDelta2)) / Math.Sqrt((lngDelta1PlusDelta2 + lngDelta1MinusDelta2) * 0.5 * 0.5)
+                    If lngDelta1PlusDelta2 > lngDelta1MinusDelta2 Then dblValue1 = -dblValue1
                     dblPValue = CDbl(cMath.NormalCDF(-Math.Abs(dblValue1), 0, 1))
+                    If alttail = AlternativeHypothesis.LeftSided Then dblPValue = CDbl(cMath.NormalCDF(dblValue1, 0, 1))
+                    If alttail = AlternativeHypothesis.RightSided Then dblPValue = CDbl(cMath.NormalCDF(-dblValue1, 0, 1))
                     strTempReport &= VST.mainres.GetString("test.stat.z") & vbTab & FormatNumber(dblValue1, lngDecimal, lngLeadingZero, lngNegativeNumbers, lngGroupDigits) & vbCrLf
                     strTempReport &= "Distribution" & vbTab & VST.mainres.GetString("test.approx.normal") & vbCrLf
                 End If
 
-                ' The one-tail probability from above is doubled for two-sided and complemented
-                ' for right-sided. Left-sided keeps it unchanged.
+                ' The smaller tail from above is doubled for two-sided; one-sided keeps its tail.
                 Select Case alttail
                     Case AlternativeHypothesis.TwoSided
                         dblPValue = 2 * dblPValue
-                    Case AlternativeHypothesis.RightSided
-                        dblPValue = 1 - dblPValue
                 End Select
 
                 'Kết luận về giả thuyết có bị loại bỏ hay không ?

@@ -105,6 +105,22 @@ Public Class MultivariateChartTests
     End Sub
 
     <Fact>
+    Public Sub PrincipalComponentsOfOneVariable()
+        P.Run(Sub()
+                  ' A alone in Active: its correlation matrix (1) has the one eigenvalue 1, 100 %.
+                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {4, 4}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 1)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Assert.Contains("    1 | 1.000000 | 1.0000 | 1.0000 |", ReportText())
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OlderPrincipalComponentDialog()
         P.Run(Sub()
                   ' x = 5 + a, y = 10 + 3a + 4b, z = 2 + c, with a = (1,-1,1,-1,0,0),
@@ -553,10 +569,12 @@ Public Class MultivariateChartTests
                   ' Scatter, X = A (1, 2, 3), Y = C (10, 20, 40): the points lie at x = 1, 2, 3 on the axis
                   ' titled A and at y = 10, 20, 40.
                   Dim book As frmBook = NewBook({New Object() {1, 5, 10}, New Object() {2, 6, 20}, New Object() {3, 7, 40}})
-                  Dim xTitle As String = Nothing
+                  Dim xTitle As String = Nothing, subtype As String = Nothing
                   ProgramFixture.Answer(Of frmChartWizard)(
                       Sub(f)
+                          ' Chosen as the arrow keys do (no click): its first subtype is taken.
                           f.lvwChartType.Items.Cast(Of ListViewItem).First(Function(i) i.ImageIndex = 1).Selected = True
+                          subtype = f.lblChartSubTypeLabel.Text
                           f.cmdNext.PerformClick()
                           f.cboXAxisXY.SelectedIndex = 0
                           f.cboYAxisXY.SelectedIndex = 2
@@ -565,8 +583,10 @@ Public Class MultivariateChartTests
                       End Sub)
                   Click(book, "mnuChartWizard")
                   Dim chart As C1.Win.C1Chart.C1Chart = Charts.Last.chtChart
+                  Assert.Equal("Markers only", subtype)
                   Assert.Equal(xTitle, chart.ChartArea.AxisX.Text)
                   With chart.ChartGroups(0).ChartData.SeriesList(0)
+                      Assert.Equal(C1.Win.C1Chart.LinePatternEnum.None, .LineStyle.Pattern)
                       Assert.Equal({1.0, 2, 3}, Enumerable.Range(0, .X.Length).Select(Function(i) CDbl(.X(i))))
                       Assert.Equal({10.0, 20, 40}, Enumerable.Range(0, .Y.Length).Select(Function(i) CDbl(.Y(i))))
                   End With

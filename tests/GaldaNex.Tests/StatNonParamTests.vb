@@ -87,6 +87,37 @@ Public Class StatNonParamTests
     End Sub
 
     <Fact>
+    Public Sub SignTestOneSidedFollowsTheDifferences()
+        P.Run(Sub()
+                  ' Variable 1 - variable 2 > 0 in 10 of 11 pairs, as the Wilcoxon tests read a side.
+                  Dim exact As Boolean
+                  Dim answer As Action(Of frmNonParamSign) = Sub(f)
+                                                                 f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                 f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                 Take(f.lstVariable, f.cmdInsertVariable1)
+                                                                 Take(f.lstVariable, f.cmdInsertVariable2)
+                                                                 f.chkExact.Checked = exact
+                                                                 f.rdbHypRightSided.Checked = Not exact
+                                                                 f.rdbHypLeftSided.Checked = exact
+                                                                 f.cmdOK.PerformClick()
+                                                             End Sub
+                  Dim book As frmBook = NewBook({3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 9}, {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11})
+                  ' Right-sided, normal with continuity: z = (10 - 0.5 - 5.5) / sqrt(11 / 4), upper tail 0.00793.
+                  ProgramFixture.Answer(answer)
+                  Dim text As String = Click(book, "mnuStatNonParamSign")
+                  Assert.Equal(4 / Math.Sqrt(2.75), Value(text, "z statistic"), 5)
+                  Assert.Equal(0.0079307, Value(text, "P value"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is rejected", text)
+                  ' Left-sided, exact: P(X <= 10) = 1 - 1 / 2048.
+                  exact = True
+                  ProgramFixture.Answer(answer)
+                  text = Click(book, "mnuStatNonParamSign")
+                  Assert.Equal(1 - 1 / 2048, Value(text, "P value"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & "The null hypothesis is accepted", text)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WilcoxonOneSample()
         P.Run(Sub()
                   ' Against 9.5: |d| 2.5 1.5 3.5 4.5 1.5 2.5 5.5 6.5 0.5 3.5, ranks with ties 4.5 2.5 6.5 8 2.5 4.5 9 10 1 6.5;
