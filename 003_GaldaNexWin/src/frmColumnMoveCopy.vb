@@ -150,7 +150,7 @@ Public Class frmColumnMoveCopy
                 If bResult = False Then Exit Sub
 
             Case DataEffects.Transpose
-                bResult = fntTranspose
+                bResult = fntTranspose(bNewSheet)
                 If bResult = False Then Exit Sub
 
             Case DataEffects.Stack
@@ -187,7 +187,7 @@ Public Class frmColumnMoveCopy
     ''' filled row, "0" writes into the column header, other text is matched against row header
     ''' labels.
     ''' </summary>
-    Private Function fntTranspose() As Boolean
+    Private Function fntTranspose(ByVal bNewSheet As Boolean) As Boolean
         Dim v1 As Variable
         Dim sText As String
         Dim cCol As Spread.Column
@@ -211,10 +211,15 @@ Public Class frmColumnMoveCopy
 
             'preparing for the move
             With m_toSheetView
-                ' Sizes the destination to the transposed shape, e.g. 5 filled columns by 30
-                ' filled rows give 5 rows and 30 columns.
-                .RowCount = fromSheetView.NonEmptyColumnCount
-                .ColumnCount = fromSheetView.NonEmptyRowCount
+                ' Sizes a new destination sheet to the transposed shape, e.g. 5 filled columns by
+                ' 30 filled rows give 5 rows and 30 columns; an existing sheet keeps its rows and
+                ' columns, and gets the columns the transposed rows need.
+                If bNewSheet Then
+                    .RowCount = fromSheetView.NonEmptyColumnCount
+                    .ColumnCount = fromSheetView.NonEmptyRowCount
+                Else
+                    .ColumnCount = Math.Max(.ColumnCount, fromSheetView.NonEmptyRowCount)
+                End If
             End With
 
             bOverwrite = chkOverwrite.Checked

@@ -22,9 +22,11 @@ Public Class frmGoto
             With CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
 
                 If cboColumn.SelectedIndex = -1 Then
-                    ' No list item is selected, so the typed text is used. Val reads only its
-                    ' leading number, so text with no number gives index 0.
-                    .ActiveColumnIndex = CInt(Val(cboColumn.Text))
+                    ' A typed column is read as the list shows it: a column's label (its letter when
+                    ' it has none), or else a column number counted from 1; text that is neither
+                    ' gives the first column.
+                    Dim listed As Integer = cboColumn.Items.Cast(Of Variable).ToList.FindIndex(Function(v) String.Equals(v.Column.Label, cboColumn.Text.Trim, StringComparison.OrdinalIgnoreCase))
+                    .ActiveColumnIndex = If(listed >= 0, listed, Math.Max(CInt(Val(cboColumn.Text)) - 1, 0))
                 Else
                     ' Items were added in column order from the first column, so the list position
                     ' equals the column index.

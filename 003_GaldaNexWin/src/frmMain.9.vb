@@ -116,6 +116,9 @@ Partial Public Class frmMain
             End If
 
             tlbManager_ToolClick(Nothing, arg)
+            ' When a dialog opened here took the button's release, the list's mouse state is reset
+            ' once the list has taken this press (Mono's list takes it after this handler).
+            If MouseButtons = MouseButtons.None Then BeginInvoke(New MethodInvoker(Sub() STAT.ResetListMouse(lvwSession)))
         End If
     End Sub
 
@@ -275,11 +278,13 @@ Partial Public Class frmMain
                         Else
                             newNode = OldNode
                             newNode.Reposition(NewParentNode, NodePosition.Next)
-                            CType(newNode, SubObjectBase).Tag = New Sheet(fbk.vspBook.Sheets(newNode.Index), fbk)
                             ' On a move onto a node, the moved node goes after the target and the
-                            ' target node is taken out of the tree.
+                            ' target node is taken out of the tree before the moved node's index is
+                            ' matched to the book's sheets.
                             NewParentNode.Remove()
-                            newNode.Key = NewParentNode.Parent.Key & newNode.Text
+                            CType(newNode, SubObjectBase).Tag = New Sheet(fbk.vspBook.Sheets(newNode.Index), fbk)
+                            newNode.Text = CType(CType(newNode, SubObjectBase).Tag, Sheet).owner.SheetName
+                            newNode.Key = newNode.Parent.Key & newNode.Text
                         End If
 
                     Case DropLinePositionEnum.BelowNode
@@ -451,6 +456,8 @@ Partial Public Class frmMain
                     Dim newSht As Sheet = CType(i.Tag, Sheet)
                     ' A sheet dropped in the list is always treated as a drop onto the item.
                     success = STAT.SheetMoveCopy(oldSht, newSht, e.Effect, DropLinePositionEnum.OnNode, False) ' Do the copy/move now
+                    ' The replaced sheet leaves the tree too.
+                    If success Then VST.AddSheetTreeNodes(STAT.GetBookNodeFrom(newSht.Parent))
                 End If
             End With
         Catch ex As Exception

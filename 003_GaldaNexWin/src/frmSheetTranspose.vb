@@ -92,13 +92,14 @@ Public Class frmSheetTranspose
             tmpSheet.SheetName = STAT.SheetGetFreeName(m_toBook.vspBook.Sheets)
             tmpSheet.Tag = New Summary(True)
 
-            ' now attach the new sheet view
-            m_toBook.vspBook.Sheets.Insert(Math.Max(Math.Min(SheetIndex, m_toBook.vspBook.Sheets.Count - 1), 0), tmpSheet)
+            ' now attach the new sheet view, clamped to 0..Count (Count, the "end" item, appends)
+            m_toBook.vspBook.Sheets.Insert(Math.Max(Math.Min(SheetIndex, m_toBook.vspBook.Sheets.Count), 0), tmpSheet)
             m_toBook.vspBook.ActiveSheet = tmpSheet
             m_toBook.Show()
             m_toBook.Activate()
             ' set the book to changed
             m_toBook.SetChange(True, m_toBook)
+            VST.AddSheetTreeNodes(STAT.GetBookNodeFrom(m_toBook))
             ' the following line is required, otherwise the variables display may not update until one selects an other sheet and comes back
             STAT.UpdateRightPane(Nothing)
             ' Close runs in Finally on both paths; after an error the caller sees Cancel and the

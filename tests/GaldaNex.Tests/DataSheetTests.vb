@@ -155,6 +155,35 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
+    ''' <summary>Columns B and C transposed into another sheet of 10 rows and 2 columns: the sheet keeps
+    ''' its rows, the new rows come after them with all 5 values; C again with To row 3 goes in as
+    ''' row 3.</summary>
+    <Fact>
+    Public Sub ColumnTransposeIntoExistingSheetKeepsItsRows()
+        P.Run(Sub()
+                  Dim book As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim src As SheetView = book.vspBook.Sheets(0), sv As SheetView = book.vspBook.Sheets(1)
+                  For r As Integer = 0 To 9
+                      If r < 5 Then src.SetValue(r, 0, "abacb"(r).ToString) : src.SetValue(r, 1, {5.0, 3.0, 8.0, 3.0, 10.0}(r)) : src.SetValue(r, 2, {1.5, 2.5, 0.5, 4.0, 3.0}(r))
+                      sv.SetValue(r, 0, r + 1.0)
+                  Next
+                  sv.ColumnCount = 2
+                  For Each toRow As String In {"", "3"}
+                      ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                      f.cboFromSheet.SelectedIndex = 0
+                                                                      f.cboToSheet.SelectedIndex = 1
+                                                                      Pick(f.lstFromColumn, If(toRow = "", {"B", "C"}, {"C"}))
+                                                                      f.txttoRow.Text = toRow
+                                                                      f.cmdOK.PerformClick()
+                                                                  End Sub)
+                      Click(book, "mnuDataColumnTranspose")
+                  Next
+                  Assert.Equal(New Object() {1.0, 2.0, 1.5, 3.0, 4.0, 5.0, 6.0, 7.0, 8.0, 9.0, 10.0, 5.0, 1.5}, ColumnValues(sv, 0))
+                  Assert.Equal({"C", "B", "C"}, {sv.Rows(2).Label, sv.Rows(11).Label, sv.Rows(12).Label})
+                  Assert.Equal(New Object() {5.0, 3.0, 8.0, 3.0, 10.0}, Enumerable.Range(0, 5).Select(Function(c) sv.GetValue(11, c)).ToArray())
+              End Sub)
+    End Sub
+
     <Fact>
     Public Sub ColumnStackWithGroupColumn()
         P.Run(Sub()
@@ -403,6 +432,26 @@ Public Class DataSheetTests
                   Assert.Equal({"x", "y"}, {sv.Rows(0).Label, sv.Rows(1).Label})
                   Assert.Equal(New Object() {1.0, 4.0}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 2))
+              End Sub)
+    End Sub
+
+    ''' <summary>Sheets > Transpose into another book's "Data destination end": the new sheet comes
+    ''' last, and the session tree lists it under that book.</summary>
+    <Fact>
+    Public Sub SheetTransposeToEndOfOtherBookIsLastWithItsNode()
+        P.Run(Sub()
+                  Dim other As frmBook = VST.fMainForm.NewDataBook(True, 2)
+                  Dim book As frmBook = NewXYBook()
+                  ProgramFixture.Answer(Of frmSheetTranspose)(Sub(f)
+                                                                  f.cboToDataBook.SelectedIndex = f.cboToDataBook.Items.IndexOf(f.cboToDataBook.Items.Cast(Of XData).Single(Function(x) x.Data Is other))
+                                                                  f.cboToSheet.SelectedIndex = f.cboToSheet.Items.Count - 1
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataSheetTranspose")
+                  Dim names As String() = other.vspBook.Sheets.Cast(Of SheetView).Select(Function(s) s.SheetName).ToArray()
+                  Assert.Equal(3, names.Length)
+                  Assert.Equal({"x", "y"}, {other.vspBook.Sheets(2).Rows(0).Label, other.vspBook.Sheets(2).Rows(1).Label})
+                  Assert.Equal(names, STAT.GetBookNodeFrom(other).Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text).ToArray())
               End Sub)
     End Sub
 
@@ -698,6 +747,17 @@ Public Class DataSheetTests
                   Assert.Equal({4, 1}, {sv.ActiveRowIndex, sv.ActiveColumnIndex})
                   Assert.True(sv.IsSelected(4, 1) AndAlso Not sv.IsSelected(2, 1))
                   Assert.Equal("B5", VST.fMainForm.tlbManager.Tools("cbtFormulaCellRef").SharedProps.Caption)
+                  ' A typed column is read as the list shows it (y), or as its number counted from 1.
+                  For Each typed As String In {"y", "2"}
+                      sv.SetActiveCell(0, 0)
+                      ProgramFixture.Answer(Of frmGoto)(Sub(f)
+                                                            f.cboColumn.SelectedIndex = -1
+                                                            f.cboColumn.Text = typed
+                                                            f.cmdOK.PerformClick()
+                                                        End Sub)
+                      Click(book, "mnuEditFindGoto")
+                      Assert.Equal(1, sv.ActiveColumnIndex)
+                  Next
               End Sub)
     End Sub
 
@@ -753,6 +813,46 @@ Public Class DataSheetTests
                   Assert.Equal(3, book.vspBook.Sheets.Count)
                   Assert.Equal(New Object() {1.0, 2.0}, ColumnValues(book.vspBook.Sheets(2), 0))
                   Assert.Equal(book.vspBook.Sheets.Cast(Of SheetView).Select(Function(s) s.SheetName).ToArray(), bookNode.Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text).ToArray())
+              End Sub)
+    End Sub
+
+    ''' <summary>A sheet moved (not copied) onto a sheet node takes that sheet's place in the book and in
+    ''' the tree: from the list onto another book's last sheet, then within the tree onto the first;
+    ''' the moved sheet's node lists its columns.</summary>
+    <Fact>
+    Public Sub SessionSheetMovedOntoSheetNodeReplacesIt()
+        P.Run(Sub()
+                  Dim one As frmBook = VST.fMainForm.NewDataBook(True, 2), two As frmBook = VST.fMainForm.NewDataBook(True, 3)
+                  Dim moved As SheetView = one.vspBook.Sheets(0)
+                  moved.Columns(0).Label = "m" : moved.SetValue(0, 0, 1.0)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetBookNodeFrom(two).Expanded = True
+                  VST.fMainForm.treSession.SelectedNodes.Clear()
+                  STAT.GetBookNodeFrom(one).Selected = True
+                  Application.DoEvents()
+                  Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                  Dim filter As Object = GetType(frmMain).GetProperty("treSession_DropHightLight_DrawFilter", flags).GetValue(VST.fMainForm)
+                  For Each data As Object In {New Sheet(moved, one), Nothing}
+                      Dim target As UltraTreeNode = STAT.GetBookNodeFrom(two).Nodes(If(data Is Nothing, 0, 2))
+                      If data Is Nothing Then
+                          ' The moved sheet's node pressed in the tree and dragged.
+                          Dim node As UltraTreeNode = STAT.GetSheetViewNodeFrom(two, moved)
+                          VST.fMainForm.treSession.SelectedNodes.Clear()
+                          node.Selected = True
+                          GetType(frmMain).GetMethod("treSession_MouseDown", flags).Invoke(VST.fMainForm, {VST.fMainForm.treSession, New MouseEventArgs(MouseButtons.Left, 1, node.Bounds.Left + 5, node.Bounds.Top + 5, 0)})
+                          data = VST.fMainForm.treSession.SelectedNodes
+                      End If
+                      DirectCast(filter, UltraTree_DropHightLight_DrawFilter_Class).SetDropHighlightNode(target, New Drawing.Point(target.Bounds.Left + 5, target.Bounds.Top + target.Bounds.Height \ 2))
+                      VST.fMainForm.rtfMessages.Clear()
+                      GetType(frmMain).GetMethod("treSession_DragDrop", flags).Invoke(VST.fMainForm, {VST.fMainForm.treSession, New DragEventArgs(New DataObject(data), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move)})
+                      Assert.Equal("", VST.fMainForm.rtfMessages.Text)
+                      Assert.Equal(two.vspBook.Sheets.Cast(Of SheetView).Select(Function(s) s.SheetName).ToArray(), STAT.GetBookNodeFrom(two).Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text).ToArray())
+                  Next
+                  Assert.Equal(2, two.vspBook.Sheets.Count)
+                  Assert.Same(moved, two.vspBook.Sheets(0))
+                  Assert.Single(STAT.GetBookNodeFrom(one).Nodes)
+                  STAT.UpdateRightPane(STAT.GetSheetViewNodeFrom(two, moved))
+                  Assert.Equal({"m"}, VST.fMainForm.lvwSession.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
               End Sub)
     End Sub
 

@@ -241,7 +241,11 @@ Public Class ToolbarTests
                   below = lvw.PointToScreen(New Point(20, lvw.Items(2).Bounds.Bottom + 60))
               End Sub)
         ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.5 mouseup 1", first.X, first.Y, first.Y + 8, last.Y))
-        P.Run(Sub() Assert.Equal({"Sheet2", "Sheet1"}, Listed()))
+        P.Run(Sub()
+                  Assert.Equal({"Sheet2", "Sheet1"}, Listed())
+                  ' The tree lists the same sheets.
+                  Assert.Equal({"Sheet2", "Sheet1"}, STAT.GetBookNodeFrom(book).Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
+              End Sub)
         ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1", below.X, below.Y))
         P.Run(Sub()
                   Dim shown As List(Of frmException) = Application.OpenForms.OfType(Of frmException)().ToList
@@ -249,6 +253,35 @@ Public Class ToolbarTests
                   Assert.Empty(shown)
                   book.SetChange(False)
                   book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Session list: a variable double-clicked opens Column Properties; once that is
+    ''' cancelled, a press below the items opens no rename box.</summary>
+    <Fact>
+    Public Sub VariablePropertiesFromListThenPressBelowItems()
+        Dim book As frmBook = Nothing, item As Point, below As Point, edits As Integer
+        Dim count As LabelEditEventHandler = Sub(s, e) edits += 1
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  book = VST.fMainForm.NewDataBook(True, 1)
+                  book.vspBook.Sheets(0).SetValue(0, 0, 5.0)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)).Selected = True
+                  Application.DoEvents()
+                  Dim lvw As ListView = VST.fMainForm.lvwSession
+                  item = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Y + 5))
+                  below = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Bottom + 60))
+                  AddHandler lvw.BeforeLabelEdit, count
+                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f) f.cmdCancel.PerformClick())
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1", item.X, item.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1", below.X, below.Y))
+        P.Run(Sub()
+                  RemoveHandler VST.fMainForm.lvwSession.BeforeLabelEdit, count
+                  book.SetChange(False)
+                  book.Close()
+                  Assert.Equal(0, edits)
               End Sub)
     End Sub
 
