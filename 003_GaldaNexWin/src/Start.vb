@@ -93,8 +93,10 @@ Partial Module VST
             Exit Sub
         End If
         If fSplash IsNot Nothing Then fSplash.Hide()
-        Dim fex As New frmException(e.Exception)
-        If fex.ShowDialog() = DialogResult.Cancel Then Application.Exit()
+        ' Disposed once its modal loop is over: Mono ends that loop only while the dialog still exists.
+        Using fex As New frmException(e.Exception)
+            If fex.ShowDialog() = DialogResult.Cancel Then Application.Exit()
+        End Using
     End Sub
 
 End Module

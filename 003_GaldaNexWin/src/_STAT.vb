@@ -396,3 +396,21 @@ Public Class PageSettings
     End Property
 
 End Class
+
+''' <summary>
+''' The print document of reports and charts. Mono's preview draws each page on the paper as it
+''' stands: a landscape page is previewed on the paper turned.
+''' </summary>
+Public Class PagePrintDocument
+
+    Inherits System.Drawing.Printing.PrintDocument
+
+    Protected Overrides Sub OnQueryPageSettings(ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs)
+        If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso PrintController.IsPreview AndAlso e.PageSettings.Landscape Then
+            e.PageSettings.PaperSize = New System.Drawing.Printing.PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+            e.PageSettings.Landscape = False
+        End If
+        MyBase.OnQueryPageSettings(e)
+    End Sub
+
+End Class

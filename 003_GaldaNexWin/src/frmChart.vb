@@ -16,7 +16,7 @@ Public Class frmChart
     Private m_PageSettings As New PageSettings()
     Private m_PrintSetting As New PrintSetting()
     Private m_PrintImage As Image
-    Private WithEvents pdoc As New System.Drawing.Printing.PrintDocument()
+    Private WithEvents pdoc As New PagePrintDocument()
     Private WithEvents ppd As New System.Windows.Forms.PrintPreviewDialog()
 
     Public Sub New()

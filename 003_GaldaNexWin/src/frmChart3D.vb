@@ -15,7 +15,7 @@ Public Class frmChart3D
     Private m_PageSettings As New PageSettings()
     Private m_PrintSetting As New PrintSetting()
     Private m_PrintImage As Image
-    Private WithEvents pdoc As New System.Drawing.Printing.PrintDocument()
+    Private WithEvents pdoc As New PagePrintDocument()
     Private WithEvents ppd As New System.Windows.Forms.PrintPreviewDialog()
 
     Public Sub New()

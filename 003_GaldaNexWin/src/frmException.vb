@@ -75,10 +75,6 @@ Partial Public Class frmException
         OpenAddress("mailto:support@vendor.example?subject=Error Repport&body=" + Replace(txtException.Text, ControlChars.CrLf, "%0d"))
     End Sub
 
-    Private Sub frmException_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        Me.Dispose()
-    End Sub
-
     Private Sub frmException_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
         If Me.chkReset.Checked Then
             Try

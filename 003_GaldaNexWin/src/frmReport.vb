@@ -16,7 +16,7 @@ Public Class frmReport
     Private WithEvents FontDlg As New FontDialog()
     Private m_HelpTopic As String = "index.html"
     Private m_PageSettings As New PageSettings()
-    Private WithEvents pdoc As New System.Drawing.Printing.PrintDocument()
+    Private WithEvents pdoc As New PagePrintDocument()
     Private WithEvents ppd As New System.Windows.Forms.PrintPreviewDialog()
 
     Public Sub New()

@@ -980,7 +980,7 @@ Public Class DataBookTests
         P.Run(Sub()
                   Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
                   Dim docName As String = Nothing
-                  Dim pages As Integer
+                  Dim pages As Integer, page As Size
                   ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
                                                                    docName = f.Document.DocumentName
                                                                    ' The pages the preview shows, laid out again by the report's own handlers.
@@ -988,13 +988,15 @@ Public Class DataBookTests
                                                                    f.Document.PrintController = c
                                                                    f.Document.Print()
                                                                    pages = c.GetPreviewPageInfo().Length
+                                                                   page = c.GetPreviewPageInfo()(0).PhysicalSize
                                                                    f.Close()
                                                                End Sub)
                   ClickReport(report, "mnuFilePreview")
                   Assert.Equal(report.Text.Replace("*", ""), docName)
                   ' A landscape A4 page holds 6.27 in between its margins, 47 lines of the report's
-                  ' 8.25 pt font, so 120 lines make 3 pages.
+                  ' 8.25 pt font, so 120 lines make 3 pages; the preview shows them landscape.
                   Assert.Equal(3, pages)
+                  Assert.True(page.Width > page.Height, page.ToString)
                   Discard(report)
               End Sub)
     End Sub
@@ -1038,8 +1040,11 @@ Public Class DataBookTests
     <Fact>
     Public Sub ReportPropertiesKeepNoWrap()
         P.Run(Sub()
-                  ' Wrap to window, then no wrap: the dialog opened again shows no wrap.
-                  Dim report As frmReport = NewReport("Mean 12.5")
+                  ' A new report keeps a long line whole, as the dialog says (no wrap); wrap to window,
+                  ' then no wrap: the dialog opened again shows no wrap.
+                  Dim report As frmReport = NewReport("Mean" & String.Concat(Enumerable.Repeat(" 12.5", 100)))
+                  Application.DoEvents()
+                  Assert.Equal(0, report.rtfReport.GetLineFromCharIndex(report.rtfReport.TextLength))
                   Dim shown As New List(Of Boolean)
                   For Each toWindow As Boolean In {True, False, False}
                       ProgramFixture.Answer(Of frmReportProperty)(Sub(f)

@@ -386,22 +386,28 @@ Public Class MultivariateChartTests
 
     ''' <summary>
     ''' Runs a print step and returns the PDF that the print queue (CUPS with its PDF printer, see
-    ''' the README) writes for it into ~/PDF.
+    ''' the README) writes for it into ~/PDF. Others print into the same folder, and a file is there,
+    ''' empty, before the queue has written it: the step's own job is the first it added to the queue
+    ''' (cups-pdf ends the file's name with the job's number), awaited until the queue completed it.
     ''' </summary>
     Private Shared Function PrintedPdf(ByVal print As Action) As String
         Assert.True(Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0, "no printer: cups and printer-driver-cups-pdf, with cupsd started")
         Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before As New HashSet(Of String)(If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {}))
+        Dim last As Integer = Jobs("all").DefaultIfEmpty(0).Max
         print()
+        Dim job As Integer = Jobs("all").Where(Function(j) j > last).DefaultIfEmpty(0).Min
         For i As Integer = 1 To 300
-            If IO.Directory.Exists(folder) Then
-                Dim pdf As String = IO.Directory.GetFiles(folder, "*.pdf").FirstOrDefault(Function(p) Not before.Contains(p))
-                If pdf IsNot Nothing Then Return pdf
-            End If
+            If Jobs("completed").Contains(job) Then Return IO.Directory.GetFiles(folder, "*-job_" & job & ".pdf").FirstOrDefault
             Application.DoEvents()
             Threading.Thread.Sleep(100)
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>The numbers of the PDF printer's jobs that lpstat lists: "all" or "completed".</summary>
+    Private Shared Function Jobs(ByVal which As String) As List(Of Integer)
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W " & which & " -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return Text.RegularExpressions.Regex.Matches(lpstat.StandardOutput.ReadToEnd, "^PDF-(\d+) ", Text.RegularExpressions.RegexOptions.Multiline).Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value)).ToList
     End Function
 
     <Fact>
@@ -414,13 +420,20 @@ Public Class MultivariateChartTests
                   For Each click As Action(Of String) In {Sub(key As String) chart2D.tlbChildManager_ToolClick(chart2D.tlbChildManager, New ToolClickEventArgs(chart2D.tlbChildManager.Tools(key), Nothing)),
                                                           Sub(key As String) chart3D.tlbChildManager_ToolClick(chart3D.tlbChildManager, New ToolClickEventArgs(chart3D.tlbChildManager.Tools(key), Nothing))}
                       Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
-                      Dim previewed As Boolean = False
+                      Dim page As Bitmap = Nothing
                       ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
-                                                                       previewed = f.Document IsNot Nothing
+                                                                       ' The page the preview shows, drawn again by the chart's own handlers.
+                                                                       Dim c As New Drawing.Printing.PreviewPrintController
+                                                                       f.Document.PrintController = c
+                                                                       f.Document.Print()
+                                                                       page = DirectCast(c.GetPreviewPageInfo()(0).Image, Bitmap)
                                                                        f.Close()
                                                                    End Sub)
                       click("mnuFilePreview")
-                      Assert.True(previewed)
+                      ' A landscape page with the chart in its middle: as much white left of it as right.
+                      Assert.True(page.Width > page.Height, page.Size.ToString)
+                      Dim inked As List(Of Integer) = Enumerable.Range(0, page.Width).Where(Function(x) Enumerable.Range(0, page.Height \ 4).Any(Function(y) page.GetPixel(x, 4 * y).ToArgb <> Color.White.ToArgb)).ToList
+                      Assert.True(inked.First > 0 AndAlso Math.Abs(inked.First + inked.Last + 1 - page.Width) <= 2, inked.First & ".." & inked.Last & " of " & page.Width)
                       Dim pdf As String = PrintedPdf(Sub()
                                                          AnswerPrintDialog()
                                                          click("mnuFilePrint")

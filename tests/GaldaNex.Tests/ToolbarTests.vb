@@ -252,6 +252,40 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
+    ''' <summary>An unhandled error (40000% typed into the report's zoom box overflows) shows the error
+    ''' dialog; after Continue the program goes on: a click on the book's tab activates the book.</summary>
+    <Fact>
+    Public Sub ErrorDialogContinueThenDocumentTabClicked()
+        Dim book As frmBook = Nothing, bounds As Rectangle, zoom As Point, tab As Point, shown As Boolean
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  Dim main As frmMain = VST.fMainForm
+                  book = main.NewDataBook(True, 1)
+                  ' As wide as the screen, the report's toolbar shows its zoom box (not on the overflow).
+                  bounds = main.Bounds
+                  main.Bounds = Screen.PrimaryScreen.Bounds
+                  main.NewReport(True)
+                  Application.DoEvents()
+                  Dim box As ToolStripComboBox = Strips(main).SelectMany(Function(t) t.Items.OfType(Of ToolStripComboBox)()).Single(Function(i) i.Visible AndAlso i.ToolTipText = "Zoom factor")
+                  zoom = box.Owner.PointToScreen(New Point(box.Bounds.X + 20, box.Bounds.Y + box.Height \ 2))
+                  Dim button As ToolStripItem = main.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.OfType(Of ToolStripButton)()).Single(Function(b) b.Visible AndAlso b.Text = book.Text)
+                  tab = button.Owner.PointToScreen(New Point(button.Bounds.X + 10, button.Bounds.Y + button.Height \ 2))
+                  ProgramFixture.Answer(Of frmException)(Sub(f)
+                                                             shown = True
+                                                             f.cmdContinue.PerformClick()
+                                                         End Sub)
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+a type 40000%", zoom.X, zoom.Y))
+        ProgramFixture.Xdotool("key Return")
+        ProgramFixture.Xdotool(String.Format("sleep 0.5 mousemove {0} {1} click 1", tab.X, tab.Y))
+        P.Run(Sub()
+                  Assert.True(shown)
+                  Assert.Same(book, VST.fMainForm.ActiveMdiChild)
+                  MainWindowTests.CloseDocuments()
+                  VST.fMainForm.Bounds = bounds
+              End Sub)
+    End Sub
+
     ''' <summary>Tabbed documents: the Web window closed leaves the tabs and gives the book back; the
     ''' Windows menu lists the open documents; a document picked from the tabs' overflow list is
     ''' activated and the list closes.</summary>
