@@ -536,7 +536,8 @@ Partial Public Class frmBook
     End Sub
 
     Private Sub vspBook_Change(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs) Handles vspBook.Change
-        SetChange(True, vspBook.ActiveSheet)
+        ' A cell typed, or the grid's paste, cut or delete keys: as after the Edit commands.
+        DataChanged(Me, vspBook.ActiveSheet)
     End Sub
 
     Private Sub vspBook_ColumnWidthChanged(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ColumnWidthChangedEventArgs) Handles vspBook.ColumnWidthChanged

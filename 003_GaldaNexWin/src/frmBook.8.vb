@@ -498,11 +498,13 @@ Partial Public Class frmBook
     End Sub
 
     ''' <summary>
-    ''' Marks the sheet changed and refreshes the row count and the session's right pane.
+    ''' Marks the sheet changed and refreshes the row count, the formula bar and name box, and the
+    ''' session's right pane.
     ''' </summary>
     Private Sub DataChanged(ByVal Book As frmBook, ByVal Sv As FP.SheetView)
         Book.SetChange(True, Book, Sv)
         VST.fMainForm.UpdateSheetRowCount(Book, Sv)
+        Book.UpdateTextFormula(Sv, False)
         Book.UpdateRightPaneChange()
     End Sub
 

@@ -227,7 +227,6 @@ Namespace FarPoint.Win.Spread
             AddHandler m_Grid.CellEndEdit, AddressOf Grid_CellEndEdit
             AddHandler m_Grid.EditingControlShowing, AddressOf Grid_EditingControlShowing
             AddHandler m_Grid.ColumnWidthChanged, AddressOf Grid_ColumnWidthChanged
-            AddHandler m_Grid.RowHeightChanged, AddressOf Grid_RowHeightChanged
             AddHandler m_Grid.RowHeightInfoNeeded, AddressOf Grid_RowHeightInfoNeeded
             AddHandler m_Grid.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler m_Grid.KeyUp, Sub(s, e) OnKeyUp(e)
@@ -380,6 +379,11 @@ Namespace FarPoint.Win.Spread
                 If gc.Visible <> col.Visible Then gc.Visible = col.Visible
             Next
             m_Grid.ColumnHeadersVisible = s.ColumnHeaderVisible
+            Dim hf = m_Grid.ColumnHeadersDefaultCellStyle.Font
+            If hf Is Nothing OrElse hf.Size <> m_Grid.Font.Size * zoom Then
+                hf = New Font(m_Grid.Font.FontFamily, m_Grid.Font.Size * zoom, m_Grid.Font.Style)
+                m_Grid.ColumnHeadersDefaultCellStyle.Font = hf : m_Grid.RowHeadersDefaultCellStyle.Font = hf
+            End If
             Dim hh = 0
             For hr = 0 To s.HdrRowCount - 1 : hh += CInt(s.ColumnHeader.Rows(hr).Height * zoom) : Next
             If hh > 0 AndAlso m_Grid.ColumnHeadersHeight <> hh Then m_Grid.ColumnHeadersHeight = hh
@@ -512,7 +516,7 @@ Namespace FarPoint.Win.Spread
                 g.FillRectangle(SystemBrushes.Control, rc)
                 g.DrawLine(SystemPens.ControlDark, rc.Right - 1, rc.Top, rc.Right - 1, rc.Bottom - 1)
                 g.DrawLine(SystemPens.ControlDark, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
-                TextRenderer.DrawText(g, If(colHdr, s.GetColumnLabel(v0, u0), s.GetRowLabel(u0, v0)), m_Grid.Font, rc, SystemColors.ControlText,
+                TextRenderer.DrawText(g, If(colHdr, s.GetColumnLabel(v0, u0), s.GetRowLabel(u0, v0)), m_Grid.ColumnHeadersDefaultCellStyle.Font, rc, SystemColors.ControlText,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
                 v = Math.Max(v + 1, v0 + vs)
             Loop
@@ -528,7 +532,7 @@ Namespace FarPoint.Win.Spread
                 e.Handled = True
             ElseIf e.ColumnIndex = -1 AndAlso e.RowIndex >= 0 Then
                 e.PaintBackground(e.ClipBounds, False)
-                TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.Font, e.CellBounds, SystemColors.ControlText,
+                TextRenderer.DrawText(e.Graphics, s.GetRowLabel(e.RowIndex, Math.Max(0, s.HdrColCount - 1)), m_Grid.RowHeadersDefaultCellStyle.Font, e.CellBounds, SystemColors.ControlText,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
                 e.Handled = True
             ElseIf e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
@@ -550,12 +554,12 @@ Namespace FarPoint.Win.Spread
             End If
         End Sub
 
-        Private Function Select1(r As Integer, c As Integer, rc As Integer, cc As Integer) As CellRange
+        Private Function Select1(r As Integer, c As Integer, rc As Integer, cc As Integer, Optional raise As Boolean = True) As CellRange
             Dim s = m_Shown
             s.SelectionList.Clear()
             s.SelectionList.Add(New CellRange(r, c, rc, cc))
             Dim range = s.SelectionList(0)
-            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(range))
+            If raise Then RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(range))
             m_Grid.Invalidate()
             Return range
         End Function
@@ -587,20 +591,23 @@ Namespace FarPoint.Win.Spread
                 Select1(-1, -1, -1, -1)
             ElseIf r < 0 Then
                 If Not shift Then m_AnchorCol = c
-                Select1(-1, Math.Min(m_AnchorCol, c), -1, Math.Abs(c - m_AnchorCol) + 1)
                 s.SetActiveCell(Math.Max(0, s.ActiveRowIndex), c)
+                Select1(-1, Math.Min(m_AnchorCol, c), -1, Math.Abs(c - m_AnchorCol) + 1)
             ElseIf c < 0 Then
                 If Not shift Then m_AnchorRow = r
-                Select1(Math.Min(m_AnchorRow, r), -1, Math.Abs(r - m_AnchorRow) + 1, -1)
                 s.SetActiveCell(r, Math.Max(0, s.ActiveColumnIndex))
+                Select1(Math.Min(m_AnchorRow, r), -1, Math.Abs(r - m_AnchorRow) + 1, -1)
             Else
                 If Not shift Then m_AnchorRow = r : m_AnchorCol = c
-                SelectTo(r, c)
+                ' the cell pressed is entered (EnterCell) with its selection in place, then SelectionChanged tells of it
+                Dim range = SelectTo(r, c, False)
+                m_Grid.CurrentCell = m_Grid(c, r)
+                RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs(range))
             End If
         End Sub
-        Private Sub SelectTo(r As Integer, c As Integer)
-            Select1(Math.Min(m_AnchorRow, r), Math.Min(m_AnchorCol, c), Math.Abs(r - m_AnchorRow) + 1, Math.Abs(c - m_AnchorCol) + 1)
-        End Sub
+        Private Function SelectTo(r As Integer, c As Integer, Optional raise As Boolean = True) As CellRange
+            Return Select1(Math.Min(m_AnchorRow, r), Math.Min(m_AnchorCol, c), Math.Abs(r - m_AnchorRow) + 1, Math.Abs(c - m_AnchorCol) + 1, raise)
+        End Function
 
         ' Block drag and drop (AllowDragDrop): the selected block is grabbed by its edge, or whole
         ' columns/rows by a selected header, and dropped where the mouse is let go (Ctrl held = copy).
@@ -719,7 +726,7 @@ Namespace FarPoint.Win.Spread
         End Sub
         Private Sub Grid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
             Dim s = m_Shown
-            If s Is Nothing OrElse m_SyncPending OrElse (MouseButtons And MouseButtons.Left) = 0 Then Return
+            If s Is Nothing OrElse m_SyncPending OrElse ((MouseButtons And MouseButtons.Left) = 0 AndAlso Not m_Grid.Releasing) Then Return
             Dim w = e.Column.Width / If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
             If Math.Abs(s.Columns(e.Column.Index).Width - w) >= 1 Then
                 s.Data.EnsureCol(e.Column.Index).Size = w
@@ -738,9 +745,9 @@ Namespace FarPoint.Win.Spread
             If a IsNot Nothing AndAlso Not a.Visible Then h = 2
             Return Math.Max(2, CInt(h * If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)))
         End Function
-        Private Sub Grid_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs)
+        Friend Sub Grid_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs)
             Dim s = m_Shown
-            If s Is Nothing OrElse e.Row.Index < 0 OrElse (MouseButtons And MouseButtons.Left) = 0 Then Return
+            If s Is Nothing OrElse e.Row.Index < 0 OrElse ((MouseButtons And MouseButtons.Left) = 0 AndAlso Not m_Grid.Releasing) Then Return
             s.Data.EnsureRow(e.Row.Index).Size = e.Row.Height / If(s.ZoomFactor > 0, s.ZoomFactor, 1.0F)
             RaiseEvent RowHeightChanged(Me, New RowHeightChangedEventArgs(e.Row.Index))
         End Sub
@@ -787,8 +794,7 @@ Namespace FarPoint.Win.Spread
                 Return False
             End If
             If r < 0 OrElse c < 0 OrElse r > lastR OrElse c > lastC Then
-                ' a move past the edge of the sheet
-                RaiseEvent Advance(Me, New AdvanceEventArgs(c = s.ActiveColumnIndex, forward))
+                AdvancePastEnd(c = s.ActiveColumnIndex, forward)
                 Return True
             End If
             m_Grid.CurrentCell = m_Grid(c, r)
@@ -797,9 +803,19 @@ Namespace FarPoint.Win.Spread
 #End Region
 
 #Region "Methods"
-        Friend Sub AdvancePastEnd()
-            RaiseEvent Advance(Me, New AdvanceEventArgs(True, True))
+        ''' <summary>A key move past the edge of the sheet (the program may add a row and move there): the selection goes, as at any key move.</summary>
+        Friend Sub AdvancePastEnd(Optional nextRow As Boolean = True, Optional forward As Boolean = True)
+            m_Shown.SelectionList.Clear() : m_Grid.Invalidate()
+            RaiseEvent Advance(Me, New AdvanceEventArgs(nextRow, forward))
         End Sub
+        ''' <summary>Ctrl+wheel (AllowUserZoom) zooms the sheet shown, 10 % a notch, from 10 % to 400 %, instead of scrolling.</summary>
+        Friend Function WheelZoom(e As MouseEventArgs) As Boolean
+            Dim s = m_Shown
+            If s Is Nothing OrElse Not AllowUserZoom OrElse (ModifierKeys And Keys.Control) <> Keys.Control Then Return False
+            s.ZoomFactor = CSng(Math.Max(0.1, Math.Min(4.0, Math.Round(s.ZoomFactor + e.Delta / 1200.0, 2))))
+            OnMouseWheel(e)
+            Return True
+        End Function
         Public Function GetInputMap(mode As InputMapMode) As InputMap
             Dim m As InputMap = Nothing
             If Not m_Maps.TryGetValue(mode, m) Then m = New InputMap : m_Maps(mode) = m
@@ -840,6 +856,35 @@ Namespace FarPoint.Win.Spread
         ''' <summary>Mono keeps the cell under the mouse when its column is removed (and throws on the next mouse move): it is left first.</summary>
         Friend Sub LeaveHoverCell()
             OnMouseLeave(EventArgs.Empty)
+        End Sub
+        ''' <summary>Mono begins an edit when the current cell is clicked again: a click selects, a key, F2 or a double-click edits.</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, False)
+        End Function
+        ''' <summary>Mono's grid also begins an edit at a key's release (the V of a Ctrl+V the spread has pasted): a release only raises KeyUp.</summary>
+        Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+            If m.Msg <> &H101 Then Return MyBase.ProcessKeyEventArgs(m)
+            Dim e As New KeyEventArgs(CType(m.WParam.ToInt32, Keys) Or ModifierKeys)
+            OnKeyUp(e)
+            Return e.Handled
+        End Function
+        ''' <summary>True while the mouse button is let go: Mono sets a width or height dragged by a header border then.</summary>
+        Friend Releasing As Boolean
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            Releasing = True
+            Try
+                MyBase.OnMouseUp(e)
+            Finally
+                Releasing = False
+            End Try
+        End Sub
+        ''' <summary>Mono asks RowHeightInfoNeeded for the row's height again before it raises RowHeightChanged: a height dragged is taken first.</summary>
+        Protected Overrides Sub OnRowHeightChanged(e As DataGridViewRowEventArgs)
+            If Owner IsNot Nothing Then Owner.Grid_RowHeightChanged(Me, e)
+            MyBase.OnRowHeightChanged(e)
+        End Sub
+        Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+            If Owner Is Nothing OrElse Not Owner.WheelZoom(e) Then MyBase.OnMouseWheel(e)
         End Sub
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
             If Owner IsNot Nothing AndAlso Owner.HandleKey(keyData) Then Return True

@@ -642,6 +642,34 @@ Public Class DataSheetTests
     End Sub
 
     <Fact>
+    Public Sub ZoomOutKeepsHeaderCaptionsAndCtrlWheelZoomsAtOnce()
+        ' At 75 % (Zoom Out) column A's header still shows its caption, in a font scaled with the
+        ' cells; a notch of Ctrl+wheel over the grid zooms it to 85 % at once, and the zoom box says so.
+        Dim book As frmBook = Nothing, cell As Drawing.Point
+        Dim grid As Func(Of DataGridView) = Function() book.vspBook.Controls.OfType(Of DataGridView).First
+        P.Run(Sub()
+                  book = NewXYBook()
+                  Click(book, "mnuViewZoomOut")
+                  Application.DoEvents()
+                  Dim h As Drawing.Rectangle = grid().GetCellDisplayRectangle(0, -1, False)
+                  Using shot As New Drawing.Bitmap(grid().Width, grid().Height)
+                      grid().DrawToBitmap(shot, New Drawing.Rectangle(0, 0, shot.Width, shot.Height))
+                      Assert.True(Enumerable.Range(h.Left + 2, h.Width - 4).Any(Function(x) Enumerable.Range(h.Top + 2, h.Height - 4).Any(Function(y) shot.GetPixel(x, y).GetBrightness < 0.4)))
+                  End Using
+                  Assert.Equal(grid().Font.Size * 0.75, grid().ColumnHeadersDefaultCellStyle.Font.Size, 2)
+                  cell = CellOnScreen(book, 1, 1)
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 keydown ctrl click 4 keyup ctrl sleep 0.3", cell.X, cell.Y))
+        P.Run(Sub()
+                  Assert.Equal(0.85F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Assert.Equal(17, grid().Rows(0).Height)
+                  Assert.Equal("85%", DirectCast(book.tlbChildManager.Tools("mnuViewZoomFactor"), ComboBoxTool).Text)
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BookPropertiesSetEnterActionAndReplaceMode()
         Dim book As frmBook = Nothing, cell As Drawing.Point
         P.Run(Sub()
@@ -669,7 +697,10 @@ Public Class DataSheetTests
         ProgramFixture.Xdotool("key Return")
         ProgramFixture.Xdotool("type 50")
         ProgramFixture.Xdotool("key Return")
+        ' The highlight has left 40 with the active cell, so Delete clears the new row's cell, not 40.
+        ProgramFixture.Xdotool("key Delete")
         P.Run(Sub()
+                  Assert.False(book.vspBook.ActiveSheet.IsSelected(2, 0))
                   Assert.Equal(New Object() {1.0, 2.0, 40.0, 50.0}, ColumnValues(book.vspBook.ActiveSheet, 0))
               End Sub)
     End Sub
@@ -847,6 +878,81 @@ Public Class DataSheetTests
                   Assert.Equal(sv.GetColumnAutoText(0), sv.Columns(0).Label)
                   Assert.Equal(New Object() {Nothing, Nothing, Nothing}, ColumnValues(sv, 0))
                   Assert.Equal("y", sv.Columns(1).Label)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClickOnActiveCellThenCopyPasteAndDeleteKeys()
+        ' A click on the active cell A1 selects it; Ctrl+C copies it, Ctrl+V pastes it at D1 and
+        ' leaves no cell editor open; the formula bar shows what is pasted, and after Delete nothing.
+        Dim book As frmBook = Nothing, a1, d1 As Drawing.Point
+        P.Run(Sub()
+                  book = NewXYBook()
+                  Application.DoEvents()
+                  a1 = CellOnScreen(book, 0, 0) : d1 = CellOnScreen(book, 0, 3)
+              End Sub)
+        Dim grid As Func(Of DataGridView) = Function() book.vspBook.Controls.OfType(Of DataGridView).First
+        Dim formulaBar As Func(Of String) = Function() DirectCast(VST.fMainForm.tlbManager.Tools("cbtFormulaBar"), TextBoxTool).Text
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1", a1.X, a1.Y))
+        P.Run(Sub() Assert.False(grid().IsCurrentCellInEditMode))
+        ProgramFixture.Xdotool(String.Format("key ctrl+c sleep 0.3 mousemove {0} {1} click 1 sleep 0.3 key ctrl+v", d1.X, d1.Y))
+        P.Run(Sub()
+                  Assert.False(grid().IsCurrentCellInEditMode)
+                  Assert.Equal({"1", "1"}, {book.vspBook.ActiveSheet.GetText(0, 3), formulaBar()})
+              End Sub)
+        ProgramFixture.Xdotool("key Delete")
+        P.Run(Sub()
+                  Assert.Null(book.vspBook.ActiveSheet.GetValue(0, 3))
+                  Assert.Equal("", formulaBar())
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HeaderClicksShowTheColumnAndRowClicked()
+        ' Column headers C, A and B clicked in turn: the property pane shows column B (y); then
+        ' row header 4: the name box says B4.
+        Dim book As frmBook = Nothing, at() As Drawing.Point = Nothing
+        P.Run(Sub()
+                  book = NewXYBook()
+                  Application.DoEvents()
+                  at = {CellOnScreen(book, -1, 2), CellOnScreen(book, -1, 0), CellOnScreen(book, -1, 1), CellOnScreen(book, 3, -1)}
+              End Sub)
+        For i As Integer = 0 To 2
+            ProgramFixture.Xdotool(String.Format("sleep 0.6 mousemove {0} {1} click 1", at(i).X, at(i).Y))
+        Next
+        P.Run(Sub() Assert.Equal("y", CallByName(VST.fMainForm.PropertyGrid.SelectedObject, "Label", CallType.Get)))
+        ProgramFixture.Xdotool(String.Format("sleep 0.6 mousemove {0} {1} click 1", at(3).X, at(3).Y))
+        P.Run(Sub()
+                  Assert.Equal("B4", VST.fMainForm.tlbManager.Tools("cbtFormulaCellRef").SharedProps.Caption)
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WidthAndHeightDraggedByHeaderBordersAreKept()
+        ' Column A's header border dragged 20 px to the left, row 1's 10 px down: the sheet keeps
+        ' 40 and 30, and the grid shows them at 150 %.
+        Dim book As frmBook = Nothing, colBorder, rowBorder As Drawing.Point
+        Dim grid As Func(Of DataGridView) = Function() book.vspBook.Controls.OfType(Of DataGridView).First
+        P.Run(Sub()
+                  book = NewXYBook()
+                  Application.DoEvents()
+                  Dim c As Drawing.Rectangle = grid().GetCellDisplayRectangle(0, -1, False), r As Drawing.Rectangle = grid().GetCellDisplayRectangle(-1, 0, False)
+                  colBorder = grid().PointToScreen(New Drawing.Point(c.Right - 2, c.Top + c.Height \ 2))
+                  rowBorder = grid().PointToScreen(New Drawing.Point(r.Left + r.Width \ 2, r.Bottom - 2))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {2} {1} sleep 0.3 mouseup 1", colBorder.X, colBorder.Y, colBorder.X - 20))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mouseup 1", rowBorder.X, rowBorder.Y, rowBorder.Y + 10))
+        P.Run(Sub()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet
+                  book.UpdateZoomText(1.5F)
+                  Application.DoEvents()
+                  Assert.Equal({40, 30, 60, 45}, {CInt(sv.Columns(0).Width), CInt(sv.Rows(0).Height), grid().Columns(0).Width, grid().Rows(0).Height})
+                  book.SetChange(False)
+                  book.Close()
               End Sub)
     End Sub
 
