@@ -229,7 +229,10 @@ Namespace FarPoint.Win.Spread
             AddHandler m_Grid.ColumnWidthChanged, AddressOf Grid_ColumnWidthChanged
             AddHandler m_Grid.RowHeightInfoNeeded, AddressOf Grid_RowHeightInfoNeeded
             AddHandler m_Grid.KeyDown, Sub(s, e) OnKeyDown(e)
-            AddHandler m_Grid.KeyUp, Sub(s, e) OnKeyUp(e)
+            AddHandler m_Grid.KeyUp, Sub(s, e)
+                                         OnKeyUp(e)
+                                         m_KeyAdvance = False
+                                     End Sub
             AddHandler m_Grid.KeyPress, Sub(s, e) OnKeyPress(e)
             AddHandler m_Grid.MouseWheel, Sub(s, e) OnMouseWheel(e)
             AddHandler m_Grid.DragDrop, Sub(s, e) OnDragDrop(e)
@@ -398,6 +401,12 @@ Namespace FarPoint.Win.Spread
                     Catch
                     End Try
                     m_InternalMove = False
+                    If m_KeyAdvance Then
+                        ' the program moved on for a key past the sheet's edge: the selection follows, as at any key move
+                        m_KeyAdvance = False : m_AnchorRow = r : m_AnchorCol = c
+                        s.SelectionList.Clear()
+                        RaiseEvent EnterCell(Me, New EnterCellEventArgs(r, c))
+                    End If
                 End If
             End If
             NameTabs()
@@ -409,7 +418,7 @@ Namespace FarPoint.Win.Spread
                 If i < m_Sheets.Count AndAlso m_Tabs.Items(i).Text <> m_Sheets(i).SheetName Then m_Tabs.Items(i).Text = m_Sheets(i).SheetName
             Next
         End Sub
-        Private m_InternalMove As Boolean
+        Private m_InternalMove, m_KeyAdvance As Boolean
 #End Region
 
 #Region "Grid events"
@@ -803,9 +812,9 @@ Namespace FarPoint.Win.Spread
 #End Region
 
 #Region "Methods"
-        ''' <summary>A key move past the edge of the sheet (the program may add a row and move there): the selection goes, as at any key move.</summary>
+        ''' <summary>A key move past the edge of the sheet: the program may add a row and move there before the key is released.</summary>
         Friend Sub AdvancePastEnd(Optional nextRow As Boolean = True, Optional forward As Boolean = True)
-            m_Shown.SelectionList.Clear() : m_Grid.Invalidate()
+            m_KeyAdvance = True
             RaiseEvent Advance(Me, New AdvanceEventArgs(nextRow, forward))
         End Sub
         ''' <summary>Ctrl+wheel (AllowUserZoom) zooms the sheet shown, 10 % a notch, from 10 % to 400 %, instead of scrolling.</summary>

@@ -697,10 +697,10 @@ Public Class DataSheetTests
         ProgramFixture.Xdotool("key Return")
         ProgramFixture.Xdotool("type 50")
         ProgramFixture.Xdotool("key Return")
-        ' The highlight has left 40 with the active cell, so Delete clears the new row's cell, not 40.
+        ' The highlight has followed the active cell into the new row, so Delete clears that cell, not 40.
         ProgramFixture.Xdotool("key Delete")
         P.Run(Sub()
-                  Assert.False(book.vspBook.ActiveSheet.IsSelected(2, 0))
+                  Assert.True(book.vspBook.ActiveSheet.IsSelected(4, 0) AndAlso Not book.vspBook.ActiveSheet.IsSelected(2, 0))
                   Assert.Equal(New Object() {1.0, 2.0, 40.0, 50.0}, ColumnValues(book.vspBook.ActiveSheet, 0))
               End Sub)
     End Sub
