@@ -99,8 +99,9 @@ Namespace AxSHDocVw
             RaiseEvent StatusTextChange(Me, New DWebBrowserEvents2_StatusTextChangeEvent(""))
         End Sub
 
-        ''' <summary>Reads the current page again.</summary>
-        Public Overrides Sub Refresh()
+        ''' <summary>Reads the current page again. It hides Control.Refresh, the repaint Windows
+        ''' Forms calls itself (when a modal dialog disables the window): that was no navigation.</summary>
+        Public Shadows Sub Refresh()
             If m_Position >= 0 Then ShowPage(m_History(m_Position))
             MyBase.Refresh()
         End Sub

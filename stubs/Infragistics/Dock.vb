@@ -138,10 +138,12 @@ Namespace Infragistics.Win.UltraWinDock
             Dim host = If(Manager Is Nothing, Nothing, TryCast(Manager.DockWithinContainer, Form))
             If host Is Nothing OrElse Not host.IsMdiContainer OrElse Control Is Nothing Then Return
             If m_Form Is Nothing OrElse m_Form.IsDisposed Then
-                m_Form = New MdiChildForm With {.Pane = Me, .MdiParent = host}
+                ' a document filling the MDI area (Mono forgets a maximize asked while it is being shown)
+                m_Form = New MdiChildForm With {.Pane = Me, .MdiParent = host, .WindowState = FormWindowState.Maximized}
                 Control.Dock = DockStyle.Fill
             End If
-            If Control.Parent IsNot m_Form Then Control.Parent = m_Form
+            ' shown: the control of an unselected docked tab was hidden
+            If Control.Parent IsNot m_Form Then Control.Parent = m_Form : Control.Visible = True
             m_Form.Text = Text
             If Not Closed Then
                 m_Form.Show()

@@ -49,13 +49,14 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         End Sub
     End Class
 
-    ''' <summary>Draws the tab captions with DrawString: Mono's TextRenderer drops the underscores
-    ''' of file names.</summary>
+    ''' <summary>Draws the tab captions with DrawString in the tab's whole height: Mono's TextRenderer
+    ''' drops the underscores of file names, and an underscore lies below the text rectangle (the
+    ''' font's height), which clipped it.</summary>
     Friend Class TabRenderer
         Inherits ToolStripProfessionalRenderer
         Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
             Using br As New SolidBrush(e.TextColor), f As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
-                e.Graphics.DrawString(e.Text, e.TextFont, br, e.TextRectangle, f)
+                e.Graphics.DrawString(e.Text, e.TextFont, br, New Rectangle(e.TextRectangle.X, 0, e.TextRectangle.Width, e.Item.Height), f)
             End Using
         End Sub
     End Class

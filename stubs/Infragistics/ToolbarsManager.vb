@@ -518,7 +518,23 @@ Namespace Infragistics.Win.UltraWinToolbars
                     w += sz.Width + it.Margin.Horizontal : h = Math.Max(h, sz.Height + it.Margin.Vertical + ts.Padding.Vertical + 2)
                 End If
             Next
-            If Not vertical AndAlso maxWidth > 0 AndAlso w > maxWidth Then w = maxWidth : ts.CanOverflow = True
+            If Not vertical AndAlso maxWidth > 0 AndAlso w > maxWidth Then
+                w = maxWidth : ts.CanOverflow = True
+                ' Mono's open overflow list takes Enter before a box on it: once the list is done with
+                ' the key, the box's tool gets it and the list closes as a click on an item closes it
+                ' (its Close would leave the keyboard to the closed list, so the next keys were lost)
+                Dim list = ts.OverflowButton.DropDown
+                AddHandler list.PreviewKeyDown, Sub(s, e)
+                                                    Dim box = ts.Items.OfType(Of ToolStripControlHost)().FirstOrDefault(Function(b) b.IsOnOverflow AndAlso b.Selected)
+                                                    Dim tv = If(box Is Nothing, Nothing, TryCast(box.Tag, ToolView))
+                                                    If e.KeyCode <> Keys.Enter OrElse tv Is Nothing OrElse Not TypeOf tv.Tool Is TextBoxTool Then Return
+                                                    ts.BeginInvoke(New MethodInvoker(Sub()
+                                                                                         Dim dismiss = GetType(ToolStripDropDown).GetMethod("Dismiss", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(ToolStripDropDownCloseReason)}, Nothing)
+                                                                                         If dismiss Is Nothing Then list.Close() Else dismiss.Invoke(list, New Object() {ToolStripDropDownCloseReason.ItemClicked})
+                                                                                         CType(tv.Tool, TextBoxTool).HandleKeyPress(box, New KeyPressEventArgs(ChrW(13)))
+                                                                                     End Sub))
+                                                End Sub
+            End If
             ts.AutoSize = False
             ts.Size = New Size(w, h)
             ts.PerformLayout()

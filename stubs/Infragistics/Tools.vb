@@ -481,7 +481,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             HookFocus(t)
             Return t
         End Function
-        Friend Sub HandleKeyPress(v As ToolStripItem, e As KeyPressEventArgs)
+        Friend Overridable Sub HandleKeyPress(v As ToolStripItem, e As KeyPressEventArgs)
             Dim tv = TryCast(v.Tag, ToolView)
             If tv Is Nothing Then Return
             If tv.Manager.RaiseToolKeyPress(Me, e.KeyChar) Then e.Handled = True
@@ -596,6 +596,11 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return Nothing
             End Get
         End Property
+        ''' <summary>Typed text is the tool's value once committed: a pick, or Enter the program leaves unhandled.</summary>
+        Friend Overrides Sub HandleKeyPress(v As ToolStripItem, e As KeyPressEventArgs)
+            MyBase.HandleKeyPress(v, e)
+            If e.KeyChar = ChrW(13) AndAlso Not e.Handled AndAlso Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
+        End Sub
         Friend Overrides Sub OnTextSet()
             m_Index = ItemTexts().FindIndex(Function(s) String.Equals(s, Text, StringComparison.CurrentCultureIgnoreCase))
         End Sub
@@ -619,12 +624,8 @@ Namespace Infragistics.Win.UltraWinToolbars
                                                    SetText(CStr(c.Items(c.SelectedIndex)), c, False)
                                                    If Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
                                                End Sub
-            ' typed text is the tool's value once committed: a pick above, or Enter the program leaves unhandled
             AddHandler c.TextChanged, Sub(s, e) If Not Syncing Then SetText(c.Text, c, False)
-            AddHandler c.KeyPress, Sub(s, e)
-                                       HandleKeyPress(c, e)
-                                       If e.KeyChar = ChrW(13) AndAlso Not e.Handled AndAlso Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
-                                   End Sub
+            AddHandler c.KeyPress, Sub(s, e) HandleKeyPress(c, e)
             AddHandler c.DropDown, Sub(s, e)
                                        Dim tv = TryCast(c.Tag, ToolView)
                                        If tv IsNot Nothing Then tv.Manager.RaiseBeforeToolDropdown(Me)

@@ -311,6 +311,8 @@ Namespace Infragistics.Win.UltraWinTree
         Private ReadOnly m_Nodes As TreeNodesCollection
         Private ReadOnly m_Selected As New SelectedNodesCollection
         Private m_Sync As Boolean
+        Private ReadOnly m_EditWait As New Timer With {.Interval = SystemInformation.DoubleClickTime}
+        Private m_EditNode As TreeNode
         Public ReadOnly Property Override As New Override
         ''' <summary>The draw filter object the program gives (kept; drawing is the TreeView's).</summary>
         Public Property DrawFilter As Object
@@ -325,7 +327,6 @@ Namespace Infragistics.Win.UltraWinTree
             m_Selected.Owner = Me
             m_View.Dock = DockStyle.Fill
             m_View.HideSelection = False
-            m_View.LabelEdit = True
             Controls.Add(m_View)
             AddHandler m_View.AfterSelect, AddressOf OnViewAfterSelect
             AddHandler m_View.BeforeLabelEdit, AddressOf OnViewBeforeLabelEdit
@@ -333,9 +334,21 @@ Namespace Infragistics.Win.UltraWinTree
             AddHandler m_View.ItemDrag, Sub(s, e)
                                             Dim n = TryCast(CType(e.Item, TreeNode).Tag, UltraTreeNode)
                                             If n IsNot Nothing AndAlso Not m_Selected.Contains(n) Then m_View.SelectedNode = n.View
+                                            m_EditWait.Stop()
                                             RaiseEvent SelectionDragStart(Me, EventArgs.Empty)
                                         End Sub
-            AddHandler m_View.MouseDown, Sub(s, e) OnMouseDown(ToTree(e))
+            ' a press on the selected node's label renames it once no second click has made a
+            ' double-click (Mono's TreeView with LabelEdit renames at the first press)
+            AddHandler m_EditWait.Tick, Sub(s, e)
+                                            m_EditWait.Stop()
+                                            If m_EditNode Is m_View.SelectedNode Then m_EditNode.BeginEdit()
+                                        End Sub
+            AddHandler m_View.MouseDown, Sub(s, e)
+                                             m_EditWait.Stop()
+                                             m_EditNode = m_View.GetNodeAt(e.Location)
+                                             If e.Button = MouseButtons.Left AndAlso e.Clicks = 1 AndAlso m_EditNode IsNot Nothing AndAlso m_EditNode Is m_View.SelectedNode AndAlso m_EditNode.Bounds.Contains(e.Location) Then m_EditWait.Start()
+                                             OnMouseDown(ToTree(e))
+                                         End Sub
             AddHandler m_View.MouseUp, Sub(s, e) OnMouseUp(ToTree(e))
             AddHandler m_View.MouseMove, Sub(s, e) OnMouseMove(ToTree(e))
             AddHandler m_View.Click, Sub(s, e) OnClick(e)
@@ -479,7 +492,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Sub
 
         Friend Sub BeginEdit(n As UltraTreeNode)
-            m_View.LabelEdit = True
             n.View.BeginEdit()
         End Sub
         Friend Sub Forget(n As UltraTreeNode)

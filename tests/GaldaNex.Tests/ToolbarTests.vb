@@ -128,12 +128,13 @@ Public Class ToolbarTests
         Return VST.fMainForm.treSession.PointToScreen(New Point(node.Bounds.X + 8, node.Bounds.Y + node.Bounds.Height \ 2))
     End Function
 
-    ''' <summary>Dark pixels of a tool strip as it paints itself.</summary>
-    Private Shared Function Ink(ByVal strip As ToolStrip) As Integer
-        Dim n As Integer
-        Using bmp As New Bitmap(strip.Width, strip.Height), g As Graphics = Graphics.FromImage(bmp)
-            g.Clear(Color.White)
-            GetType(ToolStrip).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(strip, New Object() {New PaintEventArgs(g, New Rectangle(Point.Empty, strip.Size))})
+    ''' <summary>Dark pixels inside a tool strip item's border as the screen shows it.</summary>
+    Private Shared Function Ink(ByVal item As ToolStripItem) As Integer
+        Dim n As Integer, inside As Rectangle = item.Owner.RectangleToScreen(Rectangle.Inflate(item.Bounds, -2, -1))
+        item.Owner.Refresh()
+        Application.DoEvents()
+        Using bmp As New Bitmap(inside.Width, inside.Height), g As Graphics = Graphics.FromImage(bmp)
+            g.CopyFromScreen(inside.Location, Point.Empty, inside.Size)
             For x As Integer = 0 To bmp.Width - 1
                 For y As Integer = 0 To bmp.Height - 1
                     If bmp.GetPixel(x, y).GetBrightness < 0.5 Then n += 1
@@ -273,10 +274,12 @@ Public Class ToolbarTests
                   Assert.DoesNotContain(web.Text, tabs.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
                   Assert.Same(books(0), main.ActiveMdiChild)
                   Assert.Equal(FormWindowState.Maximized, books(0).WindowState)
-                  books(0).Text = "py__scores.xls"
-                  Dim underscored As Integer = Ink(tabs)
-                  books(0).Text = "pyscores.xls"
-                  Assert.True(underscored - Ink(tabs) >= 8)
+                  ' the tab of py_scores.xls draws an underscore where py scores.xls has a space
+                  books(0).Text = "py_scores.xls"
+                  Dim underscored As Integer = Ink(tabs.Items(0))
+                  books(0).Text = "py scores.xls"
+                  Dim spaced As Integer = Ink(tabs.Items(0))
+                  Assert.True(underscored - spaced >= 3)
                   For i As Integer = 1 To 10
                       books.Add(main.NewDataBook(True, 1))
                   Next
@@ -297,6 +300,119 @@ Public Class ToolbarTests
                       b.SetChange(False)
                       b.Close()
                   Next
+              End Sub)
+    End Sub
+
+    ''' <summary>A local page for the Web window.</summary>
+    Private Shared Function PageFile() As String
+        Dim page As String = IO.Path.Combine(IO.Path.GetTempPath, "galdanex_results.html")
+        IO.File.WriteAllText(page, "<html><head><title>Results</title></head><body>Mean 12.5</body></html>")
+        Return page
+    End Function
+
+    ''' <summary>A page opened while the Web pane is a docked tab behind Messages (the layout
+    ''' Messages | Web) and no other document is open: its window shows the page and fills the
+    ''' document area.</summary>
+    <Fact>
+    Public Sub PageFromWebTabBehindMessagesIsShownFillingTheDocumentArea()
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  Dim main As frmMain = VST.fMainForm
+                  Dim web As DockableControlPane = main.dockManager.ControlPanes("Web")
+                  web.Closed = True
+                  web.IsMdiChild = False
+                  web.Closed = False
+                  main.dockManager.ControlPanes("Messages").Activate()
+                  Assert.False(main.brwWebBrowser.Visible)
+                  main.brwWebBrowser.Navigate(PageFile())
+                  Application.DoEvents()
+                  Dim window As Form = main.brwWebBrowser.FindForm
+                  Assert.Same(window, main.ActiveMdiChild)
+                  Assert.True(main.brwWebBrowser.Visible)
+                  Assert.True(window.Width >= main.Controls.OfType(Of MdiClient)().Single.ClientSize.Width)
+                  web.Closed = True
+              End Sub)
+    End Sub
+
+    ''' <summary>With a page open in the Web window, a modal dialog (Tools > Customize) opened over
+    ''' a data book leaves the book the active document during and after it.</summary>
+    <Fact>
+    Public Sub DialogOverBookKeepsItActiveBesideWebPage()
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  Dim main As frmMain = VST.fMainForm
+                  Dim book As frmBook = main.NewDataBook(True, 1)
+                  main.brwWebBrowser.Navigate(PageFile())
+                  Application.DoEvents()
+                  book.Activate()
+                  Application.DoEvents()
+                  Dim during As Form = Nothing
+                  ProgramFixture.AnswerForm(Function(f) f.Text = "Customize", Sub(f)
+                                                                               during = main.ActiveMdiChild
+                                                                               f.Close()
+                                                                           End Sub)
+                  Raise("tlbManager_ToolClick", main.tlbManager, New ToolClickEventArgs(main.tlbManager.Tools("mnuToolsCustomize"), Nothing))
+                  Application.DoEvents()
+                  Assert.Same(book, during)
+                  Assert.Same(book, main.ActiveMdiChild)
+                  main.dockManager.ControlPanes("Web").Closed = True
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Session tree: a double-click on the sheet node already selected activates its
+    ''' book instead of renaming the sheet.</summary>
+    <Fact>
+    Public Sub DoubleClickOnSelectedSheetNodeActivatesItsBook()
+        Dim main As frmMain = Nothing, first As frmBook = Nothing, second As frmBook = Nothing, at As Point
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  main = VST.fMainForm
+                  first = main.NewDataBook(True, 1)
+                  second = main.NewDataBook(True, 1)
+                  main.treData.Expanded = True
+                  STAT.GetBookNodeFrom(first).Expanded = True
+                  Application.DoEvents()
+                  at = OnNode(STAT.GetSheetViewNodeFrom(first, first.vspBook.Sheets(0)))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1 click --repeat 2 --delay 100 1 sleep 1", at.X, at.Y))
+        P.Run(Sub()
+                  Assert.Same(first, main.ActiveMdiChild)
+                  For Each b As frmBook In {first, second}
+                      b.SetChange(False)
+                      b.Close()
+                  Next
+              End Sub)
+    End Sub
+
+    ''' <summary>The book's zoom box on the Standard toolbar's overflow: a value typed there and
+    ''' Enter zoom the sheet, and the overflow closes.</summary>
+    <Fact>
+    Public Sub ZoomTypedOnToolbarOverflowZoomsTheSheet()
+        Dim main As frmMain = VST.fMainForm, book As frmBook = Nothing, zoom As ToolStripComboBox = Nothing, at As Point, state As FormWindowState, bounds As Rectangle
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  ' a main window narrow enough for the Standard toolbar to overflow
+                  state = main.WindowState : bounds = main.Bounds
+                  main.WindowState = FormWindowState.Normal
+                  main.Width = 900
+                  book = main.NewDataBook(True, 1)
+                  Application.DoEvents()
+                  zoom = Strips(main).SelectMany(Function(t) t.Items.OfType(Of ToolStripComboBox)()).Single(Function(i) i.ToolTipText = "Zoom")
+                  Assert.True(zoom.IsOnOverflow)
+                  zoom.Owner.OverflowButton.ShowDropDown()
+                  Application.DoEvents()
+                  at = zoom.ComboBox.PointToScreen(New Point(10, zoom.Height \ 2))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+a type 150", at.X, at.Y))
+        ProgramFixture.Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal(1.5F, book.vspBook.ActiveSheet.ZoomFactor)
+                  Assert.False(zoom.Owner.OverflowButton.DropDown.Visible)
+                  book.SetChange(False)
+                  book.Close()
+                  main.Bounds = bounds : main.WindowState = state
               End Sub)
     End Sub
 End Class
