@@ -331,8 +331,9 @@ Namespace Infragistics.Win.UltraWinTree
             AddHandler m_View.AfterSelect, AddressOf OnViewAfterSelect
             AddHandler m_View.BeforeLabelEdit, AddressOf OnViewBeforeLabelEdit
             AddHandler m_View.AfterLabelEdit, AddressOf OnViewAfterLabelEdit
+            ' Mono reports the node under the pointer once it has moved; the drag takes the node pressed
             AddHandler m_View.ItemDrag, Sub(s, e)
-                                            Dim n = TryCast(CType(e.Item, TreeNode).Tag, UltraTreeNode)
+                                            Dim n = TryCast(m_EditNode.Tag, UltraTreeNode)
                                             If n IsNot Nothing AndAlso Not m_Selected.Contains(n) Then m_View.SelectedNode = n.View
                                             m_EditWait.Stop()
                                             RaiseEvent SelectionDragStart(Me, EventArgs.Empty)

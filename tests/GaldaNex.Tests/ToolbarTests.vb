@@ -453,6 +453,30 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
+    ''' <summary>Session tree: a sheet node pressed and moved at once across the next node's edge
+    ''' drags the node pressed: dropped below the third sheet, the tree lists the book's sheets.</summary>
+    <Fact>
+    Public Sub SheetNodeDraggedQuicklyMovesTheNodePressed()
+        Dim book As frmBook = Nothing, nodes As TreeNodesCollection = Nothing, press As Point, drop As Integer
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  book = VST.fMainForm.NewDataBook(True, 3)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetBookNodeFrom(book).Expanded = True
+                  Application.DoEvents()
+                  nodes = STAT.GetBookNodeFrom(book).Nodes
+                  press = OnNode(nodes(0)) : press.Y = VST.fMainForm.treSession.PointToScreen(New Point(0, nodes(0).Bounds.Bottom - 2)).Y
+                  drop = VST.fMainForm.treSession.PointToScreen(New Point(0, nodes(2).Bounds.Bottom - 2)).Y
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.5 mouseup 1", press.X, press.Y, press.Y + 4, drop))
+        P.Run(Sub()
+                  Assert.Equal({"Sheet2", "Sheet3", "Sheet1"}, book.vspBook.Sheets.Cast(Of FarPoint.Win.Spread.SheetView).Select(Function(x) x.SheetName))
+                  Assert.Equal({"Sheet2", "Sheet3", "Sheet1"}, nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
     ''' <summary>The book's zoom box on the Standard toolbar's overflow: a value typed there and
     ''' Enter zoom the sheet, and the overflow closes.</summary>
     <Fact>
