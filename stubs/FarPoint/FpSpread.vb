@@ -105,6 +105,17 @@ Namespace FarPoint.Win.Spread
         Friend TabBackColor As Color = Color.Empty
     End Class
 
+    ''' <summary>Draws the sheet tab captions with DrawString in the tab's whole height: Mono's TextRenderer
+    ''' drops underscores, which lie below the text rectangle.</summary>
+    Friend Class SheetTabRenderer
+        Inherits ToolStripSystemRenderer
+        Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
+            Using br As New SolidBrush(e.TextColor), f As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.NoWrap}
+                e.Graphics.DrawString(e.Text, e.TextFont, br, New Rectangle(e.TextRectangle.X, 0, e.TextRectangle.Width, e.Item.Height), f)
+            End Using
+        End Sub
+    End Class
+
     ''' <summary>The spreadsheet control.</summary>
     Partial Public Class FpSpread
         Inherits Control
@@ -210,7 +221,7 @@ Namespace FarPoint.Win.Spread
                 .RowHeadersWidthSizeMode = DataGridViewRowHeadersWidthSizeMode.DisableResizing,
                 .BackgroundColor = SystemColors.ControlDark, .Owner = Me}
             m_Grid.RowTemplate.Height = CInt(SheetView.DefaultRowHeight)
-            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System}
+            m_Tabs = New ToolStrip With {.Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden, .Renderer = New SheetTabRenderer}
             Controls.Add(m_Grid)
             Controls.Add(m_Tabs)
             AddHandler m_Grid.CellValueNeeded, AddressOf Grid_CellValueNeeded
@@ -905,6 +916,8 @@ Namespace FarPoint.Win.Spread
                 Return True
             End If
             If Owner IsNot Nothing AndAlso (e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Tab) AndAlso Owner.HandleKey(e.KeyData) Then Return True
+            ' Escape: Mono's CancelEdit drops the editor without CellEndEdit and leaves the focus in it (the next keys went nowhere)
+            If e.KeyCode = Keys.Escape AndAlso IsCurrentCellInEditMode Then CancelEdit() : OnCellEndEdit(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)) : Focus() : Return True
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
     End Class

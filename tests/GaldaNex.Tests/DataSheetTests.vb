@@ -1065,6 +1065,30 @@ Public Class DataSheetTests
     End Sub
 
     <Fact>
+    Public Sub EscapeCancelsTheEditAndTheNextKeysEditAgain()
+        ' C1 holds =A1+B1 (5): 7 typed there and Escape leave 5 shown and no editor; 9 typed next
+        ' and Enter put 9 in C1.
+        Dim book As frmBook = Nothing, c1 As Drawing.Point
+        Dim grid As Func(Of DataGridView) = Function() book.vspBook.Controls.OfType(Of DataGridView).First
+        P.Run(Sub()
+                  book = NewXYBook()
+                  book.vspBook.ActiveSheet.SetFormula(0, 2, "A1+B1")
+                  Application.DoEvents()
+                  c1 = CellOnScreen(book, 0, 2)
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 type 7", c1.X, c1.Y))
+        ProgramFixture.Xdotool("key Escape")
+        P.Run(Sub() Assert.Equal({"False", "5"}, {CStr(grid().IsCurrentCellInEditMode), CStr(grid()(2, 0).FormattedValue)}))
+        ProgramFixture.Xdotool("type 9")
+        ProgramFixture.Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal("9", book.vspBook.ActiveSheet.GetText(0, 2))
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HeaderClicksShowTheColumnAndRowClicked()
         ' Column headers C, A and B clicked in turn: the property pane shows column B (y); then
         ' row header 4: the name box says B4.

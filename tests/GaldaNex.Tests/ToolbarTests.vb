@@ -347,6 +347,14 @@ Public Class ToolbarTests
                   books(0).Text = "py scores.xls"
                   Dim spaced As Integer = Ink(tabs.Items(0))
                   Assert.True(underscored - spaced >= 3)
+                  ' and so does the book's sheet tab of my_sheet
+                  Dim sheetTab As ToolStripItem = books(0).vspBook.Controls.OfType(Of ToolStrip)().Single.Items(0)
+                  books(0).vspBook.Sheets(0).SheetName = "my_sheet"
+                  Application.DoEvents()
+                  underscored = Ink(sheetTab)
+                  books(0).vspBook.Sheets(0).SheetName = "my sheet"
+                  Application.DoEvents()
+                  Assert.True(underscored - Ink(sheetTab) >= 3)
                   For i As Integer = 1 To 10
                       books.Add(main.NewDataBook(True, 1))
                   Next
