@@ -9,10 +9,18 @@ Imports FarPoint.Win.Spread
 ''' </summary>
 <Collection("Program")>
 Public Class StatModelTests
+    Implements IDisposable
+
     Private ReadOnly P As ProgramFixture
 
     Public Sub New(ByVal fixture As ProgramFixture)
         P = fixture
+    End Sub
+
+    ''' <summary>The job's book, report and charts are closed after each test: documents left open
+    ''' pile up and slow every later test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        P.Run(AddressOf MainWindowTests.CloseDocuments)
     End Sub
 
     ''' <summary>A new data book whose first sheet holds the rows given (Nothing leaves a cell empty).</summary>

@@ -7,10 +7,18 @@ Imports Infragistics.Win.UltraWinToolbars
 ''' </summary>
 <Collection("Program")>
 Public Class StatSummaryTests
+    Implements IDisposable
+
     Private ReadOnly P As ProgramFixture
 
     Public Sub New(ByVal fixture As ProgramFixture)
         P = fixture
+    End Sub
+
+    ''' <summary>The job's book, report and charts are closed after each test: documents left open
+    ''' pile up and slow every later test.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        P.Run(AddressOf MainWindowTests.CloseDocuments)
     End Sub
 
     ''' <summary>
