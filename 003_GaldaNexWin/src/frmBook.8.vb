@@ -342,8 +342,10 @@ Partial Public Class frmBook
                 ' ---- Quick statistics of the selected columns or rows ("mnuStatColumn" and
                 ' "mnuStatRow" are followed by a RangeStat name)
                 Case "mnuStatColumnSum", "mnuStatColumnMean", "mnuStatColumnMax", "mnuStatColumnMin", "mnuStatColumnStdDev"
+                    If DialogBoxCheck() = DialogResult.Cancel Then Exit Select
                     ColumnStat(CType([Enum].Parse(GetType(RangeStat), Key.Substring(13)), RangeStat))
                 Case "mnuStatRowSum", "mnuStatRowMean", "mnuStatRowMax", "mnuStatRowMin", "mnuStatRowStdDev"
+                    If DialogBoxCheck() = DialogResult.Cancel Then Exit Select
                     RowStat(CType([Enum].Parse(GetType(RangeStat), Key.Substring(10)), RangeStat))
 
                 ' ---- Data (the key after "mnuDataColumn"/"mnuDataRow" is a DataEffects name)

@@ -170,6 +170,20 @@ Public Class MainWindowTests
                           dlg.ShowDialog()
                       End Using
                       Assert.False(enabled)
+                      ' Column and row statistics show the same refusal and write nothing.
+                      book.vspBook.ActiveSheet.Cells(0, 0).Value = 22
+                      Main.rtfMessages.Clear()
+                      For Each command As String In {"mnuStatColumnStdDev", "mnuStatRowSum"}
+                          Dim said As String = Nothing
+                          ProgramFixture.AnswerForm(Function(m) m.GetType.Name = "MessageBoxForm",
+                                                    Sub(m)
+                                                        said = CStr(m.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m))
+                                                        m.Controls.OfType(Of Button).First.PerformClick()
+                                                    End Sub)
+                          book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(command), Nothing))
+                          Assert.Equal(VST.mainres.GetString("command.license.expired"), said)
+                      Next
+                      Assert.Equal("", Main.rtfMessages.Text)
                       CloseDocuments()
                   End Sub)
         Finally
