@@ -74,6 +74,11 @@ Partial Public Class frmMain
 
 #Region " Member variables "
 
+    ' A click on the selected item of the session list renames it once no second click has made a
+    ' double click (Mono's list renames at the first press, and the second press reached the box).
+    Private WithEvents m_ListEditWait As New System.Windows.Forms.Timer With {.Interval = SystemInformation.DoubleClickTime}
+    Private m_ListEditItem As ListViewItem
+
     ' UltraControls
 
     ' UltraExplorer TreeView Bar
@@ -96,9 +101,13 @@ Partial Public Class frmMain
     Private Sub lvwSession_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwSession.MouseDown
         ' Under Mono a press on the list doesn't always give it the focus back from a document (the
         ' focus gives the list its tools), and the list starts an edit on any press of a selected
-        ' item: a right press opens its menu, and the release gives the edit back.
+        ' item: a right press opens its menu, a left press waits out a double click (m_ListEditWait),
+        ' and the release gives the edit back.
         lvwSession.Focus()
         If e.Button = MouseButtons.Right Then lvwSession.LabelEdit = False
+        m_ListEditWait.Stop()
+        m_ListEditItem = lvwSession.GetItemAt(e.X, e.Y)
+        If e.Button = MouseButtons.Left AndAlso e.Clicks = 1 AndAlso m_ListEditItem IsNot Nothing AndAlso m_ListEditItem.Selected Then lvwSession.LabelEdit = False Else m_ListEditItem = Nothing
         ' A double click is detected here through the click count. It is routed through the
         ' toolbar handler as if the matching menu tool had been clicked. Any Form tag is tested
         ' before Sheet.
@@ -124,6 +133,7 @@ Partial Public Class frmMain
 
     Private Sub lvwSession_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwSession.MouseUp
         lvwSession.LabelEdit = True
+        If m_ListEditItem IsNot Nothing Then m_ListEditWait.Start()
         If e.Button = MouseButtons.Right Then
             ' With no selection, the pane-wide menu is shown. Otherwise the first selected item
             ' decides the menu, and its tag is kept for later double clicks and drags. An unlisted
@@ -147,6 +157,11 @@ Partial Public Class frmMain
                 End If
             End If
         End If
+    End Sub
+
+    Private Sub m_ListEditWait_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles m_ListEditWait.Tick
+        m_ListEditWait.Stop()
+        If m_ListEditItem.ListView Is lvwSession AndAlso m_ListEditItem.Selected Then m_ListEditItem.BeginEdit()
     End Sub
 
     Private Sub treSession_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles treSession.DoubleClick

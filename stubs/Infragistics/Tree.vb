@@ -214,7 +214,13 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub Remove()
             Dim t = Control
             If t IsNot Nothing Then t.Forget(Me)
+            ' Mono's TreeView renumbers its rows from the node before this one, even when that node
+            ' is hidden in a collapsed parent (the nodes below were then drawn in wrong rows); with
+            ' its update held, it renumbers all rows at the end if any changed
+            Dim v = View.TreeView
+            v?.BeginUpdate()
             View.Remove()
+            v?.EndUpdate()
         End Sub
         Public Sub BeginEdit()
             Dim t = Control
@@ -312,7 +318,7 @@ Namespace Infragistics.Win.UltraWinTree
         Private ReadOnly m_Selected As New SelectedNodesCollection
         Private m_Sync As Boolean
         Private ReadOnly m_EditWait As New Timer With {.Interval = SystemInformation.DoubleClickTime}
-        Private m_EditNode As TreeNode
+        Private m_EditNode As TreeNode, m_EditPress As Boolean
         Public ReadOnly Property Override As New Override
         ''' <summary>The draw filter object the program gives (kept; drawing is the TreeView's).</summary>
         Public Property DrawFilter As Object
@@ -335,11 +341,12 @@ Namespace Infragistics.Win.UltraWinTree
             AddHandler m_View.ItemDrag, Sub(s, e)
                                             Dim n = TryCast(m_EditNode.Tag, UltraTreeNode)
                                             If n IsNot Nothing AndAlso Not m_Selected.Contains(n) Then m_View.SelectedNode = n.View
-                                            m_EditWait.Stop()
+                                            m_EditPress = False
                                             RaiseEvent SelectionDragStart(Me, EventArgs.Empty)
                                         End Sub
-            ' a press on the selected node's label renames it once no second click has made a
-            ' double-click (Mono's TreeView with LabelEdit renames at the first press)
+            ' a click on the selected node's label renames it once no second click has made a
+            ' double-click (Mono's TreeView with LabelEdit renames at the first press); the wait
+            ' starts at the release, so a press that becomes a drag renames nothing
             AddHandler m_EditWait.Tick, Sub(s, e)
                                             m_EditWait.Stop()
                                             If m_EditNode Is m_View.SelectedNode Then m_EditNode.BeginEdit()
@@ -347,10 +354,13 @@ Namespace Infragistics.Win.UltraWinTree
             AddHandler m_View.MouseDown, Sub(s, e)
                                              m_EditWait.Stop()
                                              m_EditNode = m_View.GetNodeAt(e.Location)
-                                             If e.Button = MouseButtons.Left AndAlso e.Clicks = 1 AndAlso m_EditNode IsNot Nothing AndAlso m_EditNode Is m_View.SelectedNode AndAlso m_EditNode.Bounds.Contains(e.Location) Then m_EditWait.Start()
+                                             m_EditPress = e.Button = MouseButtons.Left AndAlso e.Clicks = 1 AndAlso m_EditNode IsNot Nothing AndAlso m_EditNode Is m_View.SelectedNode AndAlso m_EditNode.Bounds.Contains(e.Location)
                                              OnMouseDown(ToTree(e))
                                          End Sub
-            AddHandler m_View.MouseUp, Sub(s, e) OnMouseUp(ToTree(e))
+            AddHandler m_View.MouseUp, Sub(s, e)
+                                           If m_EditPress Then m_EditWait.Start()
+                                           OnMouseUp(ToTree(e))
+                                       End Sub
             AddHandler m_View.MouseMove, Sub(s, e) OnMouseMove(ToTree(e))
             AddHandler m_View.Click, Sub(s, e) OnClick(e)
             AddHandler m_View.DoubleClick, Sub(s, e) OnDoubleClick(e)

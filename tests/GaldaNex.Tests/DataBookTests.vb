@@ -821,6 +821,27 @@ Public Class DataBookTests
               End Sub)
     End Sub
 
+    ''' <summary>Edit > Delete Sheet on the last sheet (holding data, Yes to the question) of the last
+    ''' book, its tree node collapsed: the book keeps its other sheets' nodes and Charts is drawn
+    ''' below the books.</summary>
+    <Fact>
+    Public Sub DeleteSheetKeepsChartsNodeBelowTheBooks()
+        P.Run(Sub()
+                  Dim first As frmBook = NewBook(), book As frmBook = NewBook()
+                  VST.fMainForm.treData.Expanded = True
+                  book.vspBook.ActiveSheetIndex = 2
+                  book.vspBook.ActiveSheet.SetValue(0, 0, 7)
+                  book.vspBook.Focus()
+                  AnswerMessage(DialogResult.Yes)
+                  Click(book, "mnuEditDeleteSheet")
+                  Dim bookNode As Infragistics.Win.UltraWinTree.UltraTreeNode = STAT.GetBookNodeFrom(book)
+                  Assert.Equal({"Sheet1", "Sheet2"}, bookNode.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text))
+                  Assert.True(VST.fMainForm.treGraph.Bounds.Top > bookNode.Bounds.Top)
+                  Discard(first)
+                  Discard(book)
+              End Sub)
+    End Sub
+
     <Fact>
     Public Sub SessionVariableDeleteRemovesItsColumn()
         P.Run(Sub()

@@ -286,6 +286,37 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
+    ''' <summary>Session list: a variable clicked, then double-clicked once it is selected, opens
+    ''' Column Properties, and no rename box follows.</summary>
+    <Fact>
+    Public Sub SelectedVariableDoubleClickedOpensColumnProperties()
+        Dim book As frmBook = Nothing, item As Point, shown As Boolean, edits As Integer
+        Dim count As LabelEditEventHandler = Sub(s, e) edits += 1
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  book = VST.fMainForm.NewDataBook(True, 1)
+                  book.vspBook.Sheets(0).SetValue(0, 0, 5.0)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)).Selected = True
+                  Application.DoEvents()
+                  Dim lvw As ListView = VST.fMainForm.lvwSession
+                  item = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Y + 5))
+                  AddHandler lvw.BeforeLabelEdit, count
+                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
+                                                                 shown = True
+                                                                 f.cmdCancel.PerformClick()
+                                                             End Sub)
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1 click --repeat 2 --delay 80 1 sleep 1", item.X, item.Y))
+        P.Run(Sub()
+                  RemoveHandler VST.fMainForm.lvwSession.BeforeLabelEdit, count
+                  book.SetChange(False)
+                  book.Close()
+                  Assert.True(shown)
+                  Assert.Equal(0, edits)
+              End Sub)
+    End Sub
+
     ''' <summary>An unhandled error (40000% typed into the report's zoom box overflows) shows the error
     ''' dialog; after Continue the program goes on: a click on the book's tab activates the book.</summary>
     <Fact>
@@ -479,6 +510,35 @@ Public Class ToolbarTests
         ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.5 mouseup 1", press.X, press.Y, press.Y + 4, drop))
         P.Run(Sub()
                   Assert.Equal({"Sheet2", "Sheet3", "Sheet1"}, book.vspBook.Sheets.Cast(Of FarPoint.Win.Spread.SheetView).Select(Function(x) x.SheetName))
+                  Assert.Equal({"Sheet2", "Sheet3", "Sheet1"}, nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    ''' <summary>Session tree: the selected sheet node pressed and moved only after a pause longer
+    ''' than the double-click time is dragged and opens no rename box: dropped below the third sheet,
+    ''' the tree lists the book's sheets.</summary>
+    <Fact>
+    Public Sub SelectedSheetNodeDraggedSlowlyOpensNoRenameBox()
+        Dim book As frmBook = Nothing, nodes As TreeNodesCollection = Nothing, press As Point, drop As Integer, edits As Integer
+        Dim count As UltraTree.BeforeLabelEditEventHandler = Sub(s, e) edits += 1
+        P.Run(Sub()
+                  MainWindowTests.CloseDocuments()
+                  book = VST.fMainForm.NewDataBook(True, 3)
+                  VST.fMainForm.treData.Expanded = True
+                  STAT.GetBookNodeFrom(book).Expanded = True
+                  nodes = STAT.GetBookNodeFrom(book).Nodes
+                  nodes(0).Selected = True
+                  Application.DoEvents()
+                  press = OnNode(nodes(0))
+                  drop = VST.fMainForm.treSession.PointToScreen(New Point(0, nodes(2).Bounds.Bottom - 2)).Y
+                  AddHandler VST.fMainForm.treSession.BeforeLabelEdit, count
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.8 mousemove {0} {2} sleep 0.3 mousemove {0} {3} sleep 0.3 mousemove {0} {4} sleep 0.5 mouseup 1", press.X, press.Y, press.Y + 2, press.Y + 4, drop))
+        P.Run(Sub()
+                  RemoveHandler VST.fMainForm.treSession.BeforeLabelEdit, count
+                  Assert.Equal(0, edits)
                   Assert.Equal({"Sheet2", "Sheet3", "Sheet1"}, nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
                   book.SetChange(False)
                   book.Close()
