@@ -413,4 +413,22 @@ Public Class PagePrintDocument
         MyBase.OnQueryPageSettings(e)
     End Sub
 
+    ''' <summary>
+    ''' Mono hands a landscape print to CUPS with the option "landscape", and CUPS turns every page
+    ''' after the first: the print goes on the paper turned, as the preview does.
+    ''' </summary>
+    Public Shadows Sub Print()
+        Dim ps As System.Drawing.Printing.PageSettings = DefaultPageSettings
+        If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso ps.Landscape Then
+            DefaultPageSettings = DirectCast(ps.Clone(), System.Drawing.Printing.PageSettings)
+            DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize(ps.PaperSize.PaperName, ps.PaperSize.Height, ps.PaperSize.Width)
+            DefaultPageSettings.Landscape = False
+        End If
+        Try
+            MyBase.Print()
+        Finally
+            DefaultPageSettings = ps
+        End Try
+    End Sub
+
 End Class

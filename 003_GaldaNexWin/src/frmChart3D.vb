@@ -168,6 +168,8 @@ Public Class frmChart3D
         Dim dlg As New PrintDialog()
         dlg.Document = pdoc
         dlg.UseEXDialog = True
+        ' Mono's print to file is given no file name and ends the program: the dialog does not offer it.
+        dlg.AllowPrintToFile = False
         If dlg.ShowDialog() = DialogResult.OK Then
             Cursor.Current = Cursors.WaitCursor
             ' Mono's preview leaves its preview controller on the document: print to the printer.

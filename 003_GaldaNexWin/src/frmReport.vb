@@ -592,6 +592,8 @@ Public Class frmReport
         Dim dlg As New PrintDialog()
         pdoc.DocumentName = Me.Text.Replace("*", "")
         dlg.Document = pdoc
+        ' Mono's print to file is given no file name and ends the program: the dialog does not offer it.
+        dlg.AllowPrintToFile = False
         If dlg.ShowDialog = DialogResult.OK Then
             ' Mono's preview leaves its own print controller on the document: the print sets the
             ' standard one back.

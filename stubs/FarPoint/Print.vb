@@ -15,7 +15,8 @@ Namespace FarPoint.Win.Spread
                 doc.DefaultPageSettings.Margins = New Margins(info.Margin.Left, info.Margin.Right, info.Margin.Top, info.Margin.Bottom)
                 doc.DocumentName = If(String.IsNullOrEmpty(info.JobName), list(0).SheetName, info.JobName)
                 If info.ShowPrintDialog AndAlso Not info.Preview Then
-                    Using dlg As New PrintDialog With {.Document = doc, .UseEXDialog = True}
+                    ' Mono's print to file is given no file name and ends the program: the dialog does not offer it.
+                    Using dlg As New PrintDialog With {.Document = doc, .UseEXDialog = True, .AllowPrintToFile = False}
                         If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
                     End Using
                 End If
@@ -24,6 +25,12 @@ Namespace FarPoint.Win.Spread
                         dlg.ShowDialog(Me)
                     End Using
                 Else
+                    ' Mono hands a landscape print to CUPS with the option "landscape", and CUPS turns every page after the first: the print goes on the paper turned.
+                    If doc.DefaultPageSettings.Landscape Then
+                        Dim paper = doc.DefaultPageSettings.PaperSize
+                        doc.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, paper.Height, paper.Width)
+                        doc.DefaultPageSettings.Landscape = False
+                    End If
                     doc.Print()
                 End If
             End Using

@@ -955,12 +955,18 @@ Public Class DataBookTests
         If NoPrinter() Then Return
         Dim pdfs As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before As String() = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs), New String() {})
+        Dim toFile As Boolean = True
         P.Run(Sub()
-                  Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
-                  AnswerNamed("DialogForm", Sub(f) f.DialogResult = DialogResult.OK)
+                  Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i & String.Concat(Enumerable.Repeat(" 12.5", 28)) & " end")))
+                  AnswerNamed("DialogForm", Sub(f)
+                                                ' Mono's print to file ends the program: the dialog does not offer it.
+                                                toFile = FindControl(f, "Print to file").Enabled
+                                                f.DialogResult = DialogResult.OK
+                                            End Sub)
                   ClickReport(report, "mnuFilePrint")
                   Discard(report)
               End Sub)
+        Assert.False(toFile)
         ' cups-pdf writes each job as a PDF into ~/PDF; other jobs may land there too.
         Dim printed As String = ""
         Dim until As Date = Now.AddSeconds(15)
@@ -972,9 +978,9 @@ Public Class DataBookTests
                 If printed.Contains("Row") Then Exit For
             Next
         Loop
-        ' 120 lines do not fit one landscape page: a form feed parts the pages, and no line is lost.
-        Assert.Contains(vbFormFeed, printed.TrimEnd())
-        Assert.Equal(Enumerable.Range(1, 120).Select(Function(i) "Row " & i), Text.RegularExpressions.Regex.Matches(printed, "Row\s+\d+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) Text.RegularExpressions.Regex.Replace(m.Value, "\s+", " ")))
+        ' 120 lines make 3 landscape pages, each line whole (on a page turned, a line is cut before its end).
+        Assert.Equal(3, printed.TrimEnd(vbFormFeed(0)).Split(vbFormFeed(0)).Length)
+        Assert.Equal(Enumerable.Range(1, 120).Select(Function(i) i.ToString), Text.RegularExpressions.Regex.Matches(printed, "Row\s+(\d+)(\s+12\.5){28}\s+end").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value))
     End Sub
 
     <Fact>

@@ -401,12 +401,20 @@ Public Class MultivariateChartTests
 
     ''' <summary>
     ''' Answers the print dialog (a form of Mono's own, titled "Print") that the next step opens:
-    ''' OK on the printer it offers.
+    ''' OK on the printer it offers. Mono's print to file ends the program: a dialog offering it is
+    ''' closed, and no PDF comes.
     ''' </summary>
     Private Shared Sub AnswerPrintDialog()
         ProgramFixture.AnswerForm(Function(f) f.Modal AndAlso f.Text = "Print" AndAlso f.AcceptButton IsNot Nothing,
-                                  Sub(f) f.AcceptButton.PerformClick())
+                                  Sub(f)
+                                      If Offers(f, "Print to file") Then f.Close() Else f.AcceptButton.PerformClick()
+                                  End Sub)
     End Sub
+
+    ''' <summary>Whether a control inside c, at any depth, is an enabled one of that text.</summary>
+    Private Shared Function Offers(ByVal c As Control, ByVal text As String) As Boolean
+        Return c.Controls.Cast(Of Control).Any(Function(child) (child.Text.Replace("&", "") = text AndAlso child.Enabled) OrElse Offers(child, text))
+    End Function
 
     ''' <summary>
     ''' Runs a print step and returns the PDF that the print queue (CUPS with its PDF printer, see
@@ -475,7 +483,9 @@ Public Class MultivariateChartTests
     <Fact>
     Public Sub DataBookPrintedAndPreviewed()
         P.Run(Sub()
-                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {3, 4}})
+                  ' A landscape book of 60 rows: more than one page.
+                  Dim book As frmBook = NewBook(Enumerable.Range(1, 60).Select(Function(i) New Object() {i, 2 * i}).ToArray)
+                  book.vspBook.ActiveSheet.PrintInfo.Orientation = FarPoint.Win.Spread.PrintOrientation.Landscape
                   Dim click As Action(Of String) = Sub(key) book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
                   Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
                   Dim previewed As Boolean
@@ -490,6 +500,10 @@ Public Class MultivariateChartTests
                                                      click("mnuFilePrint")
                                                  End Sub)
                   Assert.NotNull(pdf)
+                  ' Every page landscape as the first: none turned (CUPS turned the pages after the first of a print Mono sent as "landscape").
+                  Dim info As String = Process.Start(New ProcessStartInfo("pdfinfo", "-f 1 -l 9 """ & pdf & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
+                  Assert.Matches("Pages:\s+[2-9]", info)
+                  Assert.DoesNotMatch("rot:\s+90", info)
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
               End Sub)
     End Sub
