@@ -27,6 +27,8 @@ Partial Class frmNonParamKSInd
         Me.cmdInsertFactor = New System.Windows.Forms.Button
         Me.cboSample1 = New System.Windows.Forms.ComboBox
         Me.cboSample2 = New System.Windows.Forms.ComboBox
+        Me.lblSample1 = New System.Windows.Forms.Label
+        Me.lblSample2 = New System.Windows.Forms.Label
         Me.grpData = New System.Windows.Forms.GroupBox
         Me.lstData = New System.Windows.Forms.ListBox
         Me.cmdInsertData = New System.Windows.Forms.Button
@@ -283,6 +285,8 @@ Partial Class frmNonParamKSInd
         Me.grpFactor.Controls.Add(Me.cmdInsertFactor)
         Me.grpFactor.Controls.Add(Me.cboSample1)
         Me.grpFactor.Controls.Add(Me.cboSample2)
+        Me.grpFactor.Controls.Add(Me.lblSample1)
+        Me.grpFactor.Controls.Add(Me.lblSample2)
         Me.grpFactor.Dock = CType(resources.GetObject("grpFactor.Dock"), System.Windows.Forms.DockStyle)
         Me.grpFactor.Enabled = CType(resources.GetObject("grpFactor.Enabled"), Boolean)
         Me.grpFactor.FlatStyle = System.Windows.Forms.FlatStyle.System
@@ -389,6 +393,22 @@ Partial Class frmNonParamKSInd
         Me.cboSample2.TabIndex = CType(resources.GetObject("cboSample2.TabIndex"), Integer)
         Me.cboSample2.Text = resources.GetString("cboSample2.Text")
         Me.cboSample2.Visible = CType(resources.GetObject("cboSample2.Visible"), Boolean)
+        '
+        'lblSample1
+        Me.lblSample1.Location = CType(resources.GetObject("lblSample1.Location"), System.Drawing.Point)
+        Me.lblSample1.Name = "lblSample1"
+        Me.lblSample1.Size = CType(resources.GetObject("lblSample1.Size"), System.Drawing.Size)
+        Me.lblSample1.TabIndex = CType(resources.GetObject("lblSample1.TabIndex"), Integer)
+        Me.lblSample1.Text = resources.GetString("lblSample1.Text")
+        Me.lblSample1.TextAlign = CType(resources.GetObject("lblSample1.TextAlign"), System.Drawing.ContentAlignment)
+        '
+        'lblSample2
+        Me.lblSample2.Location = CType(resources.GetObject("lblSample2.Location"), System.Drawing.Point)
+        Me.lblSample2.Name = "lblSample2"
+        Me.lblSample2.Size = CType(resources.GetObject("lblSample2.Size"), System.Drawing.Size)
+        Me.lblSample2.TabIndex = CType(resources.GetObject("lblSample2.TabIndex"), Integer)
+        Me.lblSample2.Text = resources.GetString("lblSample2.Text")
+        Me.lblSample2.TextAlign = CType(resources.GetObject("lblSample2.TextAlign"), System.Drawing.ContentAlignment)
         '
         'grpData
         '

@@ -7,6 +7,8 @@ Partial Public Class frmNonParamKSInd
 	Friend WithEvents cmdInsertFactor As System.Windows.Forms.Button
 	Friend WithEvents cboSample1 As System.Windows.Forms.ComboBox
     Friend WithEvents cboSample2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSample1 As System.Windows.Forms.Label
+    Friend WithEvents lblSample2 As System.Windows.Forms.Label
     Friend WithEvents grpData As System.Windows.Forms.GroupBox
 	Friend WithEvents lstData As System.Windows.Forms.ListBox
     Friend WithEvents cmdInsertData As System.Windows.Forms.Button

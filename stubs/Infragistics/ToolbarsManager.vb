@@ -44,6 +44,16 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Property
     End Class
 
+    ''' <summary>Draws the menus' item texts unclipped: Mono clips a text to the font's height, which
+    ''' cut off the underscores of file names (the Windows menu's "1 my_data.txt").</summary>
+    Friend Class MenuRenderer
+        Inherits ToolStripProfessionalRenderer
+        Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
+            e.TextFormat = e.TextFormat Or TextFormatFlags.NoClipping
+            MyBase.OnRenderItemText(e)
+        End Sub
+    End Class
+
     ''' <summary>Menus, toolbars and popups of a form, built from tools held by key.</summary>
     Public Class UltraToolbarsManager
         Inherits Component
@@ -632,6 +642,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             AddHandler item.MouseLeave, Sub(s, e) tv.Manager.RaiseAfterToolDeactivate(root)
             If TypeOf root Is PopupMenuTool Then
                 Dim dd = CType(item, ToolStripDropDownItem)
+                dd.DropDown.Renderer = New MenuRenderer
                 FillDropDown(dd.DropDownItems, en)
                 AddHandler dd.DropDownOpening, Sub(s, e)
                                                    For Each pr In en.PopupRoots

@@ -498,9 +498,10 @@ Public Class DataSheetTests
 
     ''' <summary>
     ''' Dialogs as they open read in order, their controls inside their frames: the two-sample t test
-    ''' by factor has sample 1 first, each box beside its caption; Rank's Column caption stands beside
-    ''' the column box; Zoom lists 25% to 200% downwards; the Formula dialog's operator buttons are of
-    ''' one size.
+    ''' by factor and Kolmogorov-Smirnov two samples have sample 1 first, each box beside its caption;
+    ''' Data Book Properties' split box captions each head their options; Rank's Column caption stands
+    ''' beside the column box; Zoom lists 25% to 200% downwards; the Formula dialog's operator buttons
+    ''' are of one size.
     ''' </summary>
     <Fact>
     Public Sub DialogLayoutsReadInOrder()
@@ -513,7 +514,7 @@ Public Class DataSheetTests
                              If Not frame.ClientRectangle.Contains(c.Bounds) Then faults.Add(c.Name & " outside " & frame.Name)
                          Next
                      End Sub
-        Dim samples As String() = Nothing, zooms As String() = Nothing, sizes As Integer
+        Dim samples As String() = Nothing, ksSamples As String() = Nothing, zooms As String() = Nothing, sizes As Integer
         P.Run(Sub()
                   Dim book As frmBook = NewBook({2.0, 1.0}, {4.0, 2.0})
                   ProgramFixture.Answer(Of frmParamTTestTwo)(Sub(f)
@@ -524,6 +525,23 @@ Public Class DataSheetTests
                                                                  f.Close()
                                                              End Sub)
                   Click(book, "mnuStatTTestTwo")
+                  ProgramFixture.Answer(Of frmNonParamKSInd)(Sub(f)
+                                                                 ksSamples = {f.lblSample1.Text, f.lblSample2.Text, CStr(f.cboSample1.Top < f.cboSample2.Top)}
+                                                                 beside(f.lblSample1, f.cboSample1)
+                                                                 beside(f.lblSample2, f.cboSample2)
+                                                                 inside(f.grpFactor)
+                                                                 f.Close()
+                                                             End Sub)
+                  Click(book, "mnuStatNonParamKSInd")
+                  ProgramFixture.Answer(Of frmBookProperty)(Sub(f)
+                                                                For Each g As GroupBox In {f.grpRowSplitBox, f.grpColumnSplitBox}
+                                                                    For Each l As Label In g.Controls.OfType(Of Label)
+                                                                        If Not g.Controls.OfType(Of Panel).Any(Function(o) o.Left = l.Left AndAlso o.Top >= l.Bottom AndAlso o.Top - l.Bottom < 8 AndAlso o.Bottom <= g.Height) Then faults.Add(l.Text & " heads no options")
+                                                                    Next
+                                                                Next
+                                                                f.Close()
+                                                            End Sub)
+                  Click(book, "mnuFormatDocument")
                   ProgramFixture.Answer(Of frmSheetRank)(Sub(f)
                                                              beside(f.lblColumn, f.cboFromColumn)
                                                              inside(f.grpSource)
@@ -546,6 +564,7 @@ Public Class DataSheetTests
                   Click(book, "mnuDataFormula")
               End Sub)
         Assert.Equal({"Sample 1", "Sample 2", "True"}, samples)
+        Assert.Equal(samples, ksSamples)
         Assert.Equal({"25%", "50%", "75%", "100%", "125%", "150%", "200%"}, zooms)
         Assert.Equal(1, sizes)
         Assert.True(faults.Count = 0, String.Join(Environment.NewLine, faults))

@@ -225,7 +225,8 @@ Public Class MainWindowTests
     Public Sub CaptionsReadAsTheProgramsOwnWords()
         Dim placeholders As New List(Of String)
         Dim keyEcho As String = "^((Group box|Label) \d+|Hyp (left|right|two) sided|Type (inv )?[CP]DF|Stat (cramer|phi)|Print [ij] (main|supp)|[IJ] (pal|sup)|Format (num|tab)|Tab (clear|set)|Save res (jack|student)|Gpb view|Zoom custoom|Operator \w+|Out histo|" &
-            "(Summary|Param t test|Non param|Contingency|Regression|Chi 2|Cluster) [a-z].*|Sheet (merge|move|paste|rank|split|subset|transpose)|Multivariate [A-Z]+|\w+ property|Data base( table)?|Clh \w+ text|Dock [\w ]+)$"
+            "(Summary|Param t test|Non param|Contingency|Regression|Chi 2|Cluster) [a-z].*|Sheet (merge|move|paste|rank|split|subset|transpose)|Multivariate [A-Z]+|\w+ property|Data base( table)?|Clh \w+ text|Dock [\w ]+|" &
+            "(Row|Column) split box \w+.*|Cell button display .+|Tab strip button policy .+|Comment (focus|indcator|none)|\w+ scroll (tip|bar track) policy|Scroll bar (show max|max align)|Edit mode (permanent|replace)|Method centro.d|Data dependent)$"
         P.Run(Sub()
                   CloseDocuments()
                   For Each t As Type In GetType(frmMain).Assembly.GetTypes
@@ -256,7 +257,9 @@ Public Class MainWindowTests
                       Assert.Contains("30 days", notice.lblEvaluate.Text)
                   End Using
                   Assert.Equal({"Data books", "Charts", "Reports"}, {Main.treData.Text, Main.treGraph.Text, Main.treReport.Text})
-                  Assert.Equal("Sheet2", Main.NewDataBook(True, 3).vspBook.Sheets(1).SheetName)
+                  Dim book As frmBook = Main.NewDataBook(True, 3)
+                  Assert.Equal("Sheet2", book.vspBook.Sheets(1).SheetName)
+                  Assert.Matches("^New data book \d+$", book.Text)
                   CloseDocuments()
               End Sub)
         Assert.True(placeholders.Count = 0, String.Join(Environment.NewLine, placeholders))

@@ -333,7 +333,9 @@ Public Class StatModelTests
                   Assert.EndsWith("(0.95) = " & FormatNumber(-2 * Math.Log(0.05), 8), Click(book, "mnuStatDistribution").TrimEnd)
                   book.Activate()
                   AnswerDistribution(STAT.DistributionFunction.Binomial, {"10", "0.5"}, Function(f) f.rdbTypePDF, Nothing)
-                  Assert.EndsWith("-> Prob", Click(book, "mnuStatDistribution").TrimEnd)
+                  Dim text As String = Click(book, "mnuStatDistribution")
+                  Assert.EndsWith("-> Prob", text.TrimEnd)
+                  Assert.Contains(ControlChars.Tab & "Success probability = 0.5", text)
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal("Prob", sv.Columns(1).Label)
                   Assert.Equal({1 / 1024, 10 / 1024, 45 / 1024, 120 / 1024}, {0, 1, 3, 4}.Select(Function(i) CDbl(sv.GetValue(i, 1))), New RoundedComparer(12))

@@ -321,8 +321,9 @@ Public Class ToolbarTests
     End Sub
 
     ''' <summary>Tabbed documents: the Web window closed leaves the tabs and gives the book back; the
-    ''' Windows menu lists the open documents; a document picked from the tabs' overflow list is
-    ''' activated and the list closes.</summary>
+    ''' Windows menu lists the open documents; underscores of names are drawn in the tabs, the menu
+    ''' and the status bar; a document picked from the tabs' overflow list is activated and the list
+    ''' closes.</summary>
     <Fact>
     Public Sub ClosedWebWindowLeavesTabsAndDocumentsAreListed()
         P.Run(Sub()
@@ -355,6 +356,14 @@ Public Class ToolbarTests
                   books(0).vspBook.Sheets(0).SheetName = "my sheet"
                   Application.DoEvents()
                   Assert.True(underscored - Ink(sheetTab) >= 3)
+                  ' and so does the status bar's message
+                  Dim status = main.stbMain.Panels("cbtStatusMsg")
+                  status.Text = "Saving py_scores.xls ...."
+                  Dim message As ToolStripItem = main.stbMain.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = status.Text)
+                  underscored = Ink(message)
+                  status.Text = "Saving py scores.xls ...."
+                  Assert.True(underscored - Ink(message) >= 3)
+                  status.Text = ""
                   For i As Integer = 1 To 10
                       books.Add(main.NewDataBook(True, 1))
                   Next
@@ -364,6 +373,17 @@ Public Class ToolbarTests
                   Dim listed As String() = windows.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray
                   windows.HideDropDown()
                   Assert.All(books, Sub(b) Assert.Contains(listed, Function(t) t.EndsWith(b.Text)))
+                  ' the menu's entry of py_scores.xls draws its underscore
+                  Dim entryInk = Function() As Integer
+                                     windows.ShowDropDown()
+                                     Application.DoEvents()
+                                     Dim n As Integer = Ink(windows.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text.EndsWith(books(0).Text)))
+                                     windows.HideDropDown()
+                                     Return n
+                                 End Function
+                  Dim spacedEntry As Integer = entryInk()
+                  books(0).Text = "py_scores.xls"
+                  Assert.True(entryInk() - spacedEntry >= 3)
                   Dim hidden As ToolStripItem = tabs.Items.Cast(Of ToolStripItem).First(Function(i) i.IsOnOverflow)
                   Dim picked As String = hidden.Text
                   tabs.OverflowButton.ShowDropDown()
