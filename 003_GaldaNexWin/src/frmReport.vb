@@ -192,15 +192,17 @@ Public Class frmReport
                     rtfReport.SelectionAlignment = HorizontalAlignment.Center
                 Case "cbtFormatRight"
                     rtfReport.SelectionAlignment = HorizontalAlignment.Right
-                Case "mnuEditCut"
-                    rtfReport.Cut()
-                Case "mnuEditCopy"
-                    ' The clipboard is emptied through STAT before the control copies the
-                    ' selection.
+                Case "mnuEditCut", "mnuEditCopy"
+                    ' The clipboard is emptied through STAT before the selection is copied, as RTF and
+                    ' text: the control's Cut and Copy add a System.String format, which Mono marks
+                    ' serializable and then reads another program's text in as serialized data.
                     STAT.OpenClipboard(0)
                     STAT.EmptyClipboard()
                     STAT.CloseClipboard()
-                    rtfReport.Copy()
+                    Dim data As New DataObject(DataFormats.Rtf, rtfReport.SelectedRtf)
+                    data.SetData(DataFormats.Text, False, rtfReport.SelectedText)
+                    Clipboard.SetDataObject(data)
+                    If e.Tool.Key.StartsWith("mnuEditCut") Then rtfReport.SelectedText = ""
                 Case "mnuEditPaste"
                     rtfReport.Paste()
                 Case "mnuEditUndo"

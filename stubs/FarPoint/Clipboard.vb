@@ -19,7 +19,9 @@ Namespace FarPoint.Win.Spread
         Public Sub ClipboardCopy()
             Dim b = ClipBlock()
             Dim text = GetClip(b(0), b(1), b(2), b(3))
-            If text.Length > 0 Then Clipboard.SetDataObject(New DataObject(DataFormats.Text, text), True)
+            ' a string, not a DataObject: Mono marks the System.String format of a DataObject serializable and then reads
+            ' another program's text offered in that format as serialized data
+            If text.Length > 0 Then Clipboard.SetDataObject(text, True)
             s_From = Me : s_FromBlock = b : s_FromText = text
             ReDim s_FromCells(b(2) - 1, b(3) - 1)
             For i = 0 To b(2) - 1

@@ -349,6 +349,11 @@ Namespace FarPoint.Win.Spread
             If m_Shown IsNot Nothing Then RemoveHandler m_Shown.Changed, AddressOf Sheet_Changed : m_Shown = Nothing
             MyBase.OnHandleDestroyed(e)
         End Sub
+        ''' <summary>The focus given to the spread (Focus) goes on to its grid, which takes the keys.</summary>
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            m_Grid.Focus()
+        End Sub
 
         ''' <summary>Brings the grid's shape, widths and header texts in line with the active sheet.</summary>
         Private Sub SyncGrid()
@@ -602,6 +607,9 @@ Namespace FarPoint.Win.Spread
             Dim r, c As Integer
             If s Is Nothing OrElse e.Button <> MouseButtons.Left OrElse Not Hit(e.X, e.Y, r, c) Then Return
             If AllowDragDrop AndAlso DragStart(r, c, e.X, e.Y) Then Return
+            ' a header's border band (its last 4 px, where the grid resizes) only resizes
+            Dim rc = m_Grid.GetCellDisplayRectangle(c, r, False)
+            If (r < 0 AndAlso c >= 0 AndAlso e.X >= rc.Right - 4) OrElse (c < 0 AndAlso r >= 0 AndAlso e.Y >= rc.Bottom - 4) Then Return
             Press(r, c)
         End Sub
         Private Sub Press(r As Integer, c As Integer)

@@ -597,7 +597,7 @@ Public Class DataSheetTests
                   Dim book As frmBook = NewBook()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   sv.SetActiveCell(0, 1)
-                  Clipboard.SetDataObject(New DataObject(DataFormats.Text, "h" & vbTab & "w" & vbCrLf & "1.5" & vbTab & "60" & vbCrLf & "1.8" & vbTab & "75"), True)
+                  Clipboard.SetDataObject("h" & vbTab & "w" & vbCrLf & "1.5" & vbTab & "60" & vbCrLf & "1.8" & vbTab & "75", True)
                   ProgramFixture.Answer(Of frmPasteSpecial)(Sub(f)
                                                                 f.chkIncludeHeader.Checked = True
                                                                 f.rdbPasteValues.Checked = True
@@ -611,6 +611,40 @@ Public Class DataSheetTests
               End Sub)
     End Sub
 
+
+    <Fact>
+    Public Sub OutsideTextPastesAfterTheProgramsOwnCopies()
+        ' A report copies its text and the book A1; another program (xclip) then puts 7 TAB 8 on
+        ' the clipboard; Edit > Paste at D1 pastes it.
+        Dim book As frmBook = Nothing
+        P.Run(Sub()
+                  Dim report As frmReport = VST.fMainForm.NewReport(True)
+                  report.rtfReport.Text = "Mean"
+                  report.rtfReport.SelectAll()
+                  report.tlbChildManager_ToolClick(report.tlbChildManager, New ToolClickEventArgs(report.tlbChildManager.Tools("mnuEditCopy"), Nothing))
+                  report.ChangeMade = False
+                  report.Close()
+                  book = NewXYBook()
+                  Click(book, "mnuEditCopy")
+              End Sub)
+        Dim xclip As Process = Process.Start(New ProcessStartInfo("xclip", "-quiet -selection clipboard") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardError = True})
+        xclip.StandardInput.Write("7" & vbTab & "8")
+        xclip.StandardInput.Close()
+        Threading.Thread.Sleep(500)
+        Try
+            P.Run(Sub()
+                      book.vspBook.ActiveSheet.SetActiveCell(0, 3)
+                      Click(book, "mnuEditPaste")
+                  End Sub)
+        Finally
+            xclip.Kill()
+        End Try
+        P.Run(Sub()
+                  Assert.Equal({"7", "8"}, {book.vspBook.ActiveSheet.GetText(0, 3), book.vspBook.ActiveSheet.GetText(0, 4)})
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
 
     <Fact>
     Public Sub RecodeNumbersIntoEqualRangeBins()
@@ -1130,6 +1164,29 @@ Public Class DataSheetTests
                   book.UpdateZoomText(1.5F)
                   Application.DoEvents()
                   Assert.Equal({40, 30, 60, 45}, {CInt(sv.Columns(0).Width), CInt(sv.Rows(0).Height), grid().Columns(0).Width, grid().Rows(0).Height})
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PressOnColumnHeaderBorderKeepsTheBlock()
+        ' With A1:C3 selected, a press on the G|H header border (where the grid resizes) leaves
+        ' the block and the active cell A1.
+        Dim book As frmBook = Nothing, border As Drawing.Point
+        Dim grid As Func(Of DataGridView) = Function() book.vspBook.Controls.OfType(Of DataGridView).First
+        P.Run(Sub()
+                  book = NewXYBook()
+                  book.vspBook.ActiveSheet.ClearSelection()
+                  book.vspBook.ActiveSheet.AddSelection(0, 0, 3, 3)
+                  Application.DoEvents()
+                  Dim c As Drawing.Rectangle = grid().GetCellDisplayRectangle(6, -1, False)
+                  border = grid().PointToScreen(New Drawing.Point(c.Right - 2, c.Top + c.Height \ 2))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} mousedown 1 sleep 0.3 mouseup 1", border.X, border.Y))
+        P.Run(Sub()
+                  Dim sv As SheetView = book.vspBook.ActiveSheet, s As Model.CellRange = sv.GetSelection(0)
+                  Assert.Equal({0, 0, 3, 3, 0, 0}, {s.Row, s.Column, s.RowCount, s.ColumnCount, sv.ActiveRowIndex, sv.ActiveColumnIndex})
                   book.SetChange(False)
                   book.Close()
               End Sub)

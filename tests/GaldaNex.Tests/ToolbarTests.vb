@@ -55,6 +55,30 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
+    ''' <summary>Font size 14 and Enter in the book's font size box: the keys typed next (7, Enter)
+    ''' go to the active cell B2.</summary>
+    <Fact>
+    Public Sub KeysAfterEnterInTheFontSizeBoxGoToTheSheet()
+        Dim book As frmBook = Nothing, cell, box As Point
+        P.Run(Sub()
+                  book = VST.fMainForm.NewDataBook(True, 1)
+                  Application.DoEvents()
+                  Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+                  Dim r As Rectangle = grid.GetCellDisplayRectangle(1, 1, False)
+                  cell = grid.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                  Dim size = VST.fMainForm.Controls.OfType(Of UltraToolbarsDockArea)().SelectMany(Function(a) Strips(a)).SelectMany(Function(t) t.Items.OfType(Of ToolStripComboBox)()).First(Function(i) i.ToolTipText = "Font Size")
+                  box = size.ComboBox.PointToScreen(New Point(10, size.Height \ 2))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 mousemove {2} {3} click 1 sleep 0.3 key ctrl+a type 14", cell.X, cell.Y, box.X, box.Y))
+        ProgramFixture.Xdotool("key Return sleep 0.3 type 7")
+        ProgramFixture.Xdotool("key Return")
+        P.Run(Sub()
+                  Assert.Equal("7", book.vspBook.ActiveSheet.GetText(1, 1))
+                  book.SetChange(False)
+                  book.Close()
+              End Sub)
+    End Sub
+
     Private Shared Function Strips(ByVal c As Control) As IEnumerable(Of ToolStrip)
         Return c.Controls.OfType(Of ToolStrip)().Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) Strips(x)))
     End Function
