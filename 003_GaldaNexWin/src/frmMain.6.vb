@@ -55,14 +55,17 @@ Partial Public Class frmMain
                     'action switch
                     Case "mnuEditPaneUndo" 'message edition undo
                         rtfEdit.Undo()
-                    Case "mnuEditPaneCut" 'message edition cut
-                        rtfEdit.Cut()
-                    Case "mnuEditPaneCopy" 'message edition copy
+                    Case "mnuEditPaneCut", "mnuEditPaneCopy" 'message edition cut and copy
                         'can't overwrite the clipboard; bug in the .NET 1.x CF
                         OpenClipboard(0)
                         EmptyClipboard()
                         CloseClipboard()
-                        rtfEdit.Copy()
+                        ' as RTF and text: the control's Cut and Copy add a System.String format, which Mono marks
+                        ' serializable and then reads another program's text in as serialized data.
+                        Dim data As New DataObject(DataFormats.Rtf, rtfEdit.SelectedRtf)
+                        data.SetData(DataFormats.Text, False, rtfEdit.SelectedText)
+                        Clipboard.SetDataObject(data)
+                        If .Key = "mnuEditPaneCut" Then rtfEdit.SelectedText = ""
                     Case "mnuEditPanePaste" 'message edition paste
                         rtfEdit.Paste()
                     Case "mnuEditPaneDelete" 'message edition delete

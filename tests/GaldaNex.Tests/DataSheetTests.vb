@@ -633,7 +633,7 @@ Public Class DataSheetTests
 
     <Fact>
     Public Sub OutsideTextPastesAfterTheProgramsOwnCopies()
-        ' A report copies its text and the book A1; another program (xclip) then puts 7 TAB 8 on
+        ' A report copies its text, the Messages pane its text and the book A1; another program (xclip) then puts 7 TAB 8 on
         ' the clipboard; Edit > Paste at D1 pastes it.
         Dim book As frmBook = Nothing
         P.Run(Sub()
@@ -643,6 +643,9 @@ Public Class DataSheetTests
                   report.tlbChildManager_ToolClick(report.tlbChildManager, New ToolClickEventArgs(report.tlbChildManager.Tools("mnuEditCopy"), Nothing))
                   report.ChangeMade = False
                   report.Close()
+                  VST.fMainForm.rtfMessages.Text = "Messages"
+                  VST.fMainForm.rtfMessages.SelectAll()
+                  GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools("mnuEditPaneCopy"), Nothing)})
                   book = NewXYBook()
                   Click(book, "mnuEditCopy")
               End Sub)
