@@ -107,6 +107,7 @@ Partial Public Class frmBook
                 ' ---- Edit
                 Case "mnuEditUndo"
                     Book.vspBook.UndoManager.Undo()
+                    DataChanged(Book, Sv)
                 Case "mnuEditCut", "mnuEditCopy"
                     ' A session sheet is taken whole, so it can be pasted as a new sheet.
                     If TypeOf sender Is Sheet Then Sv.ClearSelection() : Sv.AddSelection(-1, -1, -1, -1)

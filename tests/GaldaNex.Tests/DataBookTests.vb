@@ -165,6 +165,33 @@ Public Class DataBookTests
     End Sub
 
     <Fact>
+    Public Sub SaveAsXlsLeavesSheetTabsAtBookBottom()
+        Dim file As String = TempFile(".xls")
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  AnswerFile(file)
+                  AnswerMessage(DialogResult.Yes)
+                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
+                  Click(book, "mnuFileSaveAs")
+                  Assert.True(IO.File.Exists(file))
+                  ' The document area changes height (View > Toolbars > Web): the sheet tabs keep to the book's bottom edge.
+                  Dim web As UltraToolbar = VST.fMainForm.tlbManager.Toolbars("barWeb")
+                  Dim tabs As ToolStrip = book.vspBook.Controls.OfType(Of ToolStrip)().Single
+                  Dim before As Integer = book.vspBook.ClientSize.Height
+                  web.Visible = Not web.Visible
+                  Application.DoEvents()
+                  Dim height As Integer = book.vspBook.ClientSize.Height, bottom As Integer = tabs.Bottom
+                  web.Visible = Not web.Visible
+                  Application.DoEvents()
+                  Assert.NotEqual(before, height)
+                  Assert.Equal(height, bottom)
+                  AnswerMessage(DialogResult.Yes)
+                  Discard(book)
+              End Sub)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
     Public Sub ExportTxtWithOptionsAndImportIt()
         Dim file As String = TempFile(".txt")
         P.Run(Sub()
@@ -373,6 +400,22 @@ Public Class DataBookTests
                   Assert.Equal(7.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
                   Click(book, "mnuEditUndo")
                   Assert.Equal(4.0, CDbl(book.vspBook.ActiveSheet.GetValue(1, 0)))
+                  Discard(book)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UndoOfDeleteShowsValueInFormulaBar()
+        ' Delete on B2 (3), then Edit > Undo: the formula bar shows 3 again.
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook()
+                  Dim grid As DataGridView = book.vspBook.Controls.OfType(Of DataGridView).First
+                  Dim bar As TextBoxTool = CType(VST.fMainForm.tlbManager.Tools("cbtFormulaBar"), TextBoxTool)
+                  book.vspBook.ActiveSheet.SetActiveCell(1, 1)
+                  GetType(DataGridView).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New Message, Keys.Delete})
+                  Assert.Equal("", bar.Text)
+                  Click(book, "mnuEditUndo")
+                  Assert.Equal("3", bar.Text)
                   Discard(book)
               End Sub)
     End Sub
