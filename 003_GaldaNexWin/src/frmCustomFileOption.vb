@@ -84,6 +84,9 @@ Public Class frmCustomFileOption : Inherits System.Windows.Forms.Form
         ' With no active child window the handler returns before either tab page is removed, so
         ' both pages stay visible.
         If VST.fMainForm.ActiveMdiChild Is Nothing Then Exit Sub
+        If TypeOf VST.fMainForm.ActiveMdiChild Is frmBook Then
+            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+        End If
         'remove the tab page that is not needed
         If mShowSheetTab Then
             ' The sheet page is selected first: Mono leaves the page that takes the removed

@@ -354,6 +354,13 @@ Namespace FarPoint.Win.Spread
             MyBase.OnGotFocus(e)
             m_Grid.Focus()
         End Sub
+        ''' <summary>The spread keeps its grid and sheet tabs fitted to its size even between the program's
+        ''' SuspendLayout and ResumeLayout, which many commands leave unbalanced (a spread that draws itself
+        ''' shows no effect of them): its own layout is not suspended.</summary>
+        Public Shadows Sub SuspendLayout()
+        End Sub
+        Public Shadows Sub ResumeLayout()
+        End Sub
 
         ''' <summary>Brings the grid's shape, widths and header texts in line with the active sheet.</summary>
         Private Sub SyncGrid()
