@@ -66,17 +66,20 @@ Namespace FarPoint.Win.Spread
             Dim b = e.MarginBounds
             Dim font = If(s.DefaultStyle.Font, Control.DefaultFont)
             Dim lineH = font.GetHeight(g) + 4
+            ' Mono's print (not its preview) places text at its layout box times 100/72 (lines and boxes as given): text boxes are scaled back
+            Dim k = If(Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintController.IsPreview, 0.72F, 1.0F)
+            Dim textRect = Function(x0 As Single, y0 As Single, w As Single, h As Single) New RectangleF(x0 * k, y0 * k, w * k, h * k)
             ' NoClip: Mono lays printed text out in printer pixels, so a line clipped to its cell would vanish.
             Dim hdrFmt As New StringFormat With {.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
             m_Page += 1
             Dim top = b.Top, bottom = b.Bottom
             If Not String.IsNullOrEmpty(info.Header) Then
-                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, b.Top, b.Width, lineH), hdrFmt)
+                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, textRect(b.Left, b.Top, b.Width, lineH), hdrFmt)
                 top += CInt(lineH * 1.5)
             End If
             If Not String.IsNullOrEmpty(info.Footer) Then
                 bottom -= CInt(lineH * 1.5)
-                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, New RectangleF(b.Left, bottom + lineH / 2, b.Width, lineH), hdrFmt)
+                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, textRect(b.Left, bottom + lineH / 2, b.Width, lineH), hdrFmt)
             End If
             Dim nRows = Math.Max(1, s.NonEmptyRowCount), nCols = Math.Max(1, s.NonEmptyColumnCount)
             Dim hdrW = If(info.ShowRowHeaders, s.PreferredRowHeaderWidth(Math.Max(0, s.HdrColCount - 1)), 0)
@@ -88,7 +91,7 @@ Namespace FarPoint.Win.Spread
             Loop
             Dim y As Single = top
             Dim pen = Pens.Gray
-            Dim cellRect = Function(x0 As Single, y0 As Single, w As Single) New RectangleF(x0 + 2, y0 + 2, w - 4, lineH - 4)
+            Dim cellRect = Function(x0 As Single, y0 As Single, w As Single) textRect(x0 + 2, y0 + 2, w - 4, lineH - 4)
             If info.ShowColumnHeaders Then
                 x = b.Left + hdrW
                 For c = m_Col To lastCol - 1

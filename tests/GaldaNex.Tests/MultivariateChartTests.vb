@@ -504,6 +504,9 @@ Public Class MultivariateChartTests
                   Dim info As String = Process.Start(New ProcessStartInfo("pdfinfo", "-f 1 -l 9 """ & pdf & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
                   Assert.Matches("Pages:\s+[2-9]", info)
                   Assert.DoesNotMatch("rot:\s+90", info)
+                  ' Every value is printed in its cell on its page (Mono placed text 100/72 further than the grid, the last rows of a page off the paper).
+                  Dim words As String() = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd.Split({" "c, vbLf(0)}, StringSplitOptions.RemoveEmptyEntries)
+                  Assert.Empty(Enumerable.Range(1, 60).Where(Function(i) Not words.Contains((2 * i).ToString)))
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
               End Sub)
     End Sub
