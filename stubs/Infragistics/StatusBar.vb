@@ -202,16 +202,6 @@ Namespace Infragistics.Win.UltraWinStatusBar
         End Function
     End Class
 
-    ''' <summary>Draws the panels' texts unclipped: Mono clips a text to the font's height, which cut
-    ''' off the underscores of file names ("Saving py_scores.xls").</summary>
-    Friend Class PanelRenderer
-        Inherits ToolStripSystemRenderer
-        Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
-            e.TextFormat = e.TextFormat Or TextFormatFlags.NoClipping
-            MyBase.OnRenderItemText(e)
-        End Sub
-    End Class
-
     ''' <summary>A status bar of keyed panels.</summary>
     Public Class UltraStatusBar
         Inherits StatusStrip
@@ -220,7 +210,7 @@ Namespace Infragistics.Win.UltraWinStatusBar
         Public Sub New()
             Panels = New PanelsCollection(Me)
             SizingGrip = True
-            Renderer = New PanelRenderer
+            Renderer = New UltraWinToolbars.UnclippedTextRenderer
         End Sub
         Private m_Form As Form
         Friend Sub RebuildItems()

@@ -44,9 +44,10 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Property
     End Class
 
-    ''' <summary>Draws the menus' item texts unclipped: Mono clips a text to the font's height, which
-    ''' cut off the underscores of file names (the Windows menu's "1 my_data.txt").</summary>
-    Friend Class MenuRenderer
+    ''' <summary>Draws item texts unclipped (menus, status bar): Mono clips a text to the font's height,
+    ''' which cut off the underscores of file names (the Windows menu's "1 my_data.txt", "Saving
+    ''' py_scores.xls").</summary>
+    Friend Class UnclippedTextRenderer
         Inherits ToolStripProfessionalRenderer
         Protected Overrides Sub OnRenderItemText(e As ToolStripItemTextRenderEventArgs)
             e.TextFormat = e.TextFormat Or TextFormatFlags.NoClipping
@@ -642,7 +643,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             AddHandler item.MouseLeave, Sub(s, e) tv.Manager.RaiseAfterToolDeactivate(root)
             If TypeOf root Is PopupMenuTool Then
                 Dim dd = CType(item, ToolStripDropDownItem)
-                dd.DropDown.Renderer = New MenuRenderer
+                dd.DropDown.Renderer = New UnclippedTextRenderer
                 FillDropDown(dd.DropDownItems, en)
                 AddHandler dd.DropDownOpening, Sub(s, e)
                                                    For Each pr In en.PopupRoots
