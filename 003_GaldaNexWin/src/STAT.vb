@@ -408,6 +408,17 @@ Public Module STAT
     Public Declare Function OpenClipboard Lib "user32" (ByVal hWnd As Integer) As Integer
     Public Declare Function CloseClipboard Lib "user32" () As Integer
 
+    ''' <summary>
+    ''' Puts a rich text box's selection on the clipboard as RTF and text. The box's own Cut and Copy
+    ''' add a System.String format, which Mono marks serializable and then reads another program's
+    ''' text in as serialized data.
+    ''' </summary>
+    Public Sub CopySelection(ByVal Box As RichTextBox)
+        Dim data As New DataObject(DataFormats.Rtf, Box.SelectedRtf)
+        data.SetData(DataFormats.Text, False, Box.SelectedText)
+        Clipboard.SetDataObject(data)
+    End Sub
+
 
     ''' <summary>
     ''' VB Collection objects, indexed from 1.

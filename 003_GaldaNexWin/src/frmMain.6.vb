@@ -60,11 +60,7 @@ Partial Public Class frmMain
                         OpenClipboard(0)
                         EmptyClipboard()
                         CloseClipboard()
-                        ' as RTF and text: the control's Cut and Copy add a System.String format, which Mono marks
-                        ' serializable and then reads another program's text in as serialized data.
-                        Dim data As New DataObject(DataFormats.Rtf, rtfEdit.SelectedRtf)
-                        data.SetData(DataFormats.Text, False, rtfEdit.SelectedText)
-                        Clipboard.SetDataObject(data)
+                        CopySelection(rtfEdit)
                         If .Key = "mnuEditPaneCut" Then rtfEdit.SelectedText = ""
                     Case "mnuEditPanePaste" 'message edition paste
                         rtfEdit.Paste()

@@ -193,15 +193,11 @@ Public Class frmReport
                 Case "cbtFormatRight"
                     rtfReport.SelectionAlignment = HorizontalAlignment.Right
                 Case "mnuEditCut", "mnuEditCopy"
-                    ' The clipboard is emptied through STAT before the selection is copied, as RTF and
-                    ' text: the control's Cut and Copy add a System.String format, which Mono marks
-                    ' serializable and then reads another program's text in as serialized data.
+                    ' The clipboard is emptied through STAT before the selection is copied.
                     STAT.OpenClipboard(0)
                     STAT.EmptyClipboard()
                     STAT.CloseClipboard()
-                    Dim data As New DataObject(DataFormats.Rtf, rtfReport.SelectedRtf)
-                    data.SetData(DataFormats.Text, False, rtfReport.SelectedText)
-                    Clipboard.SetDataObject(data)
+                    STAT.CopySelection(rtfReport)
                     If e.Tool.Key.StartsWith("mnuEditCut") Then rtfReport.SelectedText = ""
                 Case "mnuEditPaste"
                     rtfReport.Paste()
