@@ -145,6 +145,18 @@ Public Class DataBookTests
                   Click(book, "mnuFileExport")
                   Assert.True(IO.File.Exists(file))
                   Assert.NotEqual(file, book.FileName)
+                  ' The options dialog left the book's spread laid out: when the document area changes
+                  ' height (View > Toolbars > Web), the sheet tabs keep to the book's bottom edge.
+                  Dim web As UltraToolbar = VST.fMainForm.tlbManager.Toolbars("barWeb")
+                  Dim tabs As ToolStrip = book.vspBook.Controls.OfType(Of ToolStrip)().Single
+                  Dim before As Integer = book.vspBook.ClientSize.Height
+                  web.Visible = Not web.Visible
+                  Application.DoEvents()
+                  Dim height As Integer = book.vspBook.ClientSize.Height, bottom As Integer = tabs.Bottom
+                  web.Visible = Not web.Visible
+                  Application.DoEvents()
+                  Assert.NotEqual(before, height)
+                  Assert.Equal(height, bottom)
                   AnswerFile(file)
                   Dim listed As String = Nothing
                   ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f)
@@ -159,33 +171,6 @@ Public Class DataBookTests
                       Assert.Equal(9.0, CDbl(.GetValue(2, 0)))
                       Assert.Equal(5.0, CDbl(.GetValue(2, 1)))
                   End With
-                  Discard(book)
-              End Sub)
-        IO.File.Delete(file)
-    End Sub
-
-    <Fact>
-    Public Sub SaveAsXlsLeavesSheetTabsAtBookBottom()
-        Dim file As String = TempFile(".xls")
-        P.Run(Sub()
-                  Dim book As frmBook = NewBook()
-                  AnswerFile(file)
-                  AnswerMessage(DialogResult.Yes)
-                  ProgramFixture.Answer(Of frmCustomFileOption)(Sub(f) f.cmdOK.PerformClick())
-                  Click(book, "mnuFileSaveAs")
-                  Assert.True(IO.File.Exists(file))
-                  ' The document area changes height (View > Toolbars > Web): the sheet tabs keep to the book's bottom edge.
-                  Dim web As UltraToolbar = VST.fMainForm.tlbManager.Toolbars("barWeb")
-                  Dim tabs As ToolStrip = book.vspBook.Controls.OfType(Of ToolStrip)().Single
-                  Dim before As Integer = book.vspBook.ClientSize.Height
-                  web.Visible = Not web.Visible
-                  Application.DoEvents()
-                  Dim height As Integer = book.vspBook.ClientSize.Height, bottom As Integer = tabs.Bottom
-                  web.Visible = Not web.Visible
-                  Application.DoEvents()
-                  Assert.NotEqual(before, height)
-                  Assert.Equal(height, bottom)
-                  AnswerMessage(DialogResult.Yes)
                   Discard(book)
               End Sub)
         IO.File.Delete(file)

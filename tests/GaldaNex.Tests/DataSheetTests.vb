@@ -514,22 +514,23 @@ Public Class DataSheetTests
                              If Not frame.ClientRectangle.Contains(c.Bounds) Then faults.Add(c.Name & " outside " & frame.Name)
                          Next
                      End Sub
+        ' The factor box's sample captions and boxes: captions, then whether sample 1 stands above sample 2.
+        Dim sampleBoxes = Function(l1 As Label, c1 As ComboBox, l2 As Label, c2 As ComboBox, frame As Control) As String()
+                              beside(l1, c1)
+                              beside(l2, c2)
+                              inside(frame)
+                              Return {l1.Text, l2.Text, CStr(c1.Top < c2.Top)}
+                          End Function
         Dim samples As String() = Nothing, ksSamples As String() = Nothing, zooms As String() = Nothing, sizes As Integer
         P.Run(Sub()
                   Dim book As frmBook = NewBook({2.0, 1.0}, {4.0, 2.0})
                   ProgramFixture.Answer(Of frmParamTTestTwo)(Sub(f)
-                                                                 samples = {f.lblSample1.Text, f.lblSample2.Text, CStr(f.cboSample1.Top < f.cboSample2.Top)}
-                                                                 beside(f.lblSample1, f.cboSample1)
-                                                                 beside(f.lblSample2, f.cboSample2)
-                                                                 inside(f.grpFactor)
+                                                                 samples = sampleBoxes(f.lblSample1, f.cboSample1, f.lblSample2, f.cboSample2, f.grpFactor)
                                                                  f.Close()
                                                              End Sub)
                   Click(book, "mnuStatTTestTwo")
                   ProgramFixture.Answer(Of frmNonParamKSInd)(Sub(f)
-                                                                 ksSamples = {f.lblSample1.Text, f.lblSample2.Text, CStr(f.cboSample1.Top < f.cboSample2.Top)}
-                                                                 beside(f.lblSample1, f.cboSample1)
-                                                                 beside(f.lblSample2, f.cboSample2)
-                                                                 inside(f.grpFactor)
+                                                                 ksSamples = sampleBoxes(f.lblSample1, f.cboSample1, f.lblSample2, f.cboSample2, f.grpFactor)
                                                                  f.Close()
                                                              End Sub)
                   Click(book, "mnuStatNonParamKSInd")

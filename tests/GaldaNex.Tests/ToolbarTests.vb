@@ -281,12 +281,17 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
-    ''' <summary>Session list: a variable double-clicked opens Column Properties; once that is
-    ''' cancelled, a press below the items opens no rename box.</summary>
+    ''' <summary>Session list: a variable double-clicked opens Column Properties, and again once it
+    ''' is selected; once that is cancelled, no rename box follows and a press below the items opens
+    ''' none.</summary>
     <Fact>
     Public Sub VariablePropertiesFromListThenPressBelowItems()
-        Dim book As frmBook = Nothing, item As Point, below As Point, edits As Integer
+        Dim book As frmBook = Nothing, item As Point, below As Point, edits As Integer, shown As Integer
         Dim count As LabelEditEventHandler = Sub(s, e) edits += 1
+        Dim cancel As Action(Of frmColumnProperty) = Sub(f)
+                                                         shown += 1
+                                                         f.cmdCancel.PerformClick()
+                                                     End Sub
         P.Run(Sub()
                   MainWindowTests.CloseDocuments()
                   book = VST.fMainForm.NewDataBook(True, 1)
@@ -298,45 +303,18 @@ Public Class ToolbarTests
                   item = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Y + 5))
                   below = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Bottom + 60))
                   AddHandler lvw.BeforeLabelEdit, count
-                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f) f.cmdCancel.PerformClick())
+                  ProgramFixture.Answer(cancel)
               End Sub)
-        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1", item.X, item.Y))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1 sleep 1", item.X, item.Y))
+        ' The variable is selected now: a double-click on it opens the dialog again.
+        P.Run(Sub() ProgramFixture.Answer(cancel))
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click --repeat 2 --delay 80 1 sleep 1", item.X, item.Y))
         ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1", below.X, below.Y))
         P.Run(Sub()
                   RemoveHandler VST.fMainForm.lvwSession.BeforeLabelEdit, count
                   book.SetChange(False)
                   book.Close()
-                  Assert.Equal(0, edits)
-              End Sub)
-    End Sub
-
-    ''' <summary>Session list: a variable clicked, then double-clicked once it is selected, opens
-    ''' Column Properties, and no rename box follows.</summary>
-    <Fact>
-    Public Sub SelectedVariableDoubleClickedOpensColumnProperties()
-        Dim book As frmBook = Nothing, item As Point, shown As Boolean, edits As Integer
-        Dim count As LabelEditEventHandler = Sub(s, e) edits += 1
-        P.Run(Sub()
-                  MainWindowTests.CloseDocuments()
-                  book = VST.fMainForm.NewDataBook(True, 1)
-                  book.vspBook.Sheets(0).SetValue(0, 0, 5.0)
-                  VST.fMainForm.treData.Expanded = True
-                  STAT.GetSheetViewNodeFrom(book, book.vspBook.Sheets(0)).Selected = True
-                  Application.DoEvents()
-                  Dim lvw As ListView = VST.fMainForm.lvwSession
-                  item = lvw.PointToScreen(New Point(20, lvw.Items(0).Bounds.Y + 5))
-                  AddHandler lvw.BeforeLabelEdit, count
-                  ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
-                                                                 shown = True
-                                                                 f.cmdCancel.PerformClick()
-                                                             End Sub)
-              End Sub)
-        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 1 click --repeat 2 --delay 80 1 sleep 1", item.X, item.Y))
-        P.Run(Sub()
-                  RemoveHandler VST.fMainForm.lvwSession.BeforeLabelEdit, count
-                  book.SetChange(False)
-                  book.Close()
-                  Assert.True(shown)
+                  Assert.Equal(2, shown)
                   Assert.Equal(0, edits)
               End Sub)
     End Sub
