@@ -233,28 +233,41 @@ Public Class MainWindowTests
     ''' name ("Summary desc", "Non param rho k"), nor the main window a session list header or pane
     ''' title made from its key ("Clh author text", "Dock session"), the
     ''' evaluation notice says what the evaluation is, and the session tree's roots and a new
-    ''' book's sheets have names.
+    ''' book's sheets have names. Recode, Formula and the chart wizard, opened from a book, show
+    ''' no such caption either (explorer bar groups and list entries included), and the wizard's
+    ''' Y axis reads "Standard deviation of B" for each function.
     ''' </summary>
     <Fact>
     Public Sub CaptionsReadAsTheProgramsOwnWords()
         Dim placeholders As New List(Of String)
         Dim keyEcho As String = "^((Group box|Label) \d+|Hyp (left|right|two) sided|Type (inv )?[CP]DF|Stat (cramer|phi)|Print [ij] (main|supp)|[IJ] (pal|sup)|Format (num|tab)|Tab (clear|set)|Save res (jack|student)|Gpb view|Zoom custoom|Operator \w+|Out histo|" &
             "(Summary|Param t test|Non param|Contingency|Regression|Chi 2|Cluster) [a-z].*|Sheet (merge|move|paste|rank|split|subset|transpose)|Multivariate [A-Z]+|\w+ property|Data base( table)?|Clh \w+ text|Dock [\w ]+|" &
-            "(Row|Column) split box \w+.*|Cell button display .+|Tab strip button policy .+|Comment (focus|indcator|none)|\w+ scroll (tip|bar track) policy|Scroll bar (show max|max align)|Edit mode (permanent|replace)|Method centro.d|Data dependent)$"
+            "(Row|Column) split box \w+.*|Cell button display .+|Tab strip button policy .+|Comment (focus|indcator|none)|\w+ scroll (tip|bar track) policy|Scroll bar (show max|max align)|Edit mode (permanent|replace)|Method centro.d|Data dependent|" &
+            "Allow drag (drop|fill)|Y axis 2|Cat 2 num.*|Num 2 cat|Old 2 new|Bins of equal|Date time|Mathematic)$"
+        ' A form's captions: its controls' texts, a combo box's entries and an explorer bar's group titles.
+        Dim scan = Sub(f As Form)
+                       Dim controls As New Stack(Of Control)({f})
+                       Do While controls.Count > 0
+                           Dim c As Control = controls.Pop
+                           Dim texts As IEnumerable(Of String) = {c.Text}
+                           If TypeOf c Is ComboBox Then texts = texts.Concat(DirectCast(c, ComboBox).Items.Cast(Of Object).Select(Function(i) DirectCast(c, ComboBox).GetItemText(i)))
+                           If TypeOf c Is Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar Then texts = texts.Concat(DirectCast(c, Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar).Groups.Select(Function(g) g.Text))
+                           For Each s As String In texts
+                               If Text.RegularExpressions.Regex.IsMatch(s, keyEcho) Then placeholders.Add(f.GetType.Name & "." & c.Name & ": " & s)
+                           Next
+                           For Each child As Control In c.Controls
+                               controls.Push(child)
+                           Next
+                       Loop
+                   End Sub
+        Dim yTitles As New List(Of String)
         P.Run(Sub()
                   CloseDocuments()
                   For Each t As Type In GetType(frmMain).Assembly.GetTypes
                       If Not GetType(Form).IsAssignableFrom(t) OrElse t.IsAbstract OrElse t Is GetType(frmMain) OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
                       If t Is GetType(frmColumnProperty) OrElse t Is GetType(frmRecode) Then Continue For
                       Using f As Form = DirectCast(Activator.CreateInstance(t), Form)
-                          Dim controls As New Stack(Of Control)({f})
-                          Do While controls.Count > 0
-                              Dim c As Control = controls.Pop
-                              If Text.RegularExpressions.Regex.IsMatch(c.Text, keyEcho) Then placeholders.Add(t.Name & "." & c.Name & ": " & c.Text)
-                              For Each child As Control In c.Controls
-                                  controls.Push(child)
-                              Next
-                          Loop
+                          scan(f)
                       End Using
                   Next
                   ' The main window takes its texts from its resources when the language changes in Options.
@@ -274,9 +287,33 @@ Public Class MainWindowTests
                   Dim book As frmBook = Main.NewDataBook(True, 3)
                   Assert.Equal("Sheet2", book.vspBook.Sheets(1).SheetName)
                   Assert.Matches("^New data book \d+$", book.Text)
+                  ' The dialogs a book opens, with A = u, v, u and B = 1, 2, 3.
+                  For r As Integer = 0 To 2
+                      book.vspBook.ActiveSheet.SetValue(r, 0, "uvu".Substring(r, 1))
+                      book.vspBook.ActiveSheet.SetValue(r, 1, r + 1)
+                  Next
+                  For Each key As String In {"mnuDataRecode", "mnuDataFormula"}
+                      ProgramFixture.AnswerForm(Function(f) TypeOf f Is frmRecode OrElse TypeOf f Is frmFormula, Sub(f)
+                                                                                                                  scan(f)
+                                                                                                                  f.Close()
+                                                                                                              End Sub)
+                      book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
+                  Next
+                  ProgramFixture.Answer(Of frmChartWizard)(Sub(f)
+                                                               scan(f)
+                                                               f.cboXAxis.SelectedIndex = 0
+                                                               f.cboYAxis.SelectedIndex = 1
+                                                               For i As Integer = 0 To f.cboFunction.Items.Count - 1
+                                                                   f.cboFunction.SelectedIndex = i
+                                                                   yTitles.Add(f.chtChart.ChartArea.AxisY.Text)
+                                                               Next
+                                                               f.Close()
+                                                           End Sub)
+                  book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools("mnuChartWizard"), Nothing))
                   CloseDocuments()
               End Sub)
         Assert.True(placeholders.Count = 0, String.Join(Environment.NewLine, placeholders))
+        Assert.Equal({"Mean of B", "Sum of B", "Median of B", "Minimum of B", "Maximum of B", "Standard deviation of B", "Sum of squares of B"}, yTitles)
     End Sub
 
     ''' <summary>
