@@ -414,10 +414,29 @@ Public Module STAT
     ''' text in as serialized data.
     ''' </summary>
     Public Sub CopySelection(ByVal Box As RichTextBox)
-        Dim data As New DataObject(DataFormats.Rtf, Box.SelectedRtf)
+        Dim data As New DataObject(DataFormats.Rtf, BoxRtf(Box, True))
         data.SetData(DataFormats.Text, False, Box.SelectedText)
         Clipboard.SetDataObject(data)
     End Sub
+
+    ''' <summary>
+    ''' The box's RTF, or its selection's. Mono writes a character above U+00FF as \' and its whole
+    ''' hex code (\'2014 for "—"), which reads back as \'20 and "14"; each one, taken in turn from
+    ''' the box's text, is written here as \uN? (N its code as a signed 16-bit number) instead.
+    ''' </summary>
+    Public Function BoxRtf(ByVal Box As RichTextBox, Optional ByVal Selected As Boolean = False) As String
+        Dim Rtf As String = If(Selected, Box.SelectedRtf, Box.Rtf)
+        Dim Out As New System.Text.StringBuilder
+        Dim At As Integer = 0, Found As Integer
+        For Each c As Char In If(Selected, Box.SelectedText, Box.Text)
+            If AscW(c) <= &HFF Then Continue For
+            Found = Rtf.IndexOf("\'" & Hex(AscW(c)), At, StringComparison.Ordinal)
+            If Found < 0 Then Exit For
+            Out.Append(Rtf, At, Found - At).Append("\u").Append(If(AscW(c) > 32767, AscW(c) - 65536, AscW(c))).Append("?")
+            At = Found + 2 + Hex(AscW(c)).Length
+        Next
+        Return Out.Append(Rtf, At, Rtf.Length - At).ToString
+    End Function
 
 
     ''' <summary>

@@ -353,7 +353,7 @@ TheEnd:
 						With .rtfReport
 							'at the end
 							.SelectionStart = .TextLength
-							.SelectedRtf = RichText.Rtf
+							.SelectedRtf = STAT.BoxRtf(RichText)
 						End With
 					Else
 						'at the end

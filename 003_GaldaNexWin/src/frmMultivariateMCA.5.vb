@@ -440,7 +440,7 @@ NextRow:
                     revuP.SelectionIndent = CShort(567 * .LeftMargin / 10)
                     revuP.SelectionRightIndent = CShort(567 * .LeftMargin / 10)
                     .rtfReport.SelectionStart = .rtfReport.TextLength
-                    .rtfReport.SelectedRtf = revuP.Rtf
+                    .rtfReport.SelectedRtf = STAT.BoxRtf(revuP)
                 Else
                     .rtfReport.SelectionStart = .rtfReport.TextLength
                     .rtfReport.SelectedText = revuP.Text

@@ -619,7 +619,7 @@ Partial Public Class frmMultivariatePCA
                     vrtResult.SelectionIndent = CShort(567 * .LeftMargin / 10)
                     vrtResult.SelectionRightIndent = CShort(567 * .LeftMargin / 10)
                     .rtfReport.SelectionStart = .rtfReport.TextLength
-                    .rtfReport.SelectedRtf = vrtResult.Rtf
+                    .rtfReport.SelectedRtf = STAT.BoxRtf(vrtResult)
                 Else
                     .rtfReport.SelectionStart = .rtfReport.TextLength
                     .rtfReport.SelectedText = vrtResult.Text

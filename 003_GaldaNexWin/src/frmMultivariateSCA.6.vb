@@ -932,7 +932,7 @@ JumpForReport:
                     revuP.SelectionRightIndent = CShort(567 * .LeftMargin / 10)
                     ' The output is appended after the report's existing content.
                     .rtfReport.SelectionStart = .rtfReport.TextLength
-                    .rtfReport.SelectedRtf = revuP.Rtf
+                    .rtfReport.SelectedRtf = STAT.BoxRtf(revuP)
                 Else
                     .rtfReport.SelectionStart = .rtfReport.TextLength
                     .rtfReport.SelectedText = revuP.Text

@@ -80,7 +80,7 @@ Public Class frmReport
                                 ' raised as e-mail error 32011 so the catch below reports it.
                                 Dim strFileName As String = IO.Path.GetTempPath & "\" & Me.Text.Replace("*", "") & ".vst"
                                 Try
-                                    rtfReport.SaveFile(strFileName)
+                                    IO.File.WriteAllText(strFileName, STAT.BoxRtf(rtfReport), System.Text.Encoding.ASCII)
                                 Catch ex As Exception
                                     Throw New GaldaNex.Library.Email.EmailException(32011, New Exception(GaldaNex.Library.Email.VST.GetDescription(32011)))
                                 End Try
@@ -454,7 +454,7 @@ Public Class frmReport
                         Return VST.VSTResult.Abort
                     End If
                 Case ".rtf"
-                    fReport.rtfReport.SaveFile(FileName)
+                    IO.File.WriteAllText(FileName, STAT.BoxRtf(fReport.rtfReport), System.Text.Encoding.ASCII)
                 Case ".txt"
                     fReport.rtfReport.SaveFile(FileName, RichTextBoxStreamType.PlainText)
                 Case Else
@@ -491,10 +491,7 @@ Public Class frmReport
                 .Formatting = Xml.Formatting.Indented
                 .WriteStartDocument()
             End With
-            Dim strm As New System.IO.MemoryStream
-            Me.rtfReport.SaveFile(strm, RichTextBoxStreamType.RichText)
-            Dim bRTF((strm.Length() - 1)) As Byte
-            bRTF = strm.ToArray
+            Dim bRTF() As Byte = System.Text.Encoding.ASCII.GetBytes(STAT.BoxRtf(Me.rtfReport))
 
             With writer
                 .WriteStartElement("VSTReport")
@@ -574,7 +571,7 @@ Public Class frmReport
                     ' Rtf.Length is never smaller than the text length, so the caret goes to the
                     ' end and the import is appended rather than replacing the report.
                     fReport.rtfReport.SelectionStart = fReport.rtfReport.Rtf.Length
-                    fReport.rtfReport.SelectedRtf = rtf.Rtf
+                    fReport.rtfReport.SelectedRtf = STAT.BoxRtf(rtf)
                     fReport.SetChange(True)
                     Return DialogResult.OK
                 End If

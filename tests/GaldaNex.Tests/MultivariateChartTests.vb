@@ -87,6 +87,17 @@ Public Class MultivariateChartTests
                   Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
                   Console.WriteLine(text)
+                  ' The rules are dashes, not " 14" (Mono's \'2014 read back), also once saved as .vsr
+                  ' and opened again.
+                  Assert.Contains(New String("—"c, 20), text)
+                  Assert.DoesNotContain(" 14", text)
+                  Dim vsr As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString("N") & ".vsr")
+                  DataBookTests.AnswerFile(vsr)
+                  Dim report As frmReport = DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)
+                  Assert.True(report.SaveAsDocument())
+                  report.Close()
+                  Assert.Equal(text, DirectCast(VST.fMainForm.Open(vsr, False), frmReport).rtfReport.Text)
+                  IO.File.Delete(vsr)
                   ' One symmetric plot, plane 1 x 2, shown: rows and columns as two series.
                   Dim chart As frmChart = Charts.Last
                   Assert.Equal(before + 1, Charts.Count)
