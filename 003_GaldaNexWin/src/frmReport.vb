@@ -601,8 +601,8 @@ Public Class frmReport
         End If
     End Function
 
-    ' The report prints as plain text in the report's font, line by line from the page margins'
-    ' top left (lines are not wrapped); m_PrintPos is the first line of the next page.
+    ' The report prints as plain text, each line in the font of its first character, line by line
+    ' from the page margins' top left (lines are not wrapped); m_PrintPos is the first line of the next page.
     Private m_PrintPos As Integer
 
     Private Sub pdoc_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pdoc.BeginPrint
@@ -614,16 +614,22 @@ Public Class frmReport
         ' Mono's print (not its preview) draws display units as points on the printer's page: they
         ' are scaled back to hundredths of an inch.
         If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not pdoc.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
-        Dim sHeight As Single = rtfReport.Font.GetHeight(100)
         Dim y As Single = e.MarginBounds.Top
         Dim fmt As New StringFormat(StringFormatFlags.NoWrap)
         fmt.SetTabStops(0, New Single() {50})
+        Dim selStart As Integer = rtfReport.SelectionStart, selLength As Integer = rtfReport.SelectionLength
+        Dim pos As Integer = strLines.Take(m_PrintPos).Sum(Function(s) s.Length + 1)
         Do While m_PrintPos < strLines.Length
-            e.Graphics.DrawString(strLines(m_PrintPos), rtfReport.Font, Brushes.Black, e.MarginBounds.Left, y, fmt)
+            rtfReport.Select(pos, 1)
+            Dim lineFont As Font = If(rtfReport.SelectionFont, rtfReport.Font)
+            Dim sHeight As Single = lineFont.GetHeight(100)
+            If y > e.MarginBounds.Top AndAlso y + sHeight > e.MarginBounds.Bottom Then Exit Do
+            e.Graphics.DrawString(strLines(m_PrintPos), lineFont, Brushes.Black, e.MarginBounds.Left, y, fmt)
+            pos += strLines(m_PrintPos).Length + 1
             m_PrintPos += 1
             y += sHeight
-            If y + sHeight > e.MarginBounds.Bottom Then Exit Do
         Loop
+        rtfReport.Select(selStart, selLength)
         e.HasMorePages = m_PrintPos < strLines.Length
     End Sub
 

@@ -1006,7 +1006,12 @@ Public Class DataBookTests
         Dim before As String() = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs), New String() {})
         Dim toFile As Boolean = True
         P.Run(Sub()
-                  Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i & String.Concat(Enumerable.Repeat(" 12.5", 28)) & " end")))
+                  ' A title, a statistics table and 120 lines; the title set to 18 pt and the table to Courier New in the format boxes.
+                  Dim report As frmReport = NewReport("Eigenvalues" & vbLf & "    1 | 1.600000 | 0.8000 |" & vbLf & "    2 | 0.400000 | 0.2000 |" & vbLf & String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i & String.Concat(Enumerable.Repeat(" 12.5", 28)) & " end")))
+                  report.rtfReport.Select(0, 11)
+                  CType(report.tlbChildManager.Tools("mnuFormatFontSize"), TextBoxTool).Text = "18"
+                  report.rtfReport.Select(12, 55)
+                  CType(report.tlbChildManager.Tools("mnuFormatFontName"), TextBoxTool).Text = "Courier New"
                   AnswerNamed("DialogForm", Sub(f)
                                                 ' Mono's print to file ends the program: the dialog does not offer it.
                                                 toFile = FindControl(f, "Print to file").Enabled
@@ -1017,19 +1022,25 @@ Public Class DataBookTests
               End Sub)
         Assert.False(toFile)
         ' cups-pdf writes each job as a PDF into ~/PDF; other jobs may land there too.
-        Dim printed As String = ""
+        Dim printed As String = "", found As String = Nothing
         Dim until As Date = Now.AddSeconds(15)
         Do While Not printed.Contains("Row") AndAlso Now < until
             Threading.Thread.Sleep(500)
             For Each pdf As String In If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs).Except(before), New String() {})
                 Dim pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 printed = pdftotext.StandardOutput.ReadToEnd()
+                found = pdf
                 If printed.Contains("Row") Then Exit For
             Next
         Loop
         ' 120 lines make 3 landscape pages, each line whole (on a page turned, a line is cut before its end).
         Assert.Equal(3, printed.TrimEnd(vbFormFeed(0)).Split(vbFormFeed(0)).Length)
         Assert.Equal(Enumerable.Range(1, 120).Select(Function(i) i.ToString), Text.RegularExpressions.Regex.Matches(printed, "Row\s+(\d+)(\s+12\.5){28}\s+end").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value))
+        ' Each line in its own font: the table in the monospaced font ('|' as wide as '1'), the title higher than a row (all printed in the report's font before).
+        Dim bbox As String = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & found & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
+        Dim box As Func(Of String, Double()) = Function(word) Text.RegularExpressions.Regex.Match(bbox, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">" & word & "<").Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Select(Function(g) Val(g.Value)).ToArray
+        Assert.Equal(box("1")(2) - box("1")(0), box("\|")(2) - box("\|")(0), 1)
+        Assert.True(box("Eigenvalues")(3) - box("Eigenvalues")(1) > 1.5 * (box("Row")(3) - box("Row")(1)), bbox.Substring(0, 600))
     End Sub
 
     <Fact>
