@@ -66,20 +66,21 @@ Namespace FarPoint.Win.Spread
             Dim b = e.MarginBounds
             Dim font = If(s.DefaultStyle.Font, Control.DefaultFont)
             Dim lineH = font.GetHeight(g) + 4
-            ' Mono's print (not its preview) places text at its layout box times 100/72 (lines and boxes as given): text boxes are scaled back
+            ' Mono's print (not its preview) places text at its layout box times 100/72 and sizes it 4/3 of its font (lines and boxes as given): text boxes and fonts are scaled back
             Dim k = If(Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintController.IsPreview, 0.72F, 1.0F)
             Dim textRect = Function(x0 As Single, y0 As Single, w As Single, h As Single) New RectangleF(x0 * k, y0 * k, w * k, h * k)
+            Dim textFont = Function(f As Font) New Font(f.FontFamily, f.Size * k, f.Style, f.Unit)
             ' NoClip: Mono lays printed text out in printer pixels, so a line clipped to its cell would vanish.
             Dim hdrFmt As New StringFormat With {.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
             m_Page += 1
             Dim top = b.Top, bottom = b.Bottom
             If Not String.IsNullOrEmpty(info.Header) Then
-                g.DrawString(info.Header.Replace("/p", m_Page.ToString), font, Brushes.Black, textRect(b.Left, b.Top, b.Width, lineH), hdrFmt)
+                g.DrawString(info.Header.Replace("/p", m_Page.ToString), textFont(font), Brushes.Black, textRect(b.Left, b.Top, b.Width, lineH), hdrFmt)
                 top += CInt(lineH * 1.5)
             End If
             If Not String.IsNullOrEmpty(info.Footer) Then
                 bottom -= CInt(lineH * 1.5)
-                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), font, Brushes.Black, textRect(b.Left, bottom + lineH / 2, b.Width, lineH), hdrFmt)
+                g.DrawString(info.Footer.Replace("/p", m_Page.ToString), textFont(font), Brushes.Black, textRect(b.Left, bottom + lineH / 2, b.Width, lineH), hdrFmt)
             End If
             Dim nRows = Math.Max(1, s.NonEmptyRowCount), nCols = Math.Max(1, s.NonEmptyColumnCount)
             Dim hdrW = If(info.ShowRowHeaders, s.PreferredRowHeaderWidth(Math.Max(0, s.HdrColCount - 1)), 0)
@@ -97,7 +98,7 @@ Namespace FarPoint.Win.Spread
                 For c = m_Col To lastCol - 1
                     Dim w = s.Columns(c).Width
                     g.FillRectangle(Brushes.Gainsboro, x, y, w, lineH) : g.DrawRectangle(pen, x, y, w, lineH)
-                    g.DrawString(s.Columns(c).Label, font, Brushes.Black, cellRect(x, y, w), hdrFmt)
+                    g.DrawString(s.Columns(c).Label, textFont(font), Brushes.Black, cellRect(x, y, w), hdrFmt)
                     x += w
                 Next
                 y += lineH
@@ -107,7 +108,7 @@ Namespace FarPoint.Win.Spread
                 x = b.Left
                 If info.ShowRowHeaders Then
                     g.FillRectangle(Brushes.Gainsboro, x, y, hdrW, lineH) : g.DrawRectangle(pen, x, y, hdrW, lineH)
-                    g.DrawString(s.GetRowLabel(r, Math.Max(0, s.HdrColCount - 1)), font, Brushes.Black, cellRect(x, y, hdrW), hdrFmt)
+                    g.DrawString(s.GetRowLabel(r, Math.Max(0, s.HdrColCount - 1)), textFont(font), Brushes.Black, cellRect(x, y, hdrW), hdrFmt)
                     x += hdrW
                 End If
                 For c = m_Col To lastCol - 1
@@ -116,7 +117,7 @@ Namespace FarPoint.Win.Spread
                     Dim v = s.GetValue(r, c)
                     Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
                     If TypeOf v Is Double Then fmt.Alignment = StringAlignment.Far
-                    g.DrawString(s.GetText(r, c), If(s.Cells(r, c).Font, font), Brushes.Black, cellRect(x, y, w), fmt)
+                    g.DrawString(s.GetText(r, c), textFont(If(s.Cells(r, c).Font, font)), Brushes.Black, cellRect(x, y, w), fmt)
                     x += w
                 Next
                 y += lineH : r += 1

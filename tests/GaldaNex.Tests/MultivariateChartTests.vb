@@ -486,6 +486,7 @@ Public Class MultivariateChartTests
                   ' A landscape book of 60 rows: more than one page.
                   Dim book As frmBook = NewBook(Enumerable.Range(1, 60).Select(Function(i) New Object() {i, 2 * i}).ToArray)
                   book.vspBook.ActiveSheet.PrintInfo.Orientation = FarPoint.Win.Spread.PrintOrientation.Landscape
+                  book.vspBook.ActiveSheet.SetValue(0, 2, "abcdefgh")
                   Dim click As Action(Of String) = Sub(key) book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
                   Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
                   Dim previewed As Boolean
@@ -507,6 +508,10 @@ Public Class MultivariateChartTests
                   ' Every value is printed in its cell on its page (Mono placed text 100/72 further than the grid, the last rows of a page off the paper).
                   Dim words As String() = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd.Split({" "c, vbLf(0)}, StringSplitOptions.RemoveEmptyEntries)
                   Assert.Empty(Enumerable.Range(1, 60).Where(Function(i) Not words.Contains((2 * i).ToString)))
+                  ' A cell's text inside its column (from its header's left by a column's width), as the preview shows: Mono printed it at 4/3 of the book's font, past its cell.
+                  Dim bbox As String = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
+                  Dim x As Func(Of String, Double()) = Function(word) Text.RegularExpressions.Regex.Match(bbox, "xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)"" yMax=""[\d.]+"">" & word & "<").Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Select(Function(g) Val(g.Value)).ToArray
+                  Assert.True(x("abcdefgh")(1) < x("C")(0) + x("B")(0) - x("A")(0), bbox.Substring(0, 1200))
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
               End Sub)
     End Sub
