@@ -609,8 +609,10 @@ Public Class frmReport
     Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdoc.PrintPage
         Dim strLines() As String = rtfReport.Lines
         ' Mono's print (not its preview) draws display units as points on the printer's page: they
-        ' are scaled back to hundredths of an inch.
-        If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not pdoc.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+        ' are scaled back to hundredths of an inch. It sizes text 4/3 of its font: fonts are drawn
+        ' 0.75 / 0.72 of their size on that page, so that they print at their own size.
+        Dim fontScale As Single = 1
+        If System.Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not pdoc.PrintController.IsPreview Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0) : fontScale = 0.75F / 0.72F
         Dim y As Single = e.MarginBounds.Top
         Dim fmt As New StringFormat(StringFormatFlags.NoWrap)
         fmt.SetTabStops(0, New Single() {50})
@@ -621,7 +623,7 @@ Public Class frmReport
             Dim lineFont As Font = If(rtfReport.SelectionFont, rtfReport.Font)
             Dim sHeight As Single = lineFont.GetHeight(100)
             If y > e.MarginBounds.Top AndAlso y + sHeight > e.MarginBounds.Bottom Then Exit Do
-            e.Graphics.DrawString(strLines(m_PrintPos), lineFont, Brushes.Black, e.MarginBounds.Left, y, fmt)
+            e.Graphics.DrawString(strLines(m_PrintPos), New Font(lineFont.FontFamily, lineFont.Size * fontScale, lineFont.Style), Brushes.Black, e.MarginBounds.Left, y, fmt)
             pos += strLines(m_PrintPos).Length + 1
             m_PrintPos += 1
             y += sHeight

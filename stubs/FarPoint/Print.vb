@@ -66,10 +66,10 @@ Namespace FarPoint.Win.Spread
             Dim b = e.MarginBounds
             Dim font = If(s.DefaultStyle.Font, Control.DefaultFont)
             Dim lineH = font.GetHeight(g) + 4
-            ' Mono's print (not its preview) places text at its layout box times 100/72 and sizes it 4/3 of its font (lines and boxes as given): text boxes and fonts are scaled back
+            ' Mono's print (not its preview) places text at its layout box times 100/72 and sizes it 4/3 of its font (lines and boxes as given): text boxes and fonts are scaled back (by 0.72 and 0.75)
             Dim k = If(Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintController.IsPreview, 0.72F, 1.0F)
             Dim textRect = Function(x0 As Single, y0 As Single, w As Single, h As Single) New RectangleF(x0 * k, y0 * k, w * k, h * k)
-            Dim textFont = Function(f As Font) New Font(f.FontFamily, f.Size * k, f.Style, f.Unit)
+            Dim textFont = Function(f As Font) New Font(f.FontFamily, f.Size * If(k < 1, 0.75F, 1.0F), f.Style, f.Unit)
             ' NoClip: Mono lays printed text out in printer pixels, so a line clipped to its cell would vanish.
             Dim hdrFmt As New StringFormat With {.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
             m_Page += 1
