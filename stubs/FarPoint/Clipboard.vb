@@ -124,7 +124,9 @@ Namespace FarPoint.Win.Spread
             Select Case keyData
                 Case Keys.Control Or Keys.C : s.ClipboardCopy() : Return True
                 Case Keys.Control Or Keys.X : s.ClipboardCut()
-                Case Keys.Control Or Keys.V : s.ClipboardPaste()
+                Case Keys.Control Or Keys.V
+                    ' a clipboard Mono cannot read fails the key, not the message loop: the program's error route reports it
+                    Try : s.ClipboardPaste() : Catch ex As Exception : Application.OnThreadException(ex) : Return True : End Try
                 Case Keys.Delete
                     Dim b = s.ClipBlock()
                     RecordBlock(s, b(0), b(1), b(2), b(3))

@@ -635,8 +635,10 @@ Public Class DataSheetTests
     <Fact>
     Public Sub OutsideTextPastesAfterTheProgramsOwnCopies()
         ' A report copies its text, the Messages pane its text and the book A1; another program (xclip) then puts 7 TAB 8 on
-        ' the clipboard; Edit > Paste at D1 pastes it.
-        Dim book As frmBook = Nothing
+        ' the clipboard; Edit > Paste at D1 pastes it. Then a copy in the formula bar (a text box of Mono's), another outside
+        ' copy and Ctrl+V at D11, which Mono cannot read: the program goes on (its error dialog answered Continue), and A1
+        ' copied by Ctrl+V pastes at D11.
+        Dim book As frmBook = Nothing, a1, d11, bar As Drawing.Point, answered As New Threading.ManualResetEvent(False)
         P.Run(Sub()
                   Dim report As frmReport = VST.fMainForm.NewReport(True)
                   report.rtfReport.Text = "Mean"
@@ -664,6 +666,33 @@ Public Class DataSheetTests
         End Try
         P.Run(Sub()
                   Assert.Equal({"7", "8"}, {book.vspBook.ActiveSheet.GetText(0, 3), book.vspBook.ActiveSheet.GetText(0, 4)})
+                  a1 = CellOnScreen(book, 0, 0) : d11 = CellOnScreen(book, 10, 3)
+                  Dim strips As Func(Of Control, IEnumerable(Of ToolStrip)) = Nothing
+                  strips = Function(c) c.Controls.OfType(Of ToolStrip)().Concat(c.Controls.Cast(Of Control)().SelectMany(Function(x) strips(x)))
+                  Dim box = strips(VST.fMainForm).SelectMany(Function(t) t.Items.OfType(Of ToolStripTextBox)()).First(Function(i) i.ToolTipText = "Formula")
+                  bar = box.TextBox.PointToScreen(New Drawing.Point(10, box.Height \ 2))
+                  ProgramFixture.Answer(Of frmException)(Sub(f)
+                                                             f.cmdContinue.PerformClick()
+                                                             answered.Set()
+                                                         End Sub)
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 mousemove {2} {3} click 1 sleep 0.3 key ctrl+a ctrl+c", a1.X, a1.Y, bar.X, bar.Y))
+        xclip = Process.Start(New ProcessStartInfo("xclip", "-quiet -selection clipboard") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardError = True})
+        xclip.StandardInput.Write("out1" & vbTab & "out2" & vbCrLf)
+        xclip.StandardInput.Close()
+        Threading.Thread.Sleep(500)
+        Try
+            ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+v", d11.X, d11.Y))
+        Finally
+            xclip.Kill()
+        End Try
+        ' The program still runs once its error dialog, if shown, is answered; with no window manager, the keyboard goes back to
+        ' its main window only when it is activated.
+        answered.WaitOne(5000)
+        Assert.True(Task.Run(Sub() P.Run(Sub() VST.fMainForm.Activate())).Wait(10000), "The program ended at Ctrl+V.")
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+c sleep 0.3 mousemove {2} {3} click 1 sleep 0.3 key ctrl+v", a1.X, a1.Y, d11.X, d11.Y))
+        P.Run(Sub()
+                  Assert.Equal("1", book.vspBook.ActiveSheet.GetText(10, 3))
                   book.SetChange(False)
                   book.Close()
               End Sub)
