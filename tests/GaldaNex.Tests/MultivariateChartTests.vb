@@ -78,6 +78,7 @@ Public Class MultivariateChartTests
                           f.chkPlotRow.Checked = True
                           f.chkPlotColumn.Checked = True
                           f.chkSaveColumn.Checked = True
+                          f.chkPrintVector.Checked = True
                           f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
                           f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
                           f.cmdOK.PerformClick()
@@ -87,6 +88,14 @@ Public Class MultivariateChartTests
                   Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
                   Console.WriteLine(text)
+                  ' Headings (issue 49): between the eigenvalue table's two rules, its column header
+                  ' line with each "|" under the rule's "*"; the eigenvector table headed
+                  ' "Eigenvectors" (form feed, heading, blank line, rule, "Variable |" line).
+                  Dim lines As String() = text.Split(ChrW(10))
+                  Dim rule As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("------*"))
+                  Assert.Equal(lines(rule).Substring(0, 36) & ChrW(12) & "Eigenvectors",
+                               String.Concat(lines(rule + 1).Take(36).Select(Function(c) If(c = "|"c, "*"c, "-"c))) &
+                               lines(Array.FindIndex(lines, Function(l) l.Contains("Variable |")) - 3))
                   ' The rules are dashes, not " 14" (Mono's \'2014 read back), also once saved as .vsr
                   ' and opened again.
                   Assert.Contains(New String("—"c, 20), text)
