@@ -507,14 +507,19 @@ Namespace FarPoint.Win.Spread
                           DataGridViewContentAlignment.BottomLeft, DataGridViewContentAlignment.BottomCenter, DataGridViewContentAlignment.BottomRight}
             e.CellStyle.Alignment = aligns(row * 3 + col)
             ' a General number wider than its column keeps its exponent, with fewer digits
-            Dim n = s.GetValue(e.RowIndex, e.ColumnIndex)
-            If TypeOf n Is Double AndAlso CStr(e.Value) = CellType.BaseCellType.FormatGeneral(n) Then
+            e.Value = FitGeneral(s.GetValue(e.RowIndex, e.ColumnIndex), CStr(e.Value), e.CellStyle.Font, m_Grid.Columns(e.ColumnIndex).Width)
+        End Sub
+
+        ''' <summary>A cell's text as the grid shows it, and prints it, in a column of the given width.</summary>
+        Friend Shared Function FitGeneral(n As Object, text As String, font As Font, width As Integer) As String
+            If TypeOf n Is Double AndAlso text = CellType.BaseCellType.FormatGeneral(n) Then
                 For digits = 14 To 1 Step -1
-                    If TextRenderer.MeasureText(CStr(e.Value), e.CellStyle.Font).Width <= m_Grid.Columns(e.ColumnIndex).Width - 4 Then Exit For
-                    e.Value = CDbl(n).ToString("G" & digits, Globalization.CultureInfo.CurrentCulture)
+                    If TextRenderer.MeasureText(text, font).Width <= width - 4 Then Exit For
+                    text = CDbl(n).ToString("G" & digits, Globalization.CultureInfo.CurrentCulture)
                 Next
             End If
-        End Sub
+            Return text
+        End Function
 
         ''' <summary>
         ''' A header cell when the column header has more than one row (the row header more than one column)

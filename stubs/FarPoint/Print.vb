@@ -115,9 +115,10 @@ Namespace FarPoint.Win.Spread
                     Dim w = s.Columns(c).Width
                     If info.ShowGrid Then g.DrawRectangle(pen, x, y, w, lineH)
                     Dim v = s.GetValue(r, c)
-                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
+                    ' Mono ends with "..." only text it may wrap (not NoWrap): a long text is cut at its cell, as the grid shows it
+                    Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoClip}
                     If TypeOf v Is Double Then fmt.Alignment = StringAlignment.Far
-                    g.DrawString(s.GetText(r, c), textFont(If(s.Cells(r, c).Font, font)), Brushes.Black, cellRect(x, y, w), fmt)
+                    g.DrawString(FpSpread.FitGeneral(v, s.GetText(r, c), If(s.Cells(r, c).Font, font), w), textFont(If(s.Cells(r, c).Font, font)), Brushes.Black, cellRect(x, y, w), fmt)
                     x += w
                 Next
                 y += lineH : r += 1

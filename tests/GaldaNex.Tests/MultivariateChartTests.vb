@@ -498,6 +498,9 @@ Public Class MultivariateChartTests
                   Dim book As frmBook = NewBook(Enumerable.Range(1, 60).Select(Function(i) New Object() {i, 2 * i}).ToArray)
                   book.vspBook.ActiveSheet.PrintInfo.Orientation = FarPoint.Win.Spread.PrintOrientation.Landscape
                   book.vspBook.ActiveSheet.SetValue(0, 2, "abcdefgh")
+                  ' A long text and a long number side by side (C2, D2), each wider than its column.
+                  book.vspBook.ActiveSheet.SetValue(1, 2, "ijklmnopqrstuvw")
+                  book.vspBook.ActiveSheet.SetValue(1, 3, 12346.678)
                   Dim click As Action(Of String) = Sub(key) book.tlbChildManager_ToolClick(book.tlbChildManager, New ToolClickEventArgs(book.tlbChildManager.Tools(key), Nothing))
                   Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
                   Dim previewed As Boolean
@@ -523,6 +526,9 @@ Public Class MultivariateChartTests
                   Dim bbox As String = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
                   Dim x As Func(Of String, Double()) = Function(word) Text.RegularExpressions.Regex.Match(bbox, "xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)"" yMax=""[\d.]+"">" & word & "<").Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Select(Function(g) Val(g.Value)).ToArray
                   Assert.True(x("abcdefgh")(1) < x("C")(0) + x("B")(0) - x("A")(0), bbox.Substring(0, 1200))
+                  ' Each stays inside its cell, as the screen shows it (the text cut with "...", the number with fewer digits): the print drew both in full, the text past the C|D border, the number left of it.
+                  Dim borderCD As Double = x("D")(0) - 1.5
+                  Assert.True(x("ijklm[^<]*")(1) <= borderCD AndAlso x("12346[^<]*")(0) >= borderCD AndAlso x("12346[^<]*")(1) <= borderCD + x("B")(0) - x("A")(0), bbox.Substring(0, 2400))
                   Assert.Equal("", VST.fMainForm.rtfMessages.Text.Substring(msgs))
               End Sub)
     End Sub
