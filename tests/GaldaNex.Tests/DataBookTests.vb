@@ -1012,6 +1012,15 @@ Public Class DataBookTests
                   CType(report.tlbChildManager.Tools("mnuFormatFontSize"), TextBoxTool).Text = "18"
                   report.rtfReport.Select(12, 55)
                   CType(report.tlbChildManager.Tools("mnuFormatFontName"), TextBoxTool).Text = "Courier New"
+                  ' Two analyses added at the end through SelectedRtf, as the statistics dialogs do: each a "¤" line, a date line and a table in Courier New.
+                  For Each run As Integer In {1, 2}
+                      Dim analysis As New RichTextBox()
+                      analysis.SelectedText = "¤" & vbNewLine & "Date" & run & " 2024-05-0" & run & vbNewLine
+                      analysis.SelectionFont = New Font("Courier New", 10)
+                      analysis.SelectedText = "Table" & run & " | 1.600000 |" & vbNewLine
+                      report.rtfReport.SelectionStart = report.rtfReport.TextLength
+                      report.rtfReport.SelectedRtf = analysis.Rtf
+                  Next
                   AnswerNamed("DialogForm", Sub(f)
                                                 ' Mono's print to file ends the program: the dialog does not offer it.
                                                 toFile = FindControl(f, "Print to file").Enabled
@@ -1041,6 +1050,13 @@ Public Class DataBookTests
         Dim box As Func(Of String, Double()) = Function(word) Text.RegularExpressions.Regex.Match(bbox, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">" & word & "<").Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Select(Function(g) Val(g.Value)).ToArray
         Assert.Equal(box("1")(2) - box("1")(0), box("\|")(2) - box("\|")(0), 1)
         Assert.True(box("Eigenvalues")(3) - box("Eigenvalues")(1) > 1.5 * (box("Row")(3) - box("Row")(1)), bbox.Substring(0, 600))
+        ' No two printed words overlap (the "¤" line of the second analysis printed over the date line under it).
+        Dim overlaps As New List(Of String)
+        For Each page As String In bbox.Split({"<page "}, StringSplitOptions.None)
+            Dim w = Text.RegularExpressions.Regex.Matches(page, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">([^<]*)<").Cast(Of Text.RegularExpressions.Match).Select(Function(m) New With {.Word = m.Groups(5).Value, .B = m.Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Take(4).Select(Function(g) Val(g.Value)).ToArray}).ToArray
+            overlaps.AddRange(From i In Enumerable.Range(0, w.Length) From j In Enumerable.Range(i + 1, w.Length - i - 1) Let a = w(i).B, b = w(j).B Where Math.Min(a(2), b(2)) > Math.Max(a(0), b(0)) AndAlso Math.Min(a(3), b(3)) - Math.Max(a(1), b(1)) > Math.Min(a(3) - a(1), b(3) - b(1)) / 2 Select w(i).Word & " over " & w(j).Word)
+        Next
+        Assert.Empty(overlaps)
     End Sub
 
     <Fact>
