@@ -561,6 +561,9 @@ Partial Public Class frmMain
 
             With rpt
                 .MdiParent = Me
+                ' Mono's RichTextBox gives all text its own font when its handle is made: made here,
+                ' before any text is written into the report (it shows later).
+                Dim h As IntPtr = .rtfReport.Handle
                 .Text = VST.mainres.GetString("new.report") & " " & Me.LastReportNumber
                 If bShow Then
                     .Show()

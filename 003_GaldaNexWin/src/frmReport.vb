@@ -234,7 +234,9 @@ Public Class frmReport
                         rtfReport.SelectionLength = 1
                     End If
                     rtfReport.ResumeLayout()
-                    rtfReport.SelectedRtf = ""
+                    ' Mono's SelectedRtf = "" throws (NullReferenceException placing the caret) when the
+                    ' whole text is selected; SelectedText = "" deletes the selection alike.
+                    rtfReport.SelectedText = ""
                 Case "mnuEditSelAll"
                     rtfReport.SelectAll()
                 Case "mnuEditFind", "mnuEditFindReplace"

@@ -977,6 +977,11 @@ Public Class DataBookTests
                   AnswerMessage(DialogResult.OK)
                   ClickReport(report, "mnuEditFindReplace")
                   Assert.Equal("n = 14, mean = 14.5", report.rtfReport.Text)
+                  ' Ctrl+A, Delete: an empty report, no message, the next font read works.
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  ClickReport(report, "mnuEditSelAll")
+                  ClickReport(report, "mnuEditDelete")
+                  Assert.Equal("||" & report.rtfReport.Font.Name, report.rtfReport.Text & "|" & VST.fMainForm.rtfMessages.Text.Substring(msgs) & "|" & report.rtfReport.SelectionFont.Name)
                   Discard(report)
               End Sub)
     End Sub

@@ -87,6 +87,17 @@ Public Class MultivariateChartTests
                   Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
                   Console.WriteLine(text)
+                  ' The first run into a new report keeps its formatting once the report shows: the
+                  ' heading bold, the table in its monospaced font (Courier New 9), also once saved
+                  ' as .vsr and opened again.
+                  Dim looks As Func(Of frmReport, String) = Function(r)
+                                                                r.rtfReport.Select(r.rtfReport.Text.IndexOf("PRINCIPAL"), 9)
+                                                                Dim heading As Boolean = r.rtfReport.SelectionFont.Bold
+                                                                r.rtfReport.Select(r.rtfReport.Text.IndexOf("    1 | 1.6"), 11)
+                                                                Return heading & ", " & r.rtfReport.SelectionFont.Name & " " & r.rtfReport.SelectionFont.Size
+                                                            End Function
+                  Dim table As String = "True, " & New Font("Courier New", 9).Name & " 9"
+                  Assert.Equal(table, looks(DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)))
                   ' The rules are dashes, not " 14" (Mono's \'2014 read back), also once saved as .vsr
                   ' and opened again.
                   Assert.Contains(New String("—"c, 20), text)
@@ -96,7 +107,9 @@ Public Class MultivariateChartTests
                   Dim report As frmReport = DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)
                   Assert.True(report.SaveAsDocument())
                   report.Close()
-                  Assert.Equal(text, DirectCast(VST.fMainForm.Open(vsr, False), frmReport).rtfReport.Text)
+                  Dim again As frmReport = DirectCast(VST.fMainForm.Open(vsr, False), frmReport)
+                  Assert.Equal(text, again.rtfReport.Text)
+                  Assert.Equal(table, looks(again))
                   IO.File.Delete(vsr)
                   ' One symmetric plot, plane 1 x 2, shown: rows and columns as two series.
                   Dim chart As frmChart = Charts.Last
