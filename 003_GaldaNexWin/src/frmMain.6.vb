@@ -66,8 +66,9 @@ Partial Public Class frmMain
                         rtfEdit.Paste()
                     Case "mnuEditPaneDelete" 'message edition delete
                         ' Setting the selection to empty text deletes it without touching the
-                        ' clipboard, unlike Cut.
-                        rtfEdit.SelectedRtf = ""
+                        ' clipboard, unlike Cut. SelectedText: Mono's SelectedRtf = "" throws when
+                        ' the whole text is selected.
+                        rtfEdit.SelectedText = ""
                     Case "mnuEditPaneSelAll" 'message edition select all
                         rtfEdit.SelectAll()
                     Case "mnuHelpRegister"

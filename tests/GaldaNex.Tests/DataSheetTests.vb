@@ -649,6 +649,9 @@ Public Class DataSheetTests
                   VST.fMainForm.rtfMessages.Text = "Messages"
                   VST.fMainForm.rtfMessages.SelectAll()
                   GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools("mnuEditPaneCopy"), Nothing)})
+                  ' Edit > Messages Pane > Delete of the whole text leaves the pane empty, no error in it.
+                  GetType(frmMain).GetMethod("tlbManager_ToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(VST.fMainForm, New Object() {VST.fMainForm.tlbManager, New ToolClickEventArgs(VST.fMainForm.tlbManager.Tools("mnuEditPaneDelete"), Nothing)})
+                  Assert.Equal("", VST.fMainForm.rtfMessages.Text)
                   book = NewXYBook()
                   Click(book, "mnuEditCopy")
               End Sub)
