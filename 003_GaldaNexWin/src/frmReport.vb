@@ -330,6 +330,10 @@ Public Class frmReport
                     fProperty.ShowDialog()
                     fProperty = Nothing
             End Select
+            ' Mono's SelectionFont reads the selection length last set in code (Select, SelectionLength),
+            ' not the one made with the keys or the mouse, and setting it syncs the toolbar from that
+            ' read: the length is set again, so the toolbar and the next read show the font just set.
+            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.SelectionLength = rtfReport.SelectionLength : rtfReport_SelectionChanged(Nothing, Nothing)
         Catch ex As GaldaNex.Library.Email.EmailException
             ' Error 32001 is neither shown nor recorded. Every other e-mail error gets a message
             ' box and a status message.
@@ -359,6 +363,8 @@ Public Class frmReport
                     Dim cbt As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(Me.tlbChildManager.Tools("mnuFormatFontSize"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
                     rtfReport.SelectionFont = New Font(rtfReport.SelectionFont.Name, CSng(Val(cbt.Text)), rtfReport.SelectionFont.Style)
             End Select
+            ' Mono: as in ToolClick, the toolbar and the next SelectionFont read show the font just set.
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.SelectionLength = rtfReport.SelectionLength : rtfReport_SelectionChanged(Nothing, Nothing)
         Catch ex As Exception
             VST.SetMessage(ex)
         End Try
@@ -694,11 +700,12 @@ Public Class frmReport
     End Sub
 
     Private Sub rtfReport_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rtfReport.SelectionChanged
-        ' ToolValueChanged and ToolKeyPress are switched off while the toolbar is synced to the
-        ' selection. Otherwise setting the font name or size text would fire the handlers and
-        ' restyle the selection. Both are switched back on at the end.
+        ' ToolValueChanged, ToolKeyPress and ToolClick are switched off while the toolbar is synced to
+        ' the selection. Otherwise setting the font name or size text, or a style button's Checked,
+        ' would fire the handlers and restyle the selection. All are switched back on at the end.
         Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolValueChanged, False)
         Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolKeyPress, False)
+        Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolClick, False)
         Dim combFormatFontSize As Infragistics.Win.UltraWinToolbars.ComboBoxTool
         Dim cbtFormatFontName As Infragistics.Win.UltraWinToolbars.FontListTool
         Dim btnTool As Infragistics.Win.UltraWinToolbars.StateButtonTool
@@ -733,6 +740,7 @@ Public Class frmReport
         Me.tlbChildManager.Tools("mnuEditUndo").SharedProps.Enabled = rtfReport.CanUndo
         Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolValueChanged, True)
         Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolKeyPress, True)
+        Me.tlbChildManager.EventManager.SetEnabled(Infragistics.Win.UltraWinToolbars.ToolbarEventIds.ToolClick, True)
     End Sub
 
     ''' <summary>

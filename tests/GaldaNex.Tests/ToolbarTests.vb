@@ -29,14 +29,41 @@ Public Class ToolbarTests
               End Sub)
     End Sub
 
-    ''' <summary>The report's font colour menu allows tearing away: torn off, it floats as a palette
+    ''' <summary>The report's Format toolbar, lines selected with the keys: Bold, then 18 in the size
+    ''' box (and 18, then Bold) give 18 bold, and selected again (End, Shift+Home) the line stays
+    ''' so, the boxes showing it. The font colour menu allows tearing away: torn off, it floats as a palette
     ''' whose colours reach the report's handler (the selected text turns blue); the main window's
     ''' TearawayToolbarCreated handler asks for the toolbar to go when its window closes.</summary>
     <Fact>
     Public Sub TornAwayFontColourColoursTheReportAndGoesWhenClosed()
+        Dim report As frmReport = Nothing, line As Point
+        Dim size As ComboBoxTool = Nothing, bold As StateButtonTool = Nothing
         P.Run(Sub()
-                  Dim report As frmReport = VST.fMainForm.NewReport(True)
-                  report.rtfReport.Text = "Mean" & vbTab & "12.5"
+                  report = VST.fMainForm.NewReport(True)
+                  report.rtfReport.Text = "Mean" & vbTab & "12.5" & vbLf & "Median" & vbTab & "11" & vbLf & "Mode" & vbTab & "10"
+                  size = CType(report.tlbChildManager.Tools("mnuFormatFontSize"), ComboBoxTool)
+                  bold = CType(report.tlbChildManager.Tools("cbtFormatBold"), StateButtonTool)
+                  line = report.rtfReport.PointToScreen(New Point(20, 8))
+              End Sub)
+        ' Line 1: Bold, then 18; line 2: 18, then Bold; each selected again with End, Shift+Home.
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+Home shift+End", line.X, line.Y))
+        P.Run(Sub()
+                  bold.Checked = True
+                  size.Text = "18"
+              End Sub)
+        ProgramFixture.Xdotool("key End shift+Home Down Home shift+End")
+        P.Run(Sub()
+                  size.Text = "18"
+                  bold.Checked = True
+              End Sub)
+        ProgramFixture.Xdotool("key End shift+Home")
+        P.Run(Sub()
+                  Dim shown As String = size.Text & " " & bold.Checked & ":"
+                  For Each start As Integer In {0, 10}
+                      report.rtfReport.Select(start, 9)
+                      shown &= " " & report.rtfReport.SelectionFont.Size & " " & report.rtfReport.SelectionFont.Style.ToString
+                  Next
+                  Assert.Equal("18 True: 18 Bold 18 Bold", shown)
                   report.rtfReport.SelectAll()
                   Application.DoEvents()
                   ' the tear-off strip heading the font colour drop-down of the report's Format toolbar
