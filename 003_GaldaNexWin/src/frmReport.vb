@@ -615,7 +615,8 @@ Public Class frmReport
     End Sub
 
     Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdoc.PrintPage
-        ' Mono's Lines misses line feeds after text inserted through SelectedRtf ("\n¤" in one entry): the text is split on them.
+        ' Mono's Lines misses line feeds after text inserted through SelectedRtf ("\n¤" in one
+        ' entry): the text is split on them.
         Dim strLines() As String = rtfReport.Text.Split(ControlChars.Lf)
         ' Mono's print (not its preview) draws display units as points on the printer's page: they
         ' are scaled back to hundredths of an inch. It sizes text 4/3 of its font: fonts are drawn
