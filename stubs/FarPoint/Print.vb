@@ -118,7 +118,8 @@ Namespace FarPoint.Win.Spread
                     ' Mono ends with "..." only text it may wrap (not NoWrap): a long text is cut at its cell, as the grid shows it
                     Dim fmt As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoClip}
                     If TypeOf v Is Double Then fmt.Alignment = StringAlignment.Far
-                    g.DrawString(FpSpread.FitGeneral(v, s.GetText(r, c), If(s.Cells(r, c).Font, font), w), textFont(If(s.Cells(r, c).Font, font)), Brushes.Black, cellRect(x, y, w), fmt)
+                    Dim cellFont = If(s.Cells(r, c).Font, font)
+                    g.DrawString(FpSpread.FitGeneral(v, s.GetText(r, c), cellFont, w), textFont(cellFont), Brushes.Black, cellRect(x, y, w), fmt)
                     x += w
                 Next
                 y += lineH : r += 1
