@@ -442,6 +442,7 @@ Partial Public Class frmMultivariateMCA
                         out += eVal & "     |        |"
                         out += CInt(Sum).ToString.PadLeft(num)
                         out += CInt(1000 * ct / cos1).ToString.PadLeft(7) & "|"
+                        ct = 0
                         For Z As Integer = 0 To type - 1
                             out += CInt(1000 * cumInert(Z)).ToString.PadLeft(15) & "|"
                             ' Reset so the next block's totals start from zero.
@@ -515,6 +516,7 @@ Partial Public Class frmMultivariateMCA
                         out += eVal & "     |        |"
                         out += CInt(Sum).ToString.PadLeft(num)
                         out += CInt(1000 * ct / cos1).ToString.PadLeft(7) & "|"
+                        ct = 0
                         For Z As Integer = 0 To type - 1
                             out += CInt(1000 * cumInert(Z)).ToString.PadLeft(15) & "|"
                             cumInert(Z) = 0

@@ -326,6 +326,7 @@ Public Class MultivariateChartTests
                   ProgramFixture.Answer(Of frmMultivariateMCA)(
                       Sub(f)
                           MoveAll(f.lstVariable, f.cmdVariableMain)
+                          f.chkPrintIMain.Checked = True
                           f.chkPlotColumn.Checked = True
                           f.chkSaveColumn.Checked = True
                           f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
@@ -337,6 +338,9 @@ Public Class MultivariateChartTests
                   Console.WriteLine(text)
                   Assert.Contains("    1 | 0.750000 | 0.7500 | 0.7500 |", text)
                   Assert.Contains("    2 | 0.250000 | 0.2500 | 1.0000 |", text)
+                  ' The Rows and the Columns footers each total their own block's inertia: 1000 per mille.
+                  Dim totals = System.Text.RegularExpressions.Regex.Matches(text, "(?m)^     \|        \|.{6}(.{7})\|")
+                  Assert.Equal({"1000", "1000"}, totals.Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value.Trim))
                   Assert.Equal(before + 1, Charts.Count)
                   Assert.True(Charts.Last.Visible)
                   Dim saved As frmBook = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last
