@@ -79,6 +79,8 @@ Public Class MultivariateChartTests
                           f.chkPlotColumn.Checked = True
                           f.chkSaveColumn.Checked = True
                           f.chkPrintVector.Checked = True
+                          f.chkPrintIMain.Checked = True
+                          f.chkPrintJMain.Checked = True
                           f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
                           f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
                           f.cmdOK.PerformClick()
@@ -96,6 +98,20 @@ Public Class MultivariateChartTests
                   Assert.Equal(lines(rule).Substring(0, 36) & ChrW(12) & "Eigenvectors",
                                String.Concat(lines(rule + 1).Take(36).Select(Function(c) If(c = "|"c, "*"c, "-"c))) &
                                lines(Array.FindIndex(lines, Function(l) l.Contains("Variable |")) - 3))
+                  ' Issue 55: each "Axis n" of the eigenvector header, and each "n#F COR CTR" of the
+                  ' Rows and Columns profile headers, stands in its own axis block of the rule above
+                  ' (between its "*"); each "|" of a profile header stands under a "*". The same for
+                  ' the supplementary headers, which take their own first part before the same rest.
+                  Dim vector As Integer = Array.FindIndex(lines, Function(l) l.Contains("Variable |"))
+                  Assert.Equal("1 2", AxisLabels(lines(vector - 1), lines(vector), 1, "Axis (\d+)"))
+                  Dim res As Func(Of String, String) = Function(key) VST.mainres.GetString("multivariate.out." & key)
+                  Dim profile As Integer = Array.FindIndex(lines, Function(l) l.Contains("1#F COR CTR"))
+                  Dim axes As String = lines(profile).Substring(res("112").Length)
+                  Dim stars As String = String.Concat(lines(profile - 1).Select(Function(c) If(c = "*"c, "*"c, "-"c)))
+                  For Each head As String In lines.Where(Function(l) l.Contains("1#F COR CTR")).Concat({res("113") & axes, res("115") & axes})
+                      Assert.Equal("1 2", AxisLabels(lines(profile - 1), head, 3, "(\d+)#F COR CTR"))
+                      Assert.Equal(stars, String.Concat(head.Select(Function(c) If(c = "|"c, "*"c, "-"c))))
+                  Next
                   ' The first run into a new report keeps its formatting once the report shows: the
                   ' heading bold, the table in its monospaced font (Courier New 9), also once saved
                   ' as .vsr and opened again.
@@ -144,6 +160,19 @@ Public Class MultivariateChartTests
                   End With
               End Sub)
     End Sub
+
+    ''' <summary>The axis labels a table's header line shows in each axis block of its rule (the
+    ''' parts between the rule's "*" after the first <paramref name="lead"/>): for each block, the
+    ''' numbers of the whole matches of <paramref name="label"/> in it; blocks joined by spaces.</summary>
+    Private Shared Function AxisLabels(ByVal rule As String, ByVal header As String, ByVal lead As Integer, ByVal label As String) As String
+        Dim stars As Integer() = Enumerable.Range(0, rule.Length).Where(Function(i) rule(i) = "*"c).ToArray
+        Dim blocks As New List(Of String)
+        For b As Integer = lead To stars.Length - 1
+            Dim part As String = header.PadRight(rule.Length).Substring(stars(b - 1) + 1, stars(b) - stars(b - 1) - 1)
+            blocks.Add(String.Concat(Text.RegularExpressions.Regex.Matches(part, label).Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value)))
+        Next
+        Return String.Join(" ", blocks)
+    End Function
 
     <Fact>
     Public Sub PrincipalComponentsOfOneVariable()
