@@ -626,10 +626,12 @@ Public Class frmReport
         Dim y As Single = e.MarginBounds.Top
         Dim fmt As New StringFormat(StringFormatFlags.NoWrap)
         fmt.SetTabStops(0, New Single() {50})
-        Dim selStart As Integer = rtfReport.SelectionStart, selLength As Integer = rtfReport.SelectionLength
+        ' Mono's SelectionLength counts a line break in the selection twice: the text is measured.
+        Dim selStart As Integer = rtfReport.SelectionStart, selLength As Integer = rtfReport.SelectedText.Length
         Dim pos As Integer = strLines.Take(m_PrintPos).Sum(Function(s) s.Length + 1)
         Do While m_PrintPos < strLines.Length
-            rtfReport.Select(pos, 1)
+            ' A last line after a final line feed, or an empty report's, has no character to select.
+            If pos < rtfReport.TextLength Then rtfReport.Select(pos, 1)
             Dim lineFont As Font = If(rtfReport.SelectionFont, rtfReport.Font)
             Dim sHeight As Single = lineFont.GetHeight(100)
             If y > e.MarginBounds.Top AndAlso y + sHeight > e.MarginBounds.Bottom Then Exit Do
@@ -638,6 +640,9 @@ Public Class frmReport
             m_PrintPos += 1
             y += sHeight
         Loop
+        ' Mono's Select moves the start with the length set last: a selection of 1 moved to the end
+        ' runs past an empty last line, where SelectionFont (read on SelectionChanged) fails.
+        rtfReport.SelectionLength = 0
         rtfReport.Select(selStart, selLength)
         e.HasMorePages = m_PrintPos < strLines.Length
     End Sub

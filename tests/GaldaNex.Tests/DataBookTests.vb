@@ -1009,8 +1009,14 @@ Public Class DataBookTests
         If NoPrinter() Then Return
         Dim pdfs As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before As String() = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs), New String() {})
-        Dim toFile As Boolean = True
+        Dim toFile As Boolean = True, messages As String = Nothing
         P.Run(Sub()
+                  ' An empty report prints a blank page, with no message.
+                  Dim msgs As Integer = VST.fMainForm.rtfMessages.TextLength
+                  Dim empty As frmReport = NewReport("")
+                  AnswerNamed("DialogForm", Sub(f) f.DialogResult = DialogResult.OK)
+                  ClickReport(empty, "mnuFilePrint")
+                  Discard(empty)
                   ' A title, a statistics table and 120 lines; the title set to 18 pt and the table to Courier New in the format boxes.
                   Dim report As frmReport = NewReport("Eigenvalues" & vbLf & "    1 | 1.600000 | 0.8000 |" & vbLf & "    2 | 0.400000 | 0.2000 |" & vbLf & String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i & String.Concat(Enumerable.Repeat(" 12.5", 28)) & " end")))
                   report.rtfReport.Select(0, 11)
@@ -1026,15 +1032,20 @@ Public Class DataBookTests
                       report.rtfReport.SelectionStart = report.rtfReport.TextLength
                       report.rtfReport.SelectedRtf = analysis.Rtf
                   Next
+                  ' A line typed at the end, with Return: the text ends in a line break, the caret after it.
+                  report.rtfReport.Select(report.rtfReport.TextLength, 0)
+                  report.rtfReport.SelectedText = "The end" & vbLf
                   AnswerNamed("DialogForm", Sub(f)
                                                 ' Mono's print to file ends the program: the dialog does not offer it.
                                                 toFile = FindControl(f, "Print to file").Enabled
                                                 f.DialogResult = DialogResult.OK
                                             End Sub)
                   ClickReport(report, "mnuFilePrint")
+                  messages = VST.fMainForm.rtfMessages.Text.Substring(msgs)
                   Discard(report)
               End Sub)
         Assert.False(toFile)
+        Assert.Equal("", messages)
         ' cups-pdf writes each job as a PDF into ~/PDF; other jobs may land there too.
         Dim printed As String = "", found As String = Nothing
         Dim until As Date = Now.AddSeconds(15)
@@ -1050,6 +1061,9 @@ Public Class DataBookTests
         ' 120 lines make 3 landscape pages, each line whole (on a page turned, a line is cut before its end).
         Assert.Equal(3, printed.TrimEnd(vbFormFeed(0)).Split(vbFormFeed(0)).Length)
         Assert.Equal(Enumerable.Range(1, 120).Select(Function(i) i.ToString), Text.RegularExpressions.Regex.Matches(printed, "Row\s+(\d+)(\s+12\.5){28}\s+end").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value))
+        Assert.Matches("Table2 \| 1\.600000 \|\s+The end\s*$", printed)
+        ' The empty report, printed first, gave a PDF of one blank page.
+        Assert.Contains(vbFormFeed, IO.Directory.GetFiles(pdfs).Except(before).Select(Function(pdf) Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd))
         ' Each line in its own font: the table in the monospaced font ('|' as wide as '1'), the title higher than a row (all printed in the report's font before).
         Dim bbox As String = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & found & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd
         Dim box As Func(Of String, Double()) = Function(word) Text.RegularExpressions.Regex.Match(bbox, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">" & word & "<").Groups.Cast(Of Text.RegularExpressions.Group).Skip(1).Select(Function(g) Val(g.Value)).ToArray
@@ -1069,6 +1083,9 @@ Public Class DataBookTests
         If NoPrinter() Then Return
         P.Run(Sub()
                   Dim report As frmReport = NewReport(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "Row" & vbTab & i)))
+                  ' The user's selection, over two line breaks, is put back after the pages are laid out.
+                  report.rtfReport.Select(4, 12)
+                  Dim selected As String = report.rtfReport.SelectedText
                   Dim docName As String = Nothing
                   Dim pages As Integer, page As Size
                   ProgramFixture.Answer(Of PrintPreviewDialog)(Sub(f)
@@ -1083,6 +1100,7 @@ Public Class DataBookTests
                                                                End Sub)
                   ClickReport(report, "mnuFilePreview")
                   Assert.Equal(report.Text.Replace("*", ""), docName)
+                  Assert.Equal(selected, report.rtfReport.SelectedText)
                   ' A landscape A4 page holds 6.27 in between its margins, 47 lines of the report's
                   ' 8.25 pt font, so 120 lines make 3 pages; the preview shows them landscape.
                   Assert.Equal(3, pages)
