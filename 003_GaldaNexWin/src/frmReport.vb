@@ -60,6 +60,10 @@ Public Class frmReport
 
     Public Sub tlbChildManager_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tlbChildManager.ToolClick
         Try
+            ' Mono's SelectionFont reads the selection length last set in code (Select, SelectionLength),
+            ' not the one made with the keys or the mouse: the length is set again before a format
+            ' reads and sets the font, so the format, the toolbar and the next read see this selection.
+            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.SelectionLength = rtfReport.SelectionLength
             ' Keys that differ only by "Session" share a case. The tests inside a case still read
             ' the full, unstripped key.
             Select Case e.Tool.Key.Replace("Session", "")
@@ -213,6 +217,7 @@ Public Class frmReport
                     Dim result As DialogResult = FontDlg.ShowDialog()
                     If result = DialogResult.OK Then
                         rtfReport.SelectionFont = FontDlg.Font
+                        SetChange(True)
                     End If
                 Case "mnuEditErase"
                     With rtfReport
@@ -323,7 +328,7 @@ Public Class frmReport
                 Case "mnuFormatFontColor"
                     Dim cbt As Infragistics.Win.UltraWinToolbars.PopupColorPickerTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)
                     rtfReport.SelectionColor = cbt.SelectedColor
-                    ChangeMade = True
+                    SetChange(True)
                 Case "mnuFormatDocument"
                     Cursor.Current = Cursors.WaitCursor
                     Dim fProperty As New frmReportProperty()
@@ -332,10 +337,8 @@ Public Class frmReport
                     fProperty.ShowDialog()
                     fProperty = Nothing
             End Select
-            ' Mono's SelectionFont reads the selection length last set in code (Select, SelectionLength),
-            ' not the one made with the keys or the mouse, and setting it syncs the toolbar from that
-            ' read: the length is set again, so the toolbar and the next read show the font just set.
-            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.SelectionLength = rtfReport.SelectionLength : rtfReport_SelectionChanged(Nothing, Nothing)
+            ' A format raises no TextChanged on Mono: the report is marked changed here.
+            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As GaldaNex.Library.Email.EmailException
             ' Error 32001 is neither shown nor recorded. Every other e-mail error gets a message
             ' box and a status message.
@@ -352,6 +355,8 @@ Public Class frmReport
 
     Private Sub tlbChildManager_ToolValueChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles tlbChildManager.ToolValueChanged
         Try
+            ' Mono: as in ToolClick, the format, the toolbar and the next SelectionFont read see this selection.
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.SelectionLength = rtfReport.SelectionLength
             Select Case e.Tool.Key
                 Case "mnuFormatFontColor"
                     Dim cbt As Infragistics.Win.UltraWinToolbars.PopupColorPickerTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)
@@ -365,8 +370,7 @@ Public Class frmReport
                     Dim cbt As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(Me.tlbChildManager.Tools("mnuFormatFontSize"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
                     rtfReport.SelectionFont = New Font(rtfReport.SelectionFont.Name, CSng(Val(cbt.Text)), rtfReport.SelectionFont.Style)
             End Select
-            ' Mono: as in ToolClick, the toolbar and the next SelectionFont read show the font just set.
-            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.SelectionLength = rtfReport.SelectionLength : rtfReport_SelectionChanged(Nothing, Nothing)
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As Exception
             VST.SetMessage(ex)
         End Try
@@ -713,6 +717,10 @@ Public Class frmReport
         Dim combFormatFontSize As Infragistics.Win.UltraWinToolbars.ComboBoxTool
         Dim cbtFormatFontName As Infragistics.Win.UltraWinToolbars.FontListTool
         Dim btnTool As Infragistics.Win.UltraWinToolbars.StateButtonTool
+        ' While the selection length last set in code (a format, a Select) is above 0, Mono's
+        ' SelectionFont reads past the end of an empty line (NullReferenceException): a caret alone
+        ' on an empty line sets it to 0.
+        If rtfReport.SelectionLength = 0 AndAlso (rtfReport.TextLength = 0 OrElse rtfReport.Lines(rtfReport.GetLineFromCharIndex(rtfReport.SelectionStart)) = "") Then rtfReport.SelectionLength = 0
         ' SelectionFont is Nothing when the selection mixes fonts. In that case the style buttons
         ' and the name and size boxes keep their last state.
         If Not rtfReport.SelectionFont Is Nothing Then

@@ -924,6 +924,7 @@ Public Class DataBookTests
     <Fact>
     Public Sub ReportSaveAsVsrAndOpenAgain()
         Dim file As String = TempFile(".vsr")
+        Dim again As frmReport = Nothing, line As Point
         P.Run(Sub()
                   Dim report As frmReport = NewReport("Mean" & vbTab & "12.5")
                   report.Summary.Title = "Heights"
@@ -933,9 +934,20 @@ Public Class DataBookTests
                   Assert.Equal(file, report.FileName)
                   Assert.False(report.ChangeMade)
                   report.Close()
-                  Dim again As frmReport = DirectCast(VST.fMainForm.OpenDocument(file), frmReport)
+                  again = DirectCast(VST.fMainForm.OpenDocument(file), frmReport)
                   Assert.Equal("Mean" & vbTab & "12.5", again.rtfReport.Text.TrimEnd())
                   Assert.Equal("Heights", again.Summary.Title)
+                  line = again.rtfReport.PointToScreen(New Point(20, 8))
+              End Sub)
+        ' Its line selected with the keys and made bold, then Ctrl+End: no error, the report marked changed.
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+Home shift+End", line.X, line.Y))
+        P.Run(Sub() CType(again.tlbChildManager.Tools("cbtFormatBold"), StateButtonTool).Checked = True)
+        ProgramFixture.Xdotool("key ctrl+End")
+        P.Run(Sub()
+                  Dim shown As List(Of frmException) = Application.OpenForms.OfType(Of frmException)().ToList
+                  shown.ForEach(Sub(f) f.cmdContinue.PerformClick())
+                  Assert.Empty(shown)
+                  Assert.EndsWith("*", again.Text)
                   Discard(again)
               End Sub)
         IO.File.Delete(file)

@@ -31,7 +31,8 @@ Public Class ToolbarTests
 
     ''' <summary>The report's Format toolbar, lines selected with the keys: Bold, then 18 in the size
     ''' box (and 18, then Bold) give 18 bold, and selected again (End, Shift+Home) the line stays
-    ''' so, the boxes showing it. The font colour menu allows tearing away: torn off, it floats as a palette
+    ''' so, the boxes showing it; every key typed next on new lines reaches the report. The font
+    ''' colour menu allows tearing away: torn off, it floats as a palette
     ''' whose colours reach the report's handler (the selected text turns blue); the main window's
     ''' TearawayToolbarCreated handler asks for the toolbar to go when its window closes.</summary>
     <Fact>
@@ -57,8 +58,14 @@ Public Class ToolbarTests
                   bold.Checked = True
               End Sub)
         ProgramFixture.Xdotool("key End shift+Home")
+        Dim shown As String = Nothing
+        P.Run(Sub() shown = size.Text & " " & bold.Checked & ":")
+        ' Then typed on new lines: every key reaches the report.
+        ProgramFixture.Xdotool("key ctrl+End Return type ""Echo after bold""")
+        ProgramFixture.Xdotool("key Return type ""Foxtrot next""")
         P.Run(Sub()
-                  Dim shown As String = size.Text & " " & bold.Checked & ":"
+                  Application.OpenForms.OfType(Of frmException)().ToList.ForEach(Sub(f) f.cmdContinue.PerformClick())
+                  Assert.EndsWith(vbLf & "Echo after bold" & vbLf & "Foxtrot next", report.rtfReport.Text)
                   For Each start As Integer In {0, 10}
                       report.rtfReport.Select(start, 9)
                       shown &= " " & report.rtfReport.SelectionFont.Size & " " & report.rtfReport.SelectionFont.Style.ToString
