@@ -726,8 +726,10 @@ Public Class frmReport
         ' SelectionFont reads past the end of an empty line (NullReferenceException): a caret alone
         ' on an empty line sets it to 0. The line is read from Text: Mono's Lines can throw after an
         ' RTF insert.
-        Dim caret As Integer = rtfReport.SelectionStart, reportText As String = rtfReport.Text
-        If rtfReport.SelectionLength = 0 AndAlso (caret = 0 OrElse reportText(caret - 1) = vbLf) AndAlso (caret >= reportText.Length OrElse reportText(caret) = vbLf) Then rtfReport.SelectionLength = 0
+        If rtfReport.SelectionLength = 0 Then
+            Dim caret As Integer = rtfReport.SelectionStart, reportText As String = rtfReport.Text
+            If (caret = 0 OrElse reportText(caret - 1) = vbLf) AndAlso (caret >= reportText.Length OrElse reportText(caret) = vbLf) Then rtfReport.SelectionLength = 0
+        End If
         ' SelectionFont is Nothing when the selection mixes fonts. In that case the style buttons
         ' and the name and size boxes keep their last state.
         If Not rtfReport.SelectionFont Is Nothing Then
