@@ -95,14 +95,14 @@ Public Class MultivariateChartTests
                   ' "Eigenvectors" (form feed, heading, blank line, rule, "Variable |" line).
                   Dim lines As String() = text.Split(ChrW(10))
                   Dim rule As Integer = Array.FindIndex(lines, Function(l) l.StartsWith("------*"))
+                  Dim vector As Integer = Array.FindIndex(lines, Function(l) l.Contains("Variable |"))
                   Assert.Equal(lines(rule).Substring(0, 36) & ChrW(12) & "Eigenvectors",
                                String.Concat(lines(rule + 1).Take(36).Select(Function(c) If(c = "|"c, "*"c, "-"c))) &
-                               lines(Array.FindIndex(lines, Function(l) l.Contains("Variable |")) - 3))
+                               lines(vector - 3))
                   ' Issue 55: each "Axis n" of the eigenvector header, and each "n#F COR CTR" of the
                   ' Rows and Columns profile headers, stands in its own axis block of the rule above
                   ' (between its "*"); each "|" of a profile header stands under a "*". The same for
                   ' the supplementary headers, which take their own first part before the same rest.
-                  Dim vector As Integer = Array.FindIndex(lines, Function(l) l.Contains("Variable |"))
                   Assert.Equal("1 2", AxisLabels(lines(vector - 1), lines(vector), 1, "Axis (\d+)"))
                   Dim res As Func(Of String, String) = Function(key) VST.mainres.GetString("multivariate.out." & key)
                   Dim profile As Integer = Array.FindIndex(lines, Function(l) l.Contains("1#F COR CTR"))
