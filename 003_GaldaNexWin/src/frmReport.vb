@@ -61,9 +61,12 @@ Public Class frmReport
     Public Sub tlbChildManager_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles tlbChildManager.ToolClick
         Try
             ' Mono's SelectionFont reads the selection length last set in code (Select, SelectionLength),
-            ' not the one made with the keys or the mouse: the length is set again before a format
+            ' not the one made with the keys or the mouse: the selection is set again before a format
             ' reads and sets the font, so the format, the toolbar and the next read see this selection.
-            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.SelectionLength = rtfReport.SelectionLength
+            ' Select, as the length alone keeps Mono's anchor at the end of a selection made right to
+            ' left and leaves a caret there; the toolbar, which holds the format asked for, is not
+            ' synced to the selection in between.
+            If e.Tool.Key.StartsWith("cbtFormat") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
             ' Keys that differ only by "Session" share a case. The tests inside a case still read
             ' the full, unstripped key.
             Select Case e.Tool.Key.Replace("Session", "")
@@ -356,7 +359,7 @@ Public Class frmReport
     Private Sub tlbChildManager_ToolValueChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles tlbChildManager.ToolValueChanged
         Try
             ' Mono: as in ToolClick, the format, the toolbar and the next SelectionFont read see this selection.
-            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.SelectionLength = rtfReport.SelectionLength
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
             Select Case e.Tool.Key
                 Case "mnuFormatFontColor"
                     Dim cbt As Infragistics.Win.UltraWinToolbars.PopupColorPickerTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)

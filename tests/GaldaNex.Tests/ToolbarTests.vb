@@ -31,7 +31,8 @@ Public Class ToolbarTests
 
     ''' <summary>The report's Format toolbar, lines selected with the keys: Bold, then 18 in the size
     ''' box (and 18, then Bold) give 18 bold, and selected again (End, Shift+Home) the line stays
-    ''' so, the boxes showing it; every key typed next on new lines reaches the report. The font
+    ''' so, the boxes showing it; a line selected right to left takes Bold and 14; every key typed
+    ''' next on new lines reaches the report. The font
     ''' colour menu allows tearing away: torn off, it floats as a palette
     ''' whose colours reach the report's handler (the selected text turns blue); the main window's
     ''' TearawayToolbarCreated handler asks for the toolbar to go when its window closes.</summary>
@@ -60,17 +61,22 @@ Public Class ToolbarTests
         ProgramFixture.Xdotool("key End shift+Home")
         Dim shown As String = Nothing
         P.Run(Sub() shown = size.Text & " " & bold.Checked & ":")
+        ' Line 3 selected right to left (End, Shift+Home): Bold, then (selected so again) 14.
+        ProgramFixture.Xdotool("key Down End shift+Home")
+        P.Run(Sub() bold.Checked = True)
+        ProgramFixture.Xdotool("key End shift+Home")
+        P.Run(Sub() size.Text = "14")
         ' Then typed on new lines: every key reaches the report.
         ProgramFixture.Xdotool("key ctrl+End Return type ""Echo after bold""")
         ProgramFixture.Xdotool("key Return type ""Foxtrot next""")
         P.Run(Sub()
                   Application.OpenForms.OfType(Of frmException)().ToList.ForEach(Sub(f) f.cmdContinue.PerformClick())
                   Assert.EndsWith(vbLf & "Echo after bold" & vbLf & "Foxtrot next", report.rtfReport.Text)
-                  For Each start As Integer In {0, 10}
-                      report.rtfReport.Select(start, 9)
+                  For Each start As Integer In {0, 10, 20}
+                      report.rtfReport.Select(start, 7)
                       shown &= " " & report.rtfReport.SelectionFont.Size & " " & report.rtfReport.SelectionFont.Style.ToString
                   Next
-                  Assert.Equal("18 True: 18 Bold 18 Bold", shown)
+                  Assert.Equal("18 True: 18 Bold 18 Bold 14 Bold", shown)
                   report.rtfReport.SelectAll()
                   Application.DoEvents()
                   ' the tear-off strip heading the font colour drop-down of the report's Format toolbar
