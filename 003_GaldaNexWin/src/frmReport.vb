@@ -337,8 +337,10 @@ Public Class frmReport
                     fProperty.ShowDialog()
                     fProperty = Nothing
             End Select
-            ' A format raises no TextChanged on Mono: the report is marked changed here.
-            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
+            ' A format raises no TextChanged on Mono: the report is marked changed here. In a report with
+            ' inserted RTF, Mono's caret keeps the line's pieces from before the format, and End, Return
+            ' then break the line's painting (LineTag.X out of range): the selection is set again.
+            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As GaldaNex.Library.Email.EmailException
             ' Error 32001 is neither shown nor recorded. Every other e-mail error gets a message
             ' box and a status message.
@@ -370,7 +372,8 @@ Public Class frmReport
                     Dim cbt As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(Me.tlbChildManager.Tools("mnuFormatFontSize"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
                     rtfReport.SelectionFont = New Font(rtfReport.SelectionFont.Name, CSng(Val(cbt.Text)), rtfReport.SelectionFont.Style)
             End Select
-            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
+            ' Mono: as in ToolClick, the selection is set again after the format.
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As Exception
             VST.SetMessage(ex)
         End Try

@@ -67,10 +67,11 @@ Public Class MultivariateChartTests
 
     <Fact>
     Public Sub PrincipalComponents()
+        Dim book As frmBook = Nothing
         P.Run(Sub()
                   ' x = 1..4, y = 2,1,4,3: r = 3/5, so the correlation matrix has eigenvalues
                   ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis.
-                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {3, 4}, New Object() {4, 3}})
+                  book = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {3, 4}, New Object() {4, 3}})
                   Dim before As Integer = Charts.Count
                   ProgramFixture.Answer(Of frmMultivariatePCA)(
                       Sub(f)
@@ -158,6 +159,34 @@ Public Class MultivariateChartTests
                       Assert.Equal(Math.Sqrt(0.8), Math.Abs(CDbl(.GetValue(1, 0))), 6)
                       Assert.Equal(Math.Sqrt(0.2), Math.Abs(CDbl(.GetValue(1, 1))), 6)
                   End With
+              End Sub)
+        ' Issue 58: run again into a new report, a line typed there made bold (Home, Shift+End, Bold),
+        ' then End, Return: no exception (the report still paints), the keys typed next arrive on a
+        ' new line, and the line stays bold.
+        Dim analysis As frmReport = Nothing, bold As StateButtonTool = Nothing, at As Point, errors As Integer
+        P.Run(Sub()
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(Sub(f)
+                                                                   MoveAll(f.lstVariable, f.cmdVariableMain)
+                                                                   f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                   f.cmdOK.PerformClick()
+                                                               End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  analysis = DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)
+                  bold = CType(analysis.tlbChildManager.Tools("cbtFormatBold"), StateButtonTool)
+                  at = analysis.rtfReport.PointToScreen(New Point(20, 8))
+              End Sub)
+        ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1 sleep 0.3 key ctrl+End Return type ""my own line""", at.X, at.Y))
+        ProgramFixture.Xdotool("key Home shift+End")
+        P.Run(Sub() bold.Checked = True)
+        ProgramFixture.Xdotool("key End Return type ""next""")
+        P.Run(Sub()
+                  analysis.rtfReport.Refresh()
+                  errors = Application.OpenForms.OfType(Of frmException)().Count
+                  Application.OpenForms.OfType(Of frmException)().ToList.ForEach(Sub(f) f.cmdContinue.PerformClick())
+                  Assert.Equal(0, errors)
+                  Assert.EndsWith("my own line" & vbLf & "next", analysis.rtfReport.Text.TrimEnd(ChrW(10)))
+                  analysis.rtfReport.Select(analysis.rtfReport.Text.LastIndexOf("my own"), 6)
+                  Assert.True(analysis.rtfReport.SelectionFont.Bold)
               End Sub)
     End Sub
 
