@@ -134,8 +134,7 @@ Partial Public Class frmMultivariatePCA
                     ' Each selected column is copied into the next Presentation column, main
                     ' variables first, then supplementary ones, in list order. Names follows the
                     ' same order.
-                    Presentation.SetClip(-1, nja, -1, 1, ActiveSheetView.GetClip(-1, zindex, -1, 1))
-                    nja += 1
+                    Presentation.SetClip(-1, Presentation.ColumnCount - 1, -1, 1, ActiveSheetView.GetClip(-1, zindex, -1, 1))
                 Next
                 If box Is lstVariableMain Then nja = Presentation.ColumnCount
             Next
@@ -279,15 +278,15 @@ Partial Public Class frmMultivariatePCA
                 ReDim COR(i)(nja - 1)
             Next
             Dim EV(nja) As Double
-            Dim S(nja) As Double
-            Dim VM(nja) As Double
+            Dim S(nj) As Double
+            Dim VM(nj) As Double
             Dim EM(nj - 1)() As Double
             For i = 0 To nj - 1
                 ReDim EM(i)(ni - 1)
             Next i
             Dim Sum1, Sum2, SumEV As Double
             If rdbModelCorr.Checked Then
-                For j = 0 To nja - 1
+                For j = 0 To nj - 1
                     Sum1 = 0
                     Sum2 = 0
                     For i = 0 To njp - 1
@@ -350,7 +349,7 @@ Partial Public Class frmMultivariatePCA
                         Next k
                     Next j
                     For j = nja To nj - 1
-                        EM(j)(i) = (datas(j)(i) - VM(j)) / Math.Sqrt(njp)
+                        EM(j)(i) = (datas(j)(i) - VM(j)) / Math.Sqrt(njp - 1)
                     Next j
                 Next i
                 For i = njp To ni - 1
@@ -495,9 +494,10 @@ Partial Public Class frmMultivariatePCA
                 For j = nja To nj - 1
                     For i = 0 To njp - 1
                         ' Supplementary columns are placed from main rows only, using the row
-                        ' scores divided by Sqrt(EV(k)). An eigenvalue of 0 gives Infinity or NaN
-                        ' here.
-                        C(k)(j) = C(k)(j) + EM(j)(i) * F(k)(i) / Math.Sqrt(EV(k))
+                        ' scores divided by Sqrt(EV(k) * njp), so a column scaled as the main ones
+                        ' gets what a main one gets: its correlation with the scores under
+                        ' correlation scaling. An eigenvalue of 0 gives Infinity or NaN here.
+                        C(k)(j) = C(k)(j) + EM(j)(i) * F(k)(i) / Math.Sqrt(EV(k) * njp)
                     Next
                 Next
             Next

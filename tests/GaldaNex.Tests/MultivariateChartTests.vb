@@ -69,14 +69,20 @@ Public Class MultivariateChartTests
     Public Sub PrincipalComponents()
         P.Run(Sub()
                   ' x = 1..4, y = 2,1,4,3: r = 3/5, so the correlation matrix has eigenvalues
-                  ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis.
-                  Dim book As frmBook = NewBook({New Object() {1, 2}, New Object() {2, 1}, New Object() {3, 4}, New Object() {4, 3}})
+                  ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis. Issue 59:
+                  ' z = 2,2,0,8 is supplementary; centred, it is (-1,-1,1,1) + 2 (-1,1,-1,1) + 2 (1,-1,-1,1),
+                  ' the axes' row coordinates (signs as for x) and a third orthogonal to both, so it
+                  ' correlates 1/3 and 2/3 with the axes.
+                  Dim book As frmBook = NewBook({New Object() {1, 2, 2}, New Object() {2, 1, 2}, New Object() {3, 4, 0}, New Object() {4, 3, 8}})
                   Dim before As Integer = Charts.Count
                   ProgramFixture.Answer(Of frmMultivariatePCA)(
                       Sub(f)
-                          MoveAll(f.lstVariable, f.cmdVariableMain)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                          MoveAll(f.lstVariable, f.cmdVariableSupp)
                           f.chkPlotRow.Checked = True
                           f.chkPlotColumn.Checked = True
+                          f.chkPlotColumnSupp.Checked = True
+                          f.chkPrintJSupp.Checked = True
                           f.chkSaveColumn.Checked = True
                           f.chkPrintVector.Checked = True
                           f.chkPrintIMain.Checked = True
@@ -90,6 +96,11 @@ Public Class MultivariateChartTests
                   Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
                   Console.WriteLine(text)
+                  ' Issue 59: z's coordinates (x 1000, its line in the supplementary columns table) are
+                  ' 333 and 667 with the signs of x's.
+                  Dim coords As Func(Of Integer, Integer()) = Function(c) text.Split(ChrW(10)).Last(Function(l) l.Contains("|" & book.vspBook.ActiveSheet.Columns(c).Label.PadRight(8) & "|")).Split("|"c).Skip(3).Take(2).Select(Function(b) CInt(b.Substring(0, 7))).ToArray
+                  Dim z As Integer() = {333 * Math.Sign(coords(0)(0)), 667 * Math.Sign(coords(0)(1))}
+                  Assert.Equal(z, coords(2))
                   ' Headings (issue 49): between the eigenvalue table's two rules, its column header
                   ' line with each "|" under the rule's "*"; the eigenvector table headed
                   ' "Eigenvectors" (form feed, heading, blank line, rule, "Variable |" line).
@@ -144,6 +155,9 @@ Public Class MultivariateChartTests
                   For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
                       Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
                   Next
+                  ' Issue 59: z is drawn, last, as the supplementary column point.
+                  Dim zs As C1.Win.C1Chart.ChartDataSeries = chart.chtChart.ChartGroups(0).ChartData.SeriesList.Cast(Of C1.Win.C1Chart.ChartDataSeries).Last
+                  Assert.Equal(book.vspBook.ActiveSheet.Columns(2).Label & " 1 " & z(0) & " " & z(1), zs.Label & " " & zs.X.Length & " " & CInt(1000 * zs.X(0)) & " " & CInt(1000 * zs.Y(0)))
                   ' The plot is a chart document like any other: saved, closed, opened again.
                   Dim opened As frmChart = SaveCloseOpen(chart)
                   Assert.Equal("1 x 2", opened.Summary.Title)
