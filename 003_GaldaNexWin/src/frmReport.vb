@@ -65,8 +65,9 @@ Public Class frmReport
             ' reads and sets the font, so the format, the toolbar and the next read see this selection.
             ' Select, as the length alone keeps Mono's anchor at the end of a selection made right to
             ' left and leaves a caret there; the toolbar, which holds the format asked for, is not
-            ' synced to the selection in between.
-            If e.Tool.Key.StartsWith("cbtFormat") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
+            ' synced to the selection in between. The length is the selected text's, as Mono's SelectionLength
+            ' counts a line break twice.
+            If e.Tool.Key.StartsWith("cbtFormat") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectedText.Length) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
             ' Keys that differ only by "Session" share a case. The tests inside a case still read
             ' the full, unstripped key.
             Select Case e.Tool.Key.Replace("Session", "")
@@ -343,7 +344,7 @@ Public Class frmReport
             ' A format raises no TextChanged on Mono: the report is marked changed here. In a report with
             ' inserted RTF, Mono's caret keeps the line's pieces from before the format, and End, Return
             ' then break the line's painting (LineTag.X out of range): the selection is set again.
-            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
+            If e.Tool.Key.StartsWith("cbtFormat") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectedText.Length) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As GaldaNex.Library.Email.EmailException
             ' Error 32001 is neither shown nor recorded. Every other e-mail error gets a message
             ' box and a status message.
@@ -361,7 +362,7 @@ Public Class frmReport
     Private Sub tlbChildManager_ToolValueChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles tlbChildManager.ToolValueChanged
         Try
             ' Mono: as in ToolClick, the format, the toolbar and the next SelectionFont read see this selection.
-            If e.Tool.Key.StartsWith("mnuFormatFont") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectedText.Length) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
             Select Case e.Tool.Key
                 Case "mnuFormatFontColor"
                     Dim cbt As Infragistics.Win.UltraWinToolbars.PopupColorPickerTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.PopupColorPickerTool)
@@ -376,7 +377,7 @@ Public Class frmReport
                     rtfReport.SelectionFont = New Font(rtfReport.SelectionFont.Name, CSng(Val(cbt.Text)), rtfReport.SelectionFont.Style)
             End Select
             ' Mono: as in ToolClick, the selection is set again after the format.
-            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectionLength) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
+            If e.Tool.Key.StartsWith("mnuFormatFont") Then rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectedText.Length) : rtfReport_SelectionChanged(Nothing, Nothing) : SetChange(True)
         Catch ex As Exception
             VST.SetMessage(ex)
         End Try

@@ -32,7 +32,8 @@ Public Class ToolbarTests
     ''' <summary>The report's Format toolbar, lines selected with the keys: Bold, then 18 in the size
     ''' box (and 18, then Bold) give 18 bold, and selected again (End, Shift+Home) the line stays
     ''' so, the boxes showing it; a line selected right to left takes Bold and 14; every key typed
-    ''' next on new lines reaches the report. The font
+    ''' next on new lines reaches the report, and a selection across their line break stays as it
+    ''' was after Bold. The font
     ''' colour menu allows tearing away: torn off, it floats as a palette
     ''' whose colours reach the report's handler (the selected text turns blue); the main window's
     ''' TearawayToolbarCreated handler asks for the toolbar to go when its window closes.</summary>
@@ -69,6 +70,12 @@ Public Class ToolbarTests
         ' Then typed on new lines: every key reaches the report.
         ProgramFixture.Xdotool("key ctrl+End Return type ""Echo after bold""")
         ProgramFixture.Xdotool("key Return type ""Foxtrot next""")
+        ' Selected across the line break (Shift+Up), the text stays selected as it was after Bold.
+        ProgramFixture.Xdotool("key Home Right Right shift+Up")
+        P.Run(Sub()
+                  bold.Checked = Not bold.Checked
+                  Assert.Equal("ho after bold" & vbLf & "Fo", report.rtfReport.SelectedText)
+              End Sub)
         P.Run(Sub()
                   Application.OpenForms.OfType(Of frmException)().ToList.ForEach(Sub(f) f.cmdContinue.PerformClick())
                   Assert.EndsWith(vbLf & "Echo after bold" & vbLf & "Foxtrot next", report.rtfReport.Text)
