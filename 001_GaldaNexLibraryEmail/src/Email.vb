@@ -172,8 +172,8 @@ Public Class Message
     End Property
 
     ''' <summary>
-    ''' Each call signs on, builds the message and signs off. The Finally runs SignOff even when an
-    ''' earlier step throws.
+    ''' Each call signs on, builds the message and signs off. The Finally runs SignOff, when a session
+    ''' exists, even when an earlier step throws.
     ''' </summary>
     Public Function Send() As Boolean
         Dim frm As frmEmailMAPI = New frmEmailMAPI
@@ -214,15 +214,17 @@ Public Class Message
 
                 .Send(True) ' True makes the editors appear. False sends silently.
             End With
+            Return True
         Catch ex As System.Exception
             ' VB fills the Err object from the caught exception, so Err.Number here belongs to the
             ' failure just caught.
             Throw New EmailException(Err.Number, ex)
         Finally
             With frm.MAPISession
-                .SignOff()
+                If .SessionID <> 0 Then .SignOff()
                 .NewSession = False
             End With
+            frm.Dispose()
         End Try
     End Function
 
@@ -262,13 +264,15 @@ Public Class Message
                     Me.m_Recipients.Add(.RecipAddress, .RecipDisplayName, CType(.RecipType, RecipientType))
                 Next i
             End With
+            Return Me.m_Recipients
         Catch ex As System.Exception
             Throw New EmailException(Err.Number, ex)
         Finally
             With frm.MAPISession
-                .SignOff()
+                If .SessionID <> 0 Then .SignOff()
                 .NewSession = False
             End With
+            frm.Dispose()
         End Try
     End Function
 
