@@ -7,8 +7,8 @@ Public Module VST
         Dim rtfTest As String
         Dim con As Container
         Try
-            ' The backslash divides as integers, so dFactor is 38; a stop at 2 becomes 76.
-            dFactor = 576 \ 15
+            ' The slash divides as floating point, so dFactor is 38.4; a stop at 2 becomes 76.8.
+            dFactor = 576 / 15
             rtfTest = System.IO.Path.GetTempFileName()
             'Create a new RTF control in a form
 
@@ -27,6 +27,8 @@ Public Module VST
         Catch ex As Exception
             ' Any failure, including a null input, yields an empty path instead of an exception.
             Return ""
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Function
 
@@ -39,7 +41,7 @@ Public Module VST
         Dim rtfTest As String
         Dim con As Container
         Try
-            dFactor = 576 \ 15
+            dFactor = 576 / 15
             rtfTest = System.IO.Path.GetTempFileName()
             'Create a new RTF control in a form
 
@@ -58,6 +60,8 @@ Public Module VST
             Return rtfTest
         Catch ex As Exception
             Return ""
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Function
 
@@ -67,7 +71,7 @@ Public Module VST
         Dim rtfTest As String
         Dim con As Container
         Try
-            dFactor = 576 \ 15
+            dFactor = 576 / 15
             rtfTest = System.IO.Path.GetTempFileName()
             'Create a new RTF control in a form
 
@@ -84,6 +88,8 @@ Public Module VST
             Return rtfTest
         Catch ex As Exception
             Return ""
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Function
 
