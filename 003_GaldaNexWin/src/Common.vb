@@ -870,6 +870,7 @@ Public Class Variable
             If Me.LabelExist(Value) Then
                 Me.m_Column.Label &= STAT.ColumnGetFreeSuffixe(Me.m_Parent.owner)
             End If
+            Me.m_ColumnLabel = Me.m_Column.Label
         End Set
     End Property
 
