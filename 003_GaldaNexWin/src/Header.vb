@@ -171,7 +171,7 @@ Public Class Header
         With temp.ActiveCell
             .BackColor = m_owner.BackColor
             .Border = m_owner.Border
-            .CellType = m_owner.CellType
+            .CellType = CType(m_CellType.Clone(), CellType.ICellType)
             .ColumnSpan = m_owner.ColumnSpan
             .Font = m_owner.Font
             .ForeColor = m_owner.ForeColor
