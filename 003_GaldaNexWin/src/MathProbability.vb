@@ -27,6 +27,7 @@ Public Class MathProbability
         ' Squaring t makes its sign irrelevant, so a negative and a positive t give the same
         ' result.
         t = t ^ 2
+        If t = 0 Then Return If(Tails = Tails.TwoTailed, 1.0, 0.5)
         ' When t² is below 1, the roles of df and 1 swap and 1/t² is used, so r stays at or
         ' above 1. The result is complemented further down to undo the swap.
         If t < 1 Then
@@ -50,7 +51,7 @@ Public Class MathProbability
         z = 0.25 / Math.Pow(1 + y * s, 4)
         z = Int(z * 10000 + 0.5) / 10000
         ' Takes the complement because the degrees of freedom were swapped for t² below 1.
-        If t < 1 Then z = 1 - z
+        If t < 1 Then z = 0.5 - z
         ' Two-tailed counts both tails, matching P(|T| > t) in the summary.
         If Tails = Tails.TwoTailed Then
             z = 2 * z
