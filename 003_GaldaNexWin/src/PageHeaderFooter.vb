@@ -21,7 +21,7 @@ Public Class PageHeaderFooter
     ''' </summary>
     <Category("Misc") _
      , Description("Gets or sets the foreground color of the text.") _
-     , DefaultValue(ChartTools.Orientation.Horizontal) _
+     , DefaultValue(GetType(Color), "Black") _
      > Public Property ForeColor() As Color
         Get
             Return m_ForeColor
@@ -45,7 +45,7 @@ Public Class PageHeaderFooter
 
     <Category("Misc") _
      , Description("Gets or sets the coordinates of the upper-left corner of the control relative to the upper-left corner of its container.") _
-     , DefaultValue(ChartTools.CompassPosition.Northeast) _
+     , DefaultValue(GetType(Point), "0, 0") _
      > Public Property Location() As Point
         Get
             Return m_Location
@@ -69,7 +69,7 @@ Public Class PageHeaderFooter
 
     <Category("Misc") _
      , Description("Gets or sets the font used to render text.") _
-     , DefaultValue(True) _
+     , DefaultValue(GetType(Font), "Arial, 8pt") _
     > Public Property Font() As Font
         Get
             Return m_Font
@@ -81,7 +81,7 @@ Public Class PageHeaderFooter
 
     <Category("Misc") _
      , Description("provide header and footer text that appears on the printed pages.") _
-     , DefaultValue(True) _
+     , DefaultValue("") _
     > Public Property Text() As String
         Get
             Return m_Text
