@@ -608,7 +608,7 @@ Public Class Row
             .MergePolicy = m_owner.MergePolicy
             .PageBreak = m_owner.PageBreak
             .Resizable = m_owner.Resizable
-            .Tag = .Tag
+            .Tag = m_owner.Tag
             .VerticalAlignment = m_owner.VerticalAlignment
             .Visible = m_owner.Visible
         End With
