@@ -29,8 +29,8 @@ Public Class TitleBar
             ' buttons without a caption bar.
             If vShowTitle.Caption <> "" Then nStyle = nStyle Or WS_CAPTION
         Else
-            ' Each hide overwrites Tag with the current caption.
-            vShowTitle.Tag = vShowTitle.Caption
+            ' A hide saves the current caption in Tag unless the caption is already empty.
+            If vShowTitle.Caption <> "" Then vShowTitle.Tag = vShowTitle.Caption
             vShowTitle.Caption = ""
             nStyle = nStyle And (Not WS_SYSMENU)
             nStyle = nStyle And (Not WS_MAXIMIZEBOX)
