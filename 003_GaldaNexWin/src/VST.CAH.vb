@@ -127,18 +127,19 @@ Public Class HierarchicalClustering
         ' Each step sets CAHError and returns False on failure, and the remaining steps are
         ' skipped. The order is required: the distances feed the merges, and the merges feed the
         ' report.
-        If Not CAHMetricFnt(Param, dData, DPI) Then Exit Function                    ' métrique
-        If Not CAHLinkageFnt(Param, LA, LB, DPI) Then Exit Function     ' critère d'aggregation
-        If Not CAHPrint(Param, LA, LB) Then Exit Function               ' impression des résultats
-        FileClose()
+        If Not CAHMetricFnt(Param, dData, DPI) Then GoTo Liberation                    ' métrique
+        If Not CAHLinkageFnt(Param, LA, LB, DPI) Then GoTo Liberation     ' critère d'aggregation
+        If Not CAHPrint(Param, LA, LB) Then GoTo Liberation               ' impression des résultats
         STAT.VSTOutput.WriteLine(vbCrLf)
+        RunClustering = True
+Liberation:
+        FileClose()
         STAT.VSTOutput.Close()
         System.IO.File.Delete(sFic1)
         System.IO.File.Delete(sFic2)
         System.IO.File.Delete(sFic3)
         LA = Nothing
         LB = Nothing
-        RunClustering = True
         Exit Function
 
 Erreur_de_fichier:
@@ -149,6 +150,10 @@ Erreur_de_fichier:
         ' Error 75 is the Visual Basic path/file access error, reported as vstAccessDenied; any
         ' other error is reported as vstCAHErr. The function then returns False.
         If Err.Number = 75 Then mvarCAHError = CAHErrorConstants.vstAccessDenied
+        If STAT.VSTOutput IsNot Nothing Then STAT.VSTOutput.Close()
+        System.IO.File.Delete(sFic1)
+        System.IO.File.Delete(sFic2)
+        System.IO.File.Delete(sFic3)
     End Function
 
     Private Function CAHMetricFnt(ByRef Param As CAHParam, ByRef dData(,) As Single, ByRef dPI() As Single) As Boolean
