@@ -358,7 +358,7 @@ Public Module VST
     ''' </summary>
     Public Sub GetOptions()
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Advanced")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Advanced")
             optVSTStart = OptKey.GetValue("VSTStart", VSTStart.RestoreLatestSession)
             optFullExMsg = OptKey.GetValue("FullExMsg", True)
             optCheckOnClickVariable = OptKey.GetValue("CheckOnClickVariable", False)
@@ -383,7 +383,7 @@ Public Module VST
             ' Out-of-range volumes, negative or above 100, are replaced by 100, not clamped to the
             ' nearest bound.
             If optVoiceVolume < 0 Or optVoiceVolume > 100 Then optVoiceVolume = 100
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             ' SetMessage runs before the fallbacks below are assigned. It therefore uses whatever
             ' optFullExMsg, optNotificationNewMessage and gsNotificationNewMessage held at that
@@ -411,7 +411,7 @@ Public Module VST
         End Try
 
         Try
-            Dim VarKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Session")
+            Using VarKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Session")
             optRightPaneDetailList = VarKey.GetValue("RightPaneDetailList", "111100000000")
             optRightPaneVisible = VarKey.GetValue("RightPaneVisible", True)
             optRightPaneDetailView = VarKey.GetValue("RightPaneDetailView", View.Details)
@@ -419,7 +419,7 @@ Public Module VST
             optSessionKeywords = VarKey.GetValue("SessionKeywords", "")
             optSessionSubject = VarKey.GetValue("SessionSubject", "")
             optSessionTitle = VarKey.GetValue("SessionTitle", "")
-            VarKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Fixed -")
             SetMessage(ex)
@@ -431,7 +431,7 @@ Public Module VST
 
         End Try
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Fixed")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Fixed")
             SaveOptions.Header = OptKey.GetValue("HeaderExport", 3)
             SaveOptions.Selection = OptKey.GetValue("SelectionExport", False)
             SaveOptions.JPEGQuality = OptKey.GetValue("JPEGQualityExport", 90)
@@ -444,7 +444,7 @@ Public Module VST
             OpenOptions.Header = OptKey.GetValue("HeaderImport", 0)
             OpenOptions.ColumnDelimiter = OptKey.GetValue("ColumnDelimiterImport", ";")
 
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Fixed -")
             SetMessage(ex)
@@ -465,7 +465,7 @@ Public Module VST
         End Try
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Edit")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Edit")
             optBadModalities = OptKey.GetValue("BadModalities", 0)
             ' Only 0, 1 and 2 are accepted. Any other stored value becomes 0.
             If optBadModalities < 0 Or optBadModalities > 2 Then optBadModalities = 0
@@ -477,7 +477,7 @@ Public Module VST
             optChartMousePointerCross = OptKey.GetValue("ChartMousePointerCross", True)
             optAutoCompleteStyle = OptKey.GetValue("AutoCompleteStyle", 0)
             If optAutoCompleteStyle < 0 Or optAutoCompleteStyle > 2 Then optAutoCompleteStyle = 0
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Edit -")
             SetMessage(ex)
@@ -494,13 +494,13 @@ Public Module VST
 
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Output")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Output")
             optLogImportExport = OptKey.GetValue("LogImportExport", False)
             optReportRTF = OptKey.GetValue("OutputRTF", True)
             optLogFormula = OptKey.GetValue("LogFormula", False)
             optLogProcError = OptKey.GetValue("LogProcError", False)
             optLogVSTHeader = OptKey.GetValue("LogVSTHeader", True)
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Output -")
             SetMessage(ex)
@@ -528,7 +528,7 @@ Public Module VST
         Dim mainymin As Integer = CInt(r.Height * ratioy)
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\General")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\General")
             optFormattedData = OptKey.GetValue("FormattedData", True)
 
             optInfoBulle = OptKey.GetValue("InfoBulle", False)
@@ -563,7 +563,7 @@ Public Module VST
             optStartPath = OptKey.GetValue("StartPath", AppFolderName)
 
 
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \General -")
             SetMessage(ex)
@@ -572,6 +572,7 @@ Public Module VST
             optInfoBulle = False
             ' The Catch value here is 5, while the GetValue default above is 4.
             optMaxMRUItems = 5
+            optMaxWindowsMenuItems = 10
             optMainWindowState = FormWindowState.Maximized
             optMainWidth = mainheightmax
             optMainHeight = mainwidthmax
@@ -584,9 +585,9 @@ Public Module VST
 
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Formula")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Formula")
             optFormulaOnCell = OptKey.GetValue("FormulaOnCell", False)
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Formula -")
             SetMessage(ex)
@@ -596,9 +597,9 @@ Public Module VST
         End Try
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\PrinterSettings")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\PrinterSettings")
             optPrintSmart = OptKey.GetValue("PrintSmart", False)
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \PrinterSettings -")
             SetMessage(ex)
@@ -607,7 +608,7 @@ Public Module VST
 
 
         Try
-            Dim OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Notification")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Notification")
             optNotificationProtected = OptKey.GetValue("ProtectedNotification", False)
             optNotificationNewLine = OptKey.GetValue("NewLineNotification", True)
             optNotificationNewPage = OptKey.GetValue("NewPageNotification", False)
@@ -625,7 +626,7 @@ Public Module VST
             gsNotificationNewMessage = OptKey.GetValue("NewMessageNotificationWave", Application.StartupPath & "\media\newmessage.wav")
             gsNotificationNewReport = OptKey.GetValue("NewReportNotificationWave", "")
             gsNotificationBadLevel = OptKey.GetValue("BadLevelNotificationWave", Application.StartupPath & "\media\badlevel.wav")
-            OptKey = Nothing
+            End Using
         Catch ex As Exception
             SetMessage("Error on - GetOptions \Notification -")
             SetMessage(ex)
