@@ -146,6 +146,7 @@ Public Class _STAT
         If m_Param.Coor = True Then
             d = 1
             Do
+                indexPag = 0
                 sCadena = sCadena & ControlChars.NewLine & ControlChars.FormFeed & ControlChars.NewLine
                 sCadena = sCadena & VstResources.mainres.GetString("str111") & ControlChars.NewLine & ControlChars.NewLine
                 sCadena = sCadena & Space(9)
@@ -181,6 +182,7 @@ Public Class _STAT
                             If i = njmax Then GoTo 11
                         Next i
 11:                         sCadena = sCadena & ControlChars.NewLine
+                        indexPag = 0
                         STAT.VSTOutput.WriteLine(sCadena)
                         sCadena = ""
                     End If
@@ -281,6 +283,7 @@ Public Class _STAT
                     sCadena = sCadena & ControlChars.FormFeed & ControlChars.NewLine
                     STAT.VSTOutput.WriteLine(sCadena)
                     sCadena = ""
+                    indexPag = 0
                 End If
             Next j
 
@@ -342,6 +345,7 @@ Public Class _STAT
                     sCadena = sCadena & ControlChars.FormFeed & ControlChars.NewLine
                     STAT.VSTOutput.WriteLine(sCadena)
                     sCadena = ""
+                    indexPag = 0
                 End If
             Next j
 
