@@ -88,10 +88,13 @@ Partial Public Class frmANOVAOneWay
 
         ' Validation failures above leave the dialog open for correction. Once past this point the
         ' Finally block always closes the form, whether the run succeeds or fails.
+        Dim SuspendedBook As frmBook = Nothing
+        Dim HeaderLog As System.Windows.Forms.RichTextBox = Nothing
         Try     ' Ok go on
             Cursor.Current = Cursors.WaitCursor
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             ' The first list entry gives -1, which FormatNumber takes as "use the regional default
             ' number of decimals". Entry n gives n - 1 decimals.
@@ -100,7 +103,7 @@ Partial Public Class frmANOVAOneWay
             Dim mGroupSep As TriState = CType(cboGroupDigits.SelectedItem, FormatSetting).Constant
             Dim mNegativeFormat As TriState = CType(Me.cboNegativeNumbers.SelectedItem, FormatSetting).Constant
 
-            Dim HeaderLog As New System.Windows.Forms.RichTextBox ' Header data to the log file
+            HeaderLog = New System.Windows.Forms.RichTextBox ' Header data to the log file
             ' For a two-sided alternative the t quantiles below are taken with 2 tails, otherwise
             ' with 1.
             Dim Tails As Object = IIf(m_Tails = STAT.AlternativeHypothesis.TwoSided, 2, 1)
@@ -223,7 +226,8 @@ Partial Public Class frmANOVAOneWay
                 Next
             End If
             If lstData.Items.Count > 0 Then
-                HeaderReport = mainres.GetString("out.groups") & vbCrLf
+                HeaderReport = HeaderReport & mainres.GetString("out.groups") & vbCrLf
+                c = 0
                 For Each myVariable In lstData.Items
                     HeaderReport = HeaderReport & vbTab & c.ToString.PadLeft(8) & "  " & myVariable.ColumnLabel & vbCrLf
                     c = c + 1
@@ -260,10 +264,10 @@ Partial Public Class frmANOVAOneWay
                             ' group -1 and is skipped in every later statistic.
                             c = System.Array.IndexOf(Category, Convert.ToString(.GetValue(row1, col2)))
                             iGroup(row1) = c
-                            If c <> -1 Then iObj(c) = iObj(c) + 1
-                            ' The total slot is incremented for every row read, even when the
-                            ' factor value was not matched.
-                            iObj(iCat) = iObj(iCat) + 1
+                            If c <> -1 AndAlso IsNumeric(nObj(row1)) Then iObj(c) = iObj(c) + 1
+                            ' The total slot is incremented only for rows that are placed in a
+                            ' group, that is a matched factor value and a numeric response.
+                            If c <> -1 AndAlso IsNumeric(nObj(row1)) Then iObj(iCat) = iObj(iCat) + 1
                         Next
 
                     Else
@@ -473,9 +477,10 @@ Partial Public Class frmANOVAOneWay
                             For i = 0 To iCat - 1
                                 ChartValues(0)(i) = muest1(i)
                             Next
-                            ' Category and iCat are overwritten in place here. Everything later in
-                            ' this pass, and any later pass, reads the shortened list and count,
-                            ' while muest1, muest2 and iObj keep their original group order.
+                            ' The kept group names and their count go to BarLabels and iii, so
+                            ' Category, iCat, muest1, muest2 and iObj keep their original group order.
+                            Dim BarLabels() As String = CType(Category.Clone(), String())
+                            iii = iCat
                             If chkIrrelevant.Checked Then
                                 iii = 0
                                 For i = 0 To iCat - 1
@@ -483,19 +488,18 @@ Partial Public Class frmANOVAOneWay
                                     ' error-bar chart keeps only groups with two or more, since a
                                     ' spread needs a variance.
                                     If iObj(i) > 0 Then
-                                        Category(iii) = Category(i)
+                                        BarLabels(iii) = Category(i)
                                         ChartValues(0)(iii) = ChartValues(0)(i)
                                         iii = iii + 1
                                     End If
                                 Next
-                                iCat = iii
                             End If
                             With Plot
-                                .PointLabels = Category
+                                .PointLabels = BarLabels
                                 .SerieLabels = ColumnLabels
                                 .XAxisTitle = ProcVariable
                                 .YAxisTitle = mainres.GetString("chart.mean.of") & ProcVariable
-                                .PointCount = iCat
+                                .PointCount = iii
                                 .SerieCount = 1
                                 ' Option value 0 in the orientation list draws the chart inverted.
                                 .Inverted = CInt(CType(cboOrientation.SelectedItem, XData).Data) = 0
@@ -539,27 +543,28 @@ Partial Public Class frmANOVAOneWay
                                         ChartValues(2)(i) = muest1(i) + SSB
                                 End Select
                             Next
+                            Dim BarLabels() As String = CType(Category.Clone(), String())
+                            iii = iCat
                             If chkIrrelevant.Checked Then
                                 iii = 0
                                 For i = 0 To iCat - 1
                                     If iObj(i) > 1 Then
-                                        Category(iii) = Category(i)
+                                        BarLabels(iii) = Category(i)
                                         For ii = 0 To 2
                                             ChartValues(ii)(iii) = ChartValues(ii)(i)
                                         Next
                                         iii = iii + 1
                                     End If
                                 Next
-                                iCat = iii
                             End If
                             ErrorBarPlot = New ChartTools.ErrorBar(CType(CInt(CType(cboMeanOption.SelectedItem, XData).Data), ChartTools.AutoError))
                             With ErrorBarPlot
                                 .Level = Level
                                 .Multiple = Multiplier
-                                .PointLabels = Category
+                                .PointLabels = BarLabels
                                 .XAxisTitle = ColumnLabel
                                 .YAxisTitle = ProcVariable
-                                .PointCount = iCat
+                                .PointCount = iii
                                 .SerieCount = 3
                                 .Inverted = CInt(CType(cboOrientation.SelectedItem, XData).Data) = 0
                             End With
@@ -588,26 +593,27 @@ Partial Public Class frmANOVAOneWay
                                 ChartValues(4)(i) = demQ3(i)
                                 ChartValues(5)(i) = muest1(i)
                             Next
+                            Dim BoxLabels() As String = CType(Category.Clone(), String())
+                            iii = iCat
                             If chkIrrelevant.Checked Then
                                 iii = 0
                                 For i = 0 To iCat - 1
                                     If iObj(i) > 0 Then
-                                        Category(iii) = Category(i)
+                                        BoxLabels(iii) = Category(i)
                                         For ii = 0 To 5
                                             ChartValues(ii)(iii) = ChartValues(ii)(i)
                                         Next
                                         iii = iii + 1
                                     End If
                                 Next
-                                iCat = iii
                             End If
                             Dim BoxPlotHor As New ChartTools.BoxPlot
                             With BoxPlotHor
-                                .PointLabels = Category
+                                .PointLabels = BoxLabels
                                 .XAxisTitle = ColumnLabel
                                 .YAxisTitle = ProcVariable
                                 .ChartTitle = mainres.GetString("chart.title.boxplot") & ProcVariable & localres.GetString("chart.by") & ColumnLabel
-                                .PointCount = iCat
+                                .PointCount = iii
                                 .SerieCount = 6
                                 .Inverted = CInt(CType(cboOrientation.SelectedItem, XData).Data) = 0
                             End With
@@ -940,7 +946,7 @@ Partial Public Class frmANOVAOneWay
                                         HeaderReport = HeaderReport & FormatNumber(SSB, Decimals, mLeadingZero, mNegativeFormat, mGroupSep) & vbTab
                                         ' Sidak adjusted q ststistic
                                         SSB = Math.Abs(muest1(c) - muest1(c1)) / SSB
-                                        Plot1 = 0.5 * CDbl(mPt.tCDF(SSB, RS - iCat + Filler, 2S)) * (iCat - Filler) * (iCat - Filler - 1)
+                                        Plot1 = 1 - (1 - CDbl(mPt.tCDF(SSB, RS - iCat + Filler, 2S))) ^ (0.5 * (iCat - Filler) * (iCat - Filler - 1))
                                         If Plot1 > 1 Then Plot1 = 1
                                         NairY = Level > Plot1
                                         HeaderReport = HeaderReport & FormatNumber(SSB * Math.Sqrt(2), Decimals, mLeadingZero, mNegativeFormat, mGroupSep) & vbTab
@@ -1093,6 +1099,8 @@ Partial Public Class frmANOVAOneWay
             SetMessage(ex)
             DialogResult = DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
+            If HeaderLog IsNot Nothing Then HeaderLog.Dispose()
             Me.Close()
         End Try
 
