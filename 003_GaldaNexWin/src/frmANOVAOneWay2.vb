@@ -179,9 +179,12 @@ Partial Public Class frmANOVAOneWay
         ' Dropping onto the list the drag started from does nothing.
         If sender Is m_Source Then Exit Sub
         If sender Is lstVariable Then
-            ' A column going back to the variable list is accepted whatever its type. Any other
-            ' target takes only numeric columns and shows the select.numeric message otherwise.
+            ' A column going back to the variable list is accepted whatever its type, as is one
+            ' going to the factor list. Any other target takes only numeric columns and shows the
+            ' select.numeric message otherwise.
             ColumnMove(m_Source, CType(sender, ListBox), ColumnType.All, "", False)
+        ElseIf sender Is lstFactor Then
+            ColumnMove(m_Source, CType(sender, ListBox), ColumnType.All, "", True)
         Else
             ' The last argument is True only when the target is the factor list.
             ColumnMove(m_Source, CType(sender, ListBox), m_NumericType, mainres.GetString("select.numeric"), sender Is lstFactor)
