@@ -513,7 +513,7 @@ Partial Public Class frmBook
 
                 Case "mnuContextSheetCell"
                     With vspBook.ActiveSheet
-                        If (.GetSelections()(0) Is Nothing) Then Exit Sub
+                        If (.GetSelections().Length = 0 OrElse .GetSelections()(0) Is Nothing) Then Exit Sub
                         With .GetSelections()(0)
                             tlbChildManager.Tools.Item("mnuEditPinBlockToColumnHeader").SharedProps.Visible = False
                             tlbChildManager.Tools.Item("mnuEditPinBlockToRowHeader").SharedProps.Visible = False
