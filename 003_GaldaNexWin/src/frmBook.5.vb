@@ -97,7 +97,6 @@ Partial Public Class frmBook
     End Function
 
     Private Function DeleteColumn(ByVal Book As frmBook, ByVal SheetView As FarPoint.Win.Spread.SheetView) As Boolean
-        Book.vspBook.SuspendLayout()
         With SheetView
             ' A sheet always keeps at least one column, so deleting the only column is
             ' refused.
@@ -112,6 +111,7 @@ Partial Public Class frmBook
                 Beep()
                 Return False
             Else
+                Book.vspBook.SuspendLayout()
                 'Remove Column
                 .Columns(.GetSelection(0).Column, .GetSelection(0).Column + .GetSelection(0).ColumnCount - 1).Remove()
                 If .ActiveColumnIndex = .ColumnCount - 1 Then
@@ -148,7 +148,6 @@ Partial Public Class frmBook
     End Function
 
     Private Function DeleteRow(ByVal Book As frmBook, ByVal SheetView As FarPoint.Win.Spread.SheetView) As Boolean
-        Book.vspBook.SuspendLayout()
         With SheetView
             ' A sheet always keeps at least one row.
             If .RowCount = 1 Then
@@ -162,6 +161,7 @@ Partial Public Class frmBook
                 Beep()
                 Return False
             Else
+                Book.vspBook.SuspendLayout()
                 'Remove Row
                 .Rows(.GetSelection(0).Row, .GetSelection(0).Row + .GetSelection(0).RowCount - 1).Remove()
                 If .ActiveRowIndex = .RowCount - 1 Then
@@ -367,6 +367,8 @@ Partial Public Class frmBook
             With New frmReportSelect
                 Cursor.Current = Cursors.WaitCursor
                 If Not .ShowDialog = DialogResult.OK Then
+                    .Dispose()
+                    Cursor.Current = Cursors.Default
                     Return False
                 Else
                     frmReport = .Report
@@ -473,7 +475,7 @@ Partial Public Class frmBook
                 ' A cell without its own font is treated as Arial 10 regular, and the new font
                 ' keeps that size and style.
                 If oldFont Is Nothing Then oldFont = New Font("Arial", 10, FontStyle.Regular)
-                If oldFont.Name = Name Then Return False
+                If oldFont.Name = Name Then vspBook.ResumeLayout() : Return False
                 ' A row and column of -1 together mean the whole sheet, so the default style
                 ' is changed. A column of -1 alone means whole rows, and a row of -1 alone
                 ' means whole columns.
@@ -517,7 +519,7 @@ Partial Public Class frmBook
                     .DefaultStyle.Font = New Font(oldFont.Name, Size, oldFont.Style)
                     CType(tlbChildManager.Tools("mnuFormatFontName"), Infragistics.Win.UltraWinToolbars.FontListTool).Text = .DefaultStyle.Font.Name
                 ElseIf SelectedRange.Column = -1 Then
-                    .Rows(SelectedRange.Row, SelectedRange.Row + SelectedRange.RowCount - 1).Font = New Font(oldFont.FontFamily, Size)
+                    .Rows(SelectedRange.Row, SelectedRange.Row + SelectedRange.RowCount - 1).Font = New Font(oldFont.Name, Size, oldFont.Style)
                     CType(tlbChildManager.Tools("mnuFormatFontName"), Infragistics.Win.UltraWinToolbars.FontListTool).Text = .ActiveRow.Font.Name
                 ElseIf SelectedRange.Row = -1 Then
                     .Columns(SelectedRange.Column, SelectedRange.Column + SelectedRange.ColumnCount - 1).Font = New Font(oldFont.Name, Size, oldFont.Style)
