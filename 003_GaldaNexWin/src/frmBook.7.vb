@@ -63,9 +63,9 @@ Partial Public Class frmBook
                 oInputMap = vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused)
                 oInputMap.Put(oKey, SpreadActions.MoveToPreviousColumn)
             Case EditEnterAction.MoveToPreviousColumnWrap
-                oInputMap.Put(oKey, SpreadActions.MoveToPreviousColumnFirstRow)
+                oInputMap.Put(oKey, SpreadActions.MoveToPreviousColumnWrap)
                 oInputMap = vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused)
-                oInputMap.Put(oKey, SpreadActions.MoveToPreviousColumnFirstRow)
+                oInputMap.Put(oKey, SpreadActions.MoveToPreviousColumnWrap)
             Case EditEnterAction.MoveToPreviousRow
                 oInputMap.Put(oKey, SpreadActions.MoveToPreviousRow)
                 oInputMap = vspBook.GetInputMap(InputMapMode.WhenAncestorOfFocused)
@@ -148,7 +148,7 @@ Partial Public Class frmBook
                     If IsNumeric(sLevel) Then
                         ' Text that IsNumeric accepts but that is too large for Integer throws
                         ' here, and the error goes to the Catch below.
-                        iItem = CType(sLevel, Integer)
+                        iItem = CType(sLevel, Integer) - i
                         bFound = False
                         ' Only 0 to Items.Length - 1 are valid. An index outside that range leaves
                         ' bFound False, so the bad-level policy below still applies.
@@ -235,7 +235,7 @@ Partial Public Class frmBook
             ' The pane is refreshed only when it is open and active and a Sheet is selected in the
             ' property combo. Otherwise it would be rebuilt for an object nobody is viewing.
             If oPane.IsActive And Not oPane.Closed And TypeOf fMainForm.cboProperty.SelectedItem Is Sheet Then
-                UpdatePropertyPane(PropertyBookPaneIndex.SheetFormat)
+                UpdatePropertyPane(PropertyBookPaneIndex.SheetFormat, Sheet)
             End If
         Else
             ' Clearing the flag only removes the marker. The Modified timestamps are left as they
