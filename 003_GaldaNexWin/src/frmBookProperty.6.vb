@@ -80,8 +80,8 @@ Partial Public Class frmBookProperty
             ' Anything below 0 or above 100 falls back to 50. CInt then rounds to the nearest even
             ' integer on halves, so 50.5 becomes 50.
             If lVal < 0 Or lVal > 100 Then lVal = 50
-            vspTabStripRatio.Value = CInt(lVal)
-            .Text = FormatPercent(vspTabStripRatio.Value / 100, 0)
+            vspTabStripRatio.Value = vspTabStripRatio.Maximum - CInt(lVal)
+            .Text = FormatPercent((vspTabStripRatio.Maximum - vspTabStripRatio.Value) / 100, 0)
         End With
     End Sub
 	
