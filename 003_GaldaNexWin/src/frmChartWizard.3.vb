@@ -476,10 +476,6 @@ Partial Public Class frmChartWizard
     End Sub
 
     Private Sub lvwChartType_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwChartType.ItemActivate, lvwChartSubType.ItemActivate
-        Call cmdNext_Click(Nothing, Nothing)
-    End Sub
-
-    Private Sub lvwChartSubType_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwChartSubType.DoubleClick
         Call cmdNext_Click(cmdNext, Nothing)
     End Sub
 
