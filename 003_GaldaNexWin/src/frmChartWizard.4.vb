@@ -209,6 +209,7 @@ Partial Public Class frmChartWizard
                         If chkIncludeErrorValue.Checked Then
                             GroupStr(cTmp) = GroupStr(iX1 + 1)
                             dMean(0)(cTmp) = dMean(0)(iX1 + 1)
+                            iCount(0)(cTmp) = iCount(0)(iX1 + 1)
                             cTmp += 1
                         End If
 
@@ -432,6 +433,8 @@ Partial Public Class frmChartWizard
                         If bErr Then
                             GroupStr(icT) = GroupStr(iX1 + 1)
                             SerieStr(icG) = SerieStr(iG1 + 1)
+                            iCountCat(icT)(iG1 + 2) = iCountCat(iX1 + 1)(iG1 + 2)
+                            iCountCat(iX1 + 2)(icG) = iCountCat(iX1 + 2)(iG1 + 1)
                             For i = 0 To iG1 + 1
                                 dMean(i)(icT) = dMean(i)(iX1 + 1)
                             Next
@@ -635,6 +638,7 @@ Partial Public Class frmChartWizard
                         dX(0)(nLev) = dX(0)(iX1 + 1)
                         aData(0)(nLev) = aData(0)(iX1 + 1)
                         iPercent(0)(nLev) = iPercent(0)(iX1 + 1)
+                        iCount(0)(nLev) = iCount(0)(iX1 + 1)
                         If bIncludeBoxPlot Then
                             aMin(nLev) = aMin(iX1 + 1)
                             aMax(nLev) = aMax(iX1 + 1)
