@@ -20,6 +20,7 @@ Partial Public Class frmChi2Bowker
         'Déclaration des objets
         '------------------------------------------------------------------------------------------
         Dim vsp As FarPoint.Win.Spread.SheetView = CType(fMainForm.ActiveMdiChild, GaldaNex.Win.frmBook).vspBook.ActiveSheet
+        Dim bookForm As GaldaNex.Win.frmBook = CType(fMainForm.ActiveMdiChild, GaldaNex.Win.frmBook)
 
         Dim ColumnVariable As Variable
         Dim RowVariable As Variable
@@ -295,7 +296,7 @@ Partial Public Class frmChi2Bowker
                     For RowIndex = 0 To RowVariableCategoryCount - 2
                         For ColumnIndex = RowIndex + 1 To ColumnVariableCategoryCount - 1
                             dChi2Coefficient = Obs(RowIndex)(ColumnIndex) - Obs(ColumnIndex)(RowIndex)
-                            dChi2 = dChi2 + dChi2Coefficient * dChi2Coefficient / (Obs(RowIndex)(ColumnIndex) + Obs(ColumnIndex)(RowIndex))
+                            If (Obs(RowIndex)(ColumnIndex) + Obs(ColumnIndex)(RowIndex)) > 0 Then dChi2 = dChi2 + dChi2Coefficient * dChi2Coefficient / (Obs(RowIndex)(ColumnIndex) + Obs(ColumnIndex)(RowIndex))
                         Next
                     Next
 
@@ -344,7 +345,7 @@ Partial Public Class frmChi2Bowker
                                     ' For a 2x2 table this is the signed (ad - bc) / sqrt(r1 r2 c1
                                     ' c2) form, so the result can be negative. Obs(i)(2) and
                                     ' Obs(2)(j) are the margins here because the count is 2.
-                                    dCramer = (Obs(0)(0) * Obs(1)(1) - Obs(0)(1) * Obs(1)(0)) / Math.Sqrt(Obs(0)(2) * Obs(1)(2) * Obs(2)(0) * Obs(2)(1))
+                                    dCramer = (CDbl(Obs(0)(0)) * Obs(1)(1) - CDbl(Obs(0)(1)) * Obs(1)(0)) / Math.Sqrt(CDbl(Obs(0)(2)) * Obs(1)(2) * Obs(2)(0) * Obs(2)(1))
                                 Else
                                     ' sqrt(chi2 / N / (min(r, c) - 1)). For example, chi2 = 12, N
                                     ' = 100 and a 3x3 table give sqrt(0.06) ≈ 0.245.
@@ -356,7 +357,7 @@ Partial Public Class frmChi2Bowker
                             End If
                             If Me.chkStatPhi.Checked = True Then
                                 If RowVariableCategoryCount = 2 And ColumnVariableCategoryCount = 2 Then
-                                    dPhi = (Obs(0)(0) * Obs(1)(1) - Obs(0)(1) * Obs(1)(0)) / Math.Sqrt(Obs(0)(2) * Obs(1)(2) * Obs(2)(0) * Obs(2)(1))
+                                    dPhi = (CDbl(Obs(0)(0)) * Obs(1)(1) - CDbl(Obs(0)(1)) * Obs(1)(0)) / Math.Sqrt(CDbl(Obs(0)(2)) * Obs(1)(2) * Obs(2)(0) * Obs(2)(1))
                                 Else
                                     ' sqrt(chi2 / N), unbounded above 1 for tables larger than
                                     ' 2x2.
@@ -498,6 +499,7 @@ SkipTest:
         Catch ex As Exception
             SetMessage(ex)
         Finally
+            bookForm.vspBook.ResumeLayout()
             'Ferme la boîte de dialogue
             Me.Close()
         End Try
