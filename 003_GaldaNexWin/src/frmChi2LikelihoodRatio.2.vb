@@ -56,13 +56,14 @@ Partial Public Class frmChi2LikelihoodRatio
                 End If
             Next
 
+            Dim buffer As New RichTextBox()
+            Dim bookControl = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook
             Try
 
                 Cursor.Current = Cursors.WaitCursor
-                Dim buffer As New RichTextBox()
 
                 VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-                CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+                bookControl.SuspendLayout()
                 ' The combo list is offset by one, so the first entry yields -1. FormatNumber
                 ' reads -1 as "use the regional default digits".
                 Dim numberOfDigitsAfterDecimalPoint As Integer = cboDigitsAfterDecimal.SelectedIndex - 1
@@ -222,15 +223,15 @@ Partial Public Class frmChi2LikelihoodRatio
                                 ' "/" operator gives a Double, so E keeps its fraction. Example:
                                 ' for the table [[10,20],[20,10]], every E is 15 and the sum is
                                 ' 20*ln(2/3) + 40*ln(4/3), about 3.398.
-                                likelihoodRatio += counts(i)(j) * Math.Log(counts(i)(j) / (counts(i)(iColumnLevels) * counts(iRowLevels)(j) / counts(iRowLevels)(iColumnLevels)))
+                                likelihoodRatio += counts(i)(j) * Math.Log(counts(i)(j) / (CDbl(counts(i)(iColumnLevels)) * counts(iRowLevels)(j) / counts(iRowLevels)(iColumnLevels)))
                                 ' probH0 is reused here as the residual O - E. Later it is reused
                                 ' again to hold each statistic before it is formatted.
-                                probH0 = counts(i)(j) - (counts(i)(iColumnLevels) * counts(iRowLevels)(j)) / counts(iRowLevels)(iColumnLevels)
+                                probH0 = counts(i)(j) - (CDbl(counts(i)(iColumnLevels)) * counts(iRowLevels)(j)) / counts(iRowLevels)(iColumnLevels)
                                 ' criticalValue accumulates the Pearson sum (O-E)^2/E, not a
                                 ' critical value. Phi, Cramer's V and the contingency coefficient
                                 ' below are built from it. For [[10,20],[20,10]] it is 4*25/15,
                                 ' about 6.667.
-                                criticalValue += probH0 * probH0 / (counts(i)(iColumnLevels) * counts(iRowLevels)(j) / counts(iRowLevels)(iColumnLevels))
+                                criticalValue += probH0 * probH0 / (CDbl(counts(i)(iColumnLevels)) * counts(iRowLevels)(j) / counts(iRowLevels)(iColumnLevels))
                             Next
                         Next
 
@@ -291,7 +292,7 @@ Partial Public Class frmChi2LikelihoodRatio
                                     ' statistics. They are formatted with the user's number
                                     ' settings, while observed counts are printed as plain
                                     ' integers.
-                                    probH0 = (counts(i)(iColumnLevels) * counts(iRowLevels)(j)) / counts(iRowLevels)(iColumnLevels)
+                                    probH0 = (CDbl(counts(i)(iColumnLevels)) * counts(iRowLevels)(j)) / counts(iRowLevels)(iColumnLevels)
                                     buffer_tab_analysis &= ControlChars.Tab & FormatNumber(probH0, numberOfDigitsAfterDecimalPoint, tmpLeadingDigit, tmpNegativeNumbers, tmpGroupDigits)
                                 Next
                                 buffer_tab_analysis &= ControlChars.CrLf
@@ -320,7 +321,7 @@ Partial Public Class frmChi2LikelihoodRatio
                                     ' For a 2x2 table this is the signed form
                                     ' (ad-bc)/sqrt(r1*r2*c1*c2), which ranges from -1 to 1.
                                     ' Example: (100-400)/sqrt(30^4) = -300/900, about -0.333.
-                                    probH0 = (counts(0)(0) * counts(1)(1) - counts(0)(1) * counts(1)(0)) / Math.Sqrt(CDbl(counts(0)(iColumnLevels) * counts(1)(iColumnLevels) * counts(iRowLevels)(0) * counts(iRowLevels)(1)))
+                                    probH0 = (counts(0)(0) * counts(1)(1) - counts(0)(1) * counts(1)(0)) / Math.Sqrt(CDbl(counts(0)(iColumnLevels)) * counts(1)(iColumnLevels) * counts(iRowLevels)(0) * counts(iRowLevels)(1))
                                 Else
                                     ' For larger tables, V = sqrt(X2/N/(min(r,c)-1)). The IIf
                                     ' picks the smaller level count minus one, so a 3x4 table
@@ -331,7 +332,7 @@ Partial Public Class frmChi2LikelihoodRatio
                             End If
                             If chkStatPhi.Checked Then
                                 If iRowLevels = 2 And iColumnLevels = 2 Then
-                                    probH0 = (counts(0)(0) * counts(1)(1) - counts(0)(1) * counts(1)(0)) / Math.Sqrt(CDbl(counts(0)(iColumnLevels) * counts(1)(iColumnLevels) * counts(iRowLevels)(0) * counts(iRowLevels)(1)))
+                                    probH0 = (counts(0)(0) * counts(1)(1) - counts(0)(1) * counts(1)(0)) / Math.Sqrt(CDbl(counts(0)(iColumnLevels)) * counts(1)(iColumnLevels) * counts(iRowLevels)(0) * counts(iRowLevels)(1))
                                 Else
                                     ' Phi = sqrt(X2/N), which is never negative. For
                                     ' [[10,20],[20,10]] it gives sqrt(6.667/60), about 0.333.
@@ -352,7 +353,7 @@ Partial Public Class frmChi2LikelihoodRatio
                                     probH0 = 0 : chanceAgreement = 0
                                     For i = 0 To iRowLevels - 1
                                         probH0 += counts(i)(i)
-                                        chanceAgreement += counts(i)(iColumnLevels) * counts(iRowLevels)(i)
+                                        chanceAgreement += CDbl(counts(i)(iColumnLevels)) * counts(iRowLevels)(i)
                                     Next
                                     ' po = sum of the diagonal / N, and pe = sum of
                                     ' rowTotal_i*colTotal_i / N^2. Example: po = 20/60 and pe =
@@ -448,6 +449,8 @@ NextColumnVariable:
                 ' Runs after both success and an exception, so the dialog always closes once the
                 ' analysis has started. Validation failures above return before reaching this
                 ' point.
+                bookControl.ResumeLayout()
+                buffer.Dispose()
                 Me.Close()
             End Try
 
