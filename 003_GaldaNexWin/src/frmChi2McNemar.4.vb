@@ -241,15 +241,15 @@ Partial Public Class frmChi2McNemar
                         nChi2 = 0
                         For nRowLevelNumber = 0 To nRowLevel - 1
                             For nColLevelNumber = 0 To nColLevel - 1
-                                nStat = anCrossTab(nRowLevelNumber)(nColLevelNumber) - anCrossTab(nRowLevelNumber)(nColLevel) * anCrossTab(nRowLevel)(nColLevelNumber) / anCrossTab(nRowLevel)(nColLevel)
-                                nChi2 = nChi2 + ((nStat * nStat) / (anCrossTab(nRowLevelNumber)(nColLevel) * anCrossTab(nRowLevel)(nColLevelNumber) / anCrossTab(nRowLevel)(nColLevel)))
+                                nStat = anCrossTab(nRowLevelNumber)(nColLevelNumber) - CDbl(anCrossTab(nRowLevelNumber)(nColLevel)) * anCrossTab(nRowLevel)(nColLevelNumber) / anCrossTab(nRowLevel)(nColLevel)
+                                nChi2 = nChi2 + ((nStat * nStat) / (CDbl(anCrossTab(nRowLevelNumber)(nColLevel)) * anCrossTab(nRowLevel)(nColLevelNumber) / anCrossTab(nRowLevel)(nColLevel)))
                             Next
                         Next
                         ' McNemar statistic (b - c)^2 / (b + c) over the two discordant cells b =
                         ' (0)(1) and c = (1)(0), with no continuity correction. For example, b = 8
                         ' and c = 2 give 36 / 10 = 3.6. The "/" makes this a Double, so b + c = 0
                         ' yields NaN rather than an exception.
-                        nStatMcNemar = (anCrossTab(0)(1) - anCrossTab(1)(0)) * (anCrossTab(0)(1) - anCrossTab(1)(0)) / (anCrossTab(0)(1) + anCrossTab(1)(0))
+                        nStatMcNemar = CDbl(anCrossTab(0)(1) - anCrossTab(1)(0)) * (anCrossTab(0)(1) - anCrossTab(1)(0)) / (anCrossTab(0)(1) + anCrossTab(1)(0))
                         If chkCountObserved.Checked Then
                             With oRtb
                                 .SelectedText = vbCrLf & vbCrLf
@@ -307,7 +307,7 @@ Partial Public Class frmChi2McNemar
                                 ' until the p-value overwrites it. Because every margin is
                                 ' non-zero, pe stays below 1 and the division below cannot be by
                                 ' zero.
-                                nChi2Prob = (anCrossTab(0)(nColLevel) * anCrossTab(nRowLevel)(0) + anCrossTab(1)(nColLevel) * anCrossTab(nRowLevel)(1)) / (anCrossTab(nRowLevel)(nColLevel) * anCrossTab(nRowLevel)(nColLevel))
+                                nChi2Prob = (CDbl(anCrossTab(0)(nColLevel)) * anCrossTab(nRowLevel)(0) + CDbl(anCrossTab(1)(nColLevel)) * anCrossTab(nRowLevel)(1)) / (CDbl(anCrossTab(nRowLevel)(nColLevel)) * anCrossTab(nRowLevel)(nColLevel))
                                 nStat = (nStat - nChi2Prob) / (1 - nChi2Prob)
                                 sReportText &= VST.mainres.GetString("test.stat.asso.kappa") & vbTab & FormatNumber(nStat, nDigitsAfterDecimal, nLeadingDigit, nNegativeNumbers, nGroupDigits) & vbCrLf
                             End If
@@ -383,6 +383,7 @@ NextColVariable:
             VST.SetMessage(ex)
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Finally
+            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ResumeLayout()
             ' The dialog closes after both success and failure.
             Me.Close()
         End Try
