@@ -55,6 +55,8 @@ Partial Public Class frmChi2Pearson
 			End If
 		Next objVariable
 		
+		Dim book As frmBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+		
 		Try
 			
 			Cursor.Current = Cursors.WaitCursor
@@ -386,11 +388,11 @@ Partial Public Class frmChi2Pearson
 						If chkStatCramer.Checked Then
 							' For 2x2 tables this is the signed phi (ad - bc) / sqrt(product
 							' of the four margins), so it can be negative. The four margins
-							' are multiplied in Integer before conversion, so four totals of
-							' 216 already exceed Integer.MaxValue (216^4 = 2,176,782,336).
+							' are multiplied in Double, because four totals of 216 already
+							' exceed Integer.MaxValue (216^4 = 2,176,782,336).
 							If IndexLine = 2 And IndexColumn = 2 Then
 								' For 2x2 tables
-								diff = Convert.ToDouble((matrix(0)(0) * matrix(1)(1)) - (matrix(0)(1) * matrix(1)(0))) / Math.Sqrt(Convert.ToDouble(matrix(0)(IndexColumn) * matrix(1)(IndexColumn) * matrix(IndexLine)(0) * matrix(IndexLine)(1)))
+								diff = Convert.ToDouble((matrix(0)(0) * matrix(1)(1)) - (matrix(0)(1) * matrix(1)(0))) / Math.Sqrt(Convert.ToDouble(matrix(0)(IndexColumn)) * Convert.ToDouble(matrix(1)(IndexColumn)) * Convert.ToDouble(matrix(IndexLine)(0)) * Convert.ToDouble(matrix(IndexLine)(1)))
 							Else
 								' Cramér's V = sqrt(chi2 / (N * (min(r, c) - 1))). For
 								' example, chi2 = 12, N = 100 and a 3x4 table give sqrt(12 /
@@ -404,7 +406,7 @@ Partial Public Class frmChi2Pearson
 						If chkStatPhi.Checked Then
 							If IndexLine = 2 And IndexColumn = 2 Then
 								' For 2x2 tables
-								diff = Convert.ToDouble((matrix(0)(0) * matrix(1)(1)) - (matrix(0)(1) * matrix(1)(0))) / Math.Sqrt(Convert.ToDouble(matrix(0)(IndexColumn) * matrix(1)(IndexColumn) * matrix(IndexLine)(0) * matrix(IndexLine)(1)))
+								diff = Convert.ToDouble((matrix(0)(0) * matrix(1)(1)) - (matrix(0)(1) * matrix(1)(0))) / Math.Sqrt(Convert.ToDouble(matrix(0)(IndexColumn)) * Convert.ToDouble(matrix(1)(IndexColumn)) * Convert.ToDouble(matrix(IndexLine)(0)) * Convert.ToDouble(matrix(IndexLine)(1)))
 							Else
 								diff = Math.Sqrt(obs / matrix(IndexLine)(IndexColumn))
 							End If
@@ -533,6 +535,7 @@ l_continue:
 			VST.SetMessage(eError)
 			Me.DialogResult = Windows.Forms.DialogResult.Cancel
 		Finally
+			book.vspBook.ResumeLayout()
 			Me.Close()
 			
 		End Try
