@@ -85,9 +85,9 @@ Public Class frmClusterRow
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles cmdOK.Click
+        Dim txttemp As New System.Windows.Forms.RichTextBox
         Try
 
-            Dim txttemp As New System.Windows.Forms.RichTextBox
 
             ' The temporary box holds only a line break, and that is what gets appended to the
             ' report.
@@ -138,6 +138,7 @@ Public Class frmClusterRow
         Finally
             ' Close runs on both paths, after DialogResult is set to OK or Cancel.
             Me.Close()
+            txttemp.Dispose()
         End Try
     End Sub
 
