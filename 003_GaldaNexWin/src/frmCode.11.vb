@@ -192,8 +192,8 @@ Partial Public Class frmCode
                         For Col = 0 To nRowCount - 1
                             ' VB "/" divides as Double, so the n items get evenly spaced grades 0,
                             ' 1/(n-1), ..., 1 in list order. For example, 3 items give 0, 0.5 and
-                            ' 1. A single item gives 0/0, which is NaN rather than an exception.
-                            myFuzzyValues.Add(New XDataCoding.FuzzyValue(Col / (nRowCount - 1), sList(Col)))
+                            ' 1. A single item gets grade 0, like the first item of any list.
+                            myFuzzyValues.Add(New XDataCoding.FuzzyValue(Col / Math.Max(nRowCount - 1, 1), sList(Col)))
                         Next Col
                         myFuzzyValues = Nothing
                     End With
