@@ -361,6 +361,7 @@ Partial Public Class frmCode
         With CType(CType(lstVariable.SelectedItem, Variable).DataObject, CodeData)
             If tabNum2Cat.SelectedTab Is tbpNum2CatCutPoint Then
                 .RecodeType = XDataCoding.CodingMethod.Num2CatCutPoint
+                FillNum2CatCutPoint(.Data)
                 txtNum2CatCutPoint.Focus()
             ElseIf tabNum2Cat.SelectedTab Is tbpNum2CatEqualCount Then
                 .RecodeType = XDataCoding.CodingMethod.Num2CatEqualCount
@@ -372,6 +373,7 @@ Partial Public Class frmCode
                 txtNum2CatEqualRange.Focus()
             ElseIf tabNum2Cat.SelectedTab Is tbpNum2CatSingleValue Then
                 .RecodeType = XDataCoding.CodingMethod.Num2CatSingle
+                FillNum2CatSingle(.Data)
             End If
             UpdateTargetNames(.Data, 0)
         End With
