@@ -473,6 +473,10 @@ Partial Public Class frmColumnProperty
                 End If
                 If GoForward And CBool(m_Column.Index = .ColumnCount - 1) Then
                     If VST.optAutoAddColumn Then
+                        If ((ModifierKeys And Keys.Shift) = Keys.Shift Or ChangeMade) AndAlso ApplySettings(False) = False Then
+                            Beep()
+                            Exit Try
+                        End If
                         CurrentSheetView.ColumnCount += 1
                         CurrentBook.SetChange(True, CurrentBook, CurrentSheetView)
                     Else
