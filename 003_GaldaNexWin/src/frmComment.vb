@@ -36,7 +36,12 @@ Partial Public Class frmComment
             Else
                 .Text = VST.CurrentLicense.Registration.UserName & ":" & vbCrLf
             End If
-            ' Caret goes to the end so typing follows the prefix.
+            ' A cell that already has a note opens with that note instead of a new prefix.
+            Dim existingNote As String = CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet.ActiveCell.Note
+            If Not String.IsNullOrEmpty(existingNote) Then
+                .Text = existingNote
+            End If
+            ' Caret goes to the end so typing follows the existing text.
             .SelectionStart = .TextLength
         End With
     End Sub
