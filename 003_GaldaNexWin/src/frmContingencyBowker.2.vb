@@ -76,13 +76,15 @@ Partial Public Class frmContingencyBowker
 
         Dim sMsg As String
         Dim tbRTB, tbTMP As RichTextBox
+        Dim ctlLayout As Control = Nothing
 
         Try
             Cursor.Current = Cursors.WaitCursor
 
             tbTMP = New RichTextBox
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim().ToUpper & " running..."
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            ctlLayout = CType(fMainForm.ActiveMdiChild, frmBook).vspBook
+            ctlLayout.SuspendLayout()
             ' The first entry (index 0) becomes -1, which FormatNumber and FormatPercent read
             ' as the default number of decimals.
             Dim nDecimal As Integer = cboDigitsAfterDecimal.SelectedIndex - 1
@@ -230,8 +232,10 @@ Partial Public Class frmContingencyBowker
                 ' square. E.g. n01 = 1 and n10 = 2 add (1-2)^2/3 = 0.333.
                 For i = 0 To R - 2
                     For j = i + 1 To C - 1
-                        dTest = Data(i)(j) - Data(j)(i)
-                        dT = dT + CDbl(dTest * dTest / (Data(i)(j) + Data(j)(i)))
+                        If Data(i)(j) + Data(j)(i) <> 0 Then
+                            dTest = Data(i)(j) - Data(j)(i)
+                            dT = dT + CDbl(dTest * dTest / (Data(i)(j) + Data(j)(i)))
+                        End If
                     Next
                 Next
 
@@ -381,6 +385,7 @@ E1:             Next
             DialogResult = DialogResult.Cancel
         Finally
             ' Finally closes the dialog on success and on failure alike.
+            If ctlLayout IsNot Nothing Then ctlLayout.ResumeLayout()
             Me.Close()
         End Try
     End Sub
