@@ -118,6 +118,7 @@ Partial Public Class frmContingencyLikelihoodRatio
             End If
         End With
 
+        Dim oBook As Win.frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
             Dim oLRTest As New RichTextBox
@@ -125,7 +126,8 @@ Partial Public Class frmContingencyLikelihoodRatio
 
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-            CType(fMainForm.ActiveMdiChild, Win.frmBook).vspBook.SuspendLayout()
+            oBook = CType(fMainForm.ActiveMdiChild, Win.frmBook)
+            oBook.vspBook.SuspendLayout()
             Dim oColumnLetters() As String
             Dim oRowLetters() As String
 
@@ -207,10 +209,10 @@ Partial Public Class frmContingencyLikelihoodRatio
                     nRows = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
                     nColumns = .GetLastNonEmptyColumn(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
 
-                    ' The product is zero when either count is zero. The error goes below the
-                    ' header already written for this sheet, and the loop moves on to the next
-                    ' sheet.
-                    If nRows * nColumns = 0 Then
+                    ' Fewer than two rows or columns leave no degree of freedom. The error goes
+                    ' below the header already written for this sheet, and the loop moves on to
+                    ' the next sheet.
+                    If nRows < 2 OrElse nColumns < 2 Then
                         sSheet = vbCrLf & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & vbCrLf
                         sSheet &= VST.mainres.GetString("analysis.data.few") & ControlChars.CrLf
                         sSheet &= oSheet.SheetView.SheetName & ControlChars.CrLf
@@ -312,6 +314,13 @@ Partial Public Class frmContingencyLikelihoodRatio
                             sSheet = vbCrLf & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & vbCrLf
                             sSheet &= VST.mainres.GetString("crosstab.nul.cell") & ControlChars.CrLf
                             sSheet &= "(" & oRowLetters(i) & " ; " & oColumnLetters(j) & ") = 0"
+                            oLRTest.SelectedText = sSheet & ControlChars.CrLf & ControlChars.CrLf
+                            sSheet = ""
+                            GoTo NextSheet
+                        ElseIf ExpectedVector(i)(j) <= 0 Then
+                            sSheet = vbCrLf & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & vbCrLf
+                            sSheet &= VST.MainRes.GetString("value.nonvalid") & ControlChars.CrLf
+                            sSheet &= "(" & oRowLetters(i) & " ; " & oColumnLetters(j) & ") = " & ExpectedVector(i)(j)
                             oLRTest.SelectedText = sSheet & ControlChars.CrLf & ControlChars.CrLf
                             sSheet = ""
                             GoTo NextSheet
@@ -468,6 +477,7 @@ NextSheet:
             SetMessage(exp)
             DialogResult = DialogResult.Cancel
         Finally
+            If oBook IsNot Nothing Then oBook.vspBook.ResumeLayout()
             ' The dialog closes whether the run succeeded or failed; DialogResult tells the caller
             ' which.
             Me.Close()
