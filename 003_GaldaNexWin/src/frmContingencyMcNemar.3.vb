@@ -69,13 +69,16 @@ Partial Public Class frmContingencyMcNemar
         End If
 
 
+        Dim Book As frmBook = Nothing
+
         Try
             Cursor.Current = Cursors.WaitCursor
 
             Dim RichText As New RichTextBox
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Text.Trim.ToUpper & " running..."
 
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            Book = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            Book.vspBook.SuspendLayout()
 
             ' The first digits entry maps to -1, which FormatNumber treats as the default number
             ' of decimals.
@@ -239,7 +242,11 @@ Partial Public Class frmContingencyMcNemar
                     ' McNemar's statistic uses only the two discordant cells: (b - c)^2 / (b + c).
                     ' For example, b = 10 and c = 4 give 36 / 14 ≈ 2.571. The concordant cells a
                     ' and d do not enter it.
-                    Score = (ContTab(0, 1) - ContTab(1, 0)) ^ 2 / (ContTab(0, 1) + ContTab(1, 0))
+                    If ContTab(0, 1) + ContTab(1, 0) = 0 Then
+                        Score = 0
+                    Else
+                        Score = (ContTab(0, 1) - ContTab(1, 0)) ^ 2 / (ContTab(0, 1) + ContTab(1, 0))
+                    End If
 
                     If chkStatContingency.Checked Or chkStatCramer.Checked _
                         Or chkStatKappa.Checked Or chkStatPhi.Checked Then
@@ -394,6 +401,7 @@ Loop1:
             DialogResult = System.Windows.Forms.DialogResult.Cancel
 
         Finally
+            If Book IsNot Nothing Then Book.vspBook.ResumeLayout()
             ' The form closes after both success and failure. The validation exits above return
             ' before the Try, so the dialog stays open for correction.
             Me.Close()
