@@ -64,7 +64,7 @@ Partial Public Class frmContingencyPearson
 					End If
 				Next cgrid
 				' Sheets using random expected values skip these size checks and rely only on the
-				' empty-data check made during the computation.
+				' data-size check made during the computation.
 				If Not v.RandomChoice Then
 					If v.SheetView.ColumnCount < 2 Then
 						tabOptions.SelectedTab = tbpData
@@ -220,11 +220,11 @@ Partial Public Class frmContingencyPearson
 
 				With v.SheetView
 					' Counts come from the last cell holding data, not from RowCount/ColumnCount.
-					' An empty dimension yields 0, which the next check catches.
+					' A dimension with fewer than two data entries is caught by the next check.
 					nr = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
 					nc = .GetLastNonEmptyColumn(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
 
-					If nr * nc = 0 Then ' donnees insuffisantes
+					If nr < 2 Or nc < 2 Then ' donnees insuffisantes
 						S = vbCrLf & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & vbCrLf
 						S = S & VST.mainres.GetString("analysis.data.few") & vbCrLf
 						S = S & v.SheetView.SheetName & vbCrLf
@@ -521,10 +521,10 @@ Partial Public Class frmContingencyPearson
 						For j = 0 To nc - 1
 							sign = R(i)(j) - Expected(i)(j)
 							' The sign of O−E is kept, so cells below expectation show as negative
-							' shares. The denominator is the margin-based expected count even when
-							' the expected values come from a sheet. CInt rounds the result to
+							' shares. Each share uses the same per-cell term as the χ² sum,
+							' continuity offset included. CInt rounds the result to
 							' whole percent.
-							sign = System.Math.Sign(sign) * sign * sign / (R(i)(nc) * R(nr)(j) / R(nr)(nc)) / chi2 * 100
+							sign = System.Math.Sign(sign) * (System.Math.Abs(sign) - p_valu) * (System.Math.Abs(sign) - p_valu) / Expected(i)(j) / IIf(chi2 = 0, 1, chi2) * 100
 							S = S & vbTab & CStr(CInt(sign))
 						Next j
 						S = S & vbCrLf
