@@ -184,7 +184,7 @@ Public Class frmConvertDataSheet
 
                             Select Case .TypeEditCharSet
                                 Case FPSpreadADO.TypeEditCharSetConstants.TypeEditCharSetAlpha
-                                    CellType.CharacterSet = CharacterSet.AllIME
+                                    CellType.CharacterSet = CharacterSet.Alpha
                                 Case FPSpreadADO.TypeEditCharSetConstants.TypeEditCharSetNumeric
                                     CellType.CharacterSet = CharacterSet.Numeric
                                 Case FPSpreadADO.TypeEditCharSetConstants.TypeEditCharSetASCII
