@@ -81,9 +81,8 @@ Public Class frmCustomFileOption : Inherits System.Windows.Forms.Form
     End Sub
 
     Private Sub frmCustomFileOption_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' With no active child window the handler returns before either tab page is removed, so
-        ' both pages stay visible.
-        If VST.fMainForm.ActiveMdiChild Is Nothing Then Exit Sub
+        ' With no active child window the layout step is skipped, but the unneeded tab page is
+        ' still removed.
         If TypeOf VST.fMainForm.ActiveMdiChild Is frmBook Then
             CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
         End If
