@@ -205,7 +205,7 @@ Partial Public Class frmFormula
                     List.Add(New FormulaFunction("RATE", "RATE(nper,pmt,pval,fval,end)", cat))
                     List.Add(New FormulaFunction("RECEIVED", "RECEIVED(settle,mature,invest,discount,basis)", cat))
                     List.Add(New FormulaFunction("SLN", "SLN(cost,salvage,life)", cat))
-                    List.Add(New FormulaFunction("SYD", "SYD(cost,salvage,salvage,period)", cat))
+                    List.Add(New FormulaFunction("SYD", "SYD(cost,salvage,life,period)", cat))
                     List.Add(New FormulaFunction("TBILLEQ", "TBILLEQ(settle,mature,discount)", cat))
                     List.Add(New FormulaFunction("TBILLPRICE", "TBILLPRICE(settle,mature,discount)", cat))
                     List.Add(New FormulaFunction("TBILLYIELD", "TBILLYIELD(settle,mature,priceper)", cat))
