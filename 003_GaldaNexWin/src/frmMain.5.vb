@@ -14,8 +14,9 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Function ReadXMLReport(ByVal FileName As String, ByVal rtf As System.Windows.Forms.RichTextBox) As Boolean
+        Dim reader As XmlTextReader = Nothing
         Try
-            Dim reader As New XmlTextReader(FileName)
+            reader = New XmlTextReader(FileName)
             While (reader.Read())
                 If reader.Name = "VSTReport" Then
                     ' The "Bytes" attribute sets the buffer length: "512" gives indices 0 to 511,
@@ -46,6 +47,8 @@ Partial Public Class frmMain
             End While
         Catch ex As Exception
             SetMessage(ex)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Function
 
