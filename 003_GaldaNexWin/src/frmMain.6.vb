@@ -275,6 +275,7 @@ Partial Public Class frmMain
                         Cursor.Current = Cursors.WaitCursor
                         dbase = New frmDataBase
                         dbase.ShowDialog()
+                        dbase.Dispose()
                         Cursor.Current = Cursors.Default
                     Case "mnuFileMRUList"
                         Dim lstMru As ListTool
