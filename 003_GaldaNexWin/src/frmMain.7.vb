@@ -236,6 +236,7 @@ Partial Public Class frmMain
             intPathFile = Application.StartupPath & "\Help\" & CurrentHelpFile & ".HxT"
             Const CHAR_QUOTE As Char = """"c
             streamInput = New System.IO.StreamReader(intPathFile)
+            Try
 
             ' Initialize the level variable.
             level = 1
@@ -251,9 +252,8 @@ Partial Public Class frmMain
                 ' five parts: index 1 is "Intro" and index 3 (Length - 2) is "a.htm".
                 strNews = s.Replace(vbTab, "").Split(CHAR_QUOTE)
 
-                ' Only lines that start with a tab become nodes, so an empty line would make
-                ' Substring throw here.
-                If s.Substring(0, 1) = vbTab Then
+                ' Only lines that start with a tab become nodes, so an empty line is skipped.
+                If s.Length > 0 AndAlso s.Substring(0, 1) = vbTab Then
                     If s.Replace(vbTab, "") = "</HelpTOCNode>" Then
 
                     ElseIf s.Replace(vbTab, "") = "<ToolData" Then
@@ -329,6 +329,9 @@ Partial Public Class frmMain
                     End If
                 End If
             End While
+            Finally
+                streamInput.Close()
+            End Try
         Else
             InitializeTreeTOC = False
         End If
@@ -405,7 +408,7 @@ Partial Public Class frmMain
             .Add("+", ElementNature.Operators, ElementCategory.Arithmetic)
             .Add("-", ElementNature.Operators, ElementCategory.Arithmetic)
             .Add("*", ElementNature.Operators, ElementCategory.Arithmetic)
-            .Add("/²", ElementNature.Operators, ElementCategory.Arithmetic)
+            .Add("/", ElementNature.Operators, ElementCategory.Arithmetic)
             .Add("^", ElementNature.Operators, ElementCategory.Arithmetic)
             'Comparaison
             .Add("<", ElementNature.Operators, ElementCategory.Comparison)
@@ -528,6 +531,7 @@ Partial Public Class frmMain
                 CType(Me.tlbManager.Tools.Item("mnuWebAddressBar"), ComboBoxTool).ValueList.ValueListItems.Add(regKey.GetValue("url" & CStr(i)))
                 i += 1
             Loop
+            If regKey IsNot Nothing Then regKey.Close()
             regKey = Nothing
             ' The text is cleared so no address is preselected; an empty text never navigates.
             CType(Me.tlbManager.Tools.Item("mnuWebAddressBar"), ComboBoxTool).Text = ""
