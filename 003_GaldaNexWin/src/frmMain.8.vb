@@ -206,6 +206,7 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
     Private Function GetRecentList() As Boolean
         Dim i As Integer = 1, j As Integer = 1
         Dim exitem As UltraExplorerBarItem = Nothing
+        Dim rSubKey As RegistryKey = Nothing
 
         Try
             m_Exit = True
@@ -214,7 +215,6 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
                 .MaxItemsToDisplay = optMaxMRUItems
             End With
 
-            Dim rSubKey As RegistryKey
             Dim file As FileInfo
             rSubKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\" & "FileMRUList")
             ' Registry values are named "1", "2", and so on, and are read until a name is missing
@@ -249,6 +249,7 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
         Catch exc As Exception
             SetMessage(exc)
         Finally
+            If rSubKey IsNot Nothing Then rSubKey.Close()
             m_Exit = False
         End Try
     End Function
