@@ -276,10 +276,10 @@ Partial Public Class frmMultivariateMCA
                     out += vbFormFeed
                     out += "Variable".PadLeft(I) & " |"
                     For S As Integer = 0 To type - 1
-                        out += mainres.GetString("multivariate.out.109") & Format(S, "@@ ") & "|"
+                        out += mainres.GetString("multivariate.out.109") & (S + 1).ToString.PadRight(2) & "|"
                     Next S
                     out += vbCrLf
-                    out += New String("—"c, I) & "-*" & stype & vbCrLf
+                    out += New String("—"c, I) & "---*" & stype & vbCrLf
                     LineCount = 0
                     TextWriter.WriteLine(out)
                     out = ""
@@ -305,6 +305,10 @@ Partial Public Class frmMultivariateMCA
             Return True
         Catch ex As Exception
             SetMessage(ex)
+        Finally
+            If TextWriter IsNot Nothing Then TextWriter.Close()
+            If TextReader IsNot Nothing Then TextReader.Close()
+            System.IO.File.Delete(file)
         End Try
     End Function
 
@@ -431,7 +435,7 @@ Partial Public Class frmMultivariateMCA
                             ct += ctr1
                             ' After every 50 rows, a form feed and the header are repeated and the
                             ' text so far is flushed to the temporary file.
-                            If I = 50 And K <> pos(J + 1) Then
+                            If I = 50 And K <> pos(J + 1) - 1 Then
                                 out += vbFormFeed & vbCrLf
                                 out += eVal & Profile(J) & eVal
                                 I = 0
@@ -505,7 +509,7 @@ Partial Public Class frmMultivariateMCA
                             Next Z
                             out += vbCrLf
                             ct += ctr1
-                            If I = 50 And K <> pos(J + 1) Then
+                            If I = 50 And K <> pos(J + 1) - 1 Then
                                 out += vbFormFeed & vbCrLf
                                 out += eVal & Profile(J) & eVal
                                 I = 0
@@ -545,6 +549,10 @@ Partial Public Class frmMultivariateMCA
             Return True
         Catch ex As Exception
             SetMessage(ex)
+        Finally
+            If TextWriter IsNot Nothing Then TextWriter.Close()
+            If TextReader IsNot Nothing Then TextReader.Close()
+            System.IO.File.Delete(file)
         End Try
 
     End Function
