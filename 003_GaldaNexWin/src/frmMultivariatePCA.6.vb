@@ -280,10 +280,10 @@ Partial Public Class frmMultivariatePCA
                     tResult &= Chr(12)
                     tResult &= "Variable".PadLeft(k) & " |"
                     For j = 0 To m - 1
-                        tResult &= mainres.GetString("multivariate.out.109") & Format(j, "@@ ") & "|"
+                        tResult &= mainres.GetString("multivariate.out.109") & (j + 1).ToString.PadRight(2) & "|"
                     Next j
                     tResult &= vbCrLf
-                    tResult &= StrDup(k, "—"c) & "-*" & tComponent & vbCrLf
+                    tResult &= StrDup(k, "—"c) & "---*" & tComponent & vbCrLf
                     count = 0
                     tw.WriteLine(tResult)
                     tResult = ""
@@ -303,6 +303,11 @@ Partial Public Class frmMultivariatePCA
             Return True
         Catch e As Exception
             SetMessage(e)
+        Finally
+            Try
+                File.Delete(tTempFile)
+            Catch ex As IOException
+            End Try
         End Try
     End Function
 
@@ -314,6 +319,7 @@ Partial Public Class frmMultivariatePCA
     Private Function PrintFactor(ByVal rtf As RichTextBox, ByVal Param As MVAInfo, ByVal Matrix As Double()(), _
                     ByVal eValues As Double(), ByVal iFactors As Double()(), ByVal jFactors As Double()()) As Boolean
         Dim p1 As String = Path.GetTempFileName
+        Dim tw As StreamWriter
         Try
             Dim EngRatio, tTotal As Double
             Dim j(), c(), t() As Double
@@ -326,7 +332,7 @@ Partial Public Class frmMultivariatePCA
             Dim aBottom(2) As String
             Dim tVarType(2) As String
             Dim tr As StreamReader
-            Dim tw As New StreamWriter(p1)
+            tw = New StreamWriter(p1)
             tk = Param.nf
             ts = Param.ni
             tn = Param.nj
@@ -424,7 +430,7 @@ Partial Public Class frmMultivariatePCA
 
                             ' Every 50 points the form feed and header are repeated, and the
                             ' finished page is flushed to the temp file so tRes stays short.
-                            If count = 50 And s <> Nslice(i + 1) Then
+                            If count = 50 And s <> Nslice(i + 1) - 1 Then
                                 tRes = tRes & Chr(12) & vbCrLf
                                 tRes = tRes & f0 & tVarType(i) & f0
                                 count = 0
@@ -497,7 +503,7 @@ Partial Public Class frmMultivariatePCA
 
                             EngRatio = EngRatio + tCtrCell
 
-                            If count = 50 And a1 <> Nslice(i + 1) Then
+                            If count = 50 And a1 <> Nslice(i + 1) - 1 Then
                                 tRes = tRes & Chr(12) & vbCrLf
                                 tRes = tRes & f0 & tVarType(i) & f0
                                 count = 0
@@ -532,6 +538,12 @@ Partial Public Class frmMultivariatePCA
             PrintFactor = True
         Catch e As Exception
             SetMessage(e)
+        Finally
+            If tw IsNot Nothing Then tw.Close()
+            Try
+                File.Delete(p1)
+            Catch ex As IOException
+            End Try
         End Try
     End Function
 
