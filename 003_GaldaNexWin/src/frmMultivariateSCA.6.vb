@@ -252,7 +252,7 @@ Partial Public Class frmMultivariateSCA
                 Next
                 If lstVariableSupp.Items.Count > 0 Then
                     Nj = L.Length
-                    ReDim Preserve L(Nj + lstVariableSupp.Items.Count)
+                    ReDim Preserve L(Nj + lstVariableSupp.Items.Count - 1)
                     For Each ColumnVariable In lstVariableSupp.Items
                         L(IndexColumn.Add(ColumnVariable.ColumnIndex)) = ColumnVariable.ColumnLabel
                     Next
@@ -281,7 +281,7 @@ Partial Public Class frmMultivariateSCA
                     ReDim N(MySheet.RowCount)
                     For i = 0 To MySheet.RowCount - 1
                         For j = 0 To IndexColumn.Count - 1
-                            Dim Obj As Object = Sheet.GetValue(i, CInt(IndexColumn(j)))
+                            Dim Obj As Object = MySheet.GetValue(i, j)
                             ' A row with an empty cell in any selected column is skipped. Ni
                             ' advances only after a complete row, so the next row overwrites
                             ' any partial values left in Pij(Ni).
@@ -340,9 +340,9 @@ NextRow:
                             If IsNothing(Obj) OrElse Obj.ToString = "" Then
                                 GoTo NextRowS
                             End If
-                            Pij(IndexRow.Count + RowSupp)(j) = Val(Obj)
+                            Pij(N1 + RowSupp)(j) = Val(Obj)
                         Next
-                        N(IndexRow.Count + RowSupp) = Sheet.RowHeader.Rows(CInt(IndexRowS(i))).Label
+                        N(N1 + RowSupp) = Sheet.RowHeader.Rows(CInt(IndexRowS(i))).Label
                         RowSupp = RowSupp + 1
 NextRowS:
                     Next
