@@ -446,7 +446,7 @@ Partial Public Class frmMultivariateSCA
                         sEntete = sEntete & VST.mainres.GetString("multivariate.out.109") & (n + 1).ToString.PadRight(2) & "|"
                     Next
                     sEntete = sEntete & vbNewLine
-                    sEntete = sEntete & New String("—"c, TitCol) & "-*" & sLigne & vbNewLine
+                    sEntete = sEntete & New String("—"c, TitCol) & "---*" & sLigne & vbNewLine
                     iline = 0
                     st.WriteLine(sEntete)
                     sEntete = ""
@@ -474,6 +474,11 @@ Partial Public Class frmMultivariateSCA
         Catch ex As Exception
             VST.SetMessage(ex)
 
+        Finally
+            Try
+                File.Delete(sInter)
+            Catch
+            End Try
         End Try
 
     End Function
