@@ -116,7 +116,7 @@ Partial Public Class frmMultivariateSCA
                             sump += cnt
                             ' Every 50 rows, the text is flushed to the file and a page break and
                             ' the table header are repeated.
-                            If km = 50 And i <> ise(k + 1) Then
+                            If km = 50 And i <> ise(k + 1) - 1 Then
                                 temp += Chr(12) & ControlChars.NewLine
                                 temp += hline & sflag(k) & hline
                                 km = 0
@@ -190,7 +190,7 @@ Partial Public Class frmMultivariateSCA
                             Next
                             temp += ControlChars.NewLine
                             sump += cnt
-                            If km = 50 And j <> ise(k + 1) Then
+                            If km = 50 And j <> ise(k + 1) - 1 Then
                                 temp += Chr(12) & ControlChars.NewLine
                                 temp += hline & sflag(k) & hline
                                 km = 0
@@ -236,6 +236,10 @@ Partial Public Class frmMultivariateSCA
         Catch e As Exception
             VST.SetMessage(e)
             Return False
+        Finally
+            If outfl IsNot Nothing Then outfl.Close()
+            If outs IsNot Nothing Then outs.Close()
+            System.IO.File.Delete(path)
         End Try
     End Function
 
