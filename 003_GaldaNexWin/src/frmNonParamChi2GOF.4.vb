@@ -187,11 +187,12 @@ Handles cmdCancel.Click
             End If
         End With
 
+        Dim rtbListOutput As RichTextBox = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
             ' The report is built off-screen and appended to the output window only after every
             ' variable succeeds.
-            Dim rtbListOutput As New RichTextBox
+            rtbListOutput = New RichTextBox
 
             VST.fMainForm.stbMain.Panels.Item("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
             CType(fMainForm.ActiveMdiChild, Win.frmBook).vspBook.SuspendLayout()
@@ -405,6 +406,8 @@ Handles cmdCancel.Click
         Finally
             ' The dialog closes whether the run succeeds or fails. DialogResult is set before
             ' this.
+            If rtbListOutput IsNot Nothing Then rtbListOutput.Dispose()
+            CType(fMainForm.ActiveMdiChild, Win.frmBook).vspBook.ResumeLayout()
             Me.Close()
         End Try
 
