@@ -140,8 +140,9 @@ Partial Public Class frmNonParamKSInd
 
         If sender Is lstVariable Then
             ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+        ElseIf sender Is lstFactor Then
+            ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", True)
         Else
-            ' Only lstFactor passes True as the last argument, as the factor button does.
             ColumnMove(m_Source, CType(sender, ListBox), m_NumericType, mainres.GetString("select.numeric"), (sender Is lstFactor))
         End If
         ' Cleared after every move, so a later drop cannot reuse an old source.
