@@ -262,7 +262,7 @@ Test1:
             End If
 
             If lstData.Items.Count > 0 Then
-                sBuffer = VST.mainres.GetString("out.groups") + vbCrLf
+                sBuffer = sBuffer + VST.mainres.GetString("out.groups") + vbCrLf
                 For Each nItem In lstData.Items
                     ' i keeps counting so that each column is listed with its group number.
                     sBuffer = sBuffer + vbTab + (i.ToString).PadLeft(8) + "  " + nItem.ColumnLabel + vbCrLf
@@ -309,7 +309,7 @@ Test1:
                             ' Despite its name, nVarSampleSize stores each row's group index
                             ' (or -1). It is not a size.
                             nVarSampleSize(i) = k
-                            If k <> -1 Then nBlock(k) += 1
+                            If k <> -1 AndAlso IsNumeric(nValue(i)) Then nBlock(k) += 1
                             nBlock(nNI) += 1
 
                         Next i
@@ -338,7 +338,7 @@ Test1:
                                     nValue(k) = .GetValue(j, nColumn)
                                     nVarSampleSize(k) = i
                                     k += 1
-                                    nBlock(i) += 1
+                                    If IsNumeric(.GetValue(j, nColumn)) Then nBlock(i) += 1
                                     nBlock(nNI) += 1
 
                                 End If
@@ -361,7 +361,7 @@ Test1:
 
                     With rtfOutput
                         .SelectedText = vbCrLf + vbCrLf + Me.Text.Trim + VST.mainres.GetString("out.data") + sVariable
-                        If lstResponse.Items.Count > 0 Then _
+                        If nCg < nRepGroup Then _
                         .SelectedText = VST.mainres.GetString("out.by") + CType(lstFactor.Items(0), Variable).ColumnLabel
 
 
@@ -462,7 +462,7 @@ Test1:
                     ' Kruskal-Wallis H = 12 / (N(N+1)) * sum(R_k² / n_k) - 3(N+1). For
                     ' example, groups with ranks {1,2} and {3,4} have R = 3 and 7, so the sum
                     ' is 4.5 + 24.5 = 29 and H = 0.6 * 29 - 15 = 2.4.
-                    nVal1 = 12 / (nNB * (nNB + 1)) * nVal1 - 3 * (nNB + 1)
+                    nVal1 = 12 / (CDbl(nNB) * (nNB + 1)) * nVal1 - 3 * (nNB + 1)
 
 
                     '*******************************************************************************
@@ -499,12 +499,12 @@ Test1:
                             ' Each tie run adds t³ - t, e.g. a run of 2 adds 6. With no ties,
                             ' nCT is 0, nTie is empty, the sum stays 0 and the factor below is
                             ' 1.
-                            nVal2 += nTie(i) * (nTie(i) * nTie(i) - 1)
+                            nVal2 += CDbl(nTie(i)) * (CDbl(nTie(i)) * nTie(i) - 1)
                         Next
 
                         ' The correction factor is 1 - sum / (N³ - N). For N = 4 with one pair
                         ' tied, that is 1 - 6/60 = 0.9, so H is divided by 0.9.
-                        nVal2 /= (nNB * nNB * nNB - nNB)
+                        nVal2 /= (CDbl(nNB) * nNB * nNB - nNB)
                         nVal2 = 1 - nVal2
 
                         ' Correct Statistic
@@ -546,7 +546,7 @@ Test1:
                                 Try
                                     Select Case csi.Name
                                         Case CommonStatistic.CSS
-                                            oCell.Formula = "SUMSQ(" + sFormula + ")"
+                                            oCell.Formula = "DEVSQ(" + sFormula + ")"
                                         Case CommonStatistic.CV
                                             ' The coefficient of variation is STDEV / AVERAGE *
                                             ' 100. The formula is cleared so that the cell keeps
@@ -724,7 +724,7 @@ Test1:
                     sBuffer = sBuffer + VST.mainres.GetString("test.alpha") + vbTab + FormatPercent(nAlpha, 0) + vbCrLf
                     ' This is the chi-square quantile at 1 - alpha, printed for comparison
                     ' with H.
-                    nBuffer = CType(MathP.ChiSquareInverse(1 - nAlpha, nNI - 1), Double)
+                    nBuffer = CType(MathP.ChiSquareInverse(1 - nAlpha, nNI - 1 - notused), Double)
                     sBuffer = sBuffer + VST.mainres.GetString("test.critical") + vbTab + FormatNumber(nBuffer, iDig, tLDig, tNeg, tGrpDig) + vbCrLf
 
                     sBuffer = sBuffer + "Conclusion" + vbTab + VST.mainres.GetString(IIf(bRejH0, "test.hypothesis.reject", "test.hypothesis.accept").ToString) + vbCrLf
