@@ -110,10 +110,12 @@ Partial Public Class frmNonParamKW
         Try
             ' Dropping a list onto itself does nothing.
             If sender Is m_Source Then Exit Sub
-            ' Moves back to the source list accept any type. Other targets get the numeric filter,
-            ' and the last argument is True only for lstFactor.
+            ' Moves back to the source list and to lstFactor accept any type. Other targets get the
+            ' numeric filter, and the last argument is True only for lstFactor.
             If sender Is lstVariable Then
                 ColumnMove(m_Source, CType(sender, ListBox), ColumnType.All, "", False)
+            ElseIf sender Is lstFactor Then
+                ColumnMove(m_Source, CType(sender, ListBox), ColumnType.All, "", True)
             Else
                 ColumnMove(m_Source, CType(sender, ListBox), m_NumericType, mainRes.GetString("select.numeric"), sender Is lstFactor)
             End If
