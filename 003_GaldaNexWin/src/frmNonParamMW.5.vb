@@ -158,10 +158,12 @@ Partial Public Class frmNonParamMW
         Try
             'avoid moving source to the same box!!!
             If sender Is Me.m_Source Then Return
-            ' Moving back into the source list accepts any column type; the target lists require
-            ' the numeric type and show the numeric-selection message otherwise.
+            ' Moving back into the source list or into the factor list accepts any column type; the
+            ' other target lists require the numeric type and show the numeric-selection message otherwise.
             If sender Is Me.lstVariable Then
                 STAT.ColumnMove(Me.m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+            ElseIf sender Is Me.lstFactor Then
+                STAT.ColumnMove(Me.m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", True)
             Else
                 STAT.ColumnMove(Me.m_Source, CType(sender, ListBox), Me.m_NumericType, VST.mainres.GetString("select.numeric"), sender Is Me.lstFactor)
             End If
