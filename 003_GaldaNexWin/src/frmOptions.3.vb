@@ -281,6 +281,9 @@ Partial Public Class frmOptions
         If Me.m_Loading Then
             Exit Sub
         End If
+        If Me.lstEvent.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
         ' The path always belongs to whichever event is currently selected in lstEvent.
         With CType(Me.lstEvent.SelectedItem, XEvent)
             .Path = Me.txtPath.Text
