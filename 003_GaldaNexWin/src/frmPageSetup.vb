@@ -223,21 +223,22 @@ Public Class frmPageSetup
 	End Sub
 
 	Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-		' Paper source and size are looked up in this new PrinterSettings by combo position.
+		' Paper source and size are looked up in the document's PrinterSettings by combo position.
 		Dim aPrinter As New Drawing.Printing.PrinterSettings
+		If Not mPageSettings Is Nothing Then aPrinter = mPageSettings.PrinterSettings
 		If TypeOf (VstResources.fMainForm.ActiveMdiChild) Is frmBook Then
 			Dim aFrmBook As frmBook = CType(VstResources.fMainForm.ActiveMdiChild, frmBook)
 			' The edited clone replaces the sheet's PrintInfo only here. Closing without OK leaves
 			' it unchanged.
 			aFrmBook.vspBook.ActiveSheet.PrintInfo = CType(PropertySheet.SelectedObject, FarPoint.Win.Spread.PrintInfo)
-			aFrmBook.storedPageSettings.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
-			aFrmBook.storedPageSettings.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
+			If cboPaperSource.SelectedIndex >= 0 Then aFrmBook.storedPageSettings.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
+			If cboPaperSize.SelectedIndex >= 0 Then aFrmBook.storedPageSettings.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
 			aFrmBook = Nothing
 		ElseIf TypeOf (VstResources.fMainForm.ActiveMdiChild) Is frmChart Then
 			Dim aPageSetting As PageSettings
 			aPageSetting = CType(VstResources.fMainForm.ActiveMdiChild, frmChart).storedPageSettings
-			aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
-            aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
+			If cboPaperSource.SelectedIndex >= 0 Then aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
+            If cboPaperSize.SelectedIndex >= 0 Then aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
             Dim aMargins As Drawing.Printing.Margins
             aMargins = aPageSetting.Margins
 
@@ -250,8 +251,8 @@ Public Class frmPageSetup
         ElseIf TypeOf (VstResources.fMainForm.ActiveMdiChild) Is frmChart3D Then
             Dim aPageSetting As PageSettings
             aPageSetting = CType(VstResources.fMainForm.ActiveMdiChild, frmChart3D).storedPageSettings
-            aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
-            aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
+            If cboPaperSource.SelectedIndex >= 0 Then aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
+            If cboPaperSize.SelectedIndex >= 0 Then aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
             Dim aMargins As Drawing.Printing.Margins
             aMargins = aPageSetting.Margins
 
@@ -264,8 +265,8 @@ Public Class frmPageSetup
         ElseIf TypeOf (VstResources.fMainForm.ActiveMdiChild) Is frmReport Then
 			Dim aPageSetting As PageSettings
 			aPageSetting = CType(VstResources.fMainForm.ActiveMdiChild, frmReport).storedPageSettings
-			aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
-			aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
+			If cboPaperSource.SelectedIndex >= 0 Then aPageSetting.PaperSource = aPrinter.PaperSources(cboPaperSource.SelectedIndex)
+			If cboPaperSize.SelectedIndex >= 0 Then aPageSetting.PaperSize = aPrinter.PaperSizes(cboPaperSize.SelectedIndex)
             Dim aMargins As Drawing.Printing.Margins
             aMargins = aPageSetting.Margins
 
