@@ -27,6 +27,7 @@ Partial Public Class frmParamTTestTwo
         Dim iOneList As TriState, iTwoList As TriState, iThreeList As TriState, mean0 As Double
         Dim frmPlot2 As frmChart, plotBoxPlot As ChartTools.BoxPlot, plotBar As ChartTools.Plot, plotErrorBar As ChartTools.ErrorBar
         Dim ex As Exception
+        Dim book As frmBook
 
 #End Region
 
@@ -133,12 +134,14 @@ Partial Public Class frmParamTTestTwo
                 MsgBox(mainres.GetString("variable.sample1.empty"), MsgBoxStyle.Information)
                 cboSample1.Focus()
                 ActivateTimer(cboSample1, Nothing)
+                Exit Sub
             ElseIf cboSample2.Items.Count = 0 Then
                 tabOptions.SelectedTab = tbpData
                 exbData.Groups("egpFactor").Selected = True
                 MsgBox(mainres.GetString("variable.sample2.empty"), MsgBoxStyle.Information)
                 cboSample2.Focus()
                 ActivateTimer(cboSample2, Nothing)
+                Exit Sub
                 'sample1 = Sample2 : please choose another group for sample2.
             ElseIf cboSample1.SelectedIndex = cboSample2.SelectedIndex Then
                 tabOptions.SelectedTab = tbpData
@@ -162,7 +165,8 @@ Partial Public Class frmParamTTestTwo
             myRTF = New RichTextBox
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            book = CType(fMainForm.ActiveMdiChild, frmBook)
+            book.vspBook.SuspendLayout()
             ' get number of decimal digit
             iData = cboDigitsAfterDecimal.SelectedIndex - 1
             ' get leading digit
@@ -323,6 +327,7 @@ Partial Public Class frmParamTTestTwo
                     ReDim s3(0)
                     s3(0) = "Response"
                     colvar = "Response"
+                    s2 = "Group"
 
                 Else
                     tmpVar3 = DirectCast(lstData.Items(l - FpCount), Variable)
@@ -342,7 +347,7 @@ Partial Public Class frmParamTTestTwo
                         myObject = svBook.GetValue(k, i)
                         If IsNumeric(myObject) Then
                             value = CDbl(myObject)
-                            dummy1 = svBook.GetValue(k, j).ToString
+                            dummy1 = Convert.ToString(svBook.GetValue(k, j))
                             If dummy1 = s1(0) Then
                                 ' In factor mode the values are packed from row 0, using the
                                 ' running group count as the next free row. A row is kept only
@@ -396,7 +401,7 @@ Partial Public Class frmParamTTestTwo
                             Try
                                 Select Case stat.Name
                                     Case CommonStatistic.CSS 'Corrected sum of squares 
-                                        rng.Formula = "SUMSQ(" & cellRange & ")"
+                                        rng.Formula = "DEVSQ(" & cellRange & ")"
                                     Case CommonStatistic.CV 'Coefficient of variation
                                         rng.Formula = "STDEV(" & cellRange & ")"
                                         t1 = Val(rng.Value)
@@ -984,6 +989,8 @@ Partial Public Class frmParamTTestTwo
             Me.DialogResult = DialogResult.Cancel
 
             Me.Close()
+        Finally
+            If book IsNot Nothing Then book.vspBook.ResumeLayout()
         End Try
 
 #End Region
