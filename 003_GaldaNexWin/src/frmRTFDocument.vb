@@ -119,15 +119,24 @@ Public Class frmRTFDocument
                 Me.RichTextBox1.SelectionColor = cmbColor.SelectedColor
             Case "Font"
                 Dim cmbFont As Infragistics.Win.UltraWinToolbars.FontListTool = CType(e.Tool, Infragistics.Win.UltraWinToolbars.FontListTool)
-                ' Only the family changes here; the selection's current size and style are kept.
-                Me.RichTextBox1.SelectionFont = New Font(cmbFont.Text, Me.RichTextBox1.SelectionFont.Size, Me.RichTextBox1.SelectionFont.Style)
+                ' For a single-font selection only the family changes; its size and style are kept.
+                ' A mixed-font selection gets its font rebuilt from the toolbar instead.
+                If Me.RichTextBox1.SelectionFont Is Nothing = True Then
+                    Me.RichTextBox1.SelectionFont = GetCurrentFontInfo()
+                Else
+                    Me.RichTextBox1.SelectionFont = New Font(cmbFont.Text, Me.RichTextBox1.SelectionFont.Size, Me.RichTextBox1.SelectionFont.Style)
+                End If
             Case "Font Size"
                 Dim txtbox As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(Me.RTFUltraToolbarsManager.Tools("Font Size"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
                 Try
                     ' Val reads only the leading number, so "12pt" gives 12 and "abc" gives 0. A
                     ' size of 0 makes the Font constructor throw. The empty Catch then leaves the
                     ' selection unchanged.
-                    Me.RichTextBox1.SelectionFont = New Font(Me.RichTextBox1.SelectionFont.Name(), CType(Val(txtbox.Text), Single), Me.RichTextBox1.SelectionFont.Style())
+                    If Me.RichTextBox1.SelectionFont Is Nothing = True Then
+                        Me.RichTextBox1.SelectionFont = GetCurrentFontInfo()
+                    Else
+                        Me.RichTextBox1.SelectionFont = New Font(Me.RichTextBox1.SelectionFont.Name(), CType(Val(txtbox.Text), Single), Me.RichTextBox1.SelectionFont.Style())
+                    End If
                 Catch
                 End Try
         End Select
