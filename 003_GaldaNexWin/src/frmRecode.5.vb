@@ -191,9 +191,9 @@ Partial Public Class frmRecode
         If Data.BinningType = BinningMethod.EqualOnCount Then
             For i = 2 To Data.Num2CatNumberofBins
                 ' Equal-count cut points are read from the sorted rows at evenly spaced positions.
-                ' With Row = 100 and 4 bins, i = 2, 3, 4 read rows 26, 51 and 76. CInt rounds
-                ' halves to even.
-                CutPoints.Add(TempSheet.GetValue(1 + CInt((i - 1) * Row / Data.Num2CatNumberofBins), 0))
+                ' With Row = 100 and 4 bins, i = 2, 3, 4 read rows 25, 50 and 75. Int rounds
+                ' down, so the row read never passes the last used row.
+                CutPoints.Add(TempSheet.GetValue(CInt(Int((i - 1) * Row / Data.Num2CatNumberofBins)), 0))
             Next i
         Else
             For i = 1 To Data.Num2CatNumberofBins - 1
@@ -253,7 +253,10 @@ Partial Public Class frmRecode
             For i = 0 To .NonEmptyRowCount - 1
                 ' The level's position in Levels picks the score, so Cat2NumFuzzyValues must
                 ' follow the order of Levels.
-                .SetValue(i, newcol, CType(Data.Cat2NumFuzzyValues(Array.IndexOf(Levels, .GetValue(i, col))), FuzzyValue).Number)
+                Dim k As Integer = Array.IndexOf(Levels, .GetValue(i, col))
+                If k <> -1 Then
+                    .SetValue(i, newcol, CType(Data.Cat2NumFuzzyValues(k), FuzzyValue).Number)
+                End If
             Next i
         End With
         m_ActiveColumnIndex = newcol
@@ -272,7 +275,10 @@ Partial Public Class frmRecode
             .Columns(newcol).Width = .GetPreferredColumnWidth(newcol)
             For i = 0 To .NonEmptyRowCount - 1
                 ' As with fuzzy scores, Cat2NumIndexValues must follow the order of Levels.
-                .SetValue(i, newcol, CType(Data.Cat2NumIndexValues(Array.IndexOf(Levels, .GetValue(i, col))), IndexValue).Index)
+                Dim k As Integer = Array.IndexOf(Levels, .GetValue(i, col))
+                If k <> -1 Then
+                    .SetValue(i, newcol, CType(Data.Cat2NumIndexValues(k), IndexValue).Index)
+                End If
             Next i
         End With
         m_ActiveColumnIndex = newcol
