@@ -96,7 +96,8 @@ Partial Public Class frmRecode
             lstActive = lstNum2CatCutPoint
             str = CType(lstVariable.SelectedItem, Variable).DataObject
             ArrActive = str.Num2CatCutPoints
-            ListBoxChangeItem(txtNum2CatCutPoint.Text.Trim, lstActive, ArrActive, True)
+            If txtNum2CatCutPoint.Text.Trim = "" Then Exit Sub
+            ListBoxChangeItem(CVal(txtNum2CatCutPoint.Text.Trim), lstActive, ArrActive, True)
             str.Num2CatCutPoints = ArrActive
             lstNum2CatCutPoint = lstActive
 
@@ -402,10 +403,38 @@ Partial Public Class frmRecode
 
         If lstOld2New.SelectedIndex = -1 Then Exit Sub
 
+        Dim str1 As String, str2 As String, str3 As String
+        str1 = txtOld2NewNewValue.Text.Trim
+        str2 = txtOld2NewOldValueLower.Text.Trim
+        str3 = txtOld2NewOldValueUpper.Text.Trim
+
+        If str1 = "" Then Exit Sub
+
+        If txtOld2NewOldValueUpper.Visible Then
+            If Not CType(lstVariable.SelectedItem, Variable).IsNumeric Then
+                MsgBox(mainres.GetString("select.numeric"), MsgBoxStyle.Information)
+                lstVariable.Focus()
+                Exit Sub
+            End If
+            If str2 <> "" And str3 <> "" And Val(str2) > Val(str3) Then
+                MsgBox(localres.GetString("coding.singlevalue.lower<upper"), MsgBoxStyle.Information)
+                txtOld2NewOldValueLower.Focus()
+                Exit Sub
+            End If
+            If str2 <> "" Then str2 = Val(str2).ToString
+            If str3 <> "" Then str3 = Val(str3).ToString
+        Else
+            If str2 = "" Then
+                MsgBox(mainres.GetString("value.missing"), MsgBoxStyle.Information)
+                txtOld2NewOldValueLower.Focus()
+                Exit Sub
+            End If
+        End If
+
         str = CType(lstVariable.SelectedItem, Variable).DataObject
 
         With str
-            objitem = New XDataCoding.Old2NewValue(txtOld2NewOldValueLower.Text, txtOld2NewOldValueUpper.Text, txtOld2NewNewValue.Text, .Variable.CellType, txtOld2NewOldValueUpper.Visible)
+            objitem = New XDataCoding.Old2NewValue(str2, str3, str1, .Variable.CellType, txtOld2NewOldValueUpper.Visible)
             lstActive = lstOld2New
             ListBoxChangeItem(objitem, lstActive, .Old2NewValues, False)
             lstOld2New = lstActive
