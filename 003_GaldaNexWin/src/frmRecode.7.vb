@@ -153,12 +153,9 @@ Partial Public Class frmRecode
             s = .Levels
             j = s.Length
             Try
-                With Data.Cat2NumFuzzyValues
+                With Data.Num2CatUniqueValues
                     .Clear()
                     .AddRange(s)
-                    For i = 0 To j - 1
-                        .Add(New XDataCoding.FuzzyValue(i / (j - 1), s(i)))
-                    Next
                 End With
             Catch ex As Exception
                 VST.SetMessage(ex)
@@ -322,8 +319,8 @@ Partial Public Class frmRecode
                 MaxLevelCount = Math.Min(1024, STAT.GetColumnSize(Variable.Parent.owner, Variable.ColumnIndex))
                 Select Case Data.RecodeType
                     Case XDataCoding.CodingMethod.Cat2NumBoole
-                        ' This tests the list box contents rather than Data.
-                        If lstCat2NumBoolean.Items.Count = 0 Then
+                        ' This tests the values stored in Data for this variable.
+                        If Data.Cat2NumBooleanValues.Count = 0 Then
                             MsgBox(VST.mainres.GetString("list.empty"), 16)
                             .SelectedItem = Variable
                             lstCat2NumBoolean.Focus()
@@ -331,7 +328,7 @@ Partial Public Class frmRecode
                             Return False
                         End If
                     Case XDataCoding.CodingMethod.Cat2NumFuzzy
-                        If lstCat2NumFuzzy.Items.Count = 0 Then
+                        If Data.Cat2NumFuzzyValues.Count = 0 Then
                             MsgBox(VST.mainres.GetString("list.empty"), 16)
                             .SelectedItem = Variable
                             lstCat2NumFuzzy.Focus()
