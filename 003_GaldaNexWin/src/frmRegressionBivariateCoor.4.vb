@@ -45,6 +45,7 @@ Partial Public Class frmRegressionBivariateCoor
         Dim objStat As STAT.CommonStatistic
         Dim vintItem As Integer
         Dim intStartItem As Integer
+        Dim objBook As frmBook = Nothing
 
         ' At least two variables are needed for any pair.
         If lstData.Items.Count < 2 Then
@@ -90,7 +91,8 @@ Partial Public Class frmRegressionBivariateCoor
 
             VST.fMainForm.stbMain.Panels.Item("cbtStatusMsg").Text = _
                     Me.Text.Trim().ToUpper & " running..."
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            objBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            objBook.vspBook.SuspendLayout()
 
             'Get number's display settings
             intDigits = CInt(Me.cboDigitsAfterDecimal.SelectedIndex) - 1 'because can not use Default and CommaOff
@@ -198,7 +200,7 @@ Partial Public Class frmRegressionBivariateCoor
                         Try
                             Select Case objStatistic.Name
                                 Case STAT.CommonStatistic.CSS
-                                    objCell.Formula = "SUMSQ(" & strCV & ")"
+                                    objCell.Formula = "DEVSQ(" & strCV & ")"
                                 Case STAT.CommonStatistic.CV
                                     objCell.Formula = "STDEV(" & strCV & ")"
                                     ' Coefficient of variation as a percent: stdev 2 and mean 8
@@ -462,6 +464,7 @@ Partial Public Class frmRegressionBivariateCoor
             Me.DialogResult = DialogResult.Cancel
         Finally
             ' Runs on success and on failure, after DialogResult has been set.
+            If objBook IsNot Nothing Then objBook.vspBook.ResumeLayout()
             Me.Close()
         End Try
     End Sub
