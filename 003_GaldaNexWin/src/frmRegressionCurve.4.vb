@@ -111,6 +111,7 @@ Partial Public Class frmRegressionCurve
         ' The report is built in this off-screen box and copied into the report window only after
         ' every fit has run, so a failure adds nothing to the report.
         Dim rtfResult As New System.Windows.Forms.RichTextBox
+        Dim bookLayout As frmBook = Nothing
 
         Try
 
@@ -121,7 +122,8 @@ Partial Public Class frmRegressionCurve
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
             ' Speed up
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            bookLayout = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            bookLayout.vspBook.SuspendLayout()
 
             ' Index 0 yields −1, which FormatNumber treats as the regional default digit count;
             ' index 3 gives 2 digits.
@@ -283,6 +285,7 @@ Partial Public Class frmRegressionCurve
                                 dMatrix(j)(cpt) = val_temp
                                 vsA.SetText(cpt, j, CStr(val_temp))
                             Else
+                                vsA.ClearRange(cpt, 1, 1, nVar, True)
                                 Exit Do
                             End If
                         Next
@@ -647,6 +650,7 @@ Partial Public Class frmRegressionCurve
                 If misc Then
                     ' One output sheet is taken for each predictor.
                     si = STAT.SheetGetFreeNonEmpty(Book)
+                    opl = 0
                     If si.Tag Is Nothing Then si.Tag = New Summary(True)
                     DirectCast(si.Tag, Summary).Modified = Date.Now
                     si.RowCount = cpt
@@ -761,7 +765,7 @@ Partial Public Class frmRegressionCurve
                         uname = uname & FormatNumber(val_temp, digitsAfterDecimal, bLeadingDigit, bNegativeNumbers, bGroupDigits) & vbTab
 
                         ' The p-value is the upper tail, 1 − FCDF.
-                        val_temp2 = CDbl(mathStat.FCDF(val_temp, nVar, cpt - 2))
+                        val_temp2 = CDbl(mathStat.FCDF(val_temp, 1, cpt - 2))
 
                         uname = uname & FormatNumber(1 - val_temp2, digitsAfterDecimal, bLeadingDigit, bNegativeNumbers, bGroupDigits) & vbTab
                         uname = uname & FormatNumber(Beta0, digitsAfterDecimal, bLeadingDigit, bNegativeNumbers, bGroupDigits) & vbTab
@@ -795,7 +799,7 @@ Partial Public Class frmRegressionCurve
                         val_temp = RSquar / (1 - RSquar) * (cpt - 2)
                         uname = uname & FormatNumber(val_temp, digitsAfterDecimal, bLeadingDigit, bNegativeNumbers, bGroupDigits) & vbTab
 
-                        val_temp2 = CDbl(mathStat.FCDF(val_temp, nVar, cpt - 2))
+                        val_temp2 = CDbl(mathStat.FCDF(val_temp, 1, cpt - 2))
 
                         uname = uname & FormatNumber(1 - val_temp2, digitsAfterDecimal, bLeadingDigit, bNegativeNumbers, bGroupDigits) & vbCrLf
 
@@ -997,6 +1001,8 @@ Partial Public Class frmRegressionCurve
             VST.SetMessage(Exp)
             Me.DialogResult = DialogResult.Cancel
         Finally
+            If bookLayout IsNot Nothing Then bookLayout.vspBook.ResumeLayout()
+            rtfResult.Dispose()
             Me.Close()
         End Try
 
