@@ -103,6 +103,8 @@ Partial Public Class frmRegressionLinear
 
 #Region " Analysis "
 
+        Dim suspendedBook As frmBook = Nothing
+
         Try
 
             'Set the wait cursor:
@@ -115,7 +117,8 @@ Partial Public Class frmRegressionLinear
 
             ' Assumes the active MDI child is a frmBook. Otherwise the cast throws and the general
             ' handler aborts the dialog.
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            suspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            suspendedBook.vspBook.SuspendLayout()
 
             'Number format settings:
             Dim iDigitsAfterDecimal As Integer = cboDigitsAfterDecimal.SelectedIndex - 1
@@ -125,7 +128,7 @@ Partial Public Class frmRegressionLinear
             Dim objAxis As New MathProbabilityClass
 
             Dim NumIndepVar As Integer = lstIndependent.Items.Count
-            Dim flagSave As Boolean = CBool(chkSaveCook.Checked Or chkSaveDFFITS.Checked Or chkSaveFit.Checked Or chkSaveFitCI.Checked _
+            Dim flagSave As Boolean = CBool(chkSaveCook.Checked Or chkSaveDFFITS.Checked Or chkSaveFit.Checked Or chkSaveFitCI.Checked Or chkSaveFitSE.Checked _
                                             Or chkSaveLeverage.Checked Or chkSaveRes.Checked Or chkSaveResJack.Checked Or chkSaveResStudent.Checked)
 
             Dim s As String
@@ -1197,6 +1200,10 @@ Partial Public Class frmRegressionLinear
             VST.SetMessage(err)
             Me.DialogResult = System.Windows.Forms.DialogResult.Abort
             Me.Close()
+        Finally
+            If suspendedBook IsNot Nothing Then
+                suspendedBook.vspBook.ResumeLayout()
+            End If
         End Try
 
 #End Region 'Analysis
