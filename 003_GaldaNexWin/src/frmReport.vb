@@ -68,15 +68,15 @@ Public Class frmReport
             ' synced to the selection in between. The length is the selected text's, as Mono's SelectionLength
             ' counts a line break twice.
             If e.Tool.Key.StartsWith("cbtFormat") Then RemoveHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged : rtfReport.Select(rtfReport.SelectionStart, rtfReport.SelectedText.Length) : AddHandler rtfReport.SelectionChanged, AddressOf rtfReport_SelectionChanged
-            ' Keys that differ only by "Session" share a case. The tests inside a case still read
-            ' the full, unstripped key.
+            ' Keys that differ only by "Session" share a case, and the tests inside a case read the
+            ' key stripped alike.
             Select Case e.Tool.Key.Replace("Session", "")
                 Case "mnuFileSendRecipient", "mnuFileSendAttachment"
                     Cursor.Current = Cursors.WaitCursor
                     Dim objMessage As New GaldaNex.Library.Email.Message
                     With objMessage
                         .Subject = Me.Text.Replace("*", "")
-                        If e.Tool.Key = "mnuFileSendRecipient" Then
+                        If e.Tool.Key.Replace("Session", "") = "mnuFileSendRecipient" Then
                             .Text = rtfReport.Text
                         Else
                             .Text = " "
@@ -251,10 +251,10 @@ Public Class frmReport
                 Case "mnuEditFind", "mnuEditFindReplace"
                     Cursor.Current = Cursors.WaitCursor
                     With VST.fFindForm
-                        If e.Tool.Key = "mnuEditFind" Then
+                        If e.Tool.Key.Replace("Session", "") = "mnuEditFind" Then
                             .mAction = STAT.ActionFind.vstFind
                         End If
-                        If e.Tool.Key = "mnuEditFindReplace" Then
+                        If e.Tool.Key.Replace("Session", "") = "mnuEditFindReplace" Then
                             .mAction = STAT.ActionFind.vstReplace
                         End If
                         .InitializeFind()
@@ -339,6 +339,7 @@ Public Class frmReport
                     ' Report is assigned only when sender is a frmReport.
                     If TypeOf (sender) Is frmReport Then fProperty.Report = CType(sender, frmReport)
                     fProperty.ShowDialog()
+                    fProperty.Dispose()
                     fProperty = Nothing
             End Select
             ' A format raises no TextChanged on Mono: the report is marked changed here. In a report with
@@ -579,7 +580,7 @@ Public Class frmReport
                           VST.mainres.GetString("filter.txt", System.Threading.Thread.CurrentThread.CurrentUICulture)
 
                 If .ShowDialog() = DialogResult.OK Then
-                    Dim rtf As New System.Windows.Forms.RichTextBox()
+                    Using rtf As New System.Windows.Forms.RichTextBox()
                     ' Plain text is first loaded into a scratch RichTextBox so both file types can
                     ' be inserted as RTF through SelectedRtf.
                     If System.IO.Path.GetExtension(.FileName).ToLower = ".rtf" Then
@@ -593,6 +594,7 @@ Public Class frmReport
                     fReport.rtfReport.SelectedRtf = STAT.BoxRtf(rtf)
                     fReport.SetChange(True)
                     Return DialogResult.OK
+                    End Using
                 End If
             End With
             Return DialogResult.Cancel
