@@ -194,7 +194,7 @@ Partial Public Class frmRowMoveCopy
             Exit Sub
         ElseIf toclm < 0 OrElse (Not AppendColumn And toclm > m_toSheetView.ColumnCount - 1) Then
             MsgBox(localres.GetString("column.Out-of-range"), MsgBoxStyle.Exclamation)
-            txttoRow.Focus()
+            txttoColumn.Focus()
             Exit Sub
 
         End If
