@@ -6,6 +6,7 @@ Imports GaldaNex.IO
 Public Class frmSessionProperty
 	Inherits System.Windows.Forms.Form
     Dim m_HelpTopic As String = "index.html"
+    Dim m_PaneLoaded As Boolean
 
 	Public Sub New()
 		MyBase.New()
@@ -101,7 +102,10 @@ Public Class frmSessionProperty
 	Private Sub frmSessionProperty_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 		' When this changes the value, CheckedChanged runs and sets the view group's Enabled state
 		' to match.
-		Me.chkShowRightPane.Checked = optRightPaneVisible
+		If Not m_PaneLoaded Then
+			Me.chkShowRightPane.Checked = optRightPaneVisible
+			m_PaneLoaded = True
+		End If
 	End Sub
 
 	Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
