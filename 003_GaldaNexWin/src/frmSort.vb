@@ -106,9 +106,11 @@ Public Class frmSort
 
             With CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
                 Dim Variable As DataVariable
-                For Each Variable In lstColumn.Items
-                    ' Each entry re-sorts the whole sheet in turn, in list order, so later entries
-                    ' reorder rows after the earlier ones have run.
+                Dim i As Integer
+                ' Each entry re-sorts the whole sheet in turn, from the last listed to the first; the
+                ' sort is stable, so the first listed entry is the primary key.
+                For i = lstColumn.Items.Count - 1 To 0 Step -1
+                    Variable = CType(lstColumn.Items(i), DataVariable)
                     .SortRows(Variable.ColumnIndex, (Variable.Order = DataVariable.SortOrder.Ascending), False)
                 Next
 
@@ -181,7 +183,7 @@ Public Class frmSort
     End Sub
 
     Private Sub lstVariable_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles lstVariable.DragEnter, lstColumn.DragEnter
-        If e.Data.GetDataPresent(GetType(Variable)) Then
+        If e.Data.GetDataPresent(GetType(DataVariable)) Then
             e.Effect = DragDropEffects.Move
         Else
             e.Effect = DragDropEffects.None
