@@ -34,6 +34,7 @@ Partial Public Class frmSummaryCrossTabulation
         Dim AllCellText As Object
 
         Dim LogTextBox As New RichTextBox
+        Dim LayoutBook As frmBook = Nothing
         Dim CurrentCellText As String = ""
 
         Dim xList() As String
@@ -86,7 +87,8 @@ Partial Public Class frmSummaryCrossTabulation
 
             Cursor.Current = Cursors.WaitCursor
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            LayoutBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            LayoutBook.vspBook.SuspendLayout()
 
             bIncludeMissingValue = chkIncludeMissingValue.Checked
             bIncludeErrorValue = chkIncludeErrorValue.Checked
@@ -313,7 +315,7 @@ Partial Public Class frmSummaryCrossTabulation
                     xList(CurrentLevel + 1) = mainres.GetString("out.variable.error")
                     xList(CurrentLevel + 2) = "Total"
 
-                    ColumnCounter += 1
+                    ColumnCounter += lstColumnCategoryList.Items.Count
                     fMainForm.stbMain.Panels("cbtStatusProgressBar").ProgressBarInfo.Value = CInt((100 * ColumnCounter) / TotalColumns)
                     fMainForm.stbMain.Refresh()
 
@@ -1117,7 +1119,8 @@ REM #End Region
                             'Check if there are empty groups that must be excluded and truncate the labels array
                             If chkExcludeEmptyGroup.Checked Then
                                 ' Compaction works in place. It first drops points whose row total
-                                ' in CellContent at index i is zero, shifting later points left in
+                                ' in CellContent is zero, reading an error slot moved down from its
+                                ' original index, and shifting later points left in
                                 ' every series. It then drops series whose column total is zero.
                                 ' Since j never passes i, no unread entry is overwritten. Row
                                 ' totals 4, 0, 6 turn points 0 and 2 into 0 and 1, with
@@ -1125,7 +1128,7 @@ REM #End Region
                                 Dim j As Integer = 0
                                 'Adjust column
                                 For i As Integer = 0 To ChartLastPoint - 1
-                                    If CellContent(i, CurrentColumnGroupLevels.Length + 2) > 0 Then
+                                    If CellContent(If(i = CurrentRowGroupLevels.Length AndAlso Not chkIncludeMissingValue.Checked, i + 1, i), CurrentColumnGroupLevels.Length + 2) > 0 Then
                                         xList(j) = xList(i)
                                         For k As Integer = 0 To ChartLastSerie - 1
                                             ChartValues(k)(j) = ChartValues(k)(i)
@@ -1137,7 +1140,7 @@ REM #End Region
                                 j = 0
                                 'Adjust row
                                 For i As Integer = 0 To ChartLastSerie - 1
-                                    If CellContent(CurrentRowGroupLevels.Length + 2, i) > 0 Then
+                                    If CellContent(CurrentRowGroupLevels.Length + 2, If(i = CurrentColumnGroupLevels.Length AndAlso Not chkIncludeMissingValue.Checked, i + 1, i)) > 0 Then
                                         xList2(j) = xList2(i)
                                         For k As Integer = 0 To ChartLastPoint - 1
                                             ChartValues(j)(k) = ChartValues(i)(k)
@@ -1258,6 +1261,7 @@ REM #End Region
             DialogResult = DialogResult.Cancel
             Exit Try
         Finally
+            If LayoutBook IsNot Nothing Then LayoutBook.vspBook.ResumeLayout()
         End Try
 
     End Sub
