@@ -60,16 +60,18 @@ Partial Public Class frmSummaryDesc
     If lstStatistic.CheckedItems.Count = 0 Then
       tabOptions.SelectedTab = tabOptions.TabPages(0)
       lstStatistic.Focus()
-      ActivateTimer(lstVariable)
+      ActivateTimer(lstStatistic)
       MsgBox(VST.mainres.GetString("select.statistic"), MsgBoxStyle.Critical)
     Else
 
+      Dim SuspendedBook As frmBook = Nothing
       Try
         VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
         Cursor.Current = Cursors.WaitCursor
         ' The active MDI child must be a frmBook. Any other type makes this cast throw, and the
         ' outer Catch then cancels the dialog.
-        CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+        SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+        SuspendedBook.vspBook.SuspendLayout()
 
         ' The first list entry maps to -1, which FormatNumber treats as "use the regional
         ' setting".
@@ -466,6 +468,7 @@ Partial Public Class frmSummaryDesc
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
       Finally
         ' Runs on success and on failure alike. DialogResult is set before the form closes.
+        If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
         Me.Close()
       End Try
 
