@@ -139,6 +139,7 @@ Partial Public Class frmSummaryMean
             End If
         Next
 
+        Dim LayoutBook As frmBook = Nothing
         Try
 
             'GetData
@@ -193,7 +194,8 @@ Partial Public Class frmSummaryMean
 
             Cursor.Current = Cursors.WaitCursor
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            LayoutBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+            LayoutBook.vspBook.SuspendLayout()
 
             NoMissing = chkIncludeMissingValue.Checked
             NoError = chkIncludeErrorValue.Checked
@@ -557,7 +559,9 @@ Partial Public Class frmSummaryMean
                         If chkIncludeErrorValue.Checked AndAlso Mean IsNot Nothing Then
                             ListLevel1(Addv) = ListLevel1(MaxLevel1 + 1)
                             Mean(0)(Addv) = Mean(0)(MaxLevel1 + 1)
+                            StandardDeviation(0)(Addv) = StandardDeviation(0)(MaxLevel1 + 1)
                             Count2(0)(Addv) = Count2(0)(MaxLevel1 + 1)
+                            Count(0)(Addv) = Count(0)(MaxLevel1 + 1)
                             If chkBoxplot.Checked Then
                                 S2(Addv) = S2(MaxLevel1 + 1)
                                 S1(Addv) = S1(MaxLevel1 + 1)
@@ -1000,6 +1004,8 @@ Partial Public Class frmSummaryMean
                                 If chkIncludeErrorValue.Checked Then
                                     ListLevel1(CategoryCount1) = ListLevel1(MaxLevel1 + 1)
                                     ListLevel2(CategoryCount2) = ListLevel2(MaxLevel2 + 1)
+                                    Count(0)(CategoryCount1) = Count(0)(MaxLevel1 + 1)
+                                    Count(1)(CategoryCount2) = Count(1)(MaxLevel2 + 1)
                                     For k = 0 To MaxLevel2 + 1
                                         ChartValues(k)(CategoryCount1) = ChartValues(k)(MaxLevel1 + 1)
                                     Next
@@ -1094,6 +1100,7 @@ Partial Public Class frmSummaryMean
 
         Finally
 
+            If LayoutBook IsNot Nothing Then LayoutBook.vspBook.ResumeLayout()
             Close()
 
         End Try
