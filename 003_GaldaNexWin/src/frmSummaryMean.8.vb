@@ -251,7 +251,7 @@ Partial Public Class frmSummaryMean
                 Exit Sub
             End If
 
-            STAT.ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+            STAT.ColumnMove(m_Source, CType(sender, ListBox), If(sender Is lstData, m_DataType, STAT.ColumnType.All), If(sender Is lstData, VST.mainres.GetString("select.numeric"), ""), False)
             ' If layer 1 was emptied, layer 2 moves up into it, so layer 2 is never filled on its
             ' own.
             If lstLayer1.Items.Count = 0 AndAlso lstLayer2.Items.Count > 0 Then
@@ -259,7 +259,7 @@ Partial Public Class frmSummaryMean
             End If
 
         ElseIf m_Source Is lstLayer2 Then
-            STAT.ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+            STAT.ColumnMove(m_Source, CType(sender, ListBox), If(sender Is lstData, m_DataType, STAT.ColumnType.All), If(sender Is lstData, VST.mainres.GetString("select.numeric"), ""), False)
 
         ElseIf m_Source Is lstVariable Then
             If (sender Is lstLayer2) AndAlso lstLayer1.Items.Count = 0 Then
@@ -267,7 +267,7 @@ Partial Public Class frmSummaryMean
                 exbData.Groups(1).Selected = True
             End If
 
-            STAT.ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+            STAT.ColumnMove(m_Source, CType(sender, ListBox), If(sender Is lstData, m_DataType, STAT.ColumnType.All), If(sender Is lstData, VST.mainres.GetString("select.numeric"), ""), False)
         End If
 
         m_Source = Nothing
