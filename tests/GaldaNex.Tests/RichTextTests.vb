@@ -15,9 +15,15 @@ Public Class RichTextTests
         Assert.StartsWith("{\rtf", rtf)
         Dim stops As Integer() = Regex.Matches(rtf, "\\tx(\d+)").Cast(Of Match)().Select(Function(m) CInt(m.Groups(1).Value)).ToArray()
         Assert.Equal(3, stops.Length)
-        ' 38 units an inch, so the stops keep the ratio 1 : 2.5 : 4.
-        Assert.InRange(stops(1) / stops(0), 2.45, 2.55)
-        Assert.InRange(stops(2) / stops(0), 3.95, 4.05)
+        ' 38.4 pixels a unit (576 twips at 15 twips a pixel); each stop is a whole pixel, so it
+        ' lies within half a pixel of its place.
+        Dim twipsPerPixel As Double
+        Using g As Drawing.Graphics = cbo.CreateGraphics()
+            twipsPerPixel = 1440 / g.DpiX
+        End Using
+        Assert.InRange(stops(0) / twipsPerPixel, 37.9, 38.9)
+        Assert.InRange(stops(1) / twipsPerPixel, 95.5, 96.5)
+        Assert.InRange(stops(2) / twipsPerPixel, 153.1, 154.1)
         IO.File.Delete(file)
     End Sub
 
