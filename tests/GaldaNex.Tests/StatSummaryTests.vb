@@ -415,6 +415,18 @@ Public Class StatSummaryTests
         Assert.Equal(-3 - 2.6543 * 1.0801, Value(rpt, "Lower 95% confidence interval"), 0.02)
         Assert.Equal(-3 + 2.6543 * 1.0801, Value(rpt, "Upper 95% confidence interval"), 0.02)
         Assert.Contains(VST.mainres.GetString("test.conclusion.accept"), rpt)
+        ' |t| below 1: 2 4 4 4 against 3 4 4 5 give t = -0.7746 on 5.7692 df, exact two-sided p 0.4691,
+        ' which the approximation comes near (0.5262).
+        rpt = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"A", "B"}, {New Object() {2, 4, 4, 4}, New Object() {3, 4, 4, 5}},
+            Sub(f)
+                Pick(f.lstVariable, f.cmdInsertVariable1, "A")
+                Pick(f.lstVariable, f.cmdInsertVariable2, "B")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkEqualVariance.Checked = False
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal(-0.7746, Value(rpt, "t statistic"))
+        Assert.Equal(0.4691, Value(rpt, "P value"), 0.06)
     End Sub
 
     <Fact>
