@@ -148,11 +148,13 @@ Partial Public Class frmContingencyPearson
 
 		End With
 		' Pour calculs et affichages
+		Dim Book As frmBook = Nothing
 		Try
 			Cursor.Current = Cursors.WaitCursor
 			RichText = New RichTextBox
 			VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-			DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+			Book = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+			Book.vspBook.SuspendLayout()
 
 
 			' The first entry gives −1, which FormatNumber treats as the regional default number
@@ -316,6 +318,14 @@ Partial Public Class frmContingencyPearson
 								' Read cell by cell at the same positions as the observed values.
 								' No margins are filled for the expected table.
 								Expected(i)(j) = .GetValue(i, j)
+								If Expected(i)(j) <= 0 Then
+									S = vbCrLf & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & vbCrLf
+									S = S & VST.mainres.GetString("value.nonvalid") & vbCrLf
+									S = S & "(" & var_row(i) & " ; " & var_col(j) & ") = " & Expected(i)(j)
+									RichText.SelectedText = S & vbCrLf & vbCrLf
+									S = ""
+									GoTo Suite
+								End If
 							Next j
 						Next i
 					End With
@@ -611,6 +621,8 @@ Suite:
 			VST.SetMessage(eR)
 			Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
 		Finally
+			If Book IsNot Nothing Then Book.vspBook.ResumeLayout()
+			If RichText IsNot Nothing Then RichText.Dispose()
 			Me.Close()
 		End Try
 
