@@ -119,9 +119,9 @@ Partial Public Class frmContingencyLikelihoodRatio
         End With
 
         Dim oBook As Win.frmBook = Nothing
+        Dim oLRTest As New RichTextBox
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim oLRTest As New RichTextBox
             Dim ExpectedDistribution As String
 
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
@@ -478,6 +478,7 @@ NextSheet:
             DialogResult = DialogResult.Cancel
         Finally
             If oBook IsNot Nothing Then oBook.vspBook.ResumeLayout()
+            oLRTest.Dispose()
             ' The dialog closes whether the run succeeded or failed; DialogResult tells the caller
             ' which.
             Me.Close()
