@@ -70,11 +70,11 @@ Partial Public Class frmContingencyMcNemar
 
 
         Dim Book As frmBook = Nothing
+        Dim RichText As New RichTextBox
 
         Try
             Cursor.Current = Cursors.WaitCursor
 
-            Dim RichText As New RichTextBox
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Text.Trim.ToUpper & " running..."
 
             Book = CType(VST.fMainForm.ActiveMdiChild, frmBook)
@@ -402,6 +402,7 @@ Loop1:
 
         Finally
             If Book IsNot Nothing Then Book.vspBook.ResumeLayout()
+            RichText.Dispose()
             ' The form closes after both success and failure. The validation exits above return
             ' before the Try, so the dialog stays open for correction.
             Me.Close()
