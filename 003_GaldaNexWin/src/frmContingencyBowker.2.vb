@@ -152,9 +152,9 @@ Partial Public Class frmContingencyBowker
                 With dtStruct.SheetView
                     R = .GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
                     C = .GetLastNonEmptyColumn(NonEmptyItemFlag.Data) + 1
-                    ' A zero-sized table is reported in the output and skipped, so the other
-                    ' selected sheets still run.
-                    If R * C = 0 Then
+                    ' A table smaller than 2 x 2 is reported in the output and skipped, so the
+                    ' other selected sheets still run.
+                    If R < 2 Or C < 2 Then
                         sMsg = ControlChars.NewLine & New String("*"c, 15) & " ERROR " & New String("*"c, 15) & ControlChars.NewLine
                         sMsg = sMsg & mainres.GetString("analysis.data.few") & ControlChars.NewLine
                         sMsg = sMsg & dtStruct.SheetView.SheetName & ControlChars.NewLine
@@ -386,6 +386,7 @@ E1:             Next
         Finally
             ' Finally closes the dialog on success and on failure alike.
             If ctlLayout IsNot Nothing Then ctlLayout.ResumeLayout()
+            If tbTMP IsNot Nothing Then tbTMP.Dispose()
             Me.Close()
         End Try
     End Sub
