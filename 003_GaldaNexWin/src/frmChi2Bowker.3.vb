@@ -283,10 +283,10 @@ Partial Public Class frmChi2Bowker
                     ' all reuse this sum.
                     For RowIndex = 0 To RowVariableCategoryCount - 1
                         For ColumnIndex = 0 To ColumnVariableCategoryCount - 1
-                            dChi2Coefficient = Obs(RowIndex)(ColumnIndex) - Obs(RowIndex)(ColumnVariableCategoryCount) * _
+                            dChi2Coefficient = Obs(RowIndex)(ColumnIndex) - CDbl(Obs(RowIndex)(ColumnVariableCategoryCount)) * _
                                                Obs(RowVariableCategoryCount)(ColumnIndex) / Obs(RowVariableCategoryCount)(ColumnVariableCategoryCount)
                             dGammaPhi = dGammaPhi + dChi2Coefficient * _
-                                        dChi2Coefficient / (Obs(RowIndex)(ColumnVariableCategoryCount) * _
+                                        dChi2Coefficient / (CDbl(Obs(RowIndex)(ColumnVariableCategoryCount)) * _
                                         Obs(RowVariableCategoryCount)(ColumnIndex) / Obs(RowVariableCategoryCount)(ColumnVariableCategoryCount))
                         Next
                     Next
@@ -385,7 +385,7 @@ Partial Public Class frmChi2Bowker
                                     ' and pe = 0.5 give 0.2.
                                     For RowIndex = 0 To RowVariableCategoryCount - 1
                                         SumDiag = SumDiag + Obs(RowIndex)(RowIndex)
-                                        SumMarg = SumMarg + Obs(RowIndex)(ColumnVariableCategoryCount) * _
+                                        SumMarg = SumMarg + CDbl(Obs(RowIndex)(ColumnVariableCategoryCount)) * _
                                                             Obs(RowVariableCategoryCount)(RowIndex)
                                     Next
                                     SumDiag = SumDiag / Obs(RowVariableCategoryCount)(ColumnVariableCategoryCount)
@@ -500,6 +500,7 @@ SkipTest:
             SetMessage(ex)
         Finally
             bookForm.vspBook.ResumeLayout()
+            If objRich IsNot Nothing Then objRich.Dispose()
             'Ferme la boîte de dialogue
             Me.Close()
         End Try
