@@ -247,9 +247,12 @@ Partial Public Class frmChi2McNemar
                         Next
                         ' McNemar statistic (b - c)^2 / (b + c) over the two discordant cells b =
                         ' (0)(1) and c = (1)(0), with no continuity correction. For example, b = 8
-                        ' and c = 2 give 36 / 10 = 3.6. The "/" makes this a Double, so b + c = 0
-                        ' yields NaN rather than an exception.
-                        nStatMcNemar = CDbl(anCrossTab(0)(1) - anCrossTab(1)(0)) * (anCrossTab(0)(1) - anCrossTab(1)(0)) / (anCrossTab(0)(1) + anCrossTab(1)(0))
+                        ' and c = 2 give 36 / 10 = 3.6. With b + c = 0 the statistic is 0.
+                        If anCrossTab(0)(1) + anCrossTab(1)(0) = 0 Then
+                            nStatMcNemar = 0
+                        Else
+                            nStatMcNemar = CDbl(anCrossTab(0)(1) - anCrossTab(1)(0)) * (anCrossTab(0)(1) - anCrossTab(1)(0)) / (anCrossTab(0)(1) + anCrossTab(1)(0))
+                        End If
                         If chkCountObserved.Checked Then
                             With oRtb
                                 .SelectedText = vbCrLf & vbCrLf
@@ -328,7 +331,7 @@ Partial Public Class frmChi2McNemar
                         sReportText &= VST.mainres.GetString("test.df") & vbTab & nRowLevel * (nRowLevel - 1) / 2 & vbCrLf
                         ' Upper-tail p-value. df = 2 * 1 / 2 = 1 for the 2x2 table the level
                         ' checks enforce. H0 is rejected only when p < alpha, so alpha = 0 never
-                        ' rejects, and a NaN statistic fails the comparison.
+                        ' rejects.
                         nChi2Prob = 1 - CType(oMath.ChiSquareCDF(nStatMcNemar, nRowLevel * (nRowLevel - 1) / 2), Double)
                         bAmodif = nChi2Prob < nAlpha
                         sReportText &= VST.mainres.GetString("test.p-value") & vbTab & FormatNumber(nChi2Prob, nDigitsAfterDecimal, nLeadingDigit, nNegativeNumbers, nGroupDigits) & vbCrLf
@@ -384,6 +387,7 @@ NextColVariable:
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Finally
             CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ResumeLayout()
+            If oRtb IsNot Nothing Then oRtb.Dispose()
             ' The dialog closes after both success and failure.
             Me.Close()
         End Try
