@@ -56,11 +56,11 @@ Partial Public Class frmChi2Pearson
 		Next objVariable
 		
 		Dim book As frmBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+		Dim rtfReport As New RichTextBox
 		
 		Try
 			
 			Cursor.Current = Cursors.WaitCursor
-			Dim rtfReport As New RichTextBox
 			VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 			CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
 			
@@ -242,8 +242,8 @@ Partial Public Class frmChi2Pearson
 								' example, O = 10 and E = 7.5 give (2.5 - 0.5)^2 / 7.5 =
 								' 0.533. The outer Abs has no effect on the result because
 								' diff is squared.
-								diff = Math.Abs(Math.Abs(matrix(i)(j) - matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)) - 0.5)
-								obs += (diff * diff) / (matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
+								diff = Math.Abs(Math.Abs(matrix(i)(j) - CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)) - 0.5)
+								obs += (diff * diff) / (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
 								
 							Next
 						Next
@@ -255,12 +255,10 @@ Partial Public Class frmChi2Pearson
 								
 								' Expected count E = row total * column total / N. For
 								' example, a row total of 20, a column total of 30 and N = 60
-								' give E = 10. Both totals are Integer, so their product is
-								' computed in Integer before the division. A product above
-								' Integer.MaxValue raises OverflowException, and the Catch
-								' below reports it.
-								diff = matrix(i)(j) - (matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
-								obs = obs + (diff * diff) / (matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
+								' give E = 10. Both totals are Integer; their product is
+								' computed in Double, so large totals do not overflow.
+								diff = matrix(i)(j) - (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
+								obs = obs + (diff * diff) / (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
 								
 							Next
 						Next
@@ -310,7 +308,7 @@ Partial Public Class frmChi2Pearson
                            For i = 0 To IndexLine - 1
                                strTitle = strTitle & levels(i)
                                For j = 0 To IndexColumn - 1
-                                   diff = (matrix(i)(IndexColumn) * matrix(IndexLine)(j)) / matrix(IndexLine)(IndexColumn)
+                                   diff = (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j)) / matrix(IndexLine)(IndexColumn)
                                    strTitle &= ControlChars.Tab & FormatNumber(diff, Res_Decimal, Arg_LeadingDigit, Arg_Negative, Arg_GroupDigits)
                                Next j
                                strTitle &= ControlChars.NewLine
@@ -334,10 +332,10 @@ Partial Public Class frmChi2Pearson
                            For i = 0 To IndexLine - 1
                                strTitle = strTitle & levels(i)
                                For j = 0 To IndexColumn - 1
-                                   diff = matrix(i)(j) - matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)
+                                   diff = matrix(i)(j) - CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)
                                    ' Cell contributions here are always uncorrected, even when
                                    ' chkCorrection is checked.
-                                   diff = (diff * diff) / (matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
+                                   diff = (diff * diff) / (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn))
                                    strTitle &= ControlChars.Tab & FormatNumber(diff, Res_Decimal, Arg_LeadingDigit, Arg_Negative, Arg_GroupDigits)
                                Next j
                                strTitle &= ControlChars.NewLine
@@ -361,12 +359,12 @@ Partial Public Class frmChi2Pearson
                            For i = 0 To IndexLine - 1
                                strTitle = strTitle & levels(i)
                                For j = 0 To IndexColumn - 1
-                                   diff = matrix(i)(j) - matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)
+                                   diff = matrix(i)(j) - CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)
                                    ' The sign of O - E is kept, so cells below expectation show
                                    ' negative percentages. The absolute values total about 100
                                    ' only without the continuity correction, because obs is the
                                    ' corrected sum. CInt rounds halves to even.
-                                   diff = (Math.Sign(diff) * diff * diff) / (matrix(i)(IndexColumn) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)) / obs * 100
+                                   diff = (Math.Sign(diff) * diff * diff) / (CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(j) / matrix(IndexLine)(IndexColumn)) / IIf(obs = 0, 1, obs) * 100
                                    strTitle &= ControlChars.Tab & CStr(CInt(diff))
                                Next j
                                strTitle &= ControlChars.NewLine
@@ -431,7 +429,7 @@ Partial Public Class frmChi2Pearson
 								
 								For i = 0 To IndexLine - 1
 									sum1 += matrix(i)(i)
-									sum2 += matrix(i)(IndexColumn) * matrix(IndexLine)(i)
+									sum2 += CDbl(matrix(i)(IndexColumn)) * matrix(IndexLine)(i)
 								Next i
 								
 								' po = diagonal sum / N and pe = sum(row_i * col_i) / N^2. For
@@ -536,6 +534,7 @@ l_continue:
 			Me.DialogResult = Windows.Forms.DialogResult.Cancel
 		Finally
 			book.vspBook.ResumeLayout()
+			rtfReport.Dispose()
 			Me.Close()
 			
 		End Try
