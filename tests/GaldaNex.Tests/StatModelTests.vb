@@ -99,6 +99,7 @@ Public Class StatModelTests
     End Sub
 
     ' Same table: G² = 2·Σ O·ln(O/E) = 4·(10·ln 0.5 + 30·ln 1.5) = 20.929926, p = exp(−G²/2).
+    ' An expected sheet holding a zero count gives no statistic but an error.
     <Fact>
     Public Sub ContingencyLikelihoodRatio()
         P.Run(Sub()
@@ -106,6 +107,19 @@ Public Class StatModelTests
                   AnswerContingency(Of frmContingencyLikelihoodRatio)()
                   Dim g2 As Double = 4 * (10 * Math.Log(0.5) + 30 * Math.Log(1.5))
                   AssertChi2(Click(book, "mnuStatContingencyLikelihoodRatio"), "test.stat.likelihoodratio", g2, 2, Math.Exp(-g2 / 2), Math.Sqrt(20 / 120))
+
+                  book = NewBook({New Object() {12, 8}, New Object() {5, 15}})
+                  Dim expected As SheetView = book.vspBook.Sheets(1)
+                  expected.SetValue(0, 0, 8.5) : expected.SetValue(0, 1, 0)
+                  expected.SetValue(1, 0, 8.5) : expected.SetValue(1, 1, 11.5)
+                  AnswerContingency(Of frmContingencyLikelihoodRatio)(
+                      Sub(f)
+                          f.lstData.SelectedIndex = 0
+                          f.cboSheet.SelectedItem = f.cboSheet.Items.Cast(Of XSheet).First(Function(x) x.SheetView Is expected)
+                      End Sub)
+                  Dim text As String = Click(book, "mnuStatContingencyLikelihoodRatio")
+                  Assert.Contains(Res("value.nonvalid"), text)
+                  Assert.DoesNotContain(Res("test.stat.likelihoodratio") & ControlChars.Tab, text)
               End Sub)
     End Sub
 
@@ -117,6 +131,11 @@ Public Class StatModelTests
                   Dim book As frmBook = NewBook({New Object() {794, 86}, New Object() {150, 570}})
                   AnswerContingency(Of frmContingencyMcNemar)()
                   AssertChi2(Click(book, "mnuStatContingencyMcNemar"), "test.stat.mcnemar", 64.0 ^ 2 / 236, 1, 0.0000309929, 439680 / Math.Sqrt(880.0 * 720 * 944 * 656))
+
+                  ' No discordant pair at all: the statistic is 0 and p is 1.
+                  book = NewBook({New Object() {10, 0}, New Object() {0, 5}})
+                  AnswerContingency(Of frmContingencyMcNemar)()
+                  AssertChi2(Click(book, "mnuStatContingencyMcNemar"), "test.stat.mcnemar", 0, 1, 1, 1)
               End Sub)
     End Sub
 
@@ -127,6 +146,11 @@ Public Class StatModelTests
                   Dim book As frmBook = NewBook({New Object() {20, 10, 5}, New Object() {3, 30, 15}, New Object() {2, 5, 40}})
                   AnswerContingency(Of frmContingencyBowker)()
                   AssertChi2(Click(book, "mnuStatContingencyBowker"), "test.stat.bowker", 49 / 13 + 9 / 7 + 5, 3, 0.0181048, 0.5556221)
+
+                  ' The empty pair (0,2)/(2,0) adds nothing: 7²/13 + 10²/20.
+                  book = NewBook({New Object() {20, 10, 0}, New Object() {3, 30, 15}, New Object() {0, 5, 40}})
+                  AnswerContingency(Of frmContingencyBowker)()
+                  Assert.Equal(49 / 13 + 5, Row(Click(book, "mnuStatContingencyBowker"), Res("test.stat.bowker"))(0), 6)
               End Sub)
     End Sub
 
@@ -146,10 +170,27 @@ Public Class StatModelTests
                           f.lstData.SelectedIndex = 0
                           f.cboSheet.SelectedItem = f.cboSheet.Items.Cast(Of XSheet).First(Function(x) x.SheetView Is expected)
                           f.chkCorrection.Checked = True
+                          f.chkCellChi2Percent.Checked = True
                       End Sub)
                   Dim text As String = Click(book, "mnuStatContingencyPearson")
                   Assert.Equal(9 * (2 / 8.5 + 2 / 11.5), Row(text, Res("test.stat.pearson"))(0), 6)
                   Assert.Equal(40 * 120.0 ^ 2 / 156400, Row(text, Res("test.stat.pearson"))(0), 6)
+                  ' Shares of the corrected χ²: (9/8.5)/χ² = 28.75 % and −(9/11.5)/χ² = −21.25 %.
+                  Dim shares As String = text.Substring(text.IndexOf(Res("test.chi2.partial")))
+                  Assert.Equal({29.0, -21.0}, Row(shares, book.vspBook.ActiveSheet.Rows(0).Label))
+
+                  ' Observed equal to expected: χ² = 0 and every share 0.
+                  book = NewBook({New Object() {10, 10}, New Object() {10, 10}})
+                  AnswerContingency(Of frmContingencyPearson)(Sub(f) f.chkCellChi2Percent.Checked = True)
+                  text = Click(book, "mnuStatContingencyPearson")
+                  Assert.Equal({0.0, 0.0}, Row(text.Substring(text.IndexOf(Res("test.chi2.partial"))), book.vspBook.ActiveSheet.Rows(0).Label))
+
+                  ' A single data row leaves no degree of freedom: the sheet is reported as too small.
+                  book = NewBook({New Object() {10, 20, 30}})
+                  AnswerContingency(Of frmContingencyPearson)()
+                  text = Click(book, "mnuStatContingencyPearson")
+                  Assert.Contains(Res("analysis.data.few"), text)
+                  Assert.DoesNotContain(Res("test.stat.pearson") & ControlChars.Tab, text)
 
                   book = NewBook({New Object() {5, Nothing, 3}, New Object() {2, Nothing, 4}})
                   book.vspBook.ActiveSheet.SetValue(0, 1, 0) : book.vspBook.ActiveSheet.SetValue(1, 1, 0)
