@@ -781,6 +781,23 @@ Public Class DataSheetTests
                   Assert.IsType(Of CellType.CurrencyCellType)(sv.Columns(1).CellType)
                   Assert.Equal({"$2.50-", "$5.00"}, {sv.GetText(0, 1), sv.GetText(1, 1)})
                   Assert.Equal("x", sv.Columns(0).Label)
+                  ' Alt+Right on the last column while a factor without levels is pending: the
+                  ' move is refused and no column is added.
+                  sv.ColumnCount = 2
+                  Dim autoAdd As Boolean = VST.optAutoAddColumn
+                  VST.optAutoAddColumn = True
+                  Try
+                      ProgramFixture.Answer(Of frmColumnProperty)(Sub(f)
+                                                                      Raise(f, "OnActivated")
+                                                                      f.lstCellType.SelectedIndex = 6
+                                                                      f.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Alt Or Keys.Right)})
+                                                                      f.cmdCancel.PerformClick()
+                                                                  End Sub)
+                      HeaderDoubleClick(book, -1, 1)
+                  Finally
+                      VST.optAutoAddColumn = autoAdd
+                  End Try
+                  Assert.Equal(2, sv.ColumnCount)
               End Sub)
     End Sub
 
@@ -946,6 +963,10 @@ Public Class DataSheetTests
                                                            f.txtComment.SelectedText = "checked twice"
                                                            f.Close()
                                                        End Sub)
+                  Click(book, "mnuInsertComment")
+                  Assert.Equal(Environment.UserName & ":" & vbCrLf & "checked twice", sv.Cells(1, 1).Note)
+                  ' Opened again on that cell and closed at once, the note stays as it was.
+                  ProgramFixture.Answer(Of frmComment)(Sub(f) f.Close())
                   Click(book, "mnuInsertComment")
                   Assert.Equal(Environment.UserName & ":" & vbCrLf & "checked twice", sv.Cells(1, 1).Note)
                   Assert.True(String.IsNullOrEmpty(sv.Cells(0, 0).Note))

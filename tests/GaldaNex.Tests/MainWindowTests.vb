@@ -553,11 +553,14 @@ Public Class MainWindowTests
                                  "PinFormattedData", "SetDefaultTabStop", "ActivateChangedDocument", "MDIList", "Append2Log",
                                  "AutoAddColumn", "ChartTipValue", "ChartTipName", "ChartMousePointerCross", "ResetPointChart"}
         Dim opt = Function(n As String) GetType(VST).GetField("opt" & n)
-        Dim events As String() = Nothing
+        Dim events As String() = Nothing, typed As Exception = Nothing
         P.Run(Sub()
                   Dim before As Dictionary(Of String, Object) = names.Concat({"MaxMRUItems", "BadModalities", "VSTStart"}).ToDictionary(Function(n) n, Function(n) opt(n).GetValue(Nothing))
                   Try
                       ProgramFixture.Answer(Of frmOptions)(Sub(f)
+                                                               ' A path typed before any event is picked belongs to none.
+                                                               f.GetType.GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+                                                               typed = Record.Exception(Sub() f.txtPath.Text = "ding.wav")
                                                                For Each n As String In names
                                                                    Dim chk As CheckBox = DirectCast(f.GetType.GetProperty("chk" & n, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), CheckBox)
                                                                    chk.Checked = Not CBool(before(n))
@@ -569,6 +572,7 @@ Public Class MainWindowTests
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                       Click("mnuToolsOption")
+                      Assert.Null(typed)
                       Assert.Equal({"New message", "Value not a factor level", "Factor level added", "New row", "Locked cell", "New report", "Reading aloud: new row", "Page break reached"}, events)
                       Dim chosen As Object = VST.optVSTStart
                       For Each n As String In names
