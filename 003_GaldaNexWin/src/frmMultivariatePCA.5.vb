@@ -234,12 +234,11 @@ Partial Public Class frmMultivariatePCA
                             If XValue Is Nothing OrElse XValue.ToString = "" Then
                                 Exit Do
                             Else
-                                ' Supplementary rows are stored after the block reserved for main
-                                ' rows, starting at MainRows.Count.
-                                datas(j)(MainRows.Count + nis) = Val(XValue)
+                                ' Supplementary rows are stored right after the kept main rows.
+                                datas(j)(njp + nis) = Val(XValue)
                             End If
                         Next
-                        rNames(MainRows.Count + nis) = ActiveSheetView.RowHeader.Rows(CInt(SuppRows.Item(i))).Label
+                        rNames(njp + nis) = ActiveSheetView.RowHeader.Rows(CInt(SuppRows.Item(i))).Label
                         nis += 1
                     Loop While i < 0
                 Next i
