@@ -318,6 +318,25 @@ Public Class MultivariateChartTests
                       Assert.Equal(0.353553, Math.Abs(CDbl(.GetValue(2, 1))), 6)
                   End With
               End Sub)
+        ' Rows typed 1 make the same table, a row typed 1 with an empty cell is left out, and the
+        ' row typed 2 after it has row 1's profile: it is printed, as point 4, at row 1's place.
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({New Object() {5, 1, 2, 1}, New Object() {1, 5, 2, 1}, New Object() {2, Nothing, 4, 1},
+                                                 New Object() {2, 2, 4, 1}, New Object() {5, 1, 2, 2}})
+                  ProgramFixture.Answer(Of frmMultivariateSCA)(
+                      Sub(f)
+                          f.exbData.Groups(1).Selected = True
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 3)
+                          MoveAll(f.lstVariable, f.cmdRowType, 1)
+                          f.chkPrintIMain.Checked = True
+                          f.chkPrintISupp.Checked = True
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariateSCA")
+                  Dim lines As String() = ReportText().Split(ChrW(10))
+                  Assert.Contains("    4|5       " & lines.First(Function(l) l.StartsWith("    1|1       |")).Substring(14), lines)
+              End Sub)
     End Sub
 
     <Fact>
@@ -380,6 +399,26 @@ Public Class MultivariateChartTests
                       Assert.Equal("3", .RowHeader.Rows(4).Label)
                       Assert.Equal(0.0, CDbl(.GetValue(4, 0)), 9)
                       Assert.Equal(Math.Sqrt(0.4), Math.Abs(CDbl(.GetValue(4, 1))), 6)
+                  End With
+              End Sub)
+        ' The same with a row typed 1 whose empty cell leaves it out: the supplementary row still
+        ' follows the kept main rows.
+        P.Run(Sub()
+                  Dim book As frmBook = NewBook({New Object() {1, 2, 1}, New Object() {2, 1, 1}, New Object() {3, 2, 2},
+                                                 New Object() {3, 4, 1}, New Object() {4, 3, 1}, New Object() {5, Nothing, 1}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                          MoveAll(f.lstVariable, f.cmdRowType, 1)
+                          f.chkSaveRowSupp.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  With VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
+                      Assert.Equal("3", .RowHeader.Rows(.RowCount - 1).Label)
+                      Assert.Equal(Math.Sqrt(0.4), Math.Abs(CDbl(.GetValue(.RowCount - 1, 1))), 6)
                   End With
               End Sub)
     End Sub
