@@ -123,12 +123,14 @@ Test1:
             End If
         Next nItem
 
+        Dim oBook As frmBook = Nothing
         Try
 
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             Dim rtfOutput As New System.Windows.Forms.RichTextBox
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper + " running..."
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            oBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            oBook.vspBook.SuspendLayout()
 
             ' SelectedIndex 0 gives -1. FormatNumber treats -1 as the regional default number
             ' of digits.
@@ -783,6 +785,7 @@ Test1:
         Finally
             ' The dialog closes in both outcomes. DialogResult tells the caller whether a
             ' report was produced.
+            If oBook IsNot Nothing Then oBook.vspBook.ResumeLayout()
             Me.Close()
         End Try
 
