@@ -438,7 +438,7 @@ Partial Public Class frmRegressionLinear
                         Try
                             Select Case itm.Name
                                 Case STAT.CommonStatistic.CSS
-                                    cellFormula.Formula = "SUMSQ(" + strRange + ")"
+                                    cellFormula.Formula = "DEVSQ(" + strRange + ")"
 
                                 ' CV is given in percent: STDEV / AVERAGE * 100.
                                 Case STAT.CommonStatistic.CV
