@@ -201,6 +201,12 @@ Public Class StatModelTests
               End Sub)
     End Sub
 
+    ''' <summary>Checks the corrected sum of squares in the dialog's lstStatistic.</summary>
+    Private Shared Sub CheckCSS(ByVal f As Form)
+        Dim lst As CheckedListBox = Ctl(Of CheckedListBox)(f, "lstStatistic")
+        lst.SetItemChecked(lst.Items.Cast(Of Statistic).ToList.FindIndex(Function(t) t.Name = STAT.CommonStatistic.CSS), True)
+    End Sub
+
     ''' <summary>Selects every variable of lstVariable and moves them to lstData.</summary>
     Private Shared Sub MoveAll(ByVal f As Form)
         Dim lst As ListBox = Ctl(Of ListBox)(f, "lstVariable")
@@ -225,9 +231,13 @@ Public Class StatModelTests
                           f.chkPValue.Checked = True
                           f.chkCovariance.Checked = True
                           f.chkNB.Checked = True
+                          CheckCSS(f)
                           f.cmdOK.PerformClick()
                       End Sub)
-                  Dim lines As String() = Click(book, "mnuStatRegressionCorrelation").Split(ControlChars.Lf)
+                  Dim text As String = Click(book, "mnuStatRegressionCorrelation")
+                  ' Corrected sum of squares of x = 1..5: 10.
+                  Assert.Equal(10, Row(text, "A")(0), 6)
+                  Dim lines As String() = text.Split(ControlChars.Lf)
                   Dim at As Integer = Array.FindLastIndex(lines, Function(l) l.StartsWith("B" & ControlChars.Tab))
                   Dim cells = Function(k As Integer) lines(at + k).Split(ControlChars.Tab).Where(Function(s) s.Trim <> "" AndAlso s <> "B" AndAlso s <> "C").Select(Function(s) Double.Parse(s)).ToArray
                   Assert.Equal(0.7745967, cells(0)(0), 6)
@@ -273,6 +283,7 @@ Public Class StatModelTests
                           f.cmdInsertIndependent.PerformClick()
                           f.chkANOVA.Checked = True
                           f.chkCoeff.Checked = True
+                          CheckCSS(f)
                           f.tabOptions.SelectedTab = f.tpbPlot
                           f.cmdInsertPlot.PerformClick()
                           For Each c As CheckBox In {f.chkSaveFit, f.chkSaveFitSE, f.chkSaveFitCI, f.chkSaveRes, f.chkSaveResStudent, f.chkSaveResJack, f.chkSaveLeverage, f.chkSaveCook, f.chkSaveDFFITS}
@@ -286,6 +297,8 @@ Public Class StatModelTests
                   Assert.Equal(170.1 / 175.5, Row(text, Res("reg.r2"))(0), 7)
                   Assert.Equal({2, 170.1, 85.05, 78.75, 0.00016607}, Row(text, Res("reg.regression")), New RoundedComparer(7))
                   Assert.Equal({1.525, 0.37649701}, Row(text, "B").Take(2), New RoundedComparer(7))
+                  ' Σ(x - mean)² of y and x1 over the 8 rows: 175.5 and 42.
+                  Assert.Equal({175.5, 42}, Row(text, "Corrected sum of squares").Take(2), New RoundedComparer(7))
 
                   Dim saved As SheetView = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
                   Assert.Equal(8, saved.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1)
@@ -296,6 +309,22 @@ Public Class StatModelTests
                   Assert.Equal(8, plot.X.Length)
                   Assert.Equal(-0.6, CDbl(plot.X(0)), 7)
                   Assert.Equal(3.6, CDbl(plot.Y(0)), 7)
+
+                  ' Only the standard error of the fit saved: √(1.08·0.475) for the row of leverage 0.475.
+                  ProgramFixture.Answer(Of frmRegressionLinear)(
+                      Sub(f)
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdInsertDependent.PerformClick()
+                          f.lstVariable.SetSelected(0, True)
+                          f.lstVariable.SetSelected(1, True)
+                          f.cmdInsertIndependent.PerformClick()
+                          f.chkSaveFitSE.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatRegressionLinear")
+                  saved = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
+                  Assert.Equal(Math.Sqrt(1.08 * 0.475), CDbl(saved.GetValue(1, 4)), 6)
               End Sub)
     End Sub
 
@@ -336,6 +365,31 @@ Public Class StatModelTests
 
                   Dim saved As SheetView = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
                   Assert.Equal(-7.504762, CDbl(saved.GetValue(0, 2)), 5)
+
+                  ' A second predictor C = 2 1 4 3 6 5, and a last row with C missing, left out. Short
+                  ' report: B on A as above, F on 1 and 4 df. Linear fit on C: a = −10.893333,
+                  ' b = 9.088571, saved on C's own sheet: 7.283810 at C = 2.
+                  book = NewBook({New Object() {1, 2.1, 2}, New Object() {2, 3.9, 1}, New Object() {3, 8.2, 4}, New Object() {4, 15.8, 3}, New Object() {5, 32.5, 6}, New Object() {6, 63, 5}, New Object() {7, 100}})
+                  ProgramFixture.Answer(Of frmRegressionCurve)(
+                      Sub(f)
+                          f.cboDigitsAfterDecimal.SelectedIndex = 9
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.lstVariable.ClearSelected()
+                          f.lstVariable.SetSelected(0, True)
+                          f.lstVariable.SetSelected(2, True)
+                          f.cmdInsertIndependent.PerformClick()
+                          f.lstVariable.SetSelected(0, True)
+                          f.cmdInsertDependent.PerformClick()
+                          f.lstModel.SetItemChecked(0, True)
+                          f.rdbReportShort.Checked = True
+                          f.chkSaveFit.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  text = Click(book, "mnuStatRegressionCurve")
+                  Assert.Equal({0.826459, 4, 19.049311, 0.012019, -18.873333, 11.368571}, Row(text, "A"), cmp)
+                  saved = VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
+                  Assert.Equal(7.28381, CDbl(saved.GetValue(0, 2)), 5)
               End Sub)
     End Sub
 

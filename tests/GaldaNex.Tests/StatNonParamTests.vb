@@ -202,11 +202,29 @@ Public Class StatNonParamTests
                                                              Take(f.lstVariable, f.cmdInsertData)
                                                              Take(f.lstVariable, f.cmdInsertData)
                                                              Take(f.lstVariable, f.cmdInsertData)
+                                                             For i As Integer = 0 To f.lstStatistic.Items.Count - 1
+                                                                 f.lstStatistic.SetItemChecked(i, CType(f.lstStatistic.Items(i), Statistic).Name = STAT.CommonStatistic.CSS)
+                                                             Next
                                                              f.cmdOK.PerformClick()
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
                   Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
                   Assert.Equal(Math.Exp(-3.6), Value(text, "P value"), 5)
+                  ' Corrected sum of squares of 1, 2, 3: 1 + 0 + 1 = 2.
+                  Assert.Equal(2, Double.Parse(text.Split(ControlChars.Lf).First(Function(l) l.StartsWith("A" & ControlChars.Tab)).Split(ControlChars.Tab)(1)), 5)
+
+                  ' Two equal columns of 650 values, 0 to 9 over and over, corrected for ties: equal rank sums, H = 0.
+                  Dim same As Double() = Enumerable.Range(0, 650).Select(Function(i) CDbl(i Mod 10)).ToArray
+                  book = NewBook(same, same)
+                  ProgramFixture.Answer(Of frmNonParamKW)(Sub(f)
+                                                             f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                             f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                             Take(f.lstVariable, f.cmdInsertData)
+                                                             Take(f.lstVariable, f.cmdInsertData)
+                                                             f.chkTies.Checked = True
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Assert.Equal(0, Value(Click(book, "mnuStatNonParamKW"), "Kruskal-Wallis H"), 5)
               End Sub)
     End Sub
 
@@ -309,8 +327,9 @@ Public Class StatNonParamTests
     <Fact>
     Public Sub KruskalWallisByNumericFactor()
         P.Run(Sub()
-                  ' The same groups as KruskalWallis, given as a response and a factor coded 1, 2, 3.
-                  Dim book As frmBook = NewBook({1, 2, 3, 4, 5, 6, 7, 8, 9}, {1, 1, 1, 2, 2, 2, 3, 3, 3})
+                  ' The same groups as KruskalWallis, given as a response and a factor coded 1, 2, 3; the
+                  ' last two rows, coded 1 and 4, have no response: group 4 is empty, df 2, critical value 5.991465.
+                  Dim book As frmBook = NewBook({1, 2, 3, 4, 5, 6, 7, 8, 9}, {1, 1, 1, 2, 2, 2, 3, 3, 3, 1, 4})
                   ProgramFixture.Answer(Of frmNonParamKW)(Sub(f)
                                                              f.cboDigitsAfterDecimal.SelectedIndex = 7
                                                              f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
@@ -321,6 +340,7 @@ Public Class StatNonParamTests
                                                          End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamKW")
                   Assert.Equal(7.2, Value(text, "Kruskal-Wallis H"), 5)
+                  Assert.Equal(5.991465, Value(text, "Critical value"), 5)
               End Sub)
     End Sub
 

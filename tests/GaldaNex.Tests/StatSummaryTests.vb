@@ -313,14 +313,16 @@ Public Class StatSummaryTests
     Public Sub TwoSampleTTest()
         ' 2 4 4 4 against 5 5 7 9: difference -3, pooled s² = (3·1 + 3·11/3)/6 = 7/3, se = √(7/3·(1/4 + 1/4))
         ' = 1.0801, t = -2.7775 on 6 df, two-sided p = 0.0321; t(0.975; 6) = 2.4469 (table), 95% CI
-        ' -3 ± 2.6430 leaves 0 out: the alternative is accepted at 5%.
+        ' -3 ± 2.6430 leaves 0 out: the alternative is accepted at 5%. A ninth Y without a group
+        ' is left out. Σ(x - mean)²: 3 and 11.
         Dim shown As List(Of Form) = Nothing, orientations As String() = Nothing
-        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
+        Dim rpt As String = RunJob(Of frmParamTTestTwo)("mnuStatTTestTwo", {"Y", "G"}, {Data.Concat(New Object() {8}).ToArray, New Object() {1, 1, 1, 1, 2, 2, 2, 2}},
             Sub(f)
                 f.exbData.Groups("egpFactor").Selected = True
                 Pick(f.lstVariable, f.cmdInsertData, "Y")
                 Pick(f.lstVariable, f.cmdInsertFactor, "G")
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.lstStatistic.SetItemChecked(f.lstStatistic.Items.Cast(Of Statistic).ToList.FindIndex(Function(t) t.Name = STAT.CommonStatistic.CSS), True)
                 f.chkEqualVariance.Checked = True
                 f.chkErrorBar.Checked = True
                 f.chkBoxplot.Checked = True
@@ -328,6 +330,7 @@ Public Class StatSummaryTests
                 f.cmdOK.PerformClick()
             End Sub, shown)
         Assert.Equal({3.5, 6.5}, {Value(rpt, "Mean"), Value(rpt, "Mean", 1)})
+        Assert.Equal({3.0, 11.0}, {Value(rpt, "Corrected sum of squares"), Value(rpt, "Corrected sum of squares", 1)})
         Assert.Equal(-3, Value(rpt, "Difference of means"))
         Assert.Equal(1.0801, Value(rpt, "Standard deviation"))
         Assert.Equal(6, Value(rpt, "Degrees of freedom"))
