@@ -615,7 +615,7 @@ Partial Public Class frmNonParamKSInd
 
                                 Select Case oStat.Name
                                     Case STAT.CommonStatistic.CSS
-                                        lastcellregion.Formula = "SUMSQ(" + sSample + ")"
+                                        lastcellregion.Formula = "DEVSQ(" + sSample + ")"
                                     ' Coefficient of variation as a percentage is STDEV / AVERAGE
                                     ' × 100, e.g. 2 / 10 × 100 = 20. The formula is then cleared
                                     ' and the number stored, so the shared read below picks up the
