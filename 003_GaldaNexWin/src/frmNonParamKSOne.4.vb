@@ -232,7 +232,7 @@ Partial Public Class frmNonParamKSOne
                             Try
                                 Select Case dStat.Name
                                     Case CommonStatistic.CSS
-                                        MyCell.Formula = "SUMSQ(" & sObsRef & ")"
+                                        MyCell.Formula = "DEVSQ(" & sObsRef & ")"
                                     Case CommonStatistic.CV
                                         MyCell.Formula = "STDEV(" & sObsRef & ")"
                                         d = Val(MyCell.Value)
