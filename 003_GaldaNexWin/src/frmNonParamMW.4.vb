@@ -797,7 +797,7 @@ Partial Public Class frmNonParamMW
 
                                         Case CommonStatistic.CSS
 
-                                            crInput.Formula = "SUMSQ(" & strH1 & ")"
+                                            crInput.Formula = "DEVSQ(" & strH1 & ")"
 
                                         Case CommonStatistic.CV
 
