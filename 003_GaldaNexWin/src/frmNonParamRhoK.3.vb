@@ -467,7 +467,7 @@ Partial Public Class frmNonParamRhoK
                             Try
                                 Select Case Statistic.Name
                                     Case STAT.CommonStatistic.CSS
-                                        cell.Formula = "SUMSQ(" & strRange & ")"
+                                        cell.Formula = "DEVSQ(" & strRange & ")"
                                     Case STAT.CommonStatistic.CV
                                         cell.Formula = "STDEV(" & strRange & ")"
                                         ' CV is STDEV / AVERAGE * 100; a standard deviation of 2
