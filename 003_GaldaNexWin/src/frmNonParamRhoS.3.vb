@@ -472,7 +472,7 @@ Partial Public Class frmNonParamRhoS
                                 Try
                                     Select Case s.Name
                                         Case STAT.CommonStatistic.CSS
-                                            CellXp.Formula = "SUMSQ(" & datarange & ")"
+                                            CellXp.Formula = "DEVSQ(" & datarange & ")"
                                         Case STAT.CommonStatistic.CV
                                             CellXp.Formula = "STDEV(" & datarange & ")"
                                             ' The value read after the Select Case must be the
