@@ -404,7 +404,7 @@ Partial Public Class frmNonParamSign
                             Try
                                 Select Case cStat.Name
                                     Case CommonStatistic.CSS
-                                        cCell.Formula = "SUMSQ(" & str1 & ")"
+                                        cCell.Formula = "DEVSQ(" & str1 & ")"
                                     Case CommonStatistic.CV
                                         cCell.Formula = "STDEV(" & str1 & ")"
                                         dblValue1 = Val(cCell.Value)
