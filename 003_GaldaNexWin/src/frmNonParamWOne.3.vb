@@ -293,7 +293,7 @@ Partial Public Class frmNonParamWOne
                                 ' reported.
                                 Try
                                     Select Case s_stat.Name
-                                        Case CommonStatistic.CSS : fpCell.Formula = "SUMSQ(" & s_range & ")"
+                                        Case CommonStatistic.CSS : fpCell.Formula = "DEVSQ(" & s_range & ")"
                                         ' CV is the standard deviation as a percentage of the
                                         ' mean: stdev 2 and mean 8 give 2 / 8 * 100 = 25.
                                         Case CommonStatistic.CV : fpCell.Formula = "STDEV(" & s_range & ")" : a = Val(fpCell.Value) : fpCell.Formula = "AVERAGE(" & s_range & ")" : a = a / Val(fpCell.Value) * 100 : fpCell.Formula = "" : fpCell.Value = a
