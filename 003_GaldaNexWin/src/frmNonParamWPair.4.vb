@@ -465,7 +465,7 @@ Partial Public Class frmNonParamWPair
 							Try
 								Select Case vStatistic.Name
 									Case CommonStatistic.CSS
-										Cell.Formula = "SUMSQ(" & sAutoText & ")"
+										Cell.Formula = "DEVSQ(" & sAutoText & ")"
 									Case CommonStatistic.CV 'Coefficient of Variation
 										Cell.Formula = "STDEV(" & sAutoText & ")"
 										dValue1 = Val(Cell.Value)
