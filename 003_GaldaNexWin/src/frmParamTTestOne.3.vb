@@ -235,7 +235,7 @@ Partial Public Class frmParamTTestOne
 						Try
 							Select Case varStat.Name
 								Case CommonStatistic.CSS
-									cellWrkSheet.Formula = "SUMSQ(" & sRange & ")"
+									cellWrkSheet.Formula = "DEVSQ(" & sRange & ")"
 								Case CommonStatistic.CV
 									cellWrkSheet.Formula = "STDEV(" & sRange & ")"
 									' Coefficient of variation as a percentage, e.g. STDEV 2 and
