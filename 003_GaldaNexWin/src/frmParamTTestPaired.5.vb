@@ -405,7 +405,7 @@ Partial Public Class frmParamTTestPaired
                                 ' prints an error marker in its cell of the table and the
                                 ' remaining statistics still run.
                                 Select Case StatItem.Name
-                                    Case STAT.CommonStatistic.CSS : Cell.Formula = "SUMSQ(" & DescriptiveCell & ")"
+                                    Case STAT.CommonStatistic.CSS : Cell.Formula = "DEVSQ(" & DescriptiveCell & ")"
                                     Case STAT.CommonStatistic.CV : Cell.Formula = "STDEV(" & DescriptiveCell & ")"
                                         ' CV = STDEV / AVERAGE * 100; a standard deviation of
                                         ' 2 and a mean of 8 give 25. The result replaces the
