@@ -136,11 +136,14 @@ Public Class StatNonParamTests
                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
                                                                Take(f.lstVariable, f.cmdInsertData)
                                                                f.txtMean.Text = "9.5"
+                                                               f.lstStatistic.SetItemChecked(f.lstStatistic.Items.Cast(Of Statistic).ToList.FindIndex(Function(s) s.Name = STAT.CommonStatistic.CSS), True)
                                                                f.cmdOK.PerformClick()
                                                            End Sub)
                   Dim text As String = Click(book, "mnuStatNonParamWOne")
                   ' The report gives the signed rank sum W+ - W- = 39 and z = 39 / sqrt(sum of squared ranks = 383.5);
                   ' the two-sided p 0.0464 is below 5%: the alternative is accepted.
+                  ' Mean 11.8: Σ(x - mean)² = 1474 - 10 · 11.8² = 81.6.
+                  Assert.Equal(81.6, Value(text, "Corrected sum of squares"), 5)
                   Assert.Equal(9.5, Value(text, "Expected value"))
                   Assert.Equal(39.0, Value(text, "Rank sum"), 5)
                   Assert.Equal(39 / Math.Sqrt(383.5), Value(text, "z statistic"), 5)

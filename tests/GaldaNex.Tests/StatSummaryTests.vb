@@ -266,7 +266,7 @@ Public Class StatSummaryTests
     <Fact>
     Public Sub OneSampleTTest()
         ' H0 mu = 3: t = (5 - 3)/(2.1381/√8) = 2.6458 on 7 df, two-sided p = 0.0331; t(0.975; 7) =
-        ' 2.3646 (table), 95% CI 5 ± 1.7875 leaves 3 out: the alternative is accepted at 5%.
+        ' 2.3646 (table), 95% CI 5 ± 1.7875 leaves 3 out: the alternative is accepted at 5%. Σ(x - 5)² = 32.
         Dim shown As List(Of Form) = Nothing
         Dim rpt As String = RunJob(Of frmParamTTestOne)("mnuStatTTestOne", {"X"}, {Data},
             Sub(f)
@@ -274,8 +274,10 @@ Public Class StatSummaryTests
                 f.cboDigitsAfterDecimal.SelectedIndex = 5
                 f.txtMean.Text = "3"
                 f.chkErrorBar.Checked = True
+                Check(f.lstStatistic, STAT.CommonStatistic.CSS)
                 f.cmdOK.PerformClick()
             End Sub, shown)
+        Assert.Equal(32, Value(rpt, "Corrected sum of squares"))
         Assert.Equal(3, Value(rpt, "Expected value"))
         Assert.Equal(7, Value(rpt, "Degrees of freedom"))
         Assert.Equal(2.6458, Value(rpt, "t statistic"))
