@@ -122,12 +122,14 @@ Partial Public Class frmMultivariateCR
 			MsgBox(VST.mainres.GetString("select.one.atleast"), MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
 			STAT.ActivateTimer(lstData)
 		Else
+			Dim SuspendedBook As frmBook = Nothing
 			Try
 
 				VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 				Cursor.Current = Cursors.WaitCursor
 
-				CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+				SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+				SuspendedBook.vspBook.SuspendLayout()
 
 
 				Dim RichText As New RichTextBox
@@ -371,6 +373,7 @@ TheEnd:
 				SetMessage(ex)
 				Me.DialogResult = Windows.Forms.DialogResult.Cancel
 			Finally
+				If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 				' The dialog closes on success, on error and on an early CAH exit.
 				Me.Close()
 			End Try
