@@ -28,11 +28,13 @@ Partial Public Class frmMultivariatePCA
             ActivateTimer(lstVariableMain)
             Exit Sub
         End If
+        Dim SuspendedBook As frmBook = Nothing
         Try
             '\\Set up status message
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-            DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
             Dim vrtResult As New System.Windows.Forms.RichTextBox
             Dim MainRows As New ArrayList()
             Dim SuppRows As New ArrayList()
@@ -633,6 +635,7 @@ Partial Public Class frmMultivariatePCA
             VST.SetMessage(exc)
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             ' The form always closes, whether the run succeeds, stops early or fails.
             Me.Close()
         End Try
