@@ -185,6 +185,7 @@ Partial Public Class frmNonParamKSInd
             End If
         End If
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -199,7 +200,8 @@ Partial Public Class frmNonParamKSInd
 
             ' Format the working sheet...
             '---------------------------------------------------------------------
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             ' Set the number format to use...
             '-----------------------------------------------------------------
@@ -863,6 +865,7 @@ Partial Public Class frmNonParamKSInd
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             Exit Sub
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             ' This runs on success and after the Catch's Exit Sub alike, so the dialog closes
             ' either way; DialogResult tells the caller which.
             Me.Close()
