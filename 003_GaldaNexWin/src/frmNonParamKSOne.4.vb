@@ -83,6 +83,7 @@ Partial Public Class frmNonParamKSOne
             Return
         End If
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -114,7 +115,8 @@ Partial Public Class frmNonParamKSOne
 
             ' The status bar shows the dialog title while the analysis runs.
             VST.fMainForm.stbMain.Panels.Item("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            DirectCast(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             ' Index 0 maps to -1, which FormatNumber treats as the regional default for decimal
             ' digits.
@@ -724,6 +726,7 @@ Partial Public Class frmNonParamKSOne
             ' result.
             Me.DialogResult = DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 
             ' The dialog always closes, with OK on success and Cancel after an error has been
             ' shown.
