@@ -267,6 +267,7 @@ Partial Public Class frmNonParamMW
 
             End If
 
+            Dim SuspendedBook As frmBook = Nothing
             ' Everything in this Try ends in the Finally that closes the dialog, on success
             ' and on error alike. Validation failures above exit before it, so the dialog
             ' stays open for correction.
@@ -278,7 +279,8 @@ Partial Public Class frmNonParamMW
 
                 fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-                CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+                SuspendedBook = CType(fMainForm.ActiveMdiChild, frmBook)
+                SuspendedBook.vspBook.SuspendLayout()
 
                 '---------------------------------------
 
@@ -1196,6 +1198,7 @@ Partial Public Class frmNonParamMW
                 DialogResult = Windows.Forms.DialogResult.Cancel
 
             Finally
+                If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 
                 Me.Close()
 
