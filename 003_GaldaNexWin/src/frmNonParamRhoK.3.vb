@@ -128,12 +128,14 @@ Partial Public Class frmNonParamRhoK
             End If
         End If
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
             Dim rtfBuffer As New RichTextBox
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
             ' Index 0 yields -1, which makes FormatNumber use the regional default. Index 3 gives
             ' 2 decimals.
             Dim nDigitsAfterDecimal As Integer = Me.cboDigitsAfterDecimal.SelectedIndex - 1
@@ -692,6 +694,7 @@ Partial Public Class frmNonParamRhoK
             Me.DialogResult = DialogResult.Cancel
 
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 
             ' Finally closes the form on success and on failure. DialogResult is set beforehand so
             ' the caller sees OK or Cancel.
