@@ -112,6 +112,7 @@ Partial Public Class frmNonParamRhoS
                     Exit Sub
                 End If
             End If
+            Dim SuspendedBook As frmBook = Nothing
             Try
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
                 '******************************************************************************************
@@ -122,7 +123,8 @@ Partial Public Class frmNonParamRhoS
                 '================
                 'open the active spreadsheet
                 '----------------
-                CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+                SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+                SuspendedBook.vspBook.SuspendLayout()
                 '******************************************************************************************
                 '=====================================
                 'IDENTIFICATION DES VARIABLES
@@ -691,6 +693,7 @@ Partial Public Class frmNonParamRhoS
                 VST.SetMessage(ex0)
                 DialogResult = Windows.Forms.DialogResult.Cancel
             Finally
+                If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
                 ' Once validation has passed, the dialog closes on both success and error.
                 ' Validation failures leave through Exit Sub before the Try, so the dialog
                 ' stays open for correction.
