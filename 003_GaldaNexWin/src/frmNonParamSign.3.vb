@@ -151,11 +151,13 @@ Partial Public Class frmNonParamSign
         Dim cMath As MathProbabilityClass
         Dim strTempReport As String
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim RichReport As New Windows.Forms.RichTextBox
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
             ' The first list entry maps to -1, which FormatNumber treats as the regional default
             ' number of decimals.
             lngDecimal = cboDigitsAfterDecimal.SelectedIndex - 1
@@ -644,6 +646,7 @@ Partial Public Class frmNonParamSign
             VST.SetMessage(ex)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             ' The dialog closes whether the run succeeded or failed; DialogResult tells the caller
             ' which.
             Me.Close()
