@@ -101,6 +101,7 @@ Partial Public Class frmNonParamWOne
             End If
         Next
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -108,7 +109,8 @@ Partial Public Class frmNonParamWOne
             Dim s_line As String
 
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             'Get Format Settings
             '====================
@@ -492,6 +494,7 @@ Partial Public Class frmNonParamWOne
             SetMessage(ex)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             ' Finally closes the dialog on success and on failure alike. DialogResult is what
             ' tells the caller which one happened.
             Me.Close()
