@@ -135,6 +135,7 @@ Partial Public Class frmNonParamWPair
 			End If
 		End If
 
+		Dim SuspendedBook As frmBook = Nothing
 		Try
 
 			' Progress
@@ -142,7 +143,8 @@ Partial Public Class frmNonParamWPair
 			Dim rtbOutput As New RichTextBox
 			fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-			CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+			SuspendedBook = CType(fMainForm.ActiveMdiChild, frmBook)
+			SuspendedBook.vspBook.SuspendLayout()
 
 
 			'Format options
@@ -711,6 +713,7 @@ Partial Public Class frmNonParamWPair
 			SetMessage(exc)
 			Me.DialogResult = DialogResult.Cancel
 		Finally
+			If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 			' The dialog closes on both success and failure. DialogResult tells the caller which
 			' one happened.
 			Me.Close()
