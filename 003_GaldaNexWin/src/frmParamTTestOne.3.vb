@@ -71,13 +71,15 @@ Partial Public Class frmParamTTestOne
 			End If
 		Next
 
+		Dim SuspendedBook As frmBook = Nothing
 		Try
 			Windows.Forms.Cursor.Current = Cursors.WaitCursor
 			' The whole report is built in this off-screen box and copied to the report window
 			' only at the end, so an exception leaves the report window untouched.
 			Dim RTBResult As New RichTextBox
 			VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-			CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+			SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+			SuspendedBook.vspBook.SuspendLayout()
 
 			' The first list entry maps to -1, which FormatNumber takes as its default number of
 			' decimals.
@@ -593,6 +595,7 @@ Partial Public Class frmParamTTestOne
 			SetMessage(ex)
 			Me.DialogResult = Windows.Forms.DialogResult.Cancel
 		Finally
+			If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
 			' The dialog closes whether the run succeeds or fails; DialogResult tells the caller
 			' which.
 			Me.Close()
