@@ -130,6 +130,7 @@ Partial Public Class frmParamTTestPaired
             End If
         End If
 
+        Dim SuspendedBook As frmBook = Nothing
         ' Past this point the Finally always closes the dialog, whether the run succeeds (OK)
         ' or fails (Cancel).
         Try
@@ -143,7 +144,8 @@ Partial Public Class frmParamTTestPaired
             'assign standard variables
             VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
             'get format settings
             Dim DigitsAfterDecimal As Integer = cboDigitsAfterDecimal.SelectedIndex - 1 'because first item of combobox is intelligent
             Dim LeadingDigit As TriState = CType(cboLeadingDigit.SelectedItem, FormatSetting).Constant
@@ -768,6 +770,7 @@ Partial Public Class frmParamTTestPaired
             VST.SetMessage(exp)
             DialogResult = DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             Me.Close()
         End Try
 
