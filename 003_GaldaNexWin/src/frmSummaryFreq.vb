@@ -118,12 +118,14 @@ Partial Public Class frmSummaryFreq
             Next varSpread
         End With
 
+        Dim SuspendedBook As frmBook = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
             fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             Dim boolUseTab As Boolean = cboTabStop.Items.Count > 0
             Dim boolExcludeEmpty As Boolean = chkExcludeEmptyGroup.Checked
@@ -464,6 +466,7 @@ Partial Public Class frmSummaryFreq
             SetMessage(exp)
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             ' The dialog closes after either outcome. DialogResult is set first so the caller can
             ' tell them apart.
             Me.Close()
