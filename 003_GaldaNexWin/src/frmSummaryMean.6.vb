@@ -128,6 +128,7 @@ Partial Public Class frmSummaryMean
 					lstVariable.Items.Add(New Variable(col, dat))
 				Next
 			End With
+			CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ResumeLayout()
 
 			'Dialog Title
 			txtTitle.Text = Me.Text & " - " & VST.fMainForm.ActiveMdiChild.Text.Replace("*", "")
