@@ -720,7 +720,7 @@ Partial Public Class frmNonParamMW
                         For nCount = 0 To nTemp - 1
                             ' Adds t(t²-1) for each tie group: a pair adds 6, a triple adds
                             ' 24.
-                            dblVarCorr += nTiesSeriesCount(nCount) * (nTiesSeriesCount(nCount) * nTiesSeriesCount(nCount) - 1)
+                            dblVarCorr += nTiesSeriesCount(nCount) * (CDbl(nTiesSeriesCount(nCount)) * nTiesSeriesCount(nCount) - 1)
                         Next
 
                         ' Scales the tie sum by n1·n2 / (12·N·(N-1)). Example: n1 = n2 = 2, N
