@@ -460,7 +460,7 @@ Public Class CorrespondenceAnalysis
                         dCumulInertie = dCumulInertie + dInertieEnCour
                         ' Every 50 points the page breaks with a form feed, the header is
                         ' repeated, and the buffer is flushed.
-                        If (iPrint = 50 And iY <> dPrint(nSwitch + 1)) Then '==> Cauze Page Pour les Gent pt non Pt Sup
+                        If (iPrint = 50 And iY <> dPrint(nSwitch + 1) - 1) Then '==> Cauze Page Pour les Gent pt non Pt Sup
                             sTemp = sTemp & Chr(12) & vbNewLine
                             sTemp = sTemp & sLine & sHeader(nSwitch) & sLine
                             iPrint = 0
@@ -521,7 +521,7 @@ Public Class CorrespondenceAnalysis
                         Next i
                         sTemp = sTemp & vbNewLine
                         dCumulInertie = dCumulInertie + dInertieEnCour
-                        If (iPrint = 50 And j <> dPrint(nSwitch + 1)) Then
+                        If (iPrint = 50 And j <> dPrint(nSwitch + 1) - 1) Then
                             sTemp = sTemp & Chr(12) & vbNewLine
                             sTemp = sTemp & sLine & sHeader(nSwitch) & sLine
                             iPrint = 0
