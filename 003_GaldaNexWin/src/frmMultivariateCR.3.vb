@@ -374,6 +374,13 @@ TheEnd:
 				Me.DialogResult = Windows.Forms.DialogResult.Cancel
 			Finally
 				If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
+				FileClose()
+				Try
+					System.IO.File.Delete(sCRFile)
+					System.IO.File.Delete(sLPFile)
+					System.IO.File.Delete(sValFile)
+				Catch
+				End Try
 				' The dialog closes on success, on error and on an early CAH exit.
 				Me.Close()
 			End Try
