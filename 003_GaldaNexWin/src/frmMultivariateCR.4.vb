@@ -513,6 +513,11 @@ Partial Public Class frmMultivariateCR
 
         Catch ex As Exception
             VST.SetMessage(ex)
+        Finally
+            Try
+                File.Delete(tempfile)
+            Catch ex As IOException
+            End Try
         End Try
 
     End Function
