@@ -3037,9 +3037,11 @@ Public Module STAT
 
         Try
             If CurrentHelpEngine = HelpEngine.Help2x Then
-                With VSTRootKey.CreateSubKey(VSTSectionKey & "\Private")
+                Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Private")
+                With OptKey
                     .SetValue("RegHelp2", False)
                 End With
+                End Using
             End If
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Private -")
@@ -3054,7 +3056,8 @@ Public Module STAT
             ' survive; values are named 1, 2, 3 in menu order. False means no error when the key
             ' does not exist yet.
             VSTRootKey.DeleteSubKey(VSTSectionKey & "\FileMRUList", False)
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\FileMRUList")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\FileMRUList")
+            With OptKey
 
                 For Each tool In CType(fMainForm.tlbManager.Tools("mnuFileMRUList"), ListTool).ListToolItems
                     .SetValue(Index.ToString, tool.Key)
@@ -3062,6 +3065,7 @@ Public Module STAT
                 Next
 
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \MRU -")
             SetMessage(exp)
@@ -3069,7 +3073,8 @@ Public Module STAT
 
         'VST
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Advanced")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Advanced")
+            With OptKey
                 ' CInt stores the enum as a number rather than as its name.
                 .SetValue("VSTStart", CInt(optVSTStart))
                 .SetValue("FullExMsg", optFullExMsg)
@@ -3086,6 +3091,7 @@ Public Module STAT
                 .SetValue("ResetPointChart", optResetPointChart)
                 .SetValue("VoiceVolume", optVoiceVolume)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Advanced -")
             SetMessage(exp)
@@ -3093,9 +3099,11 @@ Public Module STAT
 
         'Formula
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Formula")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Formula")
+            With OptKey
                 .SetValue("FormulaOnCell", optFormulaOnCell)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Formula -")
             SetMessage(exp)
@@ -3103,7 +3111,8 @@ Public Module STAT
 
         'Session
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Session")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Session")
+            With OptKey
                 .SetValue("RightPaneDetailList", optRightPaneDetailList)
                 .SetValue("RightPaneVisible", optRightPaneVisible)
                 .SetValue("RightPaneDetailView", CInt(optRightPaneDetailView))
@@ -3112,13 +3121,15 @@ Public Module STAT
                 .SetValue("SessionKeywords", optSessionKeywords)
                 .SetValue("SessionComments", optSessionComments)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Fixed -")
             SetMessage(exp)
         End Try
 
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Fixed")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Fixed")
+            With OptKey
                 .SetValue("HeaderExport", CInt(SaveOptions.Header))
                 .SetValue("SelectionExport", SaveOptions.Selection)
                 .SetValue("JPEGQualityExport", SaveOptions.JPEGQuality)
@@ -3134,6 +3145,7 @@ Public Module STAT
                 ' it is set.
                 If Not IsNothing(OpenOptions.RowDelimiter) Then .SetValue("RowDelimiterImport", OpenOptions.RowDelimiter)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Fixed -")
             SetMessage(exp)
@@ -3141,20 +3153,23 @@ Public Module STAT
 
         'Output
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Output")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Output")
+            With OptKey
                 .SetValue("LogImportExport", optLogImportExport)
                 .SetValue("OutputRTF", optReportRTF)
                 .SetValue("LogProcError", optLogProcError)
                 .SetValue("LogVSTHeader", optLogVSTHeader)
                 .SetValue("LogFormula", optLogFormula)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Output -")
             SetMessage(exp)
         End Try
 
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\General")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\General")
+            With OptKey
                 .SetValue("MainWindowState", CType(fMainForm.WindowState, Int32))
                 .SetValue("MainX", fMainForm.Location.X)
                 .SetValue("MainY", fMainForm.Location.Y)
@@ -3171,13 +3186,15 @@ Public Module STAT
                 .SetValue("UserCulture", Globalization.CultureInfo.CurrentCulture.Name)
                 .SetValue("UserLanguage", Globalization.CultureInfo.CurrentUICulture.Name)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \General -")
             SetMessage(exp)
         End Try
 
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Edit")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Edit")
+            With OptKey
                 .SetValue("AutoAddColumn", optAutoAddColumn)
                 .SetValue("ChartTipName", optChartTipName)
                 .SetValue("ChartTipValue", optChartTipValue)
@@ -3187,13 +3204,15 @@ Public Module STAT
                 .SetValue("OptionBase", optOptionBase)
                 .SetValue("AutoCompleteStyle", optAutoCompleteStyle)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Edit -")
             SetMessage(exp)
         End Try
 
         Try
-            With VSTRootKey.CreateSubKey(VSTSectionKey & "\Notification")
+            Using OptKey As Microsoft.Win32.RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\Notification")
+            With OptKey
                 .SetValue("NewLineNotification", optNotificationNewLine)
                 .SetValue("NewPageNotification", optNotificationNewPage)
                 .SetValue("ProtectedNotification", optNotificationProtected)
@@ -3211,6 +3230,7 @@ Public Module STAT
                 .SetValue("NewReportNotificationWave", gsNotificationNewReport)
                 .SetValue("BadLevelNotificationWave", gsNotificationBadLevel)
             End With
+            End Using
         Catch exp As Exception
             SetMessage("Error on - SetOptions \Wave -")
             SetMessage(exp)
