@@ -34,10 +34,10 @@ Partial Public Class frmException
         Try
             ' A missing key leaves RegKey as Nothing and GetValue throws. The Catch turns that, or
             ' any other failure, into an empty file name so the dialog still loads.
-            Dim RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\.Default\SystemHand\.Current")
+            Using RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("AppEvents\Schemes\Apps\.Default\SystemHand\.Current")
             sSystemSoundFile = RegKey.GetValue("", "")
             If Not System.IO.File.Exists(sSystemSoundFile) Then sSystemSoundFile = ""
-            RegKey = Nothing
+            End Using
         Catch
             sSystemSoundFile = ""
         End Try
