@@ -95,7 +95,10 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
                 Case HelpEngine.Help2x
                     ' The default of True means the Help 2 items are shown unless RegHelp2 is
                     ' stored as false. A false value leaves their visibility as it was.
-                    Dim boolRegHelp2 As Object = VSTRootKey.CreateSubKey(VSTSectionKey & "\" & "Private").GetValue("RegHelp2", True)
+                    Dim boolRegHelp2 As Object
+                    Using PrivateKey As RegistryKey = VSTRootKey.CreateSubKey(VSTSectionKey & "\" & "Private")
+                        boolRegHelp2 = PrivateKey.GetValue("RegHelp2", True)
+                    End Using
                     If CBool(boolRegHelp2) Then
                         tlbManager.Tools.Item("mnuHelpDynamic").SharedProps.Visible = True
                         tlbManager.Tools.Item("mnuHelpIndexResults").SharedProps.Visible = True
