@@ -98,11 +98,13 @@ Public Class frmSort
             Return
         End If
 
+        Dim LayoutBook As frmBook = Nothing
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             fMainForm.stbMain.Panels.Item("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
 
-            CType(fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            LayoutBook = CType(fMainForm.ActiveMdiChild, frmBook)
+            LayoutBook.vspBook.SuspendLayout()
 
             With CType(fMainForm.ActiveMdiChild, frmBook).vspBook.ActiveSheet
                 Dim Variable As DataVariable
@@ -124,6 +126,7 @@ Public Class frmSort
 
         Finally
             ' This runs whether the sort succeeds or fails, after the result has been set.
+            If LayoutBook IsNot Nothing Then LayoutBook.vspBook.ResumeLayout()
             Close()
 
         End Try
