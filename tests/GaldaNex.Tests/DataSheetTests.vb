@@ -56,6 +56,21 @@ Public Class DataSheetTests
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal(New Object() {#3/1/2020#, #2/1/2020#, #1/1/2020#}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {"c", "b", "a"}, ColumnValues(sv, 1))
+                  ' Two keys: the first listed is the primary one, the second breaks its ties.
+                  Dim book2 As frmBook = NewBook({1.0, "b"}, {2.0, "a"}, {1.0, "a"})
+                  ProgramFixture.Answer(Of frmSort)(Sub(f)
+                                                        f.lstVariable.ClearSelected()
+                                                        f.lstVariable.SelectedIndex = 0
+                                                        f.cmdInsertData.PerformClick()
+                                                        f.lstVariable.ClearSelected()
+                                                        f.lstVariable.SelectedIndex = 0
+                                                        f.cmdInsertData.PerformClick()
+                                                        f.cmdOK.PerformClick()
+                                                    End Sub)
+                  Click(book2, "mnuDataSort")
+                  sv = book2.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {1.0, 1.0, 2.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {"a", "b", "a"}, ColumnValues(sv, 1))
               End Sub)
     End Sub
 
@@ -722,6 +737,40 @@ Public Class DataSheetTests
                   Click(book, "mnuDataRecode")
                   Assert.Equal("C_x", sv.Columns(1).Label)
                   Assert.Equal(New Object() {"[0 ; 5[", "[0 ; 5[", "[0 ; 5[", "[5 ; 10]", "[5 ; 10]", "[5 ; 10]"}, ColumnValues(sv, 1))
+                  ' Equal counts: 4 values in 2 bins put 2 values in each.
+                  Dim book2 As frmBook = NewBook({1.0}, {2.0}, {3.0}, {4.0})
+                  Dim sv2 As SheetView = book2.vspBook.ActiveSheet
+                  sv2.Columns(0).Label = "x"
+                  sv2.Columns(0).CellType = New CellType.NumberCellType
+                  ProgramFixture.Answer(Of frmRecode)(Sub(f)
+                                                          Raise(f, "OnActivated")
+                                                          f.lstVariable.SetItemChecked(0, True)
+                                                          f.lstVariable.SelectedIndex = 0
+                                                          f.exbRecode.SelectedGroup = f.exbRecode.Groups("Num2Cat")
+                                                          f.tabNum2Cat.SelectedTab = f.tbpNum2CatBinning
+                                                          f.txtNum2CatNumberOfBins.Text = "2"
+                                                          Raise(f.txtNum2CatNumberOfBins, "OnLeave")
+                                                          f.rdbNum2CatEqualOnCount.Checked = True
+                                                          f.cmdOK.PerformClick()
+                                                      End Sub)
+                  Click(book2, "mnuDataRecode")
+                  Assert.Equal(New Object() {"[1 ; 3[", "[1 ; 3[", "[3 ; 4]", "[3 ; 4]"}, ColumnValues(sv2, 1))
+                  ' Fuzzy scores: a blank cell stays blank and the other rows are scored.
+                  Dim book3 As frmBook = NewBook({"b"}, {Nothing}, {"a"})
+                  Dim sv3 As SheetView = book3.vspBook.ActiveSheet
+                  sv3.Columns(0).Label = "c"
+                  ProgramFixture.Answer(Of frmRecode)(Sub(f)
+                                                          Raise(f, "OnActivated")
+                                                          f.lstVariable.SetItemChecked(0, True)
+                                                          f.lstVariable.SelectedIndex = 0
+                                                          f.exbRecode.SelectedGroup = f.exbRecode.Groups("Cat2Num")
+                                                          f.tabCat2Num.SelectedTab = f.tbpCat2NumFuzzy
+                                                          f.cmdOK.PerformClick()
+                                                          ' A recode that fails leaves the dialog open.
+                                                          If f.Visible Then f.Close()
+                                                      End Sub)
+                  Click(book3, "mnuDataRecode")
+                  Assert.Equal(New Object() {1.0, Nothing, 0.0}, ColumnValues(sv3, 1))
               End Sub)
     End Sub
 
