@@ -50,11 +50,13 @@ Partial Public Class frmMultivariateSCA
         Dim IndexRowS As ArrayList
 
         Dim Nf As Integer
+        Dim SuspendedBook As frmBook = Nothing
 
         Try
             VST.fMainForm.stbMain.Panels.Item("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+            SuspendedBook = CType(VST.fMainForm.ActiveMdiChild, frmBook)
+            SuspendedBook.vspBook.SuspendLayout()
 
             Dim revuP As New RichTextBox
 
@@ -954,6 +956,7 @@ JumpForReport:
             Me.DialogResult = DialogResult.Cancel
 
         Finally
+            If SuspendedBook IsNot Nothing Then SuspendedBook.vspBook.ResumeLayout()
             Me.Close()
         End Try
 
