@@ -95,6 +95,9 @@ Public Class frmCustomFileOption : Inherits System.Windows.Forms.Form
         Else
             tabOptions.TabPages.Remove(tbpSheet)
         End If
+        If TypeOf VST.fMainForm.ActiveMdiChild Is frmBook Then
+            CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.ResumeLayout()
+        End If
     End Sub
 
     Private Sub lstSheet_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSheet.DoubleClick
