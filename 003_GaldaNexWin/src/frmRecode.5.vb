@@ -417,6 +417,7 @@ Partial Public Class frmRecode
         recodeData = CType(CType(lstVariable.SelectedItem, Variable).DataObject, CodeData)
         If tabNum2Cat.SelectedTab Is tbpNum2CatCutPoint Then
             recodeData.RecodeType = CodingMethod.Num2CatCutPoint
+            FillNum2CatCutPoint(recodeData.Data)
             txtNum2CatCutPoint.Focus()
         ElseIf tabNum2Cat.SelectedTab Is tbpNum2CatBinning Then
             recodeData.RecodeType = CodingMethod.Num2CatBinning
@@ -426,6 +427,7 @@ Partial Public Class frmRecode
             txtNum2CatNumberOfBins.Focus()
         ElseIf tabNum2Cat.SelectedTab Is tbpNum2CatUniqueValues Then
             recodeData.RecodeType = CodingMethod.Num2CatUniqueValues
+            FillNum2CatUniqueValues(recodeData.Data)
             rdbNum2CatAutomatic.Checked = (recodeData.UniqueValueType = UniqueValueMethod.Automatic)
             rdbNum2CatManual.Checked = (recodeData.UniqueValueType = UniqueValueMethod.Manual)
         End If
