@@ -219,10 +219,9 @@ Partial Public Class frmRecode
                 With Data.Cat2NumFuzzyValues
                     .Clear()
                     ' Scores are spaced evenly from 0 to 1 in the order of Levels. For example, 3
-                    ' levels score 0, 0.5 and 1. With a single level, 0 / 0 is Double division and
-                    ' gives NaN rather than raising an error.
+                    ' levels score 0, 0.5 and 1. A single level scores 0, like the first level of any list.
                     For i = 0 To j - 1
-                        .Add(New XDataCoding.FuzzyValue(i / (j - 1), s(i)))
+                        .Add(New XDataCoding.FuzzyValue(i / Math.Max(j - 1, 1), s(i)))
                     Next
                 End With
             Catch ex As Exception
