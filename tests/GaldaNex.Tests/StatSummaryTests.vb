@@ -399,6 +399,26 @@ Public Class StatSummaryTests
         Assert.Contains("1" & vbTab & "2" & vbTab & "-3.0000" & vbTab & "1.1055" & vbTab & "3.8376" & vbTab & "-5.5009" & vbTab & "-0.4991", rpt)
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.5, 6.5, 8}, Enumerable.Range(0, 3).Select(Function(i) CDbl(bars.Y(i))).ToArray)
+        ' A fourth level whose only row has no response is an empty group: the same table, with
+        ' the empty group left out of the charts.
+        rpt = RunJob(Of frmANOVAOneWay)("mnuStatANOVAOneWay", {"Y", "G"},
+            {New Object() {2, 4, 4, 4, 5, 5, 7, 9, 6, 8, 8, 10, Nothing}, New Object() {1, 1, 1, 1, 2, 2, 2, 2, 3, 3, 3, 3, 4}},
+            Sub(f)
+                f.exbData.Groups("egpFactor").Selected = True
+                Pick(f.lstVariable, f.cmdInsertResponse, "Y")
+                Pick(f.lstVariable, f.cmdInsertFactor, "G")
+                f.cboDigitsAfterDecimal.SelectedIndex = 5
+                f.chkIrrelevant.Checked = True
+                f.chkBarChart.Checked = True
+                f.chkErrorBar.Checked = True
+                f.cboMeanOption.SelectedIndex = 1
+                f.chkBoxplot.Checked = True
+                f.cmdOK.PerformClick()
+            End Sub, shown)
+        Assert.Equal({2, 42, 21, 8.5909, 0.0082}, Enumerable.Range(0, 5).Select(Function(i) Value(rpt, "Between groups", i)).ToArray)
+        Assert.Equal({9, 22, 2.4444}, Enumerable.Range(0, 3).Select(Function(i) Value(rpt, "Within groups", i)).ToArray)
+        Assert.Equal({11, 64}, {Value(rpt, "Total"), Value(rpt, "Total", 1)})
+        Assert.Equal(3, shown.OfType(Of frmChart).Count)
     End Sub
 
     <Fact>
