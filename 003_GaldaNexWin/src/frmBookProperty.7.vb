@@ -72,9 +72,9 @@ Partial Public Class frmBookProperty
                     InputMap_Editing = vspCurrent.GetInputMap(InputMapMode.WhenFocused)
                     InputMap_Editing.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousColumn)
                 Case 7
-                    InputMap.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousColumnFirstRow)
+                    InputMap.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousColumnWrap)
                     InputMap_Editing = vspCurrent.GetInputMap(InputMapMode.WhenFocused)
-                    InputMap_Editing.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousColumnFirstRow)
+                    InputMap_Editing.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousColumnWrap)
                 Case 8
                     InputMap.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), SpreadActions.MoveToPreviousRow)
                     InputMap_Editing = vspCurrent.GetInputMap(InputMapMode.WhenFocused)
