@@ -166,10 +166,11 @@ Partial Public Class frmNonParamSign
             ' A drop onto the list the drag started from does nothing.
             If sender Is m_Source Then Exit Sub
             If sender Is lstVariable Then
-                ' Any column type can go back to the source list. Target lists accept only numeric
-                ' columns and show the select.numeric message otherwise. The last argument is True
-                ' only for lstFactor.
+                ' Any column type can go back to the source list or go to lstFactor. Other target
+                ' lists accept only numeric columns and show the select.numeric message otherwise.
                 STAT.ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", False)
+            ElseIf sender Is lstFactor Then
+                STAT.ColumnMove(m_Source, CType(sender, ListBox), STAT.ColumnType.All, "", True)
             Else
                 Call STAT.ColumnMove(m_Source, CType(sender, ListBox), m_NumericType, mainres.GetString("select.numeric"), sender Is lstFactor)
             End If
