@@ -1,5 +1,5 @@
 ''' <summary>
-''' The licence of this copy, shown modal from Help > Licence (frmMain.6.vb) and from the About box:
+''' The licence of this copy, shown modal from Help > Licence (frmMain.ToolClick.vb) and from the About box:
 ''' a read-only text and OK. The program ships no licence agreement, so the text states the terms
 ''' the registration library enforces.
 ''' </summary>

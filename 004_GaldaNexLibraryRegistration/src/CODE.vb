@@ -1,5 +1,5 @@
-' The editions and releases a GaldaNex licence is issued for (callers: VST.vb, frmMain.6.vb,
-' frmMain.8.vb, frmRegister.vb).
+' The editions and releases a GaldaNex licence is issued for (callers: VST.vb, frmMain.ToolClick.vb,
+' frmMain.FormEvents.vb, frmRegister.vb).
 Namespace CODE
 
     Public Enum VSTEdition

@@ -1,6 +1,6 @@
 ' Stands in for ComponentOne C1Chart (namespace C1.Win.C1Chart): the chart's object model
 ' (enums, chart groups, chart data, series, axes, titles, legend, styles) as the program uses it.
-' Written from the program's calls (ChartTools.vb, frmChartWizard*.vb, frmMain.4.vb, the
+' Written from the program's calls (ChartTools.vb, frmChartWizard*.vb, frmMain.Documents.vb, the
 ' multivariate dialogs' setupChart). Drawing is in C1Chart.Render.vb, saving in C1Chart.Xml.vb.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
