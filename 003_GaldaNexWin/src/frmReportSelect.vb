@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-' Report chooser (frmBook.5.vb Information): lists the open reports and a "new report" entry
+' Report chooser (frmBook.SheetHelpers.vb Information): lists the open reports and a "new report" entry
 ' (STAT.GetListReport); after OK, Report is the chosen report, or a new hidden one for that entry.
 
 Public Class frmReportSelect

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-' Rename-sheet dialog (sheet-tab double-click in frmBook.3.vb, Format > Sheet > Rename): edits the
+' Rename-sheet dialog (sheet-tab double-click in frmBook.GridAndFormEvents.vb, Format > Sheet > Rename): edits the
 ' name of SheetView in Book (by default the active sheet of the active data book), refusing an
 ' empty or duplicate name, and updates the sheet's session tree node.
 

@@ -28,7 +28,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         DisplayCheckmark = 0
         DisplayToolImage = 1
     End Enum
-    ''' <summary>17 and 22 are used by number (frmBook.5) around code that sets Checked and Text:
+    ''' <summary>17 and 22 are used by number (frmBook.SheetHelpers) around code that sets Checked and Text:
     ''' here 17 = ToolClick (raised when Checked changes) and 22 = ToolValueChanged.</summary>
     Public Enum ToolbarEventIds
         AfterToolActivate = 1
