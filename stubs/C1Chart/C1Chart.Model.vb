@@ -19,7 +19,7 @@ Namespace C1.Win.C1Chart
         ValueLabels = 1
     End Enum
 
-    ' 4, 7 and 9 are used by number (frmMultivariatePCA.6.vb:545-555).
+    ' 4, 7 and 9 are used by number (frmMultivariatePCA.EventsAndOutput.vb:545-555).
     Public Enum BorderStyleEnum
         None = 0
         Solid = 1
@@ -50,7 +50,7 @@ Namespace C1.Win.C1Chart
         Candle = 9
     End Enum
 
-    ' 1 is used by number (frmMultivariatePCA.6.vb:553).
+    ' 1 is used by number (frmMultivariatePCA.EventsAndOutput.vb:553).
     Public Enum CompassEnum
         West = 0
         North = 1
