@@ -1,4 +1,0 @@
-Partial Class frmNonParamRhoS
-	Inherits System.Windows.Forms.Form
-	
-End Class
