@@ -70,7 +70,7 @@ Public Class MultivariateChartTests
         Dim book As frmBook = Nothing
         P.Run(Sub()
                   ' x = 1..4, y = 2,1,4,3: r = 3/5, so the correlation matrix has eigenvalues
-                  ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis. Issue 59:
+                  ' 1.6 and 0.4; each variable correlates sqrt(0.8) with the first axis.
                   ' z = 2,2,0,8 is supplementary; centred, it is (-1,-1,1,1) + 2 (-1,1,-1,1) + 2 (1,-1,-1,1),
                   ' the axes' row coordinates (signs as for x) and a third orthogonal to both, so it
                   ' correlates 1/3 and 2/3 with the axes.
@@ -97,12 +97,12 @@ Public Class MultivariateChartTests
                   Assert.Contains("    1 | 1.600000 | 0.8000 | 0.8000 |", text)
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", text)
                   Console.WriteLine(text)
-                  ' Issue 59: z's coordinates (x 1000, its line in the supplementary columns table) are
+                  ' z's coordinates (x 1000, its line in the supplementary columns table) are
                   ' 333 and 667 with the signs of x's.
                   Dim coords As Func(Of Integer, Integer()) = Function(c) text.Split(ChrW(10)).Last(Function(l) l.Contains("|" & book.vspBook.ActiveSheet.Columns(c).Label.PadRight(8) & "|")).Split("|"c).Skip(3).Take(2).Select(Function(b) CInt(b.Substring(0, 7))).ToArray
                   Dim z As Integer() = {333 * Math.Sign(coords(0)(0)), 667 * Math.Sign(coords(0)(1))}
                   Assert.Equal(z, coords(2))
-                  ' Headings (issue 49): between the eigenvalue table's two rules, its column header
+                  ' Headings: between the eigenvalue table's two rules, its column header
                   ' line with each "|" under the rule's "*"; the eigenvector table headed
                   ' "Eigenvectors" (form feed, heading, blank line, rule, "Variable |" line).
                   Dim lines As String() = text.Split(ChrW(10))
@@ -111,7 +111,7 @@ Public Class MultivariateChartTests
                   Assert.Equal(lines(rule).Substring(0, 36) & ChrW(12) & "Eigenvectors",
                                String.Concat(lines(rule + 1).Take(36).Select(Function(c) If(c = "|"c, "*"c, "-"c))) &
                                lines(vector - 3))
-                  ' Issue 55: each "Axis n" of the eigenvector header, and each "n#F COR CTR" of the
+                  ' Each "Axis n" of the eigenvector header, and each "n#F COR CTR" of the
                   ' Rows and Columns profile headers, stands in its own axis block of the rule above
                   ' (between its "*"); each "|" of a profile header stands under a "*". The same for
                   ' the supplementary headers, which take their own first part before the same rest.
@@ -156,7 +156,7 @@ Public Class MultivariateChartTests
                   For Each s As C1.Win.C1Chart.ChartDataSeries In chart.chtChart.ChartGroups(0).ChartData.SeriesList
                       Console.WriteLine(s.Label & " " & s.X.Length & " " & s.X(0).ToString & " / " & s.Y(0).ToString)
                   Next
-                  ' Issue 59: z is drawn, last, as the supplementary column point.
+                  ' z is drawn, last, as the supplementary column point.
                   Dim zs As C1.Win.C1Chart.ChartDataSeries = chart.chtChart.ChartGroups(0).ChartData.SeriesList.Cast(Of C1.Win.C1Chart.ChartDataSeries).Last
                   Assert.Equal(book.vspBook.ActiveSheet.Columns(2).Label & " 1 " & z(0) & " " & z(1), zs.Label & " " & zs.X.Length & " " & CInt(1000 * zs.X(0)) & " " & CInt(1000 * zs.Y(0)))
                   ' The plot is a chart document like any other: saved, closed, opened again.
@@ -174,7 +174,7 @@ Public Class MultivariateChartTests
                       Assert.Equal(Math.Sqrt(0.2), Math.Abs(CDbl(.GetValue(1, 1))), 6)
                   End With
               End Sub)
-        ' Issue 58: run again into a new report, a line typed there made bold (Home, Shift+End, Bold),
+        ' Run again into a new report, a line typed there made bold (Home, Shift+End, Bold),
         ' then End, Return: no exception (the report still paints), the keys typed next arrive on a
         ' new line, and the line stays bold.
         Dim analysis As frmReport = Nothing, bold As StateButtonTool = Nothing, at As Point, errors As Integer
