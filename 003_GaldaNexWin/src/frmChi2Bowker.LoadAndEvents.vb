@@ -10,7 +10,7 @@ Imports GaldaNex.DBUtils
 Partial Public Class frmChi2Bowker
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmCChi2Bowker_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmChi2Bowker_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Without a valid license the test cannot be run, though the dialog can still be set up.
         cmdOK.Enabled = Not VST.CurrentLicense.Expired
 

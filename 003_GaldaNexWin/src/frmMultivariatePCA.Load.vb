@@ -12,7 +12,7 @@ Partial Public Class frmMultivariatePCA
 
 #Region "Form Events"
 
-    Private Sub frmMultivariateMCA_Load(ByVal sender As System.Object, _
+    Private Sub frmMultivariatePCA_Load(ByVal sender As System.Object, _
             ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Built outside the Try, so an exception here does not reach SetMessage.

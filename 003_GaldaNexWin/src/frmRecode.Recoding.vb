@@ -1,7 +1,7 @@
 Imports GaldaNex.Win.XDataCoding
 Partial Public Class frmRecode
     Inherits System.Windows.Forms.Form
-    Private Sub frmCode_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmRecode_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Cursor.Current = System.Windows.Forms.Cursors.Default
         ' Activated fires each time the form regains focus. m_Loading limits the first-selection
         ' setup to the first activation.
@@ -16,7 +16,7 @@ Partial Public Class frmRecode
         End If
         m_Loading = False
     End Sub
-    Private Sub frmCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRecode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Col As FarPoint.Win.Spread.Column, vObject As Object
         Dim ex As Exception
 
