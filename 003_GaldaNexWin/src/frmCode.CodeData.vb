@@ -63,7 +63,7 @@ Partial Public Class frmCode
             End Set
         End Property
 
-        Public Property Cat2NumBooleActivated() As Boolean
+        Public Property Cat2NumBooleanActivated() As Boolean
             Get
                 Return m_Cat2NumBooleActivated
             End Get

@@ -317,8 +317,8 @@ Partial Public Class frmCode
 		With Data
 			' Defaults are generated only the first time, so edits survive switching between
 			' variables or modes.
-			If Not .Cat2NumBooleActivated Then InitializeCat2NumBooleanNames(Data)
-			.Cat2NumBooleActivated = True
+			If Not .Cat2NumBooleanActivated Then InitializeCat2NumBooleanNames(Data)
+			.Cat2NumBooleanActivated = True
 			lstCat2NumBoolean.Items.Clear()
 			Dim Value As String
 			For Each Value In .Cat2NumBooleanValues

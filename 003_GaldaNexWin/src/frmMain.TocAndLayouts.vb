@@ -109,7 +109,7 @@ Partial Public Class frmMain
             Return TOCActivate(NextNode)
         End If
     End Function
-    Private Function TOCPreviuosNode() As Boolean
+    Private Function TOCPreviousNode() As Boolean
         Dim Node As UltraTreeNode = treTOC.ActiveNode
 
         If Node Is Nothing Then

@@ -438,7 +438,7 @@ Partial Public Class frmMain
                     Case "mnuHelpWebHome"
                         OpenAddress("http://www.product.example/")
                     Case "mnuWebTOCPrev"
-                        TOCPreviuosNode()
+                        TOCPreviousNode()
                     Case "mnuWebTOCNext"
                         TOCNextNode()
                     Case "mnuWebTOCSynchro"

@@ -104,7 +104,7 @@ Partial Public Class frmMultivariateMCA
 
             ' The scratch sheet holds a copy of each selected column at its position in Vars (GetClip
             ' gives the values as the Low Memory Usage option shows them). With categories,
-            ' AddDisjuntiveData then appends one 0/1 column per level of each variable; with a
+            ' AddDisjunctiveData then appends one 0/1 column per level of each variable; with a
             ' disjunctive table the copies themselves are the columns.
             Dim MySheet As New SheetView
             MySheet.RowCount = nLig
@@ -121,7 +121,7 @@ Partial Public Class frmMultivariateMCA
                     ColIndex.Add(j) : ColVar.Add(j) : ColName.Add(vrb.ColumnLabel)
                 Else
                     Dim Start As Integer = MySheet.NonEmptyColumnCount
-                    AddDisjuntiveData(vrb, MySheet)
+                    AddDisjunctiveData(vrb, MySheet)
                     For k = 0 To vrb.Levels.Length - 1
                         ColIndex.Add(Start + k) : ColVar.Add(j) : ColName.Add(vrb.ColumnLabel & "_" & vrb.Levels(k))
                     Next

@@ -662,7 +662,7 @@ Partial Public Class frmMultivariateMCA
     ''' Expands a categorical variable into one indicator column per level, appended after the last
     ''' non-empty column of tSheet.
     ''' </summary>
-    Private Function AddDisjuntiveData(ByVal Variable As Variable, ByVal tSheet As SheetView) As Boolean
+    Private Function AddDisjunctiveData(ByVal Variable As Variable, ByVal tSheet As SheetView) As Boolean
         Dim ColRef, numCol As Integer
         Dim I, nR As Integer
 

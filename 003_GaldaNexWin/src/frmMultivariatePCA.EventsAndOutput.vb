@@ -726,7 +726,7 @@ Partial Public Class frmMultivariatePCA
     ''' tSheet. Values are read from Variable.Parent.owner at ColumnIndex for each non-empty row of
     ''' tSheet.
     ''' </summary>
-    Private Function AddDisjuntiveData(ByVal Variable As Variable, ByVal tSheet As SheetView) As Boolean
+    Private Function AddDisjunctiveData(ByVal Variable As Variable, ByVal tSheet As SheetView) As Boolean
         Dim i As Integer = Variable.ColumnIndex : Dim tSheet2 As SheetView
         Dim iRow, iCol, tCol As Integer
         Dim tLevels() As String = Variable.Levels : Dim eCol As Integer = tLevels.Length

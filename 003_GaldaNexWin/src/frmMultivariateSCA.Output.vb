@@ -412,7 +412,7 @@ Partial Public Class frmMultivariateSCA
     ''' supplementary columns. The list needs at least four items. Returns False when neither rows
     ''' nor columns are selected.
     ''' </summary>
-    Private Function ResolvelotAsymRow() As Boolean
+    Private Function ResolvePlotAsymRow() As Boolean
         With m_PlotAsymRowCheckedListBox
             If .GetItemChecked(0) AndAlso .GetItemChecked(2) Then
                 m_IPlot = STAT.SelectPoint.All
@@ -438,7 +438,7 @@ Partial Public Class frmMultivariateSCA
     End Function
 
     ''' <summary>
-    ''' Same mapping as ResolvelotAsymRow, applied to the list passed in.
+    ''' Same mapping as ResolvePlotAsymRow, applied to the list passed in.
     ''' </summary>
     Private Function ResolvePlotSym(ByVal lstCheckedListBox As CheckedListBox) As Boolean
         With lstCheckedListBox

@@ -46,7 +46,7 @@ Partial Public Class frmRecode
                 m_Num2CatPointsActivated = Value
             End Set
         End Property
-        Public Property Cat2NumBooleActivated() As Boolean
+        Public Property Cat2NumBooleanActivated() As Boolean
             Get
                 Return m_Cat2NumBooleActivated
             End Get

@@ -607,8 +607,8 @@ Partial Public Class frmRecode
     Private Function FillCat2NumBoolean(ByRef Data As CodeData) As Boolean
 
         With Data
-            If Not .Cat2NumBooleActivated Then InitializeCat2NumBooleanNames(Data)
-            .Cat2NumBooleActivated = True
+            If Not .Cat2NumBooleanActivated Then InitializeCat2NumBooleanNames(Data)
+            .Cat2NumBooleanActivated = True
             lstCat2NumBoolean.Items.Clear()
             txtCat2NumBoolean.Text = ""
             Dim str As String
