@@ -21,7 +21,7 @@ Partial Public Class frmBook
 #Region "Private Variable"
 #End Region
 
-#Region " TlstlbCtl ToolValue Changed Event and KeyPress Event "
+#Region " tlbChildManager ToolValue Changed Event and KeyPress Event "
     'tlbChildManager
     'Choose "Tab Color","Font Color","Background Color"from ToolValueChanged Event
     Private Sub tlbChildManager_ToolValueChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles tlbChildManager.ToolValueChanged
