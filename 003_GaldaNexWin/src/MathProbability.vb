@@ -76,8 +76,7 @@ Public Class MathProbability
 
         ' Example: df = 10 and z = 1.96 give a = 2.0084, a²/df = 0.4034, and sqrt(10 × 0.4969)
         ' ≈ 2.229. The square root never returns a negative value.
-        Dim d As Double = [Math].Sqrt((c * ([Math].Exp(a * a / c) - 1)))
-        Return d
+        Return [Math].Sqrt((c * ([Math].Exp(a * a / c) - 1)))
 
     End Function
 

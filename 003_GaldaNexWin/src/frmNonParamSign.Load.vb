@@ -76,7 +76,7 @@ Partial Public Class frmNonParamSign
             End With
             ' Removes every "*" from the book window's caption, so "Book1*" gives a title ending
             ' in " - Book1".
-            txtTitle.Text = Me.Text & " - " & VST.fMainForm.ActiveMdiChild.Text.Replace(CStr("*"), CStr(""))
+            txtTitle.Text = Me.Text & " - " & VST.fMainForm.ActiveMdiChild.Text.Replace("*", "")
 
             With lstVariable
                 If .Items.Count > 0 Then .SetSelected(0, True)

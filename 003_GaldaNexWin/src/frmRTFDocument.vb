@@ -109,8 +109,7 @@ Public Class frmRTFDocument
         Dim cmbFonts As Infragistics.Win.UltraWinToolbars.FontListTool
         cmbFonts = CType(RTFUltraToolbarsManager.Tools("Font"), Infragistics.Win.UltraWinToolbars.FontListTool)
         Dim txtbox As Infragistics.Win.UltraWinToolbars.ComboBoxTool = CType(RTFUltraToolbarsManager.Tools("Font Size"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
-        Dim lfont As Font = New Font(cmbFonts.Text, CType(txtbox.Text, Single), style)
-        Return lfont
+        Return New Font(cmbFonts.Text, CType(txtbox.Text, Single), style)
     End Function
     Private Sub RTFUltraToolbarsManager_ToolValueChanged(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles RTFUltraToolbarsManager.ToolValueChanged
         Select Case e.Tool.Key

@@ -973,7 +973,7 @@ Partial Public Class frmRegressionCurve
                     rtfResult.SelectionLength = Len(rtfResult.Rtf)
                     ' 567 twips make a centimetre, so dividing by 10 treats LeftMargin as
                     ' millimetres; 20 gives 1134 twips, applied on both sides.
-                    Dim Twips As Short = CShort(CDbl(567) * Report.LeftMargin / 10)
+                    Dim Twips As Short = CShort(567 * Report.LeftMargin / 10)
                     rtfResult.SelectionIndent = Twips
                     rtfResult.SelectionRightIndent = Twips
 
