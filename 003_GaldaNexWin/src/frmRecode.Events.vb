@@ -335,15 +335,14 @@ Partial Public Class frmRecode
 
     End Sub
 
-    Private Sub cmdOld2NewAddValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOld2NewAddValue.Click
+    ''' <summary>
+    ''' Reads the old-to-new editor into a rule for Add and Change. A rule the editor cannot make
+    ''' gives Nothing, after its message where there is one.
+    ''' </summary>
+    Private Function EditorOld2NewValue() As XDataCoding.Old2NewValue
         Dim str1 As String, str2 As String, str3 As String
-        Dim str As CodeData
         Dim str4 As Boolean
         Dim str5 As Boolean
-        Dim lstActive As ListBox
-        Dim objitem As XDataCoding.Old2NewValue
-
-        If lstVariable.SelectedIndex = -1 Then Exit Sub
 
         str1 = txtOld2NewNewValue.Text.Trim
         str2 = txtOld2NewOldValueLower.Text.Trim
@@ -351,7 +350,7 @@ Partial Public Class frmRecode
         str4 = CType(lstVariable.SelectedItem, Variable).IsNumeric
         str5 = txtOld2NewOldValueUpper.Visible
 
-        If str1 = "" Then Exit Sub
+        If str1 = "" Then Return Nothing
 
         ' A visible upper box means range mode, and a range is allowed only on a numeric variable.
         ' In single-value mode the lower box holds the old value and must not be empty.
@@ -359,7 +358,7 @@ Partial Public Class frmRecode
             If Not str4 Then
                 MsgBox(mainres.GetString("select.numeric"), MsgBoxStyle.Information)
                 lstVariable.Focus()
-                Exit Sub
+                Return Nothing
             End If
             ' Bounds are compared with Val, so "9" to "10" is accepted even though the strings
             ' sort the other way. Either bound may be empty, and the order is checked only when
@@ -367,7 +366,7 @@ Partial Public Class frmRecode
             If str2 <> "" And str3 <> "" And Val(str2) > Val(str3) Then
                 MsgBox(localres.GetString("coding.singlevalue.lower<upper"), MsgBoxStyle.Information)
                 txtOld2NewOldValueLower.Focus()
-                Exit Sub
+                Return Nothing
             End If
             ' Val reads only the leading numeric part, so "3.50" is stored as "3.5" and "12abc" as
             ' "12".
@@ -377,12 +376,23 @@ Partial Public Class frmRecode
             If str2 = "" Then
                 MsgBox(mainres.GetString("value.missing"), MsgBoxStyle.Information)
                 txtOld2NewOldValueLower.Focus()
-                Exit Sub
+                Return Nothing
             End If
         End If
 
+        Return New XDataCoding.Old2NewValue(str2, str3, str1, CType(CType(lstVariable.SelectedItem, Variable).DataObject, CodeData).Variable.CellType, str5)
+    End Function
+
+    Private Sub cmdOld2NewAddValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOld2NewAddValue.Click
+        Dim str As CodeData
+        Dim lstActive As ListBox
+        Dim objitem As XDataCoding.Old2NewValue
+
+        If lstVariable.SelectedIndex = -1 Then Exit Sub
+
+        objitem = EditorOld2NewValue()
+        If objitem Is Nothing Then Exit Sub
         str = CType(lstVariable.SelectedItem, Variable).DataObject
-        objitem = New XDataCoding.Old2NewValue(str2, str3, str1, str.Variable.CellType, str5)
         lstActive = lstOld2New
         ListBoxAddItem(objitem, lstActive, str.Old2NewValues, False, False, False)
         lstOld2New = lstActive
@@ -403,38 +413,12 @@ Partial Public Class frmRecode
 
         If lstOld2New.SelectedIndex = -1 Then Exit Sub
 
-        Dim str1 As String, str2 As String, str3 As String
-        str1 = txtOld2NewNewValue.Text.Trim
-        str2 = txtOld2NewOldValueLower.Text.Trim
-        str3 = txtOld2NewOldValueUpper.Text.Trim
-
-        If str1 = "" Then Exit Sub
-
-        If txtOld2NewOldValueUpper.Visible Then
-            If Not CType(lstVariable.SelectedItem, Variable).IsNumeric Then
-                MsgBox(mainres.GetString("select.numeric"), MsgBoxStyle.Information)
-                lstVariable.Focus()
-                Exit Sub
-            End If
-            If str2 <> "" And str3 <> "" And Val(str2) > Val(str3) Then
-                MsgBox(localres.GetString("coding.singlevalue.lower<upper"), MsgBoxStyle.Information)
-                txtOld2NewOldValueLower.Focus()
-                Exit Sub
-            End If
-            If str2 <> "" Then str2 = Val(str2).ToString
-            If str3 <> "" Then str3 = Val(str3).ToString
-        Else
-            If str2 = "" Then
-                MsgBox(mainres.GetString("value.missing"), MsgBoxStyle.Information)
-                txtOld2NewOldValueLower.Focus()
-                Exit Sub
-            End If
-        End If
+        objitem = EditorOld2NewValue()
+        If objitem Is Nothing Then Exit Sub
 
         str = CType(lstVariable.SelectedItem, Variable).DataObject
 
         With str
-            objitem = New XDataCoding.Old2NewValue(str2, str3, str1, .Variable.CellType, txtOld2NewOldValueUpper.Visible)
             lstActive = lstOld2New
             ListBoxChangeItem(objitem, lstActive, .Old2NewValues, False)
             lstOld2New = lstActive
