@@ -62,7 +62,7 @@ Partial Public Class frmChi2Pearson
 			
 			Cursor.Current = Cursors.WaitCursor
 			VST.fMainForm.stbMain.Panels("cbtStatusMsg").Text = Me.Text.Trim.ToUpper & " running..."
-			CType(VST.fMainForm.ActiveMdiChild, frmBook).vspBook.SuspendLayout()
+			book.vspBook.SuspendLayout()
 			
 			Dim levels() As String, levels_Column() As String, matrix()() As Integer
 			Dim strTitle As String, strTmp As String
