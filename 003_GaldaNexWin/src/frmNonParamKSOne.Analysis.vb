@@ -645,7 +645,7 @@ Partial Public Class frmNonParamKSOne
                     dKSalpha = CriticalValueKSOne(Alpha, iRowLast)
 
                     ' Determine result
-                    iCommand = CBool(dStatKS > dKSalpha)
+                    iCommand = CBool(dStatMax > dKSalpha)
 
                     sFit = sFit & mainres.GetString("test.critical") & vbTab & FormatNumber(dKSalpha, iDigit, oLeading, oNegative, oGroup) & vbCrLf
 

@@ -236,26 +236,33 @@ Public Class StatNonParamTests
         P.Run(Sub()
                   ' Beta(2, 1) has F(x) = x^2: F = .01 .16 .49 .81; D+ = max(i/4 - F) = .34, D- = max(F - (i-1)/4) = .06.
                   Dim book As frmBook = NewBook({0.1, 0.4, 0.7, 0.9})
-                  ProgramFixture.Answer(Of frmNonParamKSOne)(Sub(f)
-                                                                f.cboDigitsAfterDecimal.SelectedIndex = 7
-                                                                f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
-                                                                Take(f.lstVariable, f.cmdInsertData)
-                                                                f.cboDistribution.SelectedIndex = 0
-                                                                ' The parameters are taken as the user leaves each box.
-                                                                f.tabOptions.SelectedTab = f.tbpHypothesis
-                                                                f.txtParam0.Focus()
-                                                                f.txtParam0.Text = "2"
-                                                                f.txtParam1.Focus()
-                                                                f.txtParam1.Text = "1"
-                                                                f.cmdOK.Focus()
-                                                                f.cmdOK.PerformClick()
-                                                            End Sub)
+                  Dim answer As Action(Of frmNonParamKSOne) = Sub(f)
+                                                                  f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                                  f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                  Take(f.lstVariable, f.cmdInsertData)
+                                                                  f.cboDistribution.SelectedIndex = 0
+                                                                  ' The parameters are taken as the user leaves each box.
+                                                                  f.tabOptions.SelectedTab = f.tbpHypothesis
+                                                                  f.txtParam0.Focus()
+                                                                  f.txtParam0.Text = "2"
+                                                                  f.txtParam1.Focus()
+                                                                  f.txtParam1.Text = "1"
+                                                                  f.cmdOK.Focus()
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub
+                  ProgramFixture.Answer(answer)
                   Dim text As String = Click(book, "mnuStatNonParamKSOne")
                   Assert.Equal(0.34, Value(text, "Max diff +"), 5)
                   Assert.Equal(0.06, Value(text, "Max diff -"), 5)
                   Assert.Equal(0.34, Value(text, "D statistic"), 5)
                   ' The exact two-sided 5% critical value for n = 4.
                   Assert.Equal(0.624, Value(text, "Critical value"), 5)
+                  ' F = .7225 .81 .9025 .9801: D = D- = .7225 > .624, though |i/4 - F| is at most .4725.
+                  book = NewBook({0.85, 0.9, 0.95, 0.99})
+                  ProgramFixture.Answer(answer)
+                  text = Click(book, "mnuStatNonParamKSOne")
+                  Assert.Equal(0.7225, Value(text, "D statistic"), 5)
+                  Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.reject"), text)
               End Sub)
     End Sub
 
