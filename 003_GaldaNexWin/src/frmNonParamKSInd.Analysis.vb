@@ -468,7 +468,7 @@ Partial Public Class frmNonParamKSInd
                             ' So this cell contains a number, so continue and now check
                             ' the identifier...
                             '---------------------------------------------------------
-                            sName = sv.GetValue(ix, iRowIndexY).ToString
+                            sName = Convert.ToString(sv.GetValue(ix, iRowIndexY))
 
                             ' Check if the label correspond to the selected group...
                             '---------------------------------------------------------

@@ -559,7 +559,7 @@ Partial Public Class frmNonParamMW
                                 ' The factor cell's text must equal one of the selected
                                 ' levels; rows with any other level are left out of both
                                 ' samples.
-                                strFactorLabel = CType(shDataSheet.GetValue(nCount, nSample), Object).ToString
+                                strFactorLabel = Convert.ToString(shDataSheet.GetValue(nCount, nSample))
 
                                 ' gruppo dei dati
                                 If strFactorLabel = strGroup(0) Then

@@ -314,7 +314,7 @@ Partial Public Class frmNonParamRhoK
                         Dim objX As Object = oSheet.GetValue(iIndice, xIndex)
                         If IsNumeric(objX) Then
                             dVal = objX
-                            sRow = oSheet.GetValue(iIndice, yIndex).ToString
+                            sRow = Convert.ToString(oSheet.GetValue(iIndice, yIndex))
                             If sRow = sSample(0) Then
                                 Data.SetText(aColIndex(0), 0, dVal)
                                 aColIndex(0) = aColIndex(0) + 1

@@ -356,7 +356,7 @@ Partial Public Class frmNonParamRhoS
                             vntData = SheetXp.GetValue(Row, idxData)
                             If IsNumeric(vntData) Then
                                 dblValue = vntData
-                                strFactorValue = SheetXp.GetValue(Row, col1).ToString
+                                strFactorValue = Convert.ToString(SheetXp.GetValue(Row, col1))
                                 ' The factor cell text must equal the level text exactly.
                                 ' Option Compare Binary makes the match case-sensitive. Rows
                                 ' at any other level are ignored, and non-numeric data rows

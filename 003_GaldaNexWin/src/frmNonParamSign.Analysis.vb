@@ -327,7 +327,7 @@ Partial Public Class frmNonParamSign
                         cValue = cMainSheet.GetValue(i, intSerie)
                         If (IsNumeric(cValue)) Then
                             dblValue1 = CType(cValue, System.Double)
-                            str = cMainSheet.GetValue(i, TableCol).ToString
+                            str = Convert.ToString(cMainSheet.GetValue(i, TableCol))
                             If str = cSample(0) Then
                                 ' In factor mode each level's values are packed from row 0 by
                                 ' their own counter. The k-th value of level 1 is paired with the

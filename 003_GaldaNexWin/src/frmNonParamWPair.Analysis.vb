@@ -354,7 +354,7 @@ Partial Public Class frmNonParamWPair
 						If IsNumeric(vValue1) Then
 
 							dValue1 = CDbl(vValue1)
-							sVariable = bSheet.GetValue(fRow, iCol2).ToString
+							sVariable = Convert.ToString(bSheet.GetValue(fRow, iCol2))
 
 							' In factor mode, pairing is by order of appearance: the k-th numeric
 							' value of the first level is paired with the k-th of the second. Rows

@@ -325,7 +325,7 @@ Partial Public Class frmParamTTestPaired
                         Valuex = SpreadSheet.GetValue(rw, ind1)
                         If IsNumeric(Valuex) Then
                             ValueY1 = CDbl(Valuex)
-                            SampleCol = SpreadSheet.GetValue(rw, ind2).ToString
+                            SampleCol = Convert.ToString(SpreadSheet.GetValue(rw, ind2))
                             If SampleCol = SampleName(0) Then
                                 ' Values are packed from row 0 per group in order of
                                 ' appearance, so pairing is by position: the k-th value of the

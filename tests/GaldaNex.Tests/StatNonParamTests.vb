@@ -300,6 +300,18 @@ Public Class StatNonParamTests
                   Assert.Equal(0.8, Value(text, "Spearman's rho"), 5)
                   Assert.Equal(0.8 * Math.Sqrt(3 / 0.36), Value(text, "t statistic"), 5)
                   Assert.Equal(0.104088, Value(text, "P value"), 5)
+
+                  ' The same pairs by a factor 1, 2; the last value has a blank factor cell and is left out.
+                  book = NewBook({1, 2, 3, 4, 5, 2, 1, 4, 3, 5, 9}, {1, 1, 1, 1, 1, 2, 2, 2, 2, 2})
+                  ProgramFixture.Answer(Of frmNonParamRhoS)(Sub(f)
+                                                               f.cboDigitsAfterDecimal.SelectedIndex = 7
+                                                               f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                               f.exbData.Groups("egpFactor").Selected = True
+                                                               Take(f.lstVariable, f.cmdInsertData)
+                                                               Take(f.lstVariable, f.cmdInsertFactor)
+                                                               f.cmdOK.PerformClick()
+                                                           End Sub)
+                  Assert.Equal(0.8, Value(Click(book, "mnuStatNonParamRhoS"), "Spearman's rho"), 5)
               End Sub)
     End Sub
 
