@@ -77,7 +77,7 @@ Public Class frmSheetTranspose
                 ' Column labels come back tab-separated on one line; tabs become line breaks so
                 ' each label lands in its own row header.
                 .RowHeader.SetClipValue(-1, 0, -1, 1, fromSheetView.ColumnHeader.GetClipValue(0, -1, 1, -1).Replace(vbTab, vbNewLine))
-                .ColumnHeader.SetClipValue(0, -1, 1, -1, fromSheetView.RowHeader.GetClipValue(-1, 0, -1, 1).Replace(vbNewLine, ""))
+                .ColumnHeader.SetClipValue(0, -1, 1, -1, fromSheetView.RowHeader.GetClipValue(-1, 0, -1, 1).Replace(vbNewLine, vbTab))
                 ' One suffix is fetched before the loop, so every clashing label gets the same
                 ' suffix.
                 Dim suf As String = STAT.ColumnGetFreeSuffixe(tmpSheet)

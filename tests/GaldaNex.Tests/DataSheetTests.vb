@@ -440,11 +440,16 @@ Public Class DataSheetTests
     Public Sub SheetTransposeSwapsRowsAndColumns()
         P.Run(Sub()
                   Dim book As frmBook = NewXYBook()
+                  For r As Integer = 0 To 2
+                      book.vspBook.ActiveSheet.Rows(r).Label = "r" & r
+                  Next
                   ProgramFixture.Answer(Of frmSheetTranspose)(Sub(f) f.cmdOK.PerformClick())
                   Click(book, "mnuDataSheetTranspose")
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal({2, 3}, {sv.RowCount, sv.ColumnCount})
                   Assert.Equal({"x", "y"}, {sv.Rows(0).Label, sv.Rows(1).Label})
+                  ' Each row label heads its own column.
+                  Assert.Equal({"r0", "r1", "r2"}, {sv.Columns(0).Label, sv.Columns(1).Label, sv.Columns(2).Label})
                   Assert.Equal(New Object() {1.0, 4.0}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {3.0, 6.0}, ColumnValues(sv, 2))
               End Sub)
