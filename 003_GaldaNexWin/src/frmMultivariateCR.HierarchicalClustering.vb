@@ -83,13 +83,13 @@ Partial Public Class frmMultivariateCR
                         Next
                     Next ip
 
-                Case Clustering.LinkageMethod.Centroïd, Clustering.LinkageMethod.Average, Clustering.LinkageMethod.Nearest, Clustering.LinkageMethod.Complete
+                Case Clustering.LinkageMethod.Average, Clustering.LinkageMethod.Nearest, Clustering.LinkageMethod.Complete
                     For ip = 2 To ni
                         For jp = 1 To ip - 1
                             aux = jp + (ip - 1) * (ip - 2) / 2
                             FileGet(m_fnDist, dmin, aux)
                             ' The stored values are taken as squared distances, and these methods
-                            ' work on the plain distance.
+                            ' work on the plain distance (centroid, like Ward, keeps the squares).
                             dmin = Math.Sqrt(dmin)
                             FilePut(m_fnDist, dmin, aux)
                         Next

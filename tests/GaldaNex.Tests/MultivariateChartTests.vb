@@ -492,6 +492,20 @@ Public Class MultivariateChartTests
                       Assert.Equal(id(0), id(2))
                       Assert.Equal({1, 2}, id.Distinct.OrderBy(Function(i) i).ToArray)
                   End With
+                  ' Centroid linkage on the stored squared distances: 0, 1, 3 standardised are
+                  ' 3(a-b)²/14 apart, so 0 and 1 merge at 3/14 and 3 joins their centre at 2.5² * 3/14.
+                  Dim line As frmBook = NewBook({New Object() {0}, New Object() {1}, New Object() {3}})
+                  ProgramFixture.Answer(Of frmMultivariateCR)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdData)
+                          f.rdbMeasureEuclid.Checked = True
+                          f.rdbMethodCentroïd.Checked = True
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(line, "mnuStatMultivariateCR")
+                  Assert.Contains("|     4 |       214 |", ReportText())
+                  Assert.Contains("|     5 |      1339 |", ReportText())
               End Sub)
     End Sub
 
