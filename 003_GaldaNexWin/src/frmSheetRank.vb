@@ -95,6 +95,8 @@ Partial Public Class frmSheetRank
                 ' c1 is read after Add so it matches the column index as it is after the call.
                 toColumn.Add()
                 c1 = toColumn.Index
+                ' On the source's sheet the insert shifts a source at or after c1 one place right.
+                If toSheet Is fromSheet AndAlso fromColumn.Index >= c1 Then fromColumn = fromSheet.Columns(fromColumn.Index + 1)
             End If
 
             tempSheet.RowCount = fromSheet.NonEmptyRowCount

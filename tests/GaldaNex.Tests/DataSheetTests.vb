@@ -483,6 +483,14 @@ Public Class DataSheetTests
                   Click(book, "mnuDataRank")
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   Assert.Equal(New Object() {4.0, 1.0, 3.0, 1.0}, ColumnValues(sv, 1))
+                  ' The source column itself as destination: the new column goes before it and gets its ranks.
+                  ProgramFixture.Answer(Of frmSheetRank)(Sub(f)
+                                                             f.cboToColumn.SelectedIndex = 0
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Click(book, "mnuDataRank")
+                  Assert.Equal(New Object() {4.0, 1.0, 3.0, 1.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {30.0, 10.0, 20.0, 10.0}, ColumnValues(sv, 1))
               End Sub)
     End Sub
 
