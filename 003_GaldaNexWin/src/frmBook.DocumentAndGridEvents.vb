@@ -47,7 +47,7 @@ Partial Public Class frmBook
             If .ShowDialog() = DialogResult.OK Then
                 Select Case Save(.FileName, , lBook, True)
                     Case VSTResult.OK
-                        lBook.FileName = Me.FileName
+                        lBook.FileName = .FileName
                         Return True
                     Case VSTResult.BadExtension
                         MsgBox(mainres.GetString("save.error.ext"), MsgBoxStyle.Critical)

@@ -107,8 +107,11 @@ Public Class DataBookTests
                   ' A book begun earlier: its creation date is kept, its modified date is the save's.
                   book.Summary.Created = #1/2/2020 3:04:05 AM# : book.Summary.Modified = book.Summary.Created
                   Dim saving As Date = Now.AddSeconds(-1)
+                  ' Saved through another book's window (sender the book): the book takes the name chosen.
+                  Dim other As frmBook = NewBook()
                   AnswerFile(file)
-                  Click(book, "mnuFileSaveAs")
+                  Click(other, "mnuFileSaveAs", book)
+                  Discard(other)
                   Assert.True(IO.File.Exists(file))
                   Assert.Equal(file, book.FileName)
                   book.Close()
