@@ -512,7 +512,7 @@ Public Class frmColumnMoveCopy
             Return False
         End If
 
-        If cboToColumn.SelectedIndex = -1 Then
+        If cboToColumn.SelectedIndex = -1 AndAlso cboToColumn.Items.Count > 0 Then
             MsgBox(VST.mainres.GetString("field.missing"), MsgBoxStyle.Exclamation)
             cboToColumn.Focus()
             Return False

@@ -215,6 +215,17 @@ Public Class DataSheetTests
                   Assert.Equal({"v", "g"}, {sv.Columns(2).Label, sv.Columns(3).Label})
                   Assert.Equal(New Object() {1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 2))
                   Assert.Equal(New Object() {"x", "x", "x", "y", "y", "y"}, ColumnValues(sv, 3))
+                  ' Into a new book, which has no target column to pick: its first column.
+                  book = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  f.cboToDataBook.SelectedIndex = f.cboToDataBook.Items.Count - 1
+                                                                  Pick(f.lstFromColumn, "x", "y")
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnStack")
+                  Dim target As frmBook = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
+                  Assert.NotSame(book, target)
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, ColumnValues(target.vspBook.ActiveSheet, 0))
               End Sub)
     End Sub
 
