@@ -59,6 +59,7 @@ Public Class frmDataBase
         Catch E As Exception
             VST.SetMessage(E)
         Finally
+            l_DBConnection.Close()
             Cursor.Current = Cursors.Default
         End Try
     End Function

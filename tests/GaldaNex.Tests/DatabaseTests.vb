@@ -54,6 +54,12 @@ Public Class DatabaseTests
         Dim table As String = "galdanex_test_" & Guid.NewGuid.ToString("N").Substring(0, 8)
         Using cn As New OdbcConnection(cs)
             cn.Open()
+            ' The server's open connections (PostgreSQL), once those just closed have ended.
+            Dim opened As Func(Of Long) = Function()
+                                              Threading.Thread.Sleep(500)
+                                              Return CLng(New OdbcCommand("SELECT count(*) FROM pg_stat_activity WHERE usename = current_user", cn).ExecuteScalar())
+                                          End Function
+            Dim left As Long
             Using cmd As New OdbcCommand("CREATE TABLE " & table & " (id integer, label varchar(10), x double precision)", cn)
                 cmd.ExecuteNonQuery()
             End Using
@@ -70,6 +76,10 @@ Public Class DatabaseTests
                           ProgramFixture.Answer(Of frmDataBase)(Sub(f)
                                                                     f.txtDataSource.Text = cs
                                                                     f.cmdConnect.PerformClick()
+                                                                    ' Listing the tables again (system tables too) leaves no connection open.
+                                                                    left = opened()
+                                                                    f.chkIncludeSystemTable.Checked = True
+                                                                    left = opened() - left
                                                                     f.lstTables.ClearSelected()
                                                                     f.lstTables.SetSelected(f.lstTables.Items.IndexOf(table), True)
                                                                     f.lstColumn.ClearSelected()
@@ -80,6 +90,7 @@ Public Class DatabaseTests
                           fileMenu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "").StartsWith("Open Database")).PerformClick()
                           Dim book = DirectCast(VST.fMainForm.ActiveMdiChild, frmBook)
                           check(book.vspBook.ActiveSheet)
+                          Assert.Equal(0L, left)
                           book.SetChange(False)
                           book.Close()
                       End Sub)
