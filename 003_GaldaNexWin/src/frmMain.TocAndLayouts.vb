@@ -146,10 +146,10 @@ Partial Public Class frmMain
 
             sr.Close()
             HttpWResp.Close()
-            ' Versions are compared as text, character by character, and only the first line of
-            ' the downloaded file is read. An empty response makes the index fail, and the general
-            ' handler reports it.
-            If Application.ProductVersion < alVersioning(0).ToString Then
+            ' Versions are compared number by number, and only the first line of the downloaded
+            ' file is read. An empty response makes the index fail, and the general handler
+            ' reports it.
+            If New Version(Application.ProductVersion) < New Version(alVersioning(0).ToString) Then
                 Dim MsgTxt As String = VST.mainres.GetString("application.out-of-date.1") & Application.ProductVersion & ControlChars.CrLf
                 MsgTxt &= VST.mainres.GetString("application.out-of-date.2") & alVersioning(0).ToString _
                     & ControlChars.CrLf & ControlChars.CrLf
