@@ -199,7 +199,7 @@ Public Module ChartTools
         Northeast
     End Enum
 
-    Public Function GetChartData(ByRef cht As C1Chart, ByVal SerieLabels() As String, Optional ByRef ValueLabels As C1.Win.C1Chart.ValueLabelsCollection = Nothing) As Single()()
+    Public Function GetChartData(ByRef cht As C1Chart, ByRef SerieLabels() As String, Optional ByRef ValueLabels As C1.Win.C1Chart.ValueLabelsCollection = Nothing) As Single()()
         Dim cData As C1.Win.C1Chart.ChartData = cht.ChartGroups.Group0.ChartData
         Dim cList As C1.Win.C1Chart.ChartDataArray
         Dim Data()() As Single

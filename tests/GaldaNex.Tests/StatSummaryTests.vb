@@ -167,6 +167,10 @@ Public Class StatSummaryTests
         Assert.Equal({7, 100, 100}, {Value(rpt, "Total"), Value(rpt, "Total", 1), Value(rpt, "Total", 2)})
         Dim bars As C1.Win.C1Chart.ChartDataSeries = Assert.Single(shown.OfType(Of frmChart)).chtChart.ChartGroups(0).ChartData.SeriesList(0)
         Assert.Equal({3.0, 2, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) CDbl(bars.Y(i))).ToArray)
+        ' The series labels come back in the array passed for them.
+        Dim cht As C1.Win.C1Chart.C1Chart = Assert.Single(shown.OfType(Of frmChart)).chtChart, labels() As String = Nothing
+        ChartTools.GetChartData(cht, labels)
+        Assert.Equal({bars.Label}, labels)
     End Sub
 
     ''' <summary>Checks exactly the named statistics of a dialog's statistics list.</summary>
