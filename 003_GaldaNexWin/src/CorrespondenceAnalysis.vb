@@ -190,7 +190,7 @@ Public Class CorrespondenceAnalysis
                     For iRow = 0 To nP - 1
                         .SetRowLabel(PrintPoint, 0, SheetView.GetRowLabel(iRow, 0))
                         For iColumn = 0 To .ColumnCount - 1
-                            .SetValue(PrintPoint, iColumn, dIFactor(iRow, iColumn))
+                            .SetValue(PrintPoint, iColumn, dIFactor(iRow, iColumn + 1))
                         Next
                         PrintPoint = PrintPoint + 1
                     Next
@@ -201,7 +201,7 @@ Public Class CorrespondenceAnalysis
                     For iRow = nP To nNBOBS - 1
                         .SetRowLabel(PrintPoint, 0, SheetView.GetRowLabel(iRow, 0))
                         For iColumn = 0 To .ColumnCount - 1
-                            .SetValue(PrintPoint, iColumn, dIFactor(iRow, iColumn))
+                            .SetValue(PrintPoint, iColumn, dIFactor(iRow, iColumn + 1))
                         Next
                         PrintPoint = PrintPoint + 1
                     Next
@@ -211,7 +211,7 @@ Public Class CorrespondenceAnalysis
                     For iRow = 0 To nNT - 1
                         .SetRowLabel(PrintPoint, 0, SheetView.GetColumnLabel(0, iRow))
                         For iColumn = 0 To .ColumnCount - 1
-                            .SetValue(PrintPoint, iColumn, dJFactor(iRow, iColumn))
+                            .SetValue(PrintPoint, iColumn, dJFactor(iRow, iColumn + 1))
                         Next
                         PrintPoint = PrintPoint + 1
                     Next
@@ -222,7 +222,7 @@ Public Class CorrespondenceAnalysis
                     For iRow = nNT To nNBVAR - 1
                         .SetRowLabel(PrintPoint, 0, SheetView.GetColumnLabel(0, iRow))
                         For iColumn = 0 To .ColumnCount - 1
-                            .SetValue(PrintPoint, iColumn, dJFactor(iRow, iColumn))
+                            .SetValue(PrintPoint, iColumn, dJFactor(iRow, iColumn + 1))
                         Next
                         PrintPoint = PrintPoint + 1
                     Next

@@ -317,6 +317,10 @@ Public Class MultivariateChartTests
                       Assert.Equal(0.0, CDbl(.GetValue(2, 0)), 6)
                       Assert.Equal(0.353553, Math.Abs(CDbl(.GetValue(2, 1))), 6)
                   End With
+                  ' The other version's class saves the same axes: F1 is axis 1, not the trivial axis 0.
+                  Dim ca As New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 3, .ColumnCount = 3, .FactorCount = 2, .RowPlotOptions = CorrespondenceAnalysis.SelectPoint.Active}}
+                  Assert.True(ca.Compute(book.vspBook.ActiveSheet), ca.RoutineException?.ToString)
+                  Assert.Equal(0.612372, Math.Abs(CDbl(ca.Factor.GetValue(0, 0))), 6)
               End Sub)
         ' Rows typed 1 make the same table, a row typed 1 with an empty cell is left out, and the
         ' row typed 2 after it has row 1's profile: it is printed, as point 4, at row 1's place.
