@@ -2299,12 +2299,16 @@ Public Module STAT
                 ' Source rows at or below the target were pushed down by the inserted rows.
                 If fromSheetView Is toSheetView AndAlso fromRowIndex >= toRowIndex Then fromRowIndex += RowCount - LastItem : fromRowIndex2 += RowCount - LastItem
             End If
+            ' The header text is read before a Move removes the source rows.
+            Dim RowLabels As String = fromSheetView.RowHeader.GetClipValue(fromRowIndex, 0, RowCount, 1)
 
             If fromSheetView Is toSheetView Then
                 If Effect = DataEffects.Move Then
                     ' The data is moved first and the source rows are removed afterwards.
                     .MoveRange(fromRowIndex, -1, toRowIndex, -1, RowCount, -1, False)
                     .Rows(fromRowIndex, fromRowIndex2).Remove()
+                    ' Removing source rows above the target pulled the moved rows up.
+                    If toRowIndex > fromRowIndex2 Then toRowIndex -= RowCount
                 Else
                     .CopyRange(fromRowIndex, -1, toRowIndex, -1, RowCount, -1, False)
                 End If
@@ -2321,7 +2325,7 @@ Public Module STAT
             End If
 
             ' Row header text is copied after the data, whichever branch ran.
-            .RowHeader.SetClipValue(toRowIndex, 0, RowCount, 1, fromSheetView.RowHeader.GetClipValue(fromRowIndex, 0, RowCount, 1))
+            .RowHeader.SetClipValue(toRowIndex, 0, RowCount, 1, RowLabels)
         End With
 
         UpdateRightPane()

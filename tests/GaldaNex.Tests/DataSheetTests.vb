@@ -277,11 +277,16 @@ Public Class DataSheetTests
         P.Run(Sub()
                   Dim book As frmBook = NewXYBook()
                   Dim sv As SheetView = book.vspBook.ActiveSheet
+                  Dim labels As Func(Of String()) = Function() Enumerable.Range(0, 4).Select(Function(r) sv.Rows(r).Label).ToArray()
+                  sv.Rows(0).Label = "a" : sv.Rows(1).Label = "b" : sv.Rows(2).Label = "c"
                   RowCommand(book, "mnuDataRowMove", "1")
                   Assert.Equal(New Object() {2.0, 3.0, 1.0}, ColumnValues(sv, 0))
+                  ' Row labels go with the moved rows; none lands on the row below them.
+                  Assert.Equal({"b", "c", "a", "4"}, labels())
                   ' Row 3 moved to row 1, then row 3 copied to row 1, inserted above it.
                   RowCommand(book, "mnuDataRowMove", "3", toRow:="1")
                   Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 0))
+                  Assert.Equal({"a", "b", "c", "4"}, labels())
                   RowCommand(book, "mnuDataRowCopy", "3", toRow:="1")
                   Assert.Equal(New Object() {3.0, 1.0, 2.0, 3.0}, ColumnValues(sv, 0))
                   Assert.Equal(New Object() {6.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 1))
