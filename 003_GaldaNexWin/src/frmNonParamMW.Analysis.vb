@@ -668,7 +668,7 @@ Partial Public Class frmNonParamMW
                     '-----------------------------------  ties --------------------------------------------
                     ' 5. dblZ
 
-                    dblW = nAt * nGroupOccurrences * (nAt + nGroupOccurrences + 1) / 12
+                    dblW = CDbl(nAt) * nGroupOccurrences * (nAt + nGroupOccurrences + 1) / 12
 
                     ' dblW now holds n1·n2·(N+1)/12, the variance of the group-0 rank sum
                     ' under the null hypothesis. For n1 = n2 = 2 this is 2·2·5/12 = 1.667. The
@@ -726,7 +726,7 @@ Partial Public Class frmNonParamMW
                         ' Scales the tie sum by n1·n2 / (12·N·(N-1)). Example: n1 = n2 = 2, N
                         ' = 4, one tied pair gives 6·4 / (12·4·3) = 0.1667, so the variance
                         ' drops from 1.667 to 1.5.
-                        dblVarCorr = dblVarCorr * nAt * nGroupOccurrences / (12 * nIndex * (nIndex - 1))
+                        dblVarCorr = dblVarCorr * nAt * nGroupOccurrences / (12 * CDbl(nIndex) * (nIndex - 1))
 
                         dblW -= dblVarCorr
 

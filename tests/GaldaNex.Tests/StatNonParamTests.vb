@@ -191,6 +191,17 @@ Public Class StatNonParamTests
                   Assert.Equal(12.0, Value(text, "W statistic"), 5)
                   Assert.Equal(-8 / Math.Sqrt(20 / 12 * (10 - 24 / 72)), Value(text, "z statistic"), 5)
                   Assert.Contains("Conclusion" & ControlChars.Tab & VST.mainres.GetString("test.hypothesis.alternative.accept"), text)
+
+                  ' Two equal samples of 6700 values, 0 to 9 over and over: n1·n2·(N+1) and 12·N·(N-1) are past the Integer range; z = 0.
+                  Dim same As Double() = Enumerable.Range(0, 6700).Select(Function(i) CDbl(i Mod 10)).ToArray
+                  book = NewBook(same, same)
+                  ProgramFixture.Answer(Of frmNonParamMW)(Sub(f)
+                                                             f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                             Take(f.lstVariable, f.cmdInsertVariable1)
+                                                             Take(f.lstVariable, f.cmdInsertVariable2)
+                                                             f.cmdOK.PerformClick()
+                                                         End Sub)
+                  Assert.Equal(0, Value(Click(book, "mnuStatNonParamMW"), "z statistic"), 5)
               End Sub)
     End Sub
 
