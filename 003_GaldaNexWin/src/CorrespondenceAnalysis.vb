@@ -588,7 +588,7 @@ Public Class CorrespondenceAnalysis
             For i = 0 To nP - 1
                 sPrint = sPrint & m_ColumnHeader.Columns(i).Label.ToString.Trim.PadLeft(nPrec) & "  |" ' Output value
                 For iAxis = 0 To nAxis - 1
-                    sPrint = sPrint & Format(dVector(i, iAxis), "0.000000000;-0.000000000").PadLeft(15) & " |"
+                    sPrint = sPrint & Format(dVector(i, iAxis + 1), "0.000000000;-0.000000000").PadLeft(15) & " |"
                 Next iAxis
                 sPrint = sPrint & vbNewLine
                 nRowReset = nRowReset + 1
@@ -596,7 +596,7 @@ Public Class CorrespondenceAnalysis
                     sPrint = sPrint & Chr(12)
                     sPrint = sPrint & "Variable".PadLeft(nPrec) & " |"
                     For iAxis = 0 To nAxis - 1
-                        sPrint = sPrint & VstResources.mainres.GetString("str109") & String.Format("{0,2} ", iAxis) & "|" ' Output value
+                        sPrint = sPrint & VstResources.mainres.GetString("str109") & (iAxis + 1).ToString.PadRight(2) & "|" ' Output value
                     Next iAxis
                     sPrint = sPrint & vbNewLine
                     sPrint = sPrint & New String("—"c, nPrec) & "-*" & sTempBuffer & vbNewLine

@@ -321,6 +321,21 @@ Public Class MultivariateChartTests
                   Dim ca As New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 3, .ColumnCount = 3, .FactorCount = 2, .RowPlotOptions = CorrespondenceAnalysis.SelectPoint.Active}}
                   Assert.True(ca.Compute(book.vspBook.ActiveSheet), ca.RoutineException?.ToString)
                   Assert.Equal(0.612372, Math.Abs(CDbl(ca.Factor.GetValue(0, 0))), 6)
+                  ' Its eigenvector table (Vect) shows the same axes: level 3 is 0 on axis 1 and
+                  ' 2 / sqrt(6) on axis 2. With 51 columns the header repeated after 50 lines is the first one.
+                  ca = New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 3, .ColumnCount = 3, .FactorCount = 2, .Vect = True}}
+                  Assert.True(ca.Compute(book.vspBook.ActiveSheet), ca.RoutineException?.ToString)
+                  Dim vector As String() = IO.File.ReadAllLines(ca.OutputFile).First(Function(l) l.StartsWith(book.vspBook.ActiveSheet.Columns(2).Label.PadLeft(8) & "  |")).Split("|"c)
+                  Assert.Equal({0.0, 0.816497}, {Math.Abs(CDbl(vector(1))), Math.Round(Math.Abs(CDbl(vector(2))), 6)})
+                  Dim wide As New FarPoint.Win.Spread.SheetView With {.RowCount = 2, .ColumnCount = 51}
+                  For j As Integer = 0 To 50
+                      wide.SetValue(0, j, 1 + j Mod 2)
+                      wide.SetValue(1, j, 2 - j Mod 2)
+                  Next
+                  ca = New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 2, .ColumnCount = 51, .FactorCount = 1, .Vect = True}}
+                  Assert.True(ca.Compute(wide), ca.RoutineException?.ToString)
+                  Dim heads As String() = IO.File.ReadAllLines(ca.OutputFile).Where(Function(l) l.Contains("Variable |")).Select(Function(l) l.TrimStart(ChrW(12))).ToArray
+                  Assert.Equal({heads(0), "Variable |         Axis 1 |"}, heads)
               End Sub)
         ' Rows typed 1 make the same table, a row typed 1 with an empty cell is left out, and the
         ' row typed 2 after it has row 1's profile: it is printed, as point 4, at row 1's place.
