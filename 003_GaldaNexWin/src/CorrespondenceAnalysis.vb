@@ -470,6 +470,7 @@ Public Class CorrespondenceAnalysis
                     Next iY
                     'print du totaux de ctr par axe
                     sTemp = sTemp & sLine & "     |        |" & CInt(dTableEffectif).ToString.PadLeft(nPrec) & CInt(1000 * dCumulInertie / dTotalInertie).ToString.PadLeft(6) & "|"
+                    dCumulInertie = 0.0
                     For j = 0 To nAxis - 1
                         sTemp = sTemp & CInt(1000 * dTotalCtr(j + 1)).ToString.PadLeft(15) & "|"
                         ' Reset so each section's totals start from zero.
@@ -530,6 +531,7 @@ Public Class CorrespondenceAnalysis
                         End If
                     Next j
                     sTemp = sTemp & sLine & "     |        |" & CInt(dTableEffectif).ToString.PadLeft(nPrec) & CInt(1000 * dCumulInertie / dTotalInertie).ToString.PadLeft(6) & "|"
+                    dCumulInertie = 0.0
                     For i = 0 To nAxis - 1
                         sTemp = sTemp & CInt(1000 * dTotalCtr(i + 1)).ToString.PadLeft(15) & "|"
                         dTotalCtr(i + 1) = 0.0

@@ -322,9 +322,11 @@ Public Class MultivariateChartTests
                   Assert.True(ca.Compute(book.vspBook.ActiveSheet), ca.RoutineException?.ToString)
                   Assert.Equal(0.612372, Math.Abs(CDbl(ca.Factor.GetValue(0, 0))), 6)
                   ' Its eigenvector table (Vect) shows the same axes: level 3 is 0 on axis 1 and
-                  ' 2 / sqrt(6) on axis 2. With 51 columns the header repeated after 50 lines is the first one.
-                  ca = New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 3, .ColumnCount = 3, .FactorCount = 2, .Vect = True}}
+                  ' 2 / sqrt(6) on axis 2. The rows' and the columns' tables each total 1000 per mille of
+                  ' the inertia. With 51 columns the header repeated after 50 lines is the first one.
+                  ca = New CorrespondenceAnalysis With {.Param = New CorrespondenceAnalysis.StatInfo With {.RowCount = 3, .ColumnCount = 3, .FactorCount = 2, .Vect = True, .IPrint = CorrespondenceAnalysis.SelectPoint.Active, .JPrint = CorrespondenceAnalysis.SelectPoint.Active}}
                   Assert.True(ca.Compute(book.vspBook.ActiveSheet), ca.RoutineException?.ToString)
+                  Assert.Equal(2, IO.File.ReadAllLines(ca.OutputFile).Count(Function(l) l.StartsWith("     |        |      24  1000|")))
                   Dim vector As String() = IO.File.ReadAllLines(ca.OutputFile).First(Function(l) l.StartsWith(book.vspBook.ActiveSheet.Columns(2).Label.PadLeft(8) & "  |")).Split("|"c)
                   Assert.Equal({0.0, 0.816497}, {Math.Abs(CDbl(vector(1))), Math.Round(Math.Abs(CDbl(vector(2))), 6)})
                   Dim wide As New FarPoint.Win.Spread.SheetView With {.RowCount = 2, .ColumnCount = 51}
