@@ -202,6 +202,34 @@ Public Class MultivariateChartTests
                   analysis.rtfReport.Select(analysis.rtfReport.Text.LastIndexOf("my own"), 6)
                   Assert.True(analysis.rtfReport.SelectionFont.Bold)
               End Sub)
+        ' The covariance model, z and w = 2x supplementary: x and y's covariance matrix
+        ' [[5/3, 1], [1, 5/3]] has eigenvalues 8/3 and 2/3; a column lies at its correlation with
+        ' the axis times its deviation: x at sqrt(4/3) and sqrt(1/3), z (deviation 2 sqrt(3)) at
+        ' 2 / sqrt(3) and 4 / sqrt(3) with x's signs, w at twice x.
+        P.Run(Sub()
+                  book = NewBook({New Object() {1, 2, 2, 2}, New Object() {2, 1, 2, 4}, New Object() {3, 4, 0, 6}, New Object() {4, 3, 8, 8}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(
+                      Sub(f)
+                          MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                          MoveAll(f.lstVariable, f.cmdVariableSupp)
+                          f.rdbModelCov.Checked = True
+                          f.chkSaveColumn.Checked = True
+                          f.chkSaveColumnSupp.Checked = True
+                          f.cboStorage.SelectedIndex = f.cboStorage.Items.Count - 1
+                          f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                          f.cmdOK.PerformClick()
+                      End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  With VST.fMainForm.MdiChildren.OfType(Of frmBook).Last.vspBook.ActiveSheet
+                      Dim x As Double() = {CDbl(.GetValue(0, 0)), CDbl(.GetValue(0, 1))}
+                      Assert.Equal(Math.Sqrt(4 / 3), Math.Abs(x(0)), 6)
+                      Assert.Equal(Math.Sqrt(1 / 3), Math.Abs(x(1)), 6)
+                      Assert.Equal(2 / Math.Sqrt(3) * Math.Sign(x(0)), CDbl(.GetValue(2, 0)), 6)
+                      Assert.Equal(4 / Math.Sqrt(3) * Math.Sign(x(1)), CDbl(.GetValue(2, 1)), 6)
+                      Assert.Equal(2 * x(0), CDbl(.GetValue(3, 0)), 6)
+                      Assert.Equal(2 * x(1), CDbl(.GetValue(3, 1)), 6)
+                  End With
+              End Sub)
     End Sub
 
     ''' <summary>The axis labels a table's header line shows in each axis block of its rule (the
