@@ -488,8 +488,8 @@ Module Matrix
                         If Ite <= 0 Then Exit Do
                     Else
                         C = Math.Abs(SumOfSquares)
-                        If Critere <= C Then
-                            D = B / SumOfSquares
+                        If B <= C Then
+                            D = B / C
                             Critere = +1 / (Math.Sqrt(1 + D ^ 2))
                             Sine = D * Critere
                         Else

@@ -230,6 +230,17 @@ Public Class MultivariateChartTests
                       Assert.Equal(2 * x(1), CDbl(.GetValue(3, 1)), 6)
                   End With
               End Sub)
+        ' y = 3,4,1,2 (5 - y above): r = -3/5, the same eigenvalues.
+        P.Run(Sub()
+                  book = NewBook({New Object() {1, 3}, New Object() {2, 4}, New Object() {3, 1}, New Object() {4, 2}})
+                  ProgramFixture.Answer(Of frmMultivariatePCA)(Sub(f)
+                                                                   MoveAll(f.lstVariable, f.cmdVariableMain, 2)
+                                                                   f.cboWindow.SelectedIndex = f.cboWindow.Items.Count - 1
+                                                                   f.cmdOK.PerformClick()
+                                                               End Sub)
+                  Click(book, "mnuStatMultivariatePCA")
+                  Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", ReportText())
+              End Sub)
     End Sub
 
     ''' <summary>The axis labels a table's header line shows in each axis block of its rule (the
