@@ -531,6 +531,7 @@ Module Matrix
                 EVectors(i)(j) = EVectors(i)(j) / EValues(j)
             Next
         Next
+        Return True
     End Function
 
 

@@ -230,7 +230,7 @@ Public Class MultivariateChartTests
                       Assert.Equal(2 * x(1), CDbl(.GetValue(3, 1)), 6)
                   End With
               End Sub)
-        ' y = 3,4,1,2 (5 - y above): r = -3/5, the same eigenvalues.
+        ' y = 3,4,1,2 (5 - y of the first run): r = -3/5, the same eigenvalues; Matrix.Jacobi says it succeeded.
         P.Run(Sub()
                   book = NewBook({New Object() {1, 3}, New Object() {2, 4}, New Object() {3, 1}, New Object() {4, 2}})
                   ProgramFixture.Answer(Of frmMultivariatePCA)(Sub(f)
@@ -240,6 +240,8 @@ Public Class MultivariateChartTests
                                                                End Sub)
                   Click(book, "mnuStatMultivariatePCA")
                   Assert.Contains("    2 | 0.400000 | 0.2000 | 1.0000 |", ReportText())
+                  Dim ev(1) As Double
+                  Assert.True(Matrix.Jacobi(New Double(,) {{1, 0.6}, {0.6, 1}}, ev, 2))
               End Sub)
     End Sub
 
