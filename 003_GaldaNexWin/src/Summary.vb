@@ -129,7 +129,7 @@ Public Class Summary
                m_Title & Chr(11) & _
                m_Created.ToString & Chr(11) & _
                m_Modified.ToString & Chr(11) & _
-               m_EnterAction.ToString & Chr(11)
+               CInt(m_EnterAction).ToString & Chr(11)
     End Function
 
     '*****************************************************************************

@@ -104,6 +104,7 @@ Public Class DataBookTests
                       .SetValue(0, 2, "abc")
                   End With
                   book.Summary.Title = "Heights"
+                  CType(book.vspBook.Sheets(1).Tag, Summary).SetEnterAction(STAT.EditEnterAction.MoveToNextRow)
                   ' A book begun earlier: its creation date is kept, its modified date is the save's.
                   book.Summary.Created = #1/2/2020 3:04:05 AM# : book.Summary.Modified = book.Summary.Created
                   Dim saving As Date = Now.AddSeconds(-1)
@@ -125,6 +126,7 @@ Public Class DataBookTests
                   End With
                   Assert.Equal(3, again.vspBook.Sheets.Count)
                   Assert.Equal("Heights", again.Summary.Title)
+                  Assert.Equal(STAT.EditEnterAction.MoveToNextRow, CType(again.vspBook.Sheets(1).Tag, Summary).GetEnterAction())
                   Assert.Equal(#1/2/2020 3:04:05 AM#, again.Summary.Created)
                   Assert.True(again.Summary.Modified >= saving, again.Summary.Modified.ToString)
                   again.vspBook.ActiveSheet.SetValue(5, 5, 1)
