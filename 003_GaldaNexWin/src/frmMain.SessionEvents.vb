@@ -563,7 +563,7 @@ Partial Public Class frmMain
                     sSheet.owner.SheetName = e.Label.Trim
                     sSheet.Parent.SetChange(True, sSheet)
                     ' Update treenode
-                    treSession.SelectedNodes(0).Nodes(e.Item).Text = e.Label.Trim
+                    GetNodeFromSheet(sSheet).Text = e.Label.Trim
                 End If
             End If
             lvwItem = Nothing

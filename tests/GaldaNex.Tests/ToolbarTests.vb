@@ -297,7 +297,8 @@ Public Class ToolbarTests
     End Sub
 
     ''' <summary>Session list: a sheet dragged with the mouse onto another sheet takes its place and
-    ''' the list is refilled; a press below the items afterwards raises no error.</summary>
+    ''' the list is refilled; the list sorted by name, a sheet renamed there renames its own node; a
+    ''' press below the items afterwards raises no error.</summary>
     <Fact>
     Public Sub SheetDraggedInListThenPressBelowItems()
         Dim book As frmBook = Nothing, first As Point, last As Point, below As Point
@@ -317,6 +318,10 @@ Public Class ToolbarTests
                   Assert.Equal({"Sheet2", "Sheet1"}, Listed())
                   ' The tree lists the same sheets.
                   Assert.Equal({"Sheet2", "Sheet1"}, STAT.GetBookNodeFrom(book).Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
+                  Raise("lvwSession_ColumnClick", VST.fMainForm.lvwSession, New ColumnClickEventArgs(0))
+                  Raise("lvwSession_AfterLabelEdit", VST.fMainForm.lvwSession, New LabelEditEventArgs(0, "Data"))
+                  VST.fMainForm.lvwSession.ListViewItemSorter = Nothing
+                  Assert.Equal({"Sheet2", "Data"}, STAT.GetBookNodeFrom(book).Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
               End Sub)
         ProgramFixture.Xdotool(String.Format("mousemove {0} {1} click 1", below.X, below.Y))
         P.Run(Sub()
