@@ -92,8 +92,9 @@ Public Class frmSheetSplit
                     For i = 0 To .NonEmptyRowCount - 1
                         For ii = 0 To names.Length - 1
                             ' Values are compared as text. Each row goes only to the first
-                            ' matching sheet, and a row whose text matches no name is not copied.
-                            If .GetValue(i, groupCIdx).ToString = names(ii) Then
+                            ' matching sheet, and a row whose text matches no name is not copied
+                            ' (a blank cell gives "", which is never a name).
+                            If Convert.ToString(.GetValue(i, groupCIdx)) = names(ii) Then
                                 sheets(ii).RowCount += 1
                                 ' RowCount is raised first so there is a row to paste into;
                                 ' NonEmptyRowCount then points at the first row still empty.

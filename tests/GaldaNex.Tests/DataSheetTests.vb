@@ -410,6 +410,14 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {"a", "a"}, ColumnValues(sa, 1))
                   Assert.Equal(New Object() {2.0}, ColumnValues(sb, 0))
                   Assert.Equal("g", sb.Columns(1).Label)
+                  ' A row with a blank group cell goes to no sheet, and the others split as before.
+                  sv.SetValue(3, 0, 4.0)
+                  sv.SetValue(4, 0, 5.0) : sv.SetValue(4, 1, "b")
+                  book.vspBook.ActiveSheet = sv
+                  ProgramFixture.Answer(Of frmSheetSplit)(Sub(f) f.cmdOK.PerformClick())
+                  Click(book, "mnuDataSheetSplit")
+                  sb = book.vspBook.Sheets.Cast(Of SheetView).Single(Function(s) s.SheetName = sv.SheetName & ".b")
+                  Assert.Equal(New Object() {2.0, 5.0}, ColumnValues(sb, 0))
               End Sub)
     End Sub
 
