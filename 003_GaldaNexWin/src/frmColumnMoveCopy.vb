@@ -686,8 +686,9 @@ Public Class frmColumnMoveCopy
 
             With fromSheetView
                 For I = 0 To .NonEmptyRowCount - 1
-                    ' Rows whose factor value matches no level are skipped.
-                    K = Array.IndexOf(sLevels, .GetValue(I, iFactor))
+                    ' Rows whose factor value matches no level are skipped. The levels are
+                    ' text, so the value is matched as text (a blank gives "", no level).
+                    K = Array.IndexOf(sLevels, Convert.ToString(.GetValue(I, iFactor)))
                     If K <> -1 Then
                         ' E.g. factor values x, y, x send rows 0 and 2 to the x column at rows 0
                         ' and 1, and row 1 to the y column at row 0.

@@ -245,6 +245,16 @@ Public Class DataSheetTests
                   Assert.Equal({"g_a", "g_b"}, {sv.Columns(2).Label, sv.Columns(3).Label})
                   Assert.Equal({1.0, 3.0, 2.0, 4.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3)), CDbl(sv.GetValue(1, 3))})
                   Assert.Null(sv.GetValue(2, 2))
+                  ' A numeric factor: its levels are matched as text.
+                  book = NewBook({1.0, 1.0}, {2.0, 2.0}, {3.0, 1.0})
+                  sv = book.vspBook.ActiveSheet
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  f.cboColumnSplit.SelectedIndex = 0
+                                                                  f.cboColumnFactor.SelectedIndex = 1
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnUnstack")
+                  Assert.Equal({1.0, 3.0, 2.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3))})
               End Sub)
     End Sub
 
