@@ -673,6 +673,9 @@ Public Class frmColumnMoveCopy
                 Else
                     iSplit = vTarget.ColumnIndex
                     .Columns(iSplit, iSplit + sLevels.Length - 1).Add()
+                    ' On the source's sheet the insert shifts source columns at or after iSplit right.
+                    If m_toSheetView Is fromSheetView AndAlso iFactor >= iSplit Then iFactor += sLevels.Length
+                    If m_toSheetView Is fromSheetView AndAlso nSplit >= iSplit Then nSplit += sLevels.Length
                 End If
                 ' A level column can hold as many values as the source has rows.
                 .RowCount = Math.Max(.RowCount, fromSheetView.NonEmptyRowCount)

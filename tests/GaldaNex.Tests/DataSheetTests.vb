@@ -255,6 +255,20 @@ Public Class DataSheetTests
                                                               End Sub)
                   Click(book, "mnuDataColumnUnstack")
                   Assert.Equal({1.0, 3.0, 2.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3))})
+                  ' Into its own sheet before both source columns, which move right.
+                  book = NewBook({1.0, "a"}, {2.0, "b"}, {3.0, "a"})
+                  sv = book.vspBook.ActiveSheet
+                  sv.Columns(0).Label = "v"
+                  sv.Columns(1).Label = "g"
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  f.cboColumnSplit.SelectedIndex = 0
+                                                                  f.cboColumnFactor.SelectedIndex = 1
+                                                                  f.lstToColumn.SelectedIndex = 0
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnUnstack")
+                  Assert.Equal({"g_a", "g_b", "v"}, {sv.Columns(0).Label, sv.Columns(1).Label, sv.Columns(2).Label})
+                  Assert.Equal({1.0, 3.0, 2.0}, {CDbl(sv.GetValue(0, 0)), CDbl(sv.GetValue(1, 0)), CDbl(sv.GetValue(0, 1))})
               End Sub)
     End Sub
 
