@@ -847,8 +847,8 @@ Public Class frmColumnMoveCopy
                         If oCol.Index > m_toSheetView.GetLastNonEmptyColumn(NonEmptyItemFlag.Data) Then Exit For
                         cboToColumn.Items.Add(New Variable(oCol, src))
                     Next
+                    ' No row header target: Stack writes a labelled column, and a group column.
                     cboToColumn.Items.Add(m_toEnd)
-                    If Effect <> DataEffects.UnStack Then cboToColumn.Items.Add(m_toRowHeader)
                     cboToColumn.SelectedItem = m_toEnd
                 ' Unstack gets no row header target since it writes several columns.
                 Case Else

@@ -203,7 +203,9 @@ Public Class DataSheetTests
     Public Sub ColumnStackWithGroupColumn()
         P.Run(Sub()
                   Dim book As frmBook = NewXYBook()
+                  Dim targets As String() = Nothing
                   ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  targets = f.cboToColumn.Items.Cast(Of Object).Select(Function(o) f.cboToColumn.GetItemText(o).Trim).ToArray
                                                                   Pick(f.lstFromColumn, "x", "y")
                                                                   f.txtStackColumnLabel.Text = "v"
                                                                   f.chkGroupColumn.Checked = True
@@ -215,6 +217,8 @@ Public Class DataSheetTests
                   Assert.Equal({"v", "g"}, {sv.Columns(2).Label, sv.Columns(3).Label})
                   Assert.Equal(New Object() {1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 2))
                   Assert.Equal(New Object() {"x", "x", "x", "y", "y", "y"}, ColumnValues(sv, 3))
+                  ' The stack and group columns have no place in the row header, which is no target.
+                  Assert.DoesNotContain(VST.mainres.GetString("sheet.row.header"), targets)
                   ' Into a new book, which has no target column to pick: its first column.
                   book = NewXYBook()
                   ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
