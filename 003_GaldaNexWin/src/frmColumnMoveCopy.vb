@@ -572,6 +572,8 @@ Public Class frmColumnMoveCopy
                 Dim row As Integer = fromSheetView.NonEmptyRowCount
                 For Each v In lstFromColumn.SelectedItems
                     I = v.ColumnIndex
+                    ' On the source's sheet the inserted columns shift sources at or after the target right.
+                    If m_toSheetView Is fromSheetView AndAlso I >= column Then I += If(BAddGroup, 2, 1)
                     sLabel = v.ColumnLabel
                     ' Unlabelled columns are tagged with the sheet's automatic column text.
                     If sLabel = "" Then sLabel = fromSheetView.GetColumnAutoText(I)

@@ -219,6 +219,17 @@ Public Class DataSheetTests
                   Assert.Equal(New Object() {"x", "x", "x", "y", "y", "y"}, ColumnValues(sv, 3))
                   ' The stack and group columns have no place in the row header, which is no target.
                   Assert.DoesNotContain(VST.mainres.GetString("sheet.row.header"), targets)
+                  ' Before its own sources: they move right and are still what is stacked.
+                  book = NewXYBook()
+                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
+                                                                  Pick(f.lstFromColumn, "x", "y")
+                                                                  f.cboToColumn.SelectedIndex = 0
+                                                                  f.cmdOK.PerformClick()
+                                                              End Sub)
+                  Click(book, "mnuDataColumnStack")
+                  sv = book.vspBook.ActiveSheet
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, ColumnValues(sv, 0))
+                  Assert.Equal(New Object() {1.0, 2.0, 3.0}, ColumnValues(sv, 2).Take(3).ToArray)
                   ' Into a new book, which has no target column to pick: its first column.
                   book = NewXYBook()
                   ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
