@@ -135,10 +135,10 @@ Public Class MultivariateChartTests
                                                             End Function
                   Dim table As String = "True, " & New Font("Courier New", 9).Name & " 9"
                   Assert.Equal(table, looks(DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)))
-                  ' The rules are dashes, not " 14" (Mono's \'2014 read back), also once saved as .vsr
+                  ' The rules are dashes, not " 14 14" (Mono's \'2014 read back; one " 14" may be a book's number), also once saved as .vsr
                   ' and opened again.
                   Assert.Contains(New String("—"c, 20), text)
-                  Assert.DoesNotContain(" 14", text)
+                  Assert.DoesNotContain(" 14 14", text)
                   Dim vsr As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString("N") & ".vsr")
                   DataBookTests.AnswerFile(vsr)
                   Dim report As frmReport = DirectCast(VST.fMainForm.ActiveMdiChild, frmReport)
