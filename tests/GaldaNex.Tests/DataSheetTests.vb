@@ -251,11 +251,12 @@ Public Class DataSheetTests
                   Dim sv As SheetView = book.vspBook.ActiveSheet
                   sv.Columns(0).Label = "v"
                   sv.Columns(1).Label = "g"
-                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
-                                                                  f.cboColumnSplit.SelectedIndex = 0
-                                                                  f.cboColumnFactor.SelectedIndex = 1
-                                                                  f.cmdOK.PerformClick()
-                                                              End Sub)
+                  Dim unstack As Action(Of frmColumnMoveCopy) = Sub(f)
+                                                                    f.cboColumnSplit.SelectedIndex = 0
+                                                                    f.cboColumnFactor.SelectedIndex = 1
+                                                                    f.cmdOK.PerformClick()
+                                                                End Sub
+                  ProgramFixture.Answer(unstack)
                   Click(book, "mnuDataColumnUnstack")
                   Assert.Equal({"g_a", "g_b"}, {sv.Columns(2).Label, sv.Columns(3).Label})
                   Assert.Equal({1.0, 3.0, 2.0, 4.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3)), CDbl(sv.GetValue(1, 3))})
@@ -263,11 +264,7 @@ Public Class DataSheetTests
                   ' A numeric factor: its levels are matched as text.
                   book = NewBook({1.0, 1.0}, {2.0, 2.0}, {3.0, 1.0})
                   sv = book.vspBook.ActiveSheet
-                  ProgramFixture.Answer(Of frmColumnMoveCopy)(Sub(f)
-                                                                  f.cboColumnSplit.SelectedIndex = 0
-                                                                  f.cboColumnFactor.SelectedIndex = 1
-                                                                  f.cmdOK.PerformClick()
-                                                              End Sub)
+                  ProgramFixture.Answer(unstack)
                   Click(book, "mnuDataColumnUnstack")
                   Assert.Equal({1.0, 3.0, 2.0}, {CDbl(sv.GetValue(0, 2)), CDbl(sv.GetValue(1, 2)), CDbl(sv.GetValue(0, 3))})
                   ' Into its own sheet before both source columns, which move right.
